@@ -1,0 +1,477 @@
+Imports System.ComponentModel
+
+Partial Public Class frmBudgetM
+    Inherits System.Windows.Forms.Form
+
+    Private Sub txtImporto6_LostFocus(sender As Object, e As EventArgs)
+        Dim xIMP6 As Double = 0.0
+        ' An empty field counts as 0. Any other text goes through CDbl, which throws on text that
+        ' is not a number in the current culture.
+        If txtImporto6.Text <> "" Then xIMP6 = CDbl(txtImporto6.Text)
+        TOTALE = TOTALE + xIMP6
+        txtTotO.Text = Format(TOTALE, "N2")
+        ' The invoicing month receives the order text exactly as typed, not reformatted. This code
+        ' assignment raises no LostFocus on txtImportoF6, so TOTALEF does not include the copied
+        ' value until that field itself loses focus or PictureBox7 recomputes.
+        txtImportoF6.Text = txtImporto6.Text
+    End Sub
+
+    Private Sub txtImporto7_LostFocus(sender As Object, e As EventArgs) Handles txtImporto7.LostFocus
+        Dim xIMP7 As Double = 0.0
+        If txtImporto7.Text <> "" Then xIMP7 = CDbl(txtImporto7.Text)
+        TOTALE = TOTALE + xIMP7
+        txtTotO.Text = Format(TOTALE, "N2")
+        txtImportoF7.Text = txtImporto7.Text
+    End Sub
+
+    Private Sub txtImporto8_LostFocus(sender As Object, e As EventArgs) Handles txtImporto8.LostFocus
+        Dim xIMP8 As Double = 0.0
+        If txtImporto8.Text <> "" Then xIMP8 = CDbl(txtImporto8.Text)
+        TOTALE = TOTALE + xIMP8
+        txtTotO.Text = Format(TOTALE, "N2")
+        txtImportoF8.Text = txtImporto8.Text
+    End Sub
+
+    Private Sub txtImporto9_LostFocus(sender As Object, e As EventArgs) Handles txtImporto9.LostFocus
+        Dim xIMP9 As Double = 0.0
+        If txtImporto9.Text <> "" Then xIMP9 = CDbl(txtImporto9.Text)
+        TOTALE = TOTALE + xIMP9
+        txtTotO.Text = Format(TOTALE, "N2")
+        txtImportoF9.Text = txtImporto9.Text
+    End Sub
+
+    Private Sub txtImporto10_LostFocus(sender As Object, e As EventArgs) Handles txtImporto10.LostFocus
+        Dim xIMP10 As Double = 0.0
+        If txtImporto10.Text <> "" Then xIMP10 = CDbl(txtImporto10.Text)
+        TOTALE = TOTALE + xIMP10
+        txtTotO.Text = Format(TOTALE, "N2")
+        txtImportoF10.Text = txtImporto10.Text
+    End Sub
+
+    Private Sub txtImporto11_LostFocus(sender As Object, e As EventArgs) Handles txtImporto11.LostFocus
+        Dim xIMP11 As Double = 0.0
+        If txtImporto11.Text <> "" Then xIMP11 = CDbl(txtImporto11.Text)
+        TOTALE = TOTALE + xIMP11
+        txtTotO.Text = Format(TOTALE, "N2")
+        txtImportoF11.Text = txtImporto11.Text
+    End Sub
+
+    Private Sub txtImporto12_LostFocus(sender As Object, e As EventArgs) Handles txtImporto12.LostFocus
+        Dim xIMP12 As Double = 0.0
+        If txtImporto12.Text <> "" Then xIMP12 = CDbl(txtImporto12.Text)
+        TOTALE = TOTALE + xIMP12
+        txtTotO.Text = Format(TOTALE, "N2")
+        txtImportoF12.Text = txtImporto12.Text
+    End Sub
+    Private Sub txtImporto1F_LostFocus(sender As Object, e As EventArgs)
+        Dim xIMP1 As Double = 0.0
+        ' An empty field counts as 0 here too. This handler only updates the invoicing total and
+        ' copies nothing back to the order side.
+        If txtImportoF1.Text <> "" Then xIMP1 = CDbl(txtImportoF1.Text)
+        TOTALEF = TOTALEF + xIMP1
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof2_LostFocus(sender As Object, e As EventArgs)
+        Dim xIMP2 As Double = 0.0
+        If txtImportoF2.Text <> "" Then xIMP2 = CDbl(txtImportoF2.Text)
+        TOTALEF = TOTALEF + xIMP2
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof3_LostFocus(sender As Object, e As EventArgs)
+        Dim xIMP3 As Double = 0.0
+        If txtImportoF3.Text <> "" Then xIMP3 = CDbl(txtImportoF3.Text)
+        TOTALEF = TOTALEF + xIMP3
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportoF4_LostFocus(sender As Object, e As EventArgs)
+        Dim xIMP4 As Double = 0.0
+        If txtImportoF4.Text <> "" Then xIMP4 = CDbl(txtImportoF4.Text)
+        TOTALEF = TOTALEF + xIMP4
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof5_LostFocus(sender As Object, e As EventArgs)
+        Dim xIMP5 As Double = 0.0
+        If txtImportoF5.Text <> "" Then xIMP5 = CDbl(txtImportoF5.Text)
+        TOTALEF = TOTALEF + xIMP5
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof6_LostFocus(sender As Object, e As EventArgs)
+        Dim xIMP6 As Double = 0.0
+        If txtImportoF6.Text <> "" Then xIMP6 = CDbl(txtImportoF6.Text)
+        TOTALEF = TOTALEF + xIMP6
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof7_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF7.LostFocus
+        Dim xIMP7 As Double = 0.0
+        If txtImportoF7.Text <> "" Then xIMP7 = CDbl(txtImportoF7.Text)
+        TOTALEF = TOTALEF + xIMP7
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof8_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF8.LostFocus
+        Dim xIMP8 As Double = 0.0
+        If txtImportoF8.Text <> "" Then xIMP8 = CDbl(txtImportoF8.Text)
+        TOTALEF = TOTALEF + xIMP8
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof9_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF9.LostFocus
+        Dim xIMP9 As Double = 0.0
+        If txtImportoF9.Text <> "" Then xIMP9 = CDbl(txtImportoF9.Text)
+        TOTALEF = TOTALEF + xIMP9
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof10_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF10.LostFocus
+        Dim xIMP10 As Double = 0.0
+        If txtImportoF10.Text <> "" Then xIMP10 = CDbl(txtImportoF10.Text)
+        TOTALEF = TOTALEF + xIMP10
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof11_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF11.LostFocus
+        Dim xIMP11 As Double = 0.0
+        If txtImportoF11.Text <> "" Then xIMP11 = CDbl(txtImportoF11.Text)
+        TOTALEF = TOTALEF + xIMP11
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub txtImportof12_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF12.LostFocus
+        Dim xIMP12 As Double = 0.0
+        If txtImportoF12.Text <> "" Then xIMP12 = CDbl(txtImportoF12.Text)
+        TOTALEF = TOTALEF + xIMP12
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+        Dim xTotO As Double = 0.0
+        Dim xIMP1 As Double = 0.0
+        Dim xIMP2 As Double = 0.0
+        Dim xIMP3 As Double = 0.0
+        Dim xIMP4 As Double = 0.0
+        Dim xIMP5 As Double = 0.0
+        Dim xIMP6 As Double = 0.0
+        Dim xIMP7 As Double = 0.0
+        Dim xIMP8 As Double = 0.0
+        Dim xIMP9 As Double = 0.0
+        Dim xIMP10 As Double = 0.0
+        Dim xIMP11 As Double = 0.0
+        Dim xIMP12 As Double = 0.0
+        If txtImporto1.Text <> "" Then xIMP1 = CDbl(txtImporto1.Text)
+        If txtImporto2.Text <> "" Then xIMP2 = CDbl(txtImporto2.Text)
+        If txtImporto3.Text <> "" Then xIMP3 = CDbl(txtImporto3.Text)
+        If txtImporto4.Text <> "" Then xIMP4 = CDbl(txtImporto4.Text)
+        If txtImporto5.Text <> "" Then xIMP5 = CDbl(txtImporto5.Text)
+        If txtImporto6.Text <> "" Then xIMP6 = CDbl(txtImporto6.Text)
+        If txtImporto7.Text <> "" Then xIMP7 = CDbl(txtImporto7.Text)
+        If txtImporto8.Text <> "" Then xIMP8 = CDbl(txtImporto8.Text)
+        If txtImporto9.Text <> "" Then xIMP9 = CDbl(txtImporto9.Text)
+        If txtImporto10.Text <> "" Then xIMP10 = CDbl(txtImporto10.Text)
+        If txtImporto11.Text <> "" Then xIMP11 = CDbl(txtImporto11.Text)
+        If txtImporto12.Text <> "" Then xIMP12 = CDbl(txtImporto12.Text)
+        txtTotO.Text = Format(xTotO, "N2")
+        ' Recomputes from scratch over all twelve order fields, with empty ones as 0. Only the
+        ' display changes: TOTALE keeps its running value, so the next order LostFocus adds to
+        ' that value rather than to this sum.
+        xTotO = xIMP1 + xIMP2 + xIMP3 + xIMP4 + xIMP5 + xIMP6 + xIMP7 + xIMP8 + xIMP9 + xIMP10 + xIMP11 + xIMP12
+        txtTotO.Text = Format(xTotO, "N2")
+    End Sub
+
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
+        txtImporto1.Text = ""
+        txtImporto2.Text = ""
+        txtImporto3.Text = ""
+        txtImporto4.Text = ""
+        txtImporto5.Text = ""
+        txtImporto6.Text = ""
+        txtImporto7.Text = ""
+        txtImporto8.Text = ""
+        txtImporto9.Text = ""
+        txtImporto10.Text = ""
+        txtImporto11.Text = ""
+        txtImporto12.Text = ""
+        ' The Integer 0 is implicitly converted to the text "0", which PictureBox5's CDbl can read
+        ' back. Neither TOTALE nor the invoicing months are cleared here.
+        txtTotO.Text = 0
+    End Sub
+
+    Private Sub PictureBox4_Click(sender As Object, e As EventArgs)
+        Dim xTotF As Double = 0.0
+        Dim xIMP1 As Double = 0.0
+        Dim xIMP2 As Double = 0.0
+        Dim xIMP3 As Double = 0.0
+        Dim xIMP4 As Double = 0.0
+        Dim xIMP5 As Double = 0.0
+        Dim xIMP6 As Double = 0.0
+        Dim xIMP7 As Double = 0.0
+        Dim xIMP8 As Double = 0.0
+        Dim xIMP9 As Double = 0.0
+        Dim xIMP10 As Double = 0.0
+        Dim xIMP11 As Double = 0.0
+        Dim xIMP12 As Double = 0.0
+        If txtImportoF1.Text <> "" Then xIMP1 = CDbl(txtImportoF1.Text)
+        If txtImportoF2.Text <> "" Then xIMP2 = CDbl(txtImportoF2.Text)
+        If txtImportoF3.Text <> "" Then xIMP3 = CDbl(txtImportoF3.Text)
+        If txtImportoF4.Text <> "" Then xIMP4 = CDbl(txtImportoF4.Text)
+        If txtImportoF5.Text <> "" Then xIMP5 = CDbl(txtImportoF5.Text)
+        If txtImportoF6.Text <> "" Then xIMP6 = CDbl(txtImportoF6.Text)
+        If txtImportoF7.Text <> "" Then xIMP7 = CDbl(txtImportoF7.Text)
+        If txtImportoF8.Text <> "" Then xIMP8 = CDbl(txtImportoF8.Text)
+        If txtImportoF9.Text <> "" Then xIMP9 = CDbl(txtImportoF9.Text)
+        If txtImportoF10.Text <> "" Then xIMP10 = CDbl(txtImportoF10.Text)
+        If txtImportoF11.Text <> "" Then xIMP11 = CDbl(txtImportoF11.Text)
+        If txtImportoF12.Text <> "" Then xIMP12 = CDbl(txtImportoF12.Text)
+        ' Only txtTotF changes here; TOTALEF keeps its running value, unlike the recompute in
+        ' PictureBox7.
+        xTotF = xIMP1 + xIMP2 + xIMP3 + xIMP4 + xIMP5 + xIMP6 + xIMP7 + xIMP8 + xIMP9 + xIMP10 + xIMP11 + xIMP12
+        txtTotF.Text = Format(xTotF, "N2")
+    End Sub
+
+    Private Sub PictureBox3_Click(sender As Object, e As EventArgs)
+        txtImportoF1.Text = ""
+        txtImportoF2.Text = ""
+        txtImportoF3.Text = ""
+        txtImportoF4.Text = ""
+        txtImportoF5.Text = ""
+        txtImportoF6.Text = ""
+        txtImportoF7.Text = ""
+        txtImportoF8.Text = ""
+        txtImportoF9.Text = ""
+        txtImportoF10.Text = ""
+        txtImportoF11.Text = ""
+        txtImportoF12.Text = ""
+        ' TOTALEF keeps its value here, so txtTotF shows 0 while the next invoicing LostFocus adds
+        ' to the old running sum.
+        txtTotF.Text = 0
+    End Sub
+
+    Private Sub txtPerc1_LostFocus(sender As Object, e As EventArgs)
+        ' Percentages are copied as raw text with no numeric check and no total. The invoicing
+        ' percentage is overwritten each time focus leaves the order one, discarding any separate
+        ' edit made to it.
+        txtPercF1.Text = txtPerc1.Text
+    End Sub
+
+    Private Sub txtPerc2_LostFocus(sender As Object, e As EventArgs)
+        txtPercF2.Text = txtPerc2.Text
+    End Sub
+
+    Private Sub txtPerc3_LostFocus(sender As Object, e As EventArgs)
+        txtPercF3.Text = txtPerc3.Text
+    End Sub
+
+    Private Sub txtPerc4_LostFocus(sender As Object, e As EventArgs)
+        txtPercF4.Text = txtPerc4.Text
+    End Sub
+
+    Private Sub txtPerc5_LostFocus(sender As Object, e As EventArgs)
+        txtPercF5.Text = txtPerc5.Text
+    End Sub
+
+    Private Sub txtPerc6_TextChanged(sender As Object, e As EventArgs)
+        ' Copies on every text change, while the other months copy when focus leaves, so month 6's
+        ' invoicing percentage follows each keystroke.
+        txtPercF6.Text = txtPerc6.Text
+    End Sub
+
+    Private Sub txtPerc7_LostFocus(sender As Object, e As EventArgs) Handles txtPerc7.LostFocus
+        txtPercF7.Text = txtPerc7.Text
+    End Sub
+
+    Private Sub txtPerc8_LostFocus(sender As Object, e As EventArgs) Handles txtPerc8.LostFocus
+        txtPercF8.Text = txtPerc8.Text
+    End Sub
+
+    Private Sub txtPerc9_LostFocus(sender As Object, e As EventArgs) Handles txtPerc9.LostFocus
+        txtPercF9.Text = txtPerc9.Text
+    End Sub
+
+    Private Sub txtPerc10_LostFocus(sender As Object, e As EventArgs) Handles txtPerc10.LostFocus
+        txtPercF10.Text = txtPerc10.Text
+    End Sub
+
+    Private Sub txtPerc11_LostFocus(sender As Object, e As EventArgs) Handles txtPerc11.LostFocus
+        txtPercF11.Text = txtPerc11.Text
+    End Sub
+
+    Private Sub txtPerc12_LostFocus(sender As Object, e As EventArgs)
+        txtPercF12.Text = txtPerc12.Text
+    End Sub
+
+    Private Sub cmdAnnulla_Click(sender As Object, e As EventArgs)
+        AbilitaCerca()
+    End Sub
+
+    ''' <summary>
+    ''' Puts the form back into selection mode. At the end, the principal combo, Nuovo, Stampa and
+    ''' Annulla are enabled, and Salva, Elimina and Modifica are disabled.
+    ''' </summary>
+    Private Sub AbilitaCerca()
+        AggiungiEventoFocus(Me)
+        cmdNuovo.Enabled = True
+        cmdSalva.Enabled = False
+        cmdStampa.Enabled = True
+        cmdAnnulla.Enabled = False
+        cmdElimina.Enabled = False
+        cmdModifica.Enabled = False
+        ' This later assignment is the one that holds, so Annulla stays enabled after the reset.
+        cmdAnnulla.Enabled = True
+        cbMandante.Enabled = True
+        SvuotaCampiForm()
+    End Sub
+
+    Private Sub txtPerc4_TextChanged(sender As Object, e As EventArgs)
+
+    End Sub
+
+    Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
+        ' CDbl throws InvalidCastException if the total box is empty or not a number in the
+        ' current culture. The clear buttons write 0 there, so it still parses after a reset.
+        Dim xTot As Double = CDbl(txtTotO.Text)
+        Dim xImp1 As Double = 0.0
+        Dim xImp2 As Double = 0.0
+        Dim xImp3 As Double = 0.0
+        Dim xImp4 As Double = 0.0
+        Dim xImp5 As Double = 0.0
+        Dim xImp6 As Double = 0.0
+        Dim xImp7 As Double = 0.0
+        Dim xImp8 As Double = 0.0
+        Dim xImp9 As Double = 0.0
+        Dim xImp10 As Double = 0.0
+        Dim xImp11 As Double = 0.0
+        Dim xImp12 As Double = 0.0
+        ' Each month gets one twelfth of the total, unrounded; rounding happens only in Format
+        ' below. Example: 1000 / 12 = 83.333..., shown as 83.33, and twelve of those add to
+        ' 999.96, so the months sum 0.04 below the total they were spread from.
+        xImp1 = xTot / 12
+        xImp2 = xTot / 12
+        xImp3 = xTot / 12
+        xImp4 = xTot / 12
+        xImp5 = xTot / 12
+        xImp6 = xTot / 12
+        xImp7 = xTot / 12
+        xImp8 = xTot / 12
+        xImp9 = xTot / 12
+        xImp10 = xTot / 12
+        xImp11 = xTot / 12
+        xImp12 = xTot / 12
+        ' Setting Text from code does not raise LostFocus, so this spread updates neither TOTALE
+        ' nor the invoicing months.
+        txtImporto1.Text = Format(xImp1, "N2")
+        txtImporto2.Text = Format(xImp2, "N2")
+        txtImporto3.Text = Format(xImp3, "N2")
+        txtImporto4.Text = Format(xImp4, "N2")
+        txtImporto5.Text = Format(xImp5, "N2")
+        txtImporto6.Text = Format(xImp6, "N2")
+        txtImporto7.Text = Format(xImp7, "N2")
+        txtImporto8.Text = Format(xImp8, "N2")
+        txtImporto9.Text = Format(xImp9, "N2")
+        txtImporto10.Text = Format(xImp10, "N2")
+        txtImporto11.Text = Format(xImp11, "N2")
+        txtImporto12.Text = Format(xImp12, "N2")
+    End Sub
+
+    Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox6.Click
+        ' An empty or non-numeric txtTotF throws here, as on the order side.
+        Dim xTotF As Double = CDbl(txtTotF.Text)
+        Dim xImp1 As Double = 0.0
+        Dim xImp2 As Double = 0.0
+        Dim xImp3 As Double = 0.0
+        Dim xImp4 As Double = 0.0
+        Dim xImp5 As Double = 0.0
+        Dim xImp6 As Double = 0.0
+        Dim xImp7 As Double = 0.0
+        Dim xImp8 As Double = 0.0
+        Dim xImp9 As Double = 0.0
+        Dim xImp10 As Double = 0.0
+        Dim xImp11 As Double = 0.0
+        Dim xImp12 As Double = 0.0
+        ' Same one-twelfth split as the order side. Example: 500 / 12 = 41.666..., shown as 41.67,
+        ' and twelve of those make 500.04, so rounding can land above the total as well as below.
+        xImp1 = xTotF / 12
+        xImp2 = xTotF / 12
+        xImp3 = xTotF / 12
+        xImp4 = xTotF / 12
+        xImp5 = xTotF / 12
+        xImp6 = xTotF / 12
+        xImp7 = xTotF / 12
+        xImp8 = xTotF / 12
+        xImp9 = xTotF / 12
+        xImp10 = xTotF / 12
+        xImp11 = xTotF / 12
+        xImp12 = xTotF / 12
+        txtImportoF1.Text = Format(xImp1, "N2")
+        txtImportoF2.Text = Format(xImp2, "N2")
+        txtImportoF3.Text = Format(xImp3, "N2")
+        txtImportoF4.Text = Format(xImp4, "N2")
+        txtImportoF5.Text = Format(xImp5, "N2")
+        txtImportoF6.Text = Format(xImp6, "N2")
+        txtImportoF7.Text = Format(xImp7, "N2")
+        txtImportoF8.Text = Format(xImp8, "N2")
+        txtImportoF9.Text = Format(xImp9, "N2")
+        txtImportoF10.Text = Format(xImp10, "N2")
+        txtImportoF11.Text = Format(xImp11, "N2")
+        txtImportoF12.Text = Format(xImp12, "N2")
+    End Sub
+
+    Private Sub PictureBox7_Click(sender As Object, e As EventArgs) Handles PictureBox7.Click
+        Dim xTotF As Double = 0.0
+        Dim xIMP1 As Double = 0.0
+        Dim xIMP2 As Double = 0.0
+        Dim xIMP3 As Double = 0.0
+        Dim xIMP4 As Double = 0.0
+        Dim xIMP5 As Double = 0.0
+        Dim xIMP6 As Double = 0.0
+        Dim xIMP7 As Double = 0.0
+        Dim xIMP8 As Double = 0.0
+        Dim xIMP9 As Double = 0.0
+        Dim xIMP10 As Double = 0.0
+        Dim xIMP11 As Double = 0.0
+        Dim xIMP12 As Double = 0.0
+        If txtImportoF1.Text <> "" Then xIMP1 = CDbl(txtImportoF1.Text)
+        If txtImportoF2.Text <> "" Then xIMP2 = CDbl(txtImportoF2.Text)
+        If txtImportoF3.Text <> "" Then xIMP3 = CDbl(txtImportoF3.Text)
+        If txtImportoF4.Text <> "" Then xIMP4 = CDbl(txtImportoF4.Text)
+        If txtImportoF5.Text <> "" Then xIMP5 = CDbl(txtImportoF5.Text)
+        If txtImportoF6.Text <> "" Then xIMP6 = CDbl(txtImportoF6.Text)
+        If txtImportoF7.Text <> "" Then xIMP7 = CDbl(txtImportoF7.Text)
+        If txtImportoF8.Text <> "" Then xIMP8 = CDbl(txtImportoF8.Text)
+        If txtImportoF9.Text <> "" Then xIMP9 = CDbl(txtImportoF9.Text)
+        If txtImportoF10.Text <> "" Then xIMP10 = CDbl(txtImportoF10.Text)
+        If txtImportoF11.Text <> "" Then xIMP11 = CDbl(txtImportoF11.Text)
+        If txtImportoF12.Text <> "" Then xIMP12 = CDbl(txtImportoF12.Text)
+        txtTotF.Text = Format(xTotF, "N2")
+        ' This stores the sum in TOTALEF as well as showing it, so later LostFocus additions start
+        ' from the recomputed figure.
+        TOTALEF = xIMP1 + xIMP2 + xIMP3 + xIMP4 + xIMP5 + xIMP6 + xIMP7 + xIMP8 + xIMP9 + xIMP10 + xIMP11 + xIMP12
+        txtTotF.Text = Format(TOTALEF, "N2")
+    End Sub
+
+    Private Sub PictureBox4_Click_2(sender As Object, e As EventArgs) Handles PictureBox4.Click
+        ' Resets only the total, not the month fields. The next order LostFocus starts again from
+        ' 0 and adds just the field being left.
+        txtTotO.Text = 0
+        TOTALE = 0
+    End Sub
+
+    Private Sub PictureBox8_Click(sender As Object, e As EventArgs) Handles PictureBox8.Click
+        ' Resets only the invoicing total: the months stay as they are and TOTALEF restarts from
+        ' 0.
+        txtTotF.Text = 0
+        TOTALEF = 0
+    End Sub
+
+    Private Sub txtTotO_Validating(sender As Object, e As CancelEventArgs)
+        VerNumeric(sender, True)
+    End Sub
+
+    Private Sub txtTotF_Validating(sender As Object, e As CancelEventArgs)
+        VerNumeric(sender, True)
+    End Sub
+End Class

@@ -1,0 +1,243 @@
+Partial Public Class frmImport
+    Inherits Form
+
+    Sub CalcolaDateERate1(ImportoFattura As Double, DataDecorrenza As String, Numrate As Integer, PrimaRata As Integer, IntervalloRate As Integer, MeseEscluso As Integer, FineMese As String, IvaSuPR As String, AQuantiGG As Integer, TotaleIva As Double)
+
+        Dim CMese As String
+        Dim Giorno As String
+        Dim CAnno As String
+        Dim MeseIniziale As Integer
+        Dim DataRata As String
+
+        Dim ImportoRata, Imponibile, Iva As Double
+        Dim TotRate, NumRig As Integer
+
+        Dim PrimoGiro, PRSolaIva, ElabAQuantiGGPR, AvanzaAnno0, AvanzaAnno1, MeseLungo0, FineMese0, Mese31PR, Mese30PR, FebbraioPR, FebbraioOltrePR, Giorno31Mese30PR, FebbraioFinePR, DopoPrima, UltimaRata0, ElabAQuantiGG, SecondaRata, TotaleTroppo, MeseCorto, FineMese1, Mese31, Febbraio, FebbraioOltre, Giorno31Mese30 As Boolean
+
+        CMese = ""
+        Giorno = ""
+        CAnno = ""
+        DataRata = ""
+
+        ' The start date is read by position: day in characters 1-2, month in 4-5 and year in
+        ' 7-10. CInt throws if the month characters are not numeric.
+        MeseIniziale = CInt(Mid(DataDecorrenza, 4, 2))
+        CAnno = Mid(DataDecorrenza, 7, 4)
+
+        ' Clears earlier results so a repeated call does not append to the old schedule.
+        Lista.Rows.Clear()
+
+        ' VB evaluates the For limit once, so reducing Numrate inside the loop changes only the
+        ' divisor used for later amounts, not how many rows are written.
+        For NumRig = 1 To Numrate
+
+            PrimoGiro = NumRig = 1
+
+            If PrimoGiro Then
+
+                PRSolaIva = IvaSuPR = "" Or IvaSuPR = ""
+
+                If PRSolaIva Then
+                    If AQuantiGG <> 0 Then
+                        ImportoRata = TotaleIva
+                        Imponibile = ImportoFattura - TotaleIva
+                        ImportoFattura = Imponibile
+                        ' The first instalment carries only the VAT, so the taxable amount is
+                        ' split over one fewer instalment.
+                        Numrate = Numrate - 1
+                    Else
+                        Iva = TotaleIva
+                        Imponibile = ImportoFattura - TotaleIva
+                        ' The first instalment gets its share of the taxable amount plus all of
+                        ' the VAT.
+                        ImportoRata = Imponibile / Numrate + Iva
+                        ImportoFattura = Imponibile
+                    End If
+                Else
+                    ImportoRata = Format(ImportoFattura / Numrate, "")
+                End If
+
+                ElabAQuantiGGPR = AQuantiGG <> 0
+
+                If ElabAQuantiGGPR Then
+                    PrimaRata = AQuantiGG
+                    ' Days are turned into months as days/30 and truncated. For example, month 11
+                    ' with a 60-day delay gives 13, which becomes month 1 of the next year.
+                    CMese = Int(Val(Val(MeseIniziale) + Val(PrimaRata) / 30))
+                    AvanzaAnno0 = CMese > 12
+                    If AvanzaAnno0 Then
+                        CMese = Val(CMese) - 12
+                        CAnno = CDbl(CAnno) + 1
+                    End If
+                Else
+                    CMese = Int(Val(Val(MeseIniziale) + Val(PrimaRata) / 30))
+                    AvanzaAnno1 = CMese > 12
+                    If AvanzaAnno1 Then
+                        CMese = Val(CMese) - 12
+                        CAnno = CDbl(CAnno) + 1
+                    End If
+                End If
+
+                If Len(CMese) = 1 Then
+                    CMese = "" & CMese
+                End If
+
+                MeseLungo0 = Len(CMese) > 2
+                If MeseLungo0 Then
+                    CMese = Int(CMese)
+                End If
+
+                FineMese0 = FineMese = "" Or FineMese = ""
+
+                If FineMese0 Then
+                    Mese31PR = CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = ""
+                    If Mese31PR Then
+                        Giorno = ""
+                    End If
+
+                    Mese30PR = CMese = "" Or CMese = "" Or CMese = "" Or CMese = ""
+                    If Mese30PR Then
+                        Giorno = ""
+                    End If
+
+                    FebbraioPR = CMese = ""
+                    If FebbraioPR Then
+                        Giorno = ""
+                    End If
+                Else
+                    ' Without month-end dating, every instalment keeps the day of the start date,
+                    ' adjusted only where the target month is shorter.
+                    Giorno = Mid(DataDecorrenza, 1, 2)
+
+                    FebbraioOltrePR = (Giorno = "" Or Giorno = "" Or Giorno = "") And CMese = ""
+                    If FebbraioOltrePR Then
+                        Giorno = ""
+                    End If
+
+                    Giorno31Mese30PR = Giorno = "" And (CMese = "" Or CMese = "" Or CMese = "" Or CMese = "")
+                    If Giorno31Mese30PR Then
+                        Giorno = ""
+                    End If
+
+                    FebbraioFinePR = (Giorno = "" Or Giorno = "") And CMese = ""
+                    If FebbraioFinePR Then
+                        Giorno = ""
+                    End If
+                End If
+
+                DataRata = Giorno & "" & CMese & "" & CAnno
+
+                ' The date string fills both the first and third columns.
+                Lista.Rows.Insert(Lista.RowCount, New String() {DataRata, Format(ImportoRata, ""), DataRata})
+
+            End If
+
+            DopoPrima = NumRig > 1
+
+            If DopoPrima Then
+
+                UltimaRata0 = NumRig = Numrate
+
+                If UltimaRata0 Then
+                    ' The last instalment absorbs the rounding remainder so the instalments add up
+                    ' to the total.
+                    ImportoRata = UltimaRata1(ImportoFattura, ImportoFattura / Numrate, Numrate)
+                Else
+                    ImportoRata = ImportoFattura / Numrate
+                End If
+
+                ElabAQuantiGG = AQuantiGG <> 0
+
+                If ElabAQuantiGG Then
+                    SecondaRata = NumRig = 2
+                    If SecondaRata Then
+                        PrimaRata = AQuantiGG
+                        CMese = Val(Val(MeseIniziale) + Val(PrimaRata) / 30)
+                    Else
+                        ' Each later date steps forward from the previous month by the interval in
+                        ' days/30.
+                        CMese = CDbl(CMese) + Val(IntervalloRate) / 30
+                    End If
+                Else
+                    CMese = CDbl(CMese) + Val(IntervalloRate) / 30
+                End If
+
+                TotaleTroppo = CMese > 12
+                If TotaleTroppo Then
+                    CMese = Val(CMese) - 12
+                    CAnno = CDbl(CAnno) + 1
+                End If
+
+                MeseCorto = Len(CMese) = 1
+                If MeseCorto Then
+                    CMese = "" & CMese
+                End If
+
+                If Len(CMese) > 2 Then
+                    CMese = Int(CMese)
+                End If
+
+                FineMese1 = FineMese = "" Or FineMese = ""
+
+                If FineMese1 Then
+                    Mese31 = CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = ""
+                    If Mese31 Then
+                        Giorno = ""
+                    End If
+
+                    If CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Then
+                        Giorno = ""
+                    End If
+
+                    Febbraio = CMese = ""
+                    If Febbraio Then
+                        Giorno = ""
+                    End If
+                Else
+                    Giorno = Mid(DataDecorrenza, 1, 2)
+
+                    FebbraioOltre = (Giorno = "" Or Giorno = "" Or Giorno = "") And CMese = ""
+                    If FebbraioOltre Then
+                        Giorno = ""
+                    End If
+
+                    Giorno31Mese30 = Giorno = "" And (CMese = "" Or CMese = "" Or CMese = "" Or CMese = "")
+                    If Giorno31Mese30 Then
+                        Giorno = ""
+                    End If
+
+                    If (Giorno = "" Or Giorno = "") And CMese = "" Then
+                        Giorno = ""
+                    End If
+                End If
+
+                DataRata = Giorno & "" & CMese & "" & CAnno
+
+                Lista.Rows.Insert(Lista.RowCount, New String() {DataRata, Format(ImportoRata, ""), DataRata})
+
+            End If
+
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Rounds the regular instalment to cents and corrects the last one by the difference. For
+    ''' example, a total of 100 in 3 instalments gives a regular instalment of 33.33; 3 × 33.33 −
+    ''' 100 = −0.01, so the last instalment is 33.33 + 0.01 = 33.34.
+    ''' </summary>
+    Function UltimaRata1(TotaleRate As Double, ImportoRata As Double, Numrate As Integer) As Double
+
+        Dim TotaleImponibile, AttualeImponibile, NewImp As Double
+
+        ' Format returns text, which is converted back to Double under the current culture.
+        AttualeImponibile = Format(ImportoRata, "0.00")
+
+        NewImp = Format(Numrate * AttualeImponibile - TotaleRate, "0.00")
+
+        TotaleImponibile = AttualeImponibile - NewImp
+
+        Return TotaleImponibile
+
+    End Function
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmPartite
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,34 @@
+Partial Public Class frmTicket
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        MyBase.New()
+
+        InitializeComponent()
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        Finally
+            ' In Finally so base cleanup runs even if disposing components throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+#Region "private field"
+
+#End Region
+
+#Region "private field"
+    ''' <summary>
+    ''' VB bounds are inclusive upper indexes, so this is 28 rows by 2 columns.
+    ''' </summary>
+    Dim m_arCharset(27, 1) As String
+    Dim m_arAttachment As New ArrayList
+    Dim m_bcancel As Boolean = False
+    Dim m_eventtick As Long = 0
+#End Region
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmVelinatura
+    Inherits System.Windows.Forms.Form
+
+End Class

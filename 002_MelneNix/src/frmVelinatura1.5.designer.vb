@@ -1,0 +1,4 @@
+Partial Class frmVelinatura1
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -48,7 +48,7 @@ Public Class frmAvvio
         CmSql = "select * from listino order by codicearticolo"
         Cm.Open(CmSql, Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Do While Not Cm.EOF
-            TabellaListino.Rows.Add(Cm.Fields("idman").Value,
+            TabellaListino.Rows.Add(Cm.Fields("idmag").Value,
                            Cm.Fields("codicearticolo").Value,
                            Cm.Fields("descrizione").Value,
                            Cm.Fields("listinoass").Value,
@@ -70,6 +70,7 @@ Public Class frmAvvio
 
     End Sub
     Public Sub CaricaTabellaAgenti()
+        TabellaAgenti.Clear()
         TabellaAgenti.Columns.Clear()
         TabellaAgenti.Columns.Add("codage")
         TabellaAgenti.Columns.Add("RagSoc")
@@ -103,6 +104,7 @@ Public Class frmAvvio
     End Sub
     Public Sub CaricaTabellaCategoriaClienti()
 
+        TabellaCategorie.Clear()
         TabellaCategorie.Columns.Clear()
         TabellaCategorie.Columns.Add("idcat")
         TabellaCategorie.Columns.Add("categoria")
@@ -320,7 +322,7 @@ Public Class frmAvvio
 
         CmSql = ""
         CmSql = " SELECT "
-        CmSql = CmSql & " clienti.* "
+        CmSql = CmSql & " DISTINCT clienti.* "
         CmSql = CmSql & " FROM clienti, mand_cli WHERE 1 AND clienti.CodCli = mand_cli.CodCli"
         CmSql = CmSql & " AND mand_cli.CodAge= " & IDAgente & ""
         CmSql = CmSql & " ORDER BY RagSoc DESC"
@@ -402,6 +404,33 @@ Public Class frmAvvio
         Cm.Close()
         Cn.Close()
     End Sub
+    Public Sub CaricaTabellaCanali()
+        CaricaTabellaCodici(TabellaCanali, "idcan", "canale", "canalidistributivi")
+    End Sub
+    Public Sub CaricaTabellaStagioni()
+        CaricaTabellaCodici(TabellaStagioni, "codlinea", "deslinea", "tablinea")
+    End Sub
+    ''' <summary>
+    ''' Fills a two-column reference table (code, description) from the table that holds them, sorted by
+    ''' description.
+    ''' </summary>
+    Private Sub CaricaTabellaCodici(Tabella As DataTable, Codice As String, Descrizione As String, Tab As String)
+        Tabella.Clear()
+        Tabella.Columns.Clear()
+        Tabella.Columns.Add(Codice)
+        Tabella.Columns.Add(Descrizione)
+        If strConn = "" Then Exit Sub
+        Dim Cn As New ADODB.ConnectionClass
+        Dim Cm As New Recordset
+        Cn.Open(strConn)
+        Cm.Open("select " & Codice & ", " & Descrizione & " from " & Tab & " order by " & Descrizione, Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Do While Not Cm.EOF
+            Tabella.Rows.Add(Cm.Fields(0).Value, Cm.Fields(1).Value)
+            Cm.MoveNext()
+        Loop
+        Cm.Close()
+        Cn.Close()
+    End Sub
     Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
 
     End Sub
@@ -429,7 +458,7 @@ Public Class frmAvvio
         CaricaTabellaSpedizioni()
         CaricaTabellaZone()
         CaricaTabellaListino()
-        CaricaTabellaCategorie()
+        CaricaTabellaCategoriaClienti()
         CaricaTabellaCanali()
         CaricaTabellaStagioni()
         ' Operators of type "O" lose the Utility menu. Every other type gets both Utility and

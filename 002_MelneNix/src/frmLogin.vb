@@ -25,7 +25,7 @@ Public Class frmLogin
         Dim xStr As String
         iCont = 0
 
-        xStr = "Driver= {MySQL ODBC 5.1 Driver};server=203.0.113.10;database=db_admin;User=client_win;password=<DB_PASSWORD>;port=3306;Option=3;"
+        xStr = "Driver= {MySQL ODBC 5.1 Driver};server=" & My.Settings.ServerAdmin & ";database=db_admin;User=client_win;password=<DB_PASSWORD>;port=3306;Option=3;"
 
         'CODICE AGENZIA VERIFICA
         If txtCodAge.Text = "" Or Not Len(txtCodAge.Text) = 4 Or Not IsNumeric(txtCodAge.Text) Then
@@ -124,6 +124,7 @@ Public Class frmLogin
                 MsgBox("Scusa l'interruzione!" & vbCrLf & vbCrLf & "Il periodo di tolleranza è scaduto. Il tuo abbonamento è stato sospeso." & vbCrLf & vbCrLf & "Puoi contattarci per conoscere le azioni che puoi fare.", MsgBoxStyle.Exclamation)
                 Me.Close()
                 Application.Exit()
+                Exit Sub
             End If
 
             '-----GESTIONE ABILITAZIONI PER VARIE VOCI DI MENU'                

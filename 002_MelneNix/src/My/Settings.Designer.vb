@@ -25,6 +25,15 @@ Namespace My
         End Sub
 #End Region
 
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("203.0.113.10")> _
+        Public ReadOnly Property ServerAdmin() As String
+            Get
+                Return CType(Me("ServerAdmin"), String)
+            End Get
+        End Property
+
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
                 If Not addedHandler Then

@@ -1,0 +1,106 @@
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helpers: the agency database of .ci/db, the state that Login leaves once its checks pass, and the MsgBox
+''' windows a job opens.
+''' </summary>
+Public Module Aiuti
+
+    Public Const ConnAgenzia As String = "Driver= {MySQL ODBC 5.1 Driver};server=127.0.0.1;database=melnenix;User=agenzia;password=<DB_PASSWORD>;port=3306;Option=3;"
+    Public Const ConnMySQL As String = "Datasource=127.0.0.1;Database=melnenix;uid=agenzia;pwd=<DB_PASSWORD>"
+
+    ''' <summary>Runs a statement on the agency database; values go in as @p0, @p1 ...</summary>
+    Public Sub Sql(testo As String, ParamArray valori() As Object)
+        Using cn As New MySqlConnection(ConnMySQL)
+            cn.Open()
+            Comando(cn, testo, valori).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>The first value the query returns.</summary>
+    Public Function Valore(testo As String, ParamArray valori() As Object) As Object
+        Using cn As New MySqlConnection(ConnMySQL)
+            cn.Open()
+            Return Comando(cn, testo, valori).ExecuteScalar()
+        End Using
+    End Function
+
+    Private Function Comando(cn As MySqlConnection, testo As String, valori() As Object) As MySqlCommand
+        Dim cmd As New MySqlCommand(testo, cn)
+        For i = 0 To valori.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, valori(i))
+        Next
+        Return cmd
+    End Function
+
+    ''' <summary>Sets the globals that Login sets after its expiry check, for an operator of the given type.</summary>
+    Public Sub DopoLogin(Optional tipo As String = "A", Optional idAgente As Integer = 0)
+        MelneNix.Module1.strConn = ConnAgenzia
+        MelneNix.Module1.strConnMySQL = ConnMySQL
+        MelneNix.Module1.IDUserAccess = 1
+        MelneNix.Module1.UserNameAccess = "admin"
+        MelneNix.Module1.CodiceAgenzia = "1001"
+        MelneNix.Module1.TipoOperatore = tipo
+        MelneNix.Module1.IDAgente = idAgente
+        MelneNix.Module1.NomeAgente = "Mario Rossi"
+        MelneNix.Module1.OperatoreAttivo = "Mario Rossi"
+        MelneNix.Module1.NomeTitolare = "Agenzia Rossi"
+        MelneNix.Module1.PathOrdini = "ordini"
+    End Sub
+
+    ''' <summary>Behind the licence check: opens frmAvvio as Login does and waits until it hands over to frmMain.</summary>
+    Public Function ApriProgramma(Optional tipo As String = "A", Optional idAgente As Integer = 0) As MelneNix.frmMain
+        DopoLogin(tipo, idAgente)
+        Dim avvio = MelneNix.My.MyProject.Forms.frmAvvio
+        avvio.Show()
+        Attendi(Function() avvio.IsDisposed OrElse Not avvio.Visible, 20000)
+        Return MelneNix.My.MyProject.Forms.frmMain
+    End Function
+
+    ''' <summary>Closes every window, so that the next test starts from the same state.</summary>
+    Public Sub ChiudiTutto()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Close()
+            f.Dispose()
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Pumps the message loop until the condition holds or the time runs out.</summary>
+    Public Sub Attendi(condizione As Func(Of Boolean), Optional ms As Integer = 5000)
+        Dim fine = Date.Now.AddMilliseconds(ms)
+        Do While Not condizione() AndAlso Date.Now < fine
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action and returns the texts of the MsgBox windows it opened, answering each with the given button.
+    ''' </summary>
+    Public Function Messaggi(azione As Action, Optional risposta As DialogResult = DialogResult.OK) As List(Of String)
+        Dim testi As New List(Of String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                       testi.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                       f.DialogResult = risposta
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            azione()
+            Attendi(Function() False, 100)
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return testi
+    End Function
+
+End Module

@@ -19,6 +19,13 @@ Public Module Module1
     Public IDAgente As Integer
     Public NomeAgente As String = ""
     Public PathOrdini As String = ""
+    'FTP host and folder of the clients' files.
+    Public PathFtpAllegati As String = ""
+    'Which form or mode is active ("Proprieta", "Ordini", "Fatture", "Clienti", ...).
+    Public FormAttivo As String = ""
+    'Taxable amount of the current document, and the sizes-and-colours option ("SI").
+    Public ImponibileOrdine As Double
+    Public TaglieEColori As String = ""
 
     'Reference tables loaded by frmAvvio.
     Public TabellaClienti As New DataTable
@@ -39,5 +46,109 @@ Public Module Module1
     Public Function SPQ(ByVal s As String) As String
         Return Replace(s & "", "'", "''")
     End Function
+
+
+    ''' <summary>A date (Date, date text or picker value) as the yyyy-MM-dd text of MySQL's date literals.</summary>
+    Public Function DateMySql(ByVal d As Object) As String
+        If d Is Nothing OrElse IsDBNull(d) OrElse Not IsDate(d) Then Return ""
+        Return Format(CDate(d), "yyyy-MM-dd")
+    End Function
+
+    ''' <summary>Highlights the input control that has the focus, in every control of the form.</summary>
+    Public Sub AggiungiEventoFocus(ByVal f As Control)
+        For Each c As Control In f.Controls
+            If TypeOf c Is TextBox OrElse TypeOf c Is ComboBox Then
+                AddHandler c.GotFocus, Sub(s As Object, e As EventArgs) CType(s, Control).BackColor = Color.LightYellow
+                AddHandler c.LostFocus, Sub(s As Object, e As EventArgs) CType(s, Control).BackColor = SystemColors.Window
+            End If
+            AggiungiEventoFocus(c)
+        Next
+    End Sub
+
+    ''' <summary>Name column and key column of the tables whose names are looked up by id.</summary>
+    Private Function ColonneNome(ByVal tabella As String) As String()
+        Select Case LCase(tabella)
+            Case "agenti" : Return {"RagSoc", "codage"}
+            Case "clienti" : Return {"RagSoc", "codcli"}
+            Case "mandanti" : Return {"RagSoc", "codman"}
+            Case "tabpagamenti" : Return {"despag", "codpag"}
+            Case "categoriaclienti" : Return {"categoria", "idcat"}
+            Case "canalidistributivi" : Return {"canale", "idcan"}
+            Case "tabspedi" : Return {"dessped", "idsped"}
+            Case "tabzone" : Return {"deszon", "codzon"}
+        End Select
+        Throw New ArgumentException(tabella)
+    End Function
+
+    ''' <summary>The first value of a query on the agency database, its ? bound to the value; "" when no row.</summary>
+    Private Function PrimoValore(ByVal sql As String, ByVal valore As Object) As String
+        Dim Cn As New ADODB.Connection
+        Dim Cmd As New ADODB.Command
+        Cn.Open(strConn)
+        Cmd.ActiveConnection = Cn
+        Cmd.CommandText = sql
+        Cmd.Parameters.Append(Cmd.CreateParameter("p", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, valore & ""))
+        Dim Rs As ADODB.Recordset = Cmd.Execute()
+        PrimoValore = If(Rs.EOF, "", Rs.Fields(0).Value.ToString)
+        Rs.Close()
+        Cn.Close()
+    End Function
+
+    Public Function TrovaNomedaID(ByVal tabella As String, ByVal id As Object) As String
+        Dim c = ColonneNome(tabella)
+        Return PrimoValore("select " & c(0) & " from " & tabella & " where " & c(1) & " = ?", id)
+    End Function
+
+    Public Function TrovaIDdaNome(ByVal tabella As String, ByVal nome As Object, ByVal extra As String) As String
+        Dim c = ColonneNome(tabella)
+        Return PrimoValore("select " & c(1) & " from " & tabella & " where " & c(0) & " = ?" & extra, nome)
+    End Function
+
+    Public Function TrovaEmaildaID(ByVal tabella As String, ByVal id As Object) As String
+        Return PrimoValore("select email from " & tabella & " where " & ColonneNome(tabella)(1) & " = ?", id)
+    End Function
+
+    ''' <summary>Decimals of a principal's prices (mandanti.decimali), 2 when not set.</summary>
+    Public Function NumeroDecimali(ByVal codman As Object) As Integer
+        Dim d = PrimoValore("select decimali from mandanti where codman = ?", codman)
+        Return If(IsNumeric(d), CInt(d), 2)
+    End Function
+
+    ''' <summary>Postal code and province of a municipality (codici).</summary>
+    Public Function TrovaCap(ByVal comune As String) As String
+        Return PrimoValore("select Cap from codici where Comune = ?", comune)
+    End Function
+
+    Public Function TrovaProvincia(ByVal comune As String) As String
+        Return PrimoValore("select Provincia from codici where Comune = ?", comune)
+    End Function
+
+    ''' <summary>Checks a number typed in a TextBox; with formatta it is shown with two decimals.</summary>
+    Public Sub VerNumeric(ByVal sender As Object, ByVal formatta As Boolean)
+        VerNumeric2(sender, formatta, 2)
+    End Sub
+
+    Public Sub VerNumeric2(ByVal sender As Object, ByVal formatta As Boolean, ByVal decimali As Integer)
+        Dim t As TextBox = sender
+        If t.Text = "" Then Exit Sub
+        If Not IsNumeric(t.Text) Then
+            MsgBox("Valore non numerico", MsgBoxStyle.Exclamation)
+            t.Text = ""
+        ElseIf formatta Then
+            t.Text = Format(CDbl(t.Text), "N" & decimali)
+        End If
+    End Sub
+
+    ''' <summary>Checks a date typed in a TextBox and shows it as dd/MM/yyyy.</summary>
+    Public Sub VerData(ByVal sender As Object)
+        Dim t As TextBox = sender
+        If t.Text = "" Then Exit Sub
+        If IsDate(t.Text) Then
+            t.Text = Format(CDate(t.Text), "dd/MM/yyyy")
+        Else
+            MsgBox("Data non valida", MsgBoxStyle.Exclamation)
+            t.Text = ""
+        End If
+    End Sub
 
 End Module

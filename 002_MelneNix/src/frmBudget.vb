@@ -59,10 +59,9 @@ Partial Public Class frmBudget
     ''' </summary>
     Private m_eventtick As Long
     ''' <summary>
-    ''' Dim at class level is Private. FiltraNumeri stays Nothing until an instance is assigned to
-    ''' it.
+    ''' Dim at class level is Private. The key filter that Load hooks to the amount boxes.
     ''' </summary>
-    Dim FiltraNumeri As CKeyFilterPunto
+    Dim FiltraNumeri As New CKeyFilterPunto
     ''' <summary>
     ''' TOTALE and TOTALEF start at 0 with each new form and keep their value between uses unless
     ''' set back. As Double, sums of decimal amounts can carry binary rounding, for example 0.1 +

@@ -400,4 +400,40 @@ Partial Public Class frmPromozioni
 
     End Function
 
+    '-- svuota i campi della testata della promo --
+    Private Sub svuotacampitestata()
+        txtNumOrd.Text = Nothing
+        txtNumOrdMand.Text = Nothing
+        txtIDMan.Text = Nothing
+        txtIDCli.Text = Nothing
+        cbMandante.Text = Nothing
+        cbCliente.Text = Nothing
+        cbTipoPromo.Text = Nothing
+        txtTitoloPromo.Text = Nothing
+        txtNoteOrd.Text = Nothing
+        txtDataOrd.Value = Today
+        txtDataSell_In1.Value = Today
+        txtDataSell_In2.Value = Today
+        txtDataSell_Out1.Value = Today
+        txtDataSell_Out2.Value = Today
+    End Sub
+
+    '-- svuota i campi della riga di dettaglio --
+    Private Sub svuotacampidettaglio()
+        txtIDRiga.Text = 0
+        txtQnt.Text = Nothing
+        txtCF.Text = Nothing
+        txtPrezzo.Text = Nothing
+        txtPercIva.Text = Nothing
+        txtSc1.Text = 0
+        txtSc2.Text = 0
+        txtSc3.Text = 0
+        txtSc4.Text = 0
+        txtSc5.Text = 0
+        txtSE.Text = Nothing
+        txtNoteR.Text = Nothing
+        cbUM.Text = Nothing
+        txtMolt.Text = Nothing
+    End Sub
+
 End Class

@@ -291,5 +291,5 @@ Partial Class frmVelinatura1
     Friend WithEvents Label79 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents cbComp2 As ComboBox
-    Private FiltraNumeri As CKeyFilterPunto
+    Private FiltraNumeri As New CKeyFilterPunto
 End Class

@@ -27,8 +27,8 @@ namespace EASendMail
             Name = a.DisplayName;
         }
 
-        public string Address { get; set; }
-        public string Name { get; set; }
+        public string Address { get; }
+        internal string Name { get; }
     }
 
     // A list of addresses; the constructor takes them separated by commas or semicolons.
@@ -61,7 +61,7 @@ namespace EASendMail
             Reset();
         }
 
-        public string LicenseCode { get; }
+        internal string LicenseCode { get; }
         public MailAddress From { get; set; }
         public AddressCollection To { get; set; }
         public AddressCollection Cc { get; set; }
@@ -159,8 +159,9 @@ namespace EASendMail
                 Stop(cancel);
 
                 Exception error = null;
+                bool cancelled = false;
                 var done = new ManualResetEvent(false);
-                client.SendCompleted += (s, e) => { error = e.Error; done.Set(); };
+                client.SendCompleted += (s, e) => { error = e.Error; cancelled = e.Cancelled; done.Set(); };
                 // Started from a pool thread, so that the completion does not wait for the caller's message loop.
                 ThreadPool.QueueUserWorkItem(_ =>
                 {
@@ -174,9 +175,9 @@ namespace EASendMail
                     {
                         client.SendAsyncCancel();
                         done.WaitOne();
-                        Stop(cancel);
                     }
                 }
+                Stop(cancelled || cancel); // Mono's SmtpClient reports a cancelled send as done
                 if (error != null) throw Translate(error);
                 if (server.User.Length > 0) OnAuthorized?.Invoke(this, ref cancel);
                 OnSendingDataStream?.Invoke(this, total, total, ref cancel);

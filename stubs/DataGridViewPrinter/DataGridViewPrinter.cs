@@ -3,7 +3,7 @@
 // the print handler that uses it, so its members are the plainest ones that job needs:
 //     MyDataGridViewPrinter = New DataGridViewPrinter(GridOperatori, PrintDocument1, "Elenco clienti")
 //     ' in PrintDocument1.PrintPage:
-//     e.HasMorePages = MyDataGridViewPrinter.DrawDataGridView(e.Graphics)
+//     e.HasMorePages = MyDataGridViewPrinter.DrawDataGridView(e)
 // It prints the title, the visible columns' headers and the rows' values, as many rows as fit on
 // each page, with the columns' widths scaled to the page width.
 using System;
@@ -16,24 +16,21 @@ using System.Windows.Forms;
 public class DataGridViewPrinter
 {
     private readonly DataGridView grid;
-    private readonly PrintDocument document;
     private readonly string title;
     private int nextRow;
 
     public DataGridViewPrinter(DataGridView grid, PrintDocument document, string title)
     {
         this.grid = grid;
-        this.document = document;
         this.title = title;
         document.BeginPrint += (s, e) => nextRow = 0;
     }
 
-    // Draws one page; returns True while rows are left for another page.
-    public bool DrawDataGridView(Graphics g)
+    // Draws one page within the page's margins; returns True while rows are left for another page.
+    public bool DrawDataGridView(PrintPageEventArgs e)
     {
-        var bounds = document.DefaultPageSettings.Bounds;
-        var margins = document.DefaultPageSettings.Margins;
-        var page = new RectangleF(margins.Left, margins.Top, bounds.Width - margins.Left - margins.Right, bounds.Height - margins.Top - margins.Bottom);
+        Graphics g = e.Graphics;
+        RectangleF page = e.MarginBounds;
         var columns = grid.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).OrderBy(c => c.DisplayIndex).ToList();
         float scale = page.Width / Math.Max(1, columns.Sum(c => c.Width));
         var font = grid.Font;

@@ -29,8 +29,6 @@ namespace Microsoft.Office.Interop.Excel
     [ComVisible(true), ProgId("Excel.Application")]
     public class Application : _Application
     {
-        private bool userControl;
-
         public Application() { Workbooks = new Workbooks(this); }
 
         public Workbooks Workbooks { get; }
@@ -42,12 +40,7 @@ namespace Microsoft.Office.Interop.Excel
 
         public bool UserControl
         {
-            get { return userControl; }
-            set
-            {
-                userControl = value;
-                if (value && Visible) foreach (var wb in Workbooks.Items) wb.ShowToUser();
-            }
+            set { if (value && Visible) foreach (var wb in Workbooks.Items) wb.ShowToUser(); }
         }
     }
 
@@ -212,7 +205,6 @@ namespace Microsoft.Office.Interop.Excel
 
         public object Style
         {
-            get { return null; }
             set
             {
                 var style = value as Style ?? sheet.Book.Styles[Convert.ToString(value)];
@@ -222,7 +214,6 @@ namespace Microsoft.Office.Interop.Excel
 
         public object ColumnWidth
         {
-            get { return sheet.Xl.Column(Col1).Width; }
             set
             {
                 double width = Convert.ToDouble(value);
@@ -233,13 +224,11 @@ namespace Microsoft.Office.Interop.Excel
 
         public object RowHeight
         {
-            get { return sheet.Xl.Row(Row1).Height; }
             set { for (int r = Row1; r <= Row2; r++) sheet.Xl.Row(r).Height = Convert.ToDouble(value); }
         }
 
         public object HorizontalAlignment
         {
-            get { return null; }
             set
             {
                 int v = Convert.ToInt32(value);
@@ -250,7 +239,6 @@ namespace Microsoft.Office.Interop.Excel
 
         public object VerticalAlignment
         {
-            get { return null; }
             set
             {
                 int v = Convert.ToInt32(value);
@@ -260,13 +248,11 @@ namespace Microsoft.Office.Interop.Excel
 
         public object WrapText
         {
-            get { return Xl.Style.Alignment.WrapText; }
             set { Xl.Style.Alignment.WrapText = Convert.ToBoolean(value); }
         }
 
         public object MergeCells
         {
-            get { return Xl.IsMerged(); }
             set
             {
                 if (!Convert.ToBoolean(value)) { Xl.Unmerge(); return; }
@@ -284,11 +270,7 @@ namespace Microsoft.Office.Interop.Excel
 
         internal Characters(Range range) { this.range = range; }
 
-        public string Text
-        {
-            get { return Convert.ToString(range.Value); }
-            set { range.Value = value; }
-        }
+        public string Text { set { range.Value = value; } }
 
         public Font Font => range.Font;
     }
@@ -299,10 +281,10 @@ namespace Microsoft.Office.Interop.Excel
 
         internal Font(IXLFont xl) { this.xl = xl; }
 
-        public object Bold { get { return xl.Bold; } set { xl.Bold = Convert.ToBoolean(value); } }
-        public object Italic { get { return xl.Italic; } set { xl.Italic = Convert.ToBoolean(value); } }
-        public object Size { get { return xl.FontSize; } set { xl.FontSize = Convert.ToDouble(value); } }
-        public object Color { get { return null; } set { xl.FontColor = XLColor.FromColor(ColorTranslator.FromOle(Convert.ToInt32(value))); } }
+        public object Bold { set { xl.Bold = Convert.ToBoolean(value); } }
+        public object Italic { set { xl.Italic = Convert.ToBoolean(value); } }
+        public object Size { set { xl.FontSize = Convert.ToDouble(value); } }
+        public object Color { set { xl.FontColor = XLColor.FromColor(ColorTranslator.FromOle(Convert.ToInt32(value))); } }
     }
 
     public class Interior
@@ -311,7 +293,7 @@ namespace Microsoft.Office.Interop.Excel
 
         internal Interior(IXLFill xl) { this.xl = xl; }
 
-        public object Color { get { return null; } set { xl.BackgroundColor = XLColor.FromColor(ColorTranslator.FromOle(Convert.ToInt32(value))); } }
+        public object Color { set { xl.BackgroundColor = XLColor.FromColor(ColorTranslator.FromOle(Convert.ToInt32(value))); } }
     }
 
     // Any line style but 0 draws thin lines around and between the range's cells.
@@ -323,7 +305,6 @@ namespace Microsoft.Office.Interop.Excel
 
         public object LineStyle
         {
-            get { return null; }
             set
             {
                 var style = Convert.ToInt32(value) == 0 ? XLBorderStyleValues.None : XLBorderStyleValues.Thin;

@@ -152,3 +152,15 @@ Public Module Module1
     End Sub
 
 End Module
+
+' --- i3e (issue 3): the text layer that frmImport.2.vb (Metel import, ImportaFile) calls. Its texts are hidden
+' behind numeric ids and none is decoded here: Testo gives "" and Attivo False, so the import stays off.
+Public Module Stringhe
+    Public Function Attivo(ByVal id As Integer) As Boolean
+        Return False
+    End Function
+
+    Public Function Testo(ByVal id As Integer) As String
+        Return ""
+    End Function
+End Module

@@ -51,4 +51,46 @@ Partial Public Class frmConfronti
         If GridListaOrdini.Columns(1).HeaderText = "Mandante" Then Esporta("ditta")
     End Sub
 
+    ''' <summary>
+    ''' Exports GridListaOrdini to a new, visible Excel workbook, as frmStatistiche does: title in
+    ''' row 1, headers in row 2, rows from row 4 (grid column 0 and hidden columns are skipped),
+    ''' then the TOTALI line from the total labels.
+    ''' </summary>
+    Private Sub Esporta(tipo As String)
+        Dim appExcel As Excel.Application = CreateObject("Excel.Application")
+        appExcel.Visible = True
+        Dim wbExcel As Excel.Workbook = appExcel.Workbooks.Add
+        Dim R As Integer = 4
+        Dim Titolo As String = "CONFRONTO " & IIf(optFatture.Checked, "FATTURATO", "ORDINATO")
+        If tipo = "mese" Then Titolo = Titolo & " PER MESE"
+        If tipo = "clienti" Then Titolo = Titolo & " PER CLIENTE"
+        If tipo = "ditta" Then Titolo = Titolo & " PER MANDANTE"
+        appExcel.Cells(1, 1).Characters.Text = Titolo & " - PERIODO 1 DAL " & txtData1.Text & " AL " & txtData2.Text & " - PERIODO 2 DAL " & txtData3.Text & " AL " & txtData4.Text
+
+        Dim Colonne As New List(Of Integer)
+        For c = 1 To GridListaOrdini.ColumnCount - 1
+            If GridListaOrdini.Columns(c).Visible Then Colonne.Add(c)
+        Next
+        For k = 0 To Colonne.Count - 1
+            appExcel.Cells(2, k + 1).Characters.Text = GridListaOrdini.Columns(Colonne(k)).HeaderText
+            appExcel.Range(appExcel.Cells(1, k + 1), appExcel.Cells(1, k + 1)).ColumnWidth = IIf(k = 0, 35, 12)
+            For riga = 0 To GridListaOrdini.RowCount - 1
+                appExcel.Cells(R + riga, k + 1).Characters.Text = GridListaOrdini.Rows(riga).Cells(Colonne(k)).Value
+            Next
+        Next
+        Dim Ultima As Integer = R + GridListaOrdini.RowCount + 1
+        appExcel.Cells(Ultima, 1).Characters.Text = "TOTALI"
+        appExcel.Cells(Ultima, 2).Characters.Text = Label11.Text
+        appExcel.Cells(Ultima, 3).Characters.Text = Label15.Text
+        appExcel.Cells(Ultima, 4).Characters.Text = Label18.Text
+        appExcel.Cells(Ultima, 5).Characters.Text = Label19.Text
+        appExcel.Cells(Ultima, 6).Characters.Text = Label3.Text
+
+        appExcel.Range(appExcel.Cells(1, 1), appExcel.Cells(2, Colonne.Count)).Font.Bold = True
+        appExcel.Range(appExcel.Cells(Ultima, 1), appExcel.Cells(Ultima, 6)).Font.Bold = True
+        appExcel.Range(appExcel.Cells(1, 1), appExcel.Cells(1, Colonne.Count)).MergeCells = True
+        appExcel.Range(appExcel.Cells(2, 1), appExcel.Cells(R + GridListaOrdini.RowCount - 1, Colonne.Count)).Borders.LineStyle = 1
+        appExcel.UserControl = True
+    End Sub
+
 End Class

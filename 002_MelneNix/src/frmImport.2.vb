@@ -82,7 +82,7 @@ Partial Public Class frmImport
                 If CheckBox1.Checked Then
                     StringConn = Stringhe.Testo(9808) & "?"
                     Dim cmdCanc As ADODB.Command = New ADODB.CommandClass
-                    cmdCanc.let_ActiveConnection(Globali.Connessione)
+                    cmdCanc.let_ActiveConnection(strConn)
                     cmdCanc.CommandText = StringConn
                     ' Size is kept at 1 or more so an empty client ID still gives a usable
                     ' parameter length.
@@ -90,7 +90,7 @@ Partial Public Class frmImport
                     cmdCanc.Execute()
                 End If
                 StringConn = Stringhe.Testo(9812)
-                RS.Open(StringConn, Globali.Connessione, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                RS.Open(StringConn, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 Do
                     stringa = incr.ReadLine()

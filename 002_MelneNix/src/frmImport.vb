@@ -1,4 +1,5 @@
 Imports System.Math
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class frmImport
     Inherits System.Windows.Forms.Form
 

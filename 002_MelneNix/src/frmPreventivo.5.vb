@@ -5,8 +5,6 @@ Imports ADODB
 Partial Public Class frmPreventivo
     Inherits System.Windows.Forms.Form
 
-    Protected WithEvents cbMandante As SergeUtils.EasyCompletionComboBox
-
     Private Sub cmdInvia_Click()
         Dim NameAttachment As String
 

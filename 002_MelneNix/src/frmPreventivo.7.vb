@@ -2,10 +2,6 @@ Imports ADODB
 Partial Public Class frmPreventivo
     Inherits System.Windows.Forms.Form
 
-    Public WithEvents cbPagamento As SergeUtils.EasyCompletionComboBox
-    Public WithEvents cbAgente As SergeUtils.EasyCompletionComboBox
-    Public WithEvents cbSpedizione As SergeUtils.EasyCompletionComboBox
-
     Private Sub cmdInvia_Click(sender As Object, e As EventArgs)
     End Sub
 

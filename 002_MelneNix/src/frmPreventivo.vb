@@ -226,6 +226,10 @@ Partial Public Class frmPreventivo
     Friend WithEvents ButtonPROMO As Button
     Friend WithEvents Button13 As Button
     Friend WithEvents EasycbCliente As EasyCompletionComboBox
+    Friend WithEvents cbMandante As EasyCompletionComboBox
+    Friend WithEvents cbAgente As EasyCompletionComboBox
+    Friend WithEvents cbPagamento As EasyCompletionComboBox
+    Friend WithEvents cbSpedizione As EasyCompletionComboBox
     Friend WithEvents cbAge As EasyCompletionComboBox
     Friend WithEvents cbCli As EasyCompletionComboBox
     Friend WithEvents cbMan As EasyCompletionComboBox

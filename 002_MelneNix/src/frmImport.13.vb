@@ -11,7 +11,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class frmImport
     Inherits System.Windows.Forms.Form
 
-    Private Sub cbAgente_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbAgente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbAgente.SelectedIndexChanged
         ' SelectedIndex is -1 when nothing is selected, so the ID box then keeps its previous
         ' text.
         If cbAgente.SelectedIndex >= 0 Then

@@ -1,10 +1,10 @@
 Partial Public Class frmImport
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmImport_Load(sender As Object, e As EventArgs)
-        Globals.ImpostaForm(Me)
+    Private Sub frmImport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        AggiungiEventoFocus(Me)
         cbMandante.Focus()
-        cbMandante.DataSource = Globals.dtMandanti
+        cbMandante.DataSource = TabellaMandanti
         cbMandante.DisplayMember = ""
         cbMandante.ValueMember = ""
         ' Clearing the selection fires SelectedValueChanged, which empties txtIDMan, so the form
@@ -12,12 +12,12 @@ Partial Public Class frmImport
         cbMandante.SelectedIndex = cbMandante.SelectedIndex
         cbMandante.SelectedIndex = -1
         txtIDMan.Text = Nothing
-        cbCliente.DataSource = Globals.dtClienti
+        cbCliente.DataSource = TabellaClienti
         cbCliente.DisplayMember = ""
         cbCliente.ValueMember = ""
         cbCliente.SelectedIndex = -1
         txtIDCli.Text = Nothing
-        cbAgente.DataSource = Globals.dtAgenti
+        cbAgente.DataSource = TabellaAgenti
         cbAgente.DisplayMember = ""
         cbAgente.ValueMember = ""
         cbAgente.SelectedIndex = -1
@@ -25,7 +25,7 @@ Partial Public Class frmImport
 
         ' These blocks run in order and each hides every other panel. When more than one condition
         ' matches, the last matching block sets the visible panel and Button1's state.
-        If Globals.Utente = "" Or Globals.Utente = "" Then
+        If UserNameAccess = "" Or UserNameAccess = "" Then
             Button1.Enabled = True
             GroupBoxPromo.Visible = True
             GroupBoxPromo.Top = 0
@@ -35,7 +35,7 @@ Partial Public Class frmImport
             GroupBoxZalmeto.Visible = False
             GroupBoxElvirix.Visible = False
         End If
-        If Globals.Utente = "" Then
+        If UserNameAccess = "" Then
             Button1.Enabled = True
             GroupBoxWelnevio.Visible = True
             GroupBoxWelnevio.Top = 0
@@ -45,7 +45,7 @@ Partial Public Class frmImport
             GroupBoxPromo.Visible = False
             GroupBoxElvirix.Visible = False
         End If
-        If Globals.Utente = "" Then
+        If UserNameAccess = "" Then
             Button1.Enabled = False
             GroupBoxZalmeto.Visible = True
             GroupBoxZalmeto.Top = 0
@@ -55,7 +55,7 @@ Partial Public Class frmImport
             GroupBoxPromo.Visible = False
             GroupBoxElvirix.Visible = False
         End If
-        If Globals.Utente = "" Or Globals.Utente = "" Then
+        If UserNameAccess = "" Or UserNameAccess = "" Then
             Button1.Enabled = True
             GroupBoxElvirix.Visible = True
             GroupBoxElvirix.Top = 0
@@ -65,7 +65,7 @@ Partial Public Class frmImport
             GroupBoxWelnevio.Visible = False
             GroupBoxPromo.Visible = False
         End If
-        If Globals.Utente = "" Then
+        If UserNameAccess = "" Then
             Button1.Enabled = True
             GroupBoxTornedor.Visible = True
             GroupBoxTornedor.Top = 0
@@ -88,7 +88,7 @@ Partial Public Class frmImport
             lblCaric.Visible = False
             Application.DoEvents()
 
-            If Globals.Utente = "" Then
+            If UserNameAccess = "" Then
                 GroupBoxPromo.Enabled = True
                 Button1.Enabled = True
                 ' Each import button is enabled only for its matching principal ID. The Else
@@ -105,7 +105,7 @@ Partial Public Class frmImport
                 End If
             End If
 
-            If Globals.Utente = "" Then
+            If UserNameAccess = "" Then
                 GroupBoxPromo.Enabled = True
                 Button1.Enabled = True
                 If CDbl(txtIDMan.Text) = 7 Then
@@ -125,7 +125,7 @@ Partial Public Class frmImport
                 End If
             End If
 
-            If Globals.Utente = "" Then
+            If UserNameAccess = "" Then
                 Button1.Enabled = True
                 If CDbl(txtIDMan.Text) = 7 Then
                     Button4.Enabled = True
@@ -135,7 +135,7 @@ Partial Public Class frmImport
             End If
 
             ' For this user Button1 stays disabled, the same as in Load.
-            If Globals.Utente = "" Then
+            If UserNameAccess = "" Then
                 GroupBoxZalmeto.Enabled = True
                 Button1.Enabled = False
                 ' Button5 is shared by three principal IDs. The other buttons in this group each
@@ -162,7 +162,7 @@ Partial Public Class frmImport
                 End If
             End If
 
-            If Globals.Utente = "" Or Globals.Utente = "" Then
+            If UserNameAccess = "" Or UserNameAccess = "" Then
                 ' Whether this panel shows depends on the form caption, not on the principal, so
                 ' it is re-evaluated on every principal change.
                 If Me.Text = "" Then
@@ -191,10 +191,10 @@ Partial Public Class frmImport
         End If
     End Sub
 
-    Private Sub txtIDMan_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtIDMan_TextChanged(sender As Object, e As EventArgs) Handles txtIDMan.TextChanged
     End Sub
 
-    Private Sub cbCliente_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbCliente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbCliente.SelectedIndexChanged
         ' When nothing is selected, txtIDCli is left as it was, unlike the principal ID, which is
         ' cleared.
         Dim flag As Boolean = cbCliente.SelectedIndex >= 0

@@ -5,7 +5,7 @@ Partial Public Class frmImport
 
     ''' <summary>
     ''' Writes one treasury row for the whole document total, with the due date set to the document
-    ''' date. It opens its own connection from Module1.CS.
+    ''' date. It opens its own connection from strConn.
     ''' </summary>
     Public Sub AggPart_PrimaRiga1(ByVal NumFat As String, ByVal CodMan As String, ByVal tipodoc As String, ByVal Anno As String, ByVal DataFattura As DateTime, ByVal TotaleFattura As Double, ByVal IDAge As String, IDCli As String, ByVal idPag As String, ByVal TipoPagamento As String)
 
@@ -19,7 +19,7 @@ Partial Public Class frmImport
         RsCSLocale = New ADODB.Recordset
         Rs = New ADODB.Recordset
 
-        DBxCSLocale.ConnectionString = Module1.CS
+        DBxCSLocale.ConnectionString = strConn
         DBxCSLocale.Open()
 
         filtro = "Cassett"
@@ -89,7 +89,7 @@ Partial Public Class frmImport
         Dim j As Integer
         Dim StopI As Integer
 
-        DBxCSLocale.ConnectionString = Module1.CS
+        DBxCSLocale.ConnectionString = strConn
         DBxCSLocale.Open()
 
         filtro = "Cassett"
@@ -161,7 +161,7 @@ Partial Public Class frmImport
         RsCSLocale = New ADODB.Recordset
         Rs = New ADODB.Recordset
 
-        DBxCSLocale.ConnectionString = Module1.CS
+        DBxCSLocale.ConnectionString = strConn
         DBxCSLocale.Open()
 
         filtroCassett = "Cassett"
@@ -246,7 +246,7 @@ Partial Public Class frmImport
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         Dim Attivo As Boolean
 
@@ -279,6 +279,11 @@ Partial Public Class frmImport
         ' lets pending messages run first.
         stop1 = True
         System.Windows.Forms.Application.DoEvents()
+    End Sub
+
+    ' "Rimuovi File": clears the chosen file.
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        txtFile.Text = ""
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

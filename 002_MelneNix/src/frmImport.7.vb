@@ -1,7 +1,7 @@
 Partial Public Class frmImport
     Inherits System.Windows.Forms.Form
 
-    Private Sub ShowPictureBox6ToolTip(sender As Object, e As EventArgs)
+    Private Sub ShowPictureBox6ToolTip(sender As Object, e As EventArgs) Handles PictureBox6.MouseHover
         Dim az As New ToolTip
         ' Shows the tip even while this form is not active.
         az.ShowAlways = True

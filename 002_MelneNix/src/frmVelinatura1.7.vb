@@ -7,7 +7,6 @@ Imports System.Drawing
 Imports System.Data.OleDb.OleDbConnection
 Imports System.Data.SqlClient
 Imports MySql.Data.MySqlClient
-Imports adoDb = ADODB
 
 Imports EASendMail
 

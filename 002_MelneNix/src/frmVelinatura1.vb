@@ -6,7 +6,7 @@ Imports MelneNix.Module1C
 Partial Public Class frmVelinatura1
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmVelinatura_Load(sender As Object, e As EventArgs)
+    Private Sub frmVelinatura_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         Label2.Visible = False
@@ -116,6 +116,42 @@ Partial Public Class frmVelinatura1
         CaricaElencoFatture()
         ' Label2 is hidden at load and only shown once a search has run.
         Label2.Visible = True
+    End Sub
+
+    ''' <summary>The list search behind Cerca (the list layout of frmVelinatura); the calendar view opens after it.</summary>
+    Private Sub CaricaElencoFatture(Optional ByVal EscludiChiuse As Boolean = False)
+        Dim p As String = If(DaFatture.Checked, "fatture.f_", "fattprovpag.")
+        Dim condizione As String = ""
+        Dim parametri As New List(Of String)
+        If txtIDMan.Text <> "" Then condizione &= " AND " & p & "codman = ?" : parametri.Add(txtIDMan.Text)
+        If txtIDCli.Text <> "" Then condizione &= " AND " & p & "codcli = ?" : parametri.Add(txtIDCli.Text)
+        If txtIDAge.Text <> "" Then condizione &= " AND " & p & "codage = ?" : parametri.Add(txtIDAge.Text)
+        condizione &= " AND " & p & "datafat BETWEEN ? AND ?" : parametri.Add(DateMySql(txtData1.Value)) : parametri.Add(DateMySql(txtData2.Value))
+        If txtNumDocRic.Text <> "" Then condizione &= " AND " & p & "numfat = ?" : parametri.Add(txtNumDocRic.Text)
+        If EscludiChiuse And Not DaFatture.Checked Then condizione &= " AND (format(ImpAz,2)<>format(impazl,2) OR format(ImpAg,2)<>format(impagl,2))"
+        ' the list layout: the first 25 columns with the list headers
+        Dim titoli() As String = {"ID", "Tipo", "Data", "Num", "Mandante", "Cliente", "Imponibile", "%Az", "ImpAz", "incAz", "%Ag", "ImpAg", "incAg", "%Ag1", "ImpAg1", "incAg1", "IDM", "IDC", "IDF", "IDA", "Pagamento", "Scontistica", "St.", "IDRiga", "DataUlt.Pag."}
+        For i = 0 To GridOrdini.Columns.Count - 1
+            GridOrdini.Columns(i).Visible = i >= 1 And i <= 22 And (i < 16 Or i > 20)
+            If i < 25 Then GridOrdini.Columns(i).HeaderText = titoli(i)
+        Next
+        Label64.Visible = False
+        TabControl1.Visible = False
+        If frmVelinatura.ElencoDocumenti(GridOrdini, DaFatture, {NonComputate, ComputateP, ComputateT, ComputateAll}, condizione, parametri, {NB, lblTot1, lblTot2, lblTot3, lblTot4}) Then
+            cmdSalva.Enabled = True
+            cmdStampa.Enabled = True
+            GroupBox6.Enabled = True
+        End If
+    End Sub
+
+    ''' <summary>Clears the month boxes and the matured / residual amounts before a row is loaded.</summary>
+    Private Sub Svuotacampi()
+        For i = 1 To 48
+            Me.Controls.Find("TextBox" & i, True)(0).Text = ""
+        Next
+        For Each t As TextBox In {txtMaturato, txtResiduo, txtMaturatoAg, txtResiduoAg, txtMaturatoAg1, txtResiduoAg1}
+            t.Text = ""
+        Next
     End Sub
 
 End Class

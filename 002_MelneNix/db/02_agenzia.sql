@@ -115,3 +115,64 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
 );
+
+-- Part commission statements (velinatura): invoices and their commission lines as far as the statements read them,
+-- the statement per invoice (fattprovpag) and its month-by-month split (fattprovpag1).
+CREATE TABLE IF NOT EXISTS fatture (
+  idfat INT AUTO_INCREMENT PRIMARY KEY,
+  F_TipoDoc VARCHAR(10),
+  F_NumFat VARCHAR(20),
+  F_DataFat DATE,
+  F_CodMan INT,
+  F_CodCli INT,
+  F_CodAge INT,
+  F_CodPag INT,
+  F_Imponibile DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS dettfatture (
+  df_idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idfat INT,
+  DF_Totale DOUBLE DEFAULT 0,
+  df_PercAz DOUBLE DEFAULT 0,
+  df_PercAg DOUBLE DEFAULT 0,
+  df_PercAg1 DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS fattprovpag (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  tipo VARCHAR(10),
+  numfat VARCHAR(20),
+  datafat DATE,
+  codman INT,
+  codcli INT,
+  codage INT,
+  idpagam INT,
+  totimp DOUBLE,
+  mediaaz DOUBLE, mediaag DOUBLE, mediaag1 DOUBLE,
+  impaz DOUBLE, impag DOUBLE, impag1 DOUBLE,
+  impazl DOUBLE NULL, impagl DOUBLE NULL, impag1l DOUBLE NULL,
+  computata CHAR(1) NULL,
+  competenza VARCHAR(4) NULL,
+  competenza2 VARCHAR(4) NULL,
+  ultimopag DATE NULL
+);
+CREATE TABLE IF NOT EXISTS fattprovpag1 (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  tipo VARCHAR(10),
+  numfat VARCHAR(20),
+  datafat DATE,
+  codman INT,
+  codcli INT,
+  codage INT,
+  idpagam INT,
+  totimpdoc DOUBLE,
+  provvaz DOUBLE, provvag DOUBLE, provvag1 DOUBLE, provvaz2 DOUBLE,
+  impaz DOUBLE, impag DOUBLE, impag1 DOUBLE, impaz2 DOUBLE,
+  maturatoAz DOUBLE NULL, maturatoAg DOUBLE NULL, maturatoAg1 DOUBLE NULL,
+  `01Az` DOUBLE NULL, `02Az` DOUBLE NULL, `03Az` DOUBLE NULL, `04Az` DOUBLE NULL, `05Az` DOUBLE NULL, `06Az` DOUBLE NULL, `07Az` DOUBLE NULL, `08Az` DOUBLE NULL, `09Az` DOUBLE NULL, `10Az` DOUBLE NULL, `11Az` DOUBLE NULL, `12Az` DOUBLE NULL,
+  `01Ag` DOUBLE NULL, `02Ag` DOUBLE NULL, `03Ag` DOUBLE NULL, `04Ag` DOUBLE NULL, `05Ag` DOUBLE NULL, `06Ag` DOUBLE NULL, `07Ag` DOUBLE NULL, `08Ag` DOUBLE NULL, `09Ag` DOUBLE NULL, `10Ag` DOUBLE NULL, `11Ag` DOUBLE NULL, `12Ag` DOUBLE NULL,
+  `01Ag1` DOUBLE NULL, `02Ag1` DOUBLE NULL, `03Ag1` DOUBLE NULL, `04Ag1` DOUBLE NULL, `05Ag1` DOUBLE NULL, `06Ag1` DOUBLE NULL, `07Ag1` DOUBLE NULL, `08Ag1` DOUBLE NULL, `09Ag1` DOUBLE NULL, `10Ag1` DOUBLE NULL, `11Ag1` DOUBLE NULL, `12Ag1` DOUBLE NULL,
+  `01Az2` DOUBLE NULL, `02Az2` DOUBLE NULL, `03Az2` DOUBLE NULL, `04Az2` DOUBLE NULL, `05Az2` DOUBLE NULL, `06Az2` DOUBLE NULL, `07Az2` DOUBLE NULL, `08Az2` DOUBLE NULL, `09Az2` DOUBLE NULL, `10Az2` DOUBLE NULL, `11Az2` DOUBLE NULL, `12Az2` DOUBLE NULL,
+  computata CHAR(1) NULL,
+  competenza VARCHAR(4) NULL,
+  competenza2 VARCHAR(4) NULL
+);

@@ -510,8 +510,8 @@ Partial Public Class frmVelinatura1
         Else
             rs.Fields("12Ag1").Value = 0
         End If
-        rs.Fields("provvag1").Value = GridOrdini.CurrentRow.Cells(12).Value
-        rs.Fields("impag1").Value = GridOrdini.CurrentRow.Cells(13).Value
+        rs.Fields("provvag1").Value = GridOrdini.CurrentRow.Cells(13).Value
+        rs.Fields("impag1").Value = GridOrdini.CurrentRow.Cells(14).Value
         rs.Fields("maturatoAg1").Value = TotaleAg1
 
         ' Only the company residue sets the status; the agent and sub-agent residues play no part.
@@ -740,8 +740,6 @@ COMP_EXTRA:
         Else
             rsF2.Fields("impazL").Value = TotaleAz
         End If
-        rsF2.Fields("impagL").Value = TotaleAg
-        rsF2.Fields("impag1L").Value = TotaleAg1
 
         rsF2.Fields("computata").Value = computata
         ' On the summary row, competenza2 records the extra year, and the first year stays in

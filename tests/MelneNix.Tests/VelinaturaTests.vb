@@ -1,0 +1,194 @@
+''' <summary>The commission statements: frmVelinatura (yearly) and frmVelinatura1 (monthly split).</summary>
+Public Class VelinaturaTests
+    Implements IDisposable
+
+    Private codman, codcli As Integer
+    Private ReadOnly oggi As String = Format(Date.Today, "dd/MM/yyyy")
+
+    Public Sub New()
+        For Each t In {"fattprovpag", "fattprovpag1"}
+            Sql("delete from " & t & " where numfat like 'P11-%'")
+        Next
+        Sql("delete from dettfatture where idfat in (select idfat from fatture where F_NumFat like 'P11-%')")
+        Sql("delete from fatture where F_NumFat like 'P11-%'")
+        Sql("insert into mandanti (RagSoc) select 'p11 Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p11 Mandante')")
+        Sql("insert into clienti (RagSoc) select 'p11 Cliente' from dual where not exists (select 1 from clienti where RagSoc='p11 Cliente')")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='p11 Mandante'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='p11 Cliente'"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ChiudiTutto()
+    End Sub
+
+    ''' <summary>An invoice of today: 1000 of goods, 5% agency, 3% agent, 1% sub-agent.</summary>
+    Private Sub Fattura(num As String)
+        Sql("insert into fatture (F_TipoDoc, F_NumFat, F_DataFat, F_CodMan, F_CodCli, F_CodAge, F_CodPag) values ('FA', @p0, curdate(), @p1, @p2, 7, 3)", num, codman, codcli)
+        Dim id = Valore("select idfat from fatture where F_NumFat=@p0", num)
+        Sql("insert into dettfatture (idfat, DF_Totale, df_PercAz, df_PercAg, df_PercAg1) values (@p0, 600, 5, 3, 1), (@p0, 400, 5, 3, 1)", id)
+    End Sub
+
+    ''' <summary>A statement row of today, not yet computed.</summary>
+    Private Sub Riga(num As String)
+        Sql("insert into fattprovpag (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimp, mediaaz, impaz, mediaag, impag, mediaag1, impag1) " &
+            "values ('FA', @p0, curdate(), @p1, @p2, 7, 3, 1000, 5, 50, 3, 30, 1, 10)", num, codman, codcli)
+    End Sub
+
+    Private Function Apri(Of T As {Form, New})() As T
+        Dim main = ApriProgramma("A")
+        Dim f As New T
+        f.MdiParent = main
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Sub Cerca(f As Object, Optional numdoc As String = "")
+        f.cbMandante.SelectedValue = MelneNix.Module1.TabellaMandanti.Select("RagSoc='p11 Mandante'")(0)("codman")
+        f.txtNumDocRic.Text = numdoc
+        f.cmdCerca.PerformClick()
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's action does (the protected On... method).</summary>
+    Private Sub Alza(c As Control, metodo As String, e As EventArgs)
+        c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
+    Private Function RigaDoc(grid As DataGridView, num As String) As DataGridViewRow
+        Return grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(3).Value & "" = num)
+    End Function
+
+    <Fact>
+    Public Sub AnnualeCercaFattureESpostaTutte()
+        Fattura("P11-1")
+        Fattura("P11-2")
+        Dim f = Apri(Of MelneNix.frmVelinatura)()
+        f.DaFatture.Checked = True
+        Cerca(f)
+        Dim r = RigaDoc(f.GridOrdini, "P11-1")
+        Assert.Equal({"FA", oggi, "1.000,00", "5,00", "50,00", "3,00", "30,00", "1,00", "10,00"}, {1, 2, 6, 7, 8, 10, 11, 13, 14}.Select(Function(i) r.Cells(i).Value.ToString))
+        Assert.Equal("Numero documenti: 2", f.NB.Text)
+        Assert.Equal("Totale Importo Az: 100,00", f.lblTot2.Text)
+        Assert.Contains(f.GridOrdini.Rows.Cast(Of DataGridViewRow), Function(x) x.Cells(4).Value & "" = "TOTALE Mandante" And x.Cells(8).Value = "100,00")
+        Assert.Equal({"Ok ! Operazione eseguita con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(2L, CLng(Valore("select count(*) from fattprovpag where numfat like 'P11-%' and impaz=50 and impag1=10 and totimp=1000 and datafat=curdate()")))
+    End Sub
+
+    <Fact>
+    Public Sub AnnualeSpostaSelezionataSoloDaFatture()
+        Fattura("P11-3")
+        Dim f = Apri(Of MelneNix.frmVelinatura)()
+        f.DaFatture.Checked = True
+        Cerca(f, "P11-3")
+        f.GridOrdini.CurrentCell = f.GridOrdini.Rows(0).Cells(1)
+        Assert.Equal({"Ok ! Operazione eseguita con successo."}, Messaggi(Sub() f.Button14.PerformClick()))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-3' and mediaag=3")))
+        f.NonComputate.Checked = True
+        Assert.Contains("Non puoi spostare", Messaggi(Sub() f.Button14.PerformClick())(0))
+    End Sub
+
+    <Fact>
+    Public Sub AnnualeStatoElimaDuplicaEModifica()
+        Riga("P11-4")
+        Sql("update fattprovpag set computata='T' where numfat='P11-4'")
+        Riga("P11-5")
+        Dim f = Apri(Of MelneNix.frmVelinatura)()
+        Assert.Equal({"ATTENZIONE ! - Nessun documento trovato."}, Messaggi(Sub() Cerca(f, "P11-4")))
+        f.ComputateT.Checked = True
+        Cerca(f, "P11-4")
+        Assert.Equal("T", RigaDoc(f.GridOrdini, "P11-4").Cells(22).Value)
+        f.NonComputate.Checked = True
+        Cerca(f, "P11-5")
+        f.GridOrdini.CurrentCell = f.GridOrdini.Rows(0).Cells(1)
+        Alza(f.GridOrdini, "OnDoubleClick", EventArgs.Empty)
+        Assert.True(f.cmdDuplica.Enabled)
+        Messaggi(Sub() f.cmdDuplica.PerformClick())
+        Assert.Equal(2L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5' and impaz=50")))
+        'A new agent % gives the agent's amount on the imponibile and is stored.
+        f.GridOrdini.Rows(0).Cells(10).Value = "4"
+        Alza(f.GridOrdini, "OnCellEndEdit", New DataGridViewCellEventArgs(10, 0))
+        Assert.Equal("40,00", f.GridOrdini.Rows(0).Cells(11).Value)
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5' and mediaag=4 and impag=40")))
+        Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5' and mediaag=4")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5'")))
+    End Sub
+
+    <Fact>
+    Public Sub AnnualeStampaEdExcel()
+        Riga("P11-6")
+        Dim f = Apri(Of MelneNix.frmVelinatura)()
+        Dim dir = IO.Path.Combine(Application.StartupPath, "report")
+        IO.Directory.CreateDirectory(dir)
+        For Each n In {"velinatura.frx", "velinaturaAg.frx"}
+            IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(VelinaturaTests).Assembly.Location), "../../../../../002_MelneNix/src/report", n), IO.Path.Combine(dir, n), True)
+        Next
+        Cerca(f, "P11-6")
+        f.cmdStampa.PerformClick()
+        Dim anteprima = Application.OpenForms.Cast(Of Form).First(Function(x) x.Text = "Anteprima - velinatura")
+        Dim testo = anteprima.Controls(0).Text
+        Assert.Contains("FA | P11-6 | " & oggi & " | p11 Mandante | p11 Cliente | 1.000,00 | 5,00 | 50,00", testo)
+        Assert.Contains("Totale Importo Az: 50,00", testo)
+        Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "MelneNix-Excel")
+        Dim prima = Date.Now.AddSeconds(-1)
+        f.Button5.PerformClick()
+        Dim file = IO.Directory.GetFiles(cartella, "*.xlsx").Where(Function(x) IO.File.GetLastWriteTime(x) >= prima).Single()
+        Dim xl As Object = Activator.CreateInstance(Type.GetType("Microsoft.Office.Interop.Excel.Application, Microsoft.Office.Interop.Excel"))
+        Dim foglio = xl.Workbooks.Open(file).ActiveSheet
+        Assert.Equal("Num", foglio.Cells(1, 3).Value)
+        Assert.Equal("P11-6", foglio.Cells(2, 3).Value)
+    End Sub
+
+    <Fact>
+    Public Sub MensileSalvaLaRipartizione()
+        Riga("P11-7")
+        Dim f = Apri(Of MelneNix.frmVelinatura1)()
+        Cerca(f, "P11-7")
+        Assert.True(f.GroupBox6.Enabled)
+        f.GridOrdini.CurrentCell = f.GridOrdini.Rows(0).Cells(1)
+        Alza(f.GridOrdini, "OnDoubleClick", EventArgs.Empty)
+        Assert.True(f.TabControl1.Visible)
+        Assert.Equal("50,00", f.txtImportoAz.Text)
+        Assert.Equal({"ATTENZIONE !!! - Devi specificare l'anno di competenza."}, Messaggi(Sub() Alza(f.PictureBox2, "OnClick", EventArgs.Empty)))
+        f.cbComp1.Text = "2024"
+        f.TextBox1.Text = "20"
+        f.TextBox2.Text = "30"
+        f.TextBox13.Text = "30"
+        f.TextBox25.Text = "4"
+        Assert.Equal({"Salvataggio avvenuto con successo."}, Messaggi(Sub() Alza(f.PictureBox2, "OnClick", EventArgs.Empty)))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag1 where numfat='P11-7' and `01Az`=20 and `02Az`=30 and maturatoAz=50 and maturatoAg1=4 and provvag1=1 and impag1=10 and computata='T' and competenza='2024'")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-7' and impazl=50 and impagl=30 and impag1l=4 and computata='T'")))
+        'Opened again, the split shows what was saved.
+        Alza(f.GridOrdini, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal("30,00", f.TextBox2.Text)
+        Assert.Equal("0,00", f.txtResiduo.Text)
+        Assert.Equal("-6,00", f.txtResiduoAg1.Text)
+        Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag1 where numfat='P11-7'")))
+    End Sub
+
+    <Fact>
+    Public Sub MensileCalendarioEscludiChiuseEdExcel()
+        Riga("P11-8")
+        Riga("P11-9")
+        Sql("update fattprovpag set computata='T', impazl=50, impagl=30 where numfat='P11-8'")
+        Sql("update fattprovpag set computata='P', impazl=20, impagl=30 where numfat='P11-9'")
+        Sql("insert into fattprovpag1 (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimpdoc, provvaz, impaz, maturatoAz, provvag, impag, maturatoAg, `01Az`, `02Az`, computata, competenza) " &
+            "values ('FA', 'P11-9', curdate(), @p0, @p1, 7, 3, 1000, 5, 50, 20, 3, 30, 30, 15, 5, 'P', '2024')", codman, codcli)
+        Dim f = Apri(Of MelneNix.frmVelinatura1)()
+        f.ComputateAll.Checked = True
+        Assert.True(f.Button1.Visible)
+        f.cbMandante.SelectedValue = MelneNix.Module1.TabellaMandanti.Select("RagSoc='p11 Mandante'")(0)("codman")
+        f.Button1.PerformClick()
+        Assert.Equal({"P11-9"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(1).Value & "" <> "").Select(Function(r) r.Cells(3).Value.ToString))
+        f.cmdMesi.PerformClick()
+        Dim r9 = RigaDoc(f.GridOrdini, "P11-9")
+        Assert.True(f.Label64.Visible)
+        Assert.Equal({"Gennaio", "15,00", "5,00"}, {f.GridOrdini.Columns(12).HeaderText, r9.Cells(12).Value.ToString, r9.Cells(13).Value.ToString})
+        Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "MelneNix-Excel")
+        Dim prima = Date.Now.AddSeconds(-1)
+        f.Button3.PerformClick()
+        Assert.Single(IO.Directory.GetFiles(cartella, "*.xlsx").Where(Function(x) IO.File.GetLastWriteTime(x) >= prima))
+    End Sub
+
+End Class

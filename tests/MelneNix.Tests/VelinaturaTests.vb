@@ -43,10 +43,20 @@ Public Class VelinaturaTests
         Return f
     End Function
 
-    Private Sub Cerca(f As Object, Optional numdoc As String = "")
-        f.cbMandante.SelectedValue = MelneNix.Module1.TabellaMandanti.Select("RagSoc='p11 Mandante'")(0)("codman")
+    Private Sub Cerca(f As MelneNix.frmVelinatura, Optional numdoc As String = "")
+        Mandante(f.cbMandante)
         f.txtNumDocRic.Text = numdoc
         f.cmdCerca.PerformClick()
+    End Sub
+
+    Private Sub Cerca(f As MelneNix.frmVelinatura1, Optional numdoc As String = "")
+        Mandante(f.cbMandante)
+        f.txtNumDocRic.Text = numdoc
+        f.cmdCerca.PerformClick()
+    End Sub
+
+    Private Sub Mandante(cb As ComboBox)
+        cb.SelectedValue = MelneNix.Module1.TabellaMandanti.Select("RagSoc='p11 Mandante'")(0)("codman")
     End Sub
 
     ''' <summary>Raises a control's event as the user's action does (the protected On... method).</summary>
@@ -121,7 +131,7 @@ Public Class VelinaturaTests
         Dim dir = IO.Path.Combine(Application.StartupPath, "report")
         IO.Directory.CreateDirectory(dir)
         For Each n In {"velinatura.frx", "velinaturaAg.frx"}
-            IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(VelinaturaTests).Assembly.Location), "../../../../../002_MelneNix/src/report", n), IO.Path.Combine(dir, n), True)
+            IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(VelinaturaTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report", n), IO.Path.Combine(dir, n), True)
         Next
         Cerca(f, "P11-6")
         f.cmdStampa.PerformClick()
@@ -178,7 +188,7 @@ Public Class VelinaturaTests
         Dim f = Apri(Of MelneNix.frmVelinatura1)()
         f.ComputateAll.Checked = True
         Assert.True(f.Button1.Visible)
-        f.cbMandante.SelectedValue = MelneNix.Module1.TabellaMandanti.Select("RagSoc='p11 Mandante'")(0)("codman")
+        Mandante(f.cbMandante)
         f.Button1.PerformClick()
         Assert.Equal({"P11-9"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(1).Value & "" <> "").Select(Function(r) r.Cells(3).Value.ToString))
         f.cmdMesi.PerformClick()

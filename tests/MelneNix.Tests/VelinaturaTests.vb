@@ -201,4 +201,20 @@ Public Class VelinaturaTests
         Assert.Single(IO.Directory.GetFiles(cartella, "*.xlsx").Where(Function(x) IO.File.GetLastWriteTime(x) >= prima))
     End Sub
 
+    <Fact>
+    Public Sub MensileSpostaTutteEStampa()
+        Fattura("P11-10")
+        Dim f = Apri(Of MelneNix.frmVelinatura1)()
+        f.DaFatture.Checked = True
+        Cerca(f, "P11-10")
+        Assert.Equal({"Ok ! Operazione eseguita con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-10' and impag=30")))
+        Dim dir = IO.Path.Combine(Application.StartupPath, "report")
+        IO.Directory.CreateDirectory(dir)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(VelinaturaTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/velinatura.frx"), IO.Path.Combine(dir, "velinatura.frx"), True)
+        f.cmdStampa.PerformClick()
+        Dim testo = Application.OpenForms.Cast(Of Form).First(Function(x) x.Text = "Anteprima - velinatura").Controls(0).Text
+        Assert.Contains("FA | " & oggi & " | P11-10 | p11 Mandante | p11 Cliente | 1.000,00 | 5,00 | 50,00", testo)
+    End Sub
+
 End Class

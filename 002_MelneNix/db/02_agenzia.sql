@@ -115,3 +115,85 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
 );
+-- Table forms of the main menu (FrmAgenti ... frmPrezzi).
+CREATE TABLE IF NOT EXISTS famiglie (
+  idfam INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT,
+  idcli INT DEFAULT 0,
+  Descrizione VARCHAR(100),
+  sconto1 DOUBLE DEFAULT 0,
+  sconto2 DOUBLE DEFAULT 0,
+  sconto3 DOUBLE DEFAULT 0,
+  sconto4 DOUBLE DEFAULT 0,
+  sconto5 DOUBLE DEFAULT 0,
+  provvaz DOUBLE DEFAULT 0,
+  provvag DOUBLE DEFAULT 0,
+  provvag1 DOUBLE DEFAULT 0
+);
+-- Reports read the first five columns by position: name, description, then three joined as the issuer line.
+CREATE TABLE IF NOT EXISTS agenzia (
+  ragsoc VARCHAR(100),
+  descri VARCHAR(255),
+  partiva VARCHAR(20),
+  codfis VARCHAR(20),
+  numrea VARCHAR(20),
+  indiri VARCHAR(100),
+  codcap VARCHAR(10),
+  ccitta VARCHAR(50),
+  provin VARCHAR(5),
+  telefo VARCHAR(30),
+  numfax VARCHAR(30),
+  cellul VARCHAR(30),
+  idagenzia INT AUTO_INCREMENT PRIMARY KEY
+);
+CREATE TABLE IF NOT EXISTS assegni (
+  idass INT AUTO_INCREMENT PRIMARY KEY,
+  numincasso INT,
+  numass VARCHAR(50),
+  banca VARCHAR(100),
+  importo DOUBLE DEFAULT 0,
+  dataassegno DATE NULL
+);
+CREATE TABLE IF NOT EXISTS destinazioni (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codcli INT,
+  codman INT DEFAULT 0,
+  nominativo VARCHAR(100),
+  indiri VARCHAR(100),
+  codcap VARCHAR(10),
+  ccitta VARCHAR(50),
+  provin VARCHAR(5),
+  telefo VARCHAR(30)
+);
+-- idcli NULL: a net price for every client.
+CREATE TABLE IF NOT EXISTS listinoprezzinetti (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT,
+  idcli INT NULL,
+  codart VARCHAR(50),
+  descrizione VARCHAR(255),
+  unitamisura VARCHAR(10),
+  confezione DOUBLE DEFAULT 1,
+  quantita DOUBLE DEFAULT 0,
+  prezzo DOUBLE DEFAULT 0,
+  perciva DOUBLE DEFAULT 22,
+  percaz DOUBLE NULL,
+  sc1 DOUBLE DEFAULT 0,
+  sc2 DOUBLE DEFAULT 0,
+  sc3 DOUBLE DEFAULT 0,
+  sc4 DOUBLE DEFAULT 0,
+  sc5 DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS pezzature (
+  idpez INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT,
+  codicearticolo VARCHAR(50),
+  numlis INT DEFAULT 1,
+  qnt DOUBLE DEFAULT 0,
+  prezzo DOUBLE DEFAULT 0,
+  sc1 DOUBLE DEFAULT 0,
+  sc2 DOUBLE DEFAULT 0,
+  sc3 DOUBLE DEFAULT 0,
+  sc4 DOUBLE DEFAULT 0,
+  sc5 DOUBLE DEFAULT 0
+);

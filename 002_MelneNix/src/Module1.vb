@@ -163,4 +163,10 @@ Public Module Stringhe
     Public Function Testo(ByVal id As Integer) As String
         Return ""
     End Function
+
+    'p06 (master data): the shared principal-card window (FormStorico As New frmStorico comes with frmStorico.vb).
+    Public FormMandCli As New frmMandCli
+    'p06: the shared order and quote windows, until i3f adds them.
+    Public FormOrdine As New frmOrdine
+    Public FormPreventivo As New frmPreventivo
 End Module

@@ -7,7 +7,7 @@ Imports System.Convert
 Partial Public Class frmClienti
     Inherits System.Windows.Forms.Form
 
-    Private Sub ButtonPreventivi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonPreventivi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPreventivi.Click
 
         ' Covers the whole current calendar year as dd/MM/yyyy text, e.g. year Y gives "01/01/Y"
         ' to "31/12/Y". Both strings go unchanged to TrovaPreventivi.
@@ -322,7 +322,7 @@ Partial Public Class frmClienti
         Return Result
     End Function
 
-    Private Sub Button13_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridOperatori.DoubleClick
         ' An empty first selected cell reloads the customer list instead of opening a record.
         If GridOperatori.SelectedCells(0).Value.ToString = "" Then
             CaricaClienti()

@@ -174,17 +174,17 @@ Partial Public Class frmClienti
     ''' Leaving the city box overwrites province and postal code with the looked-up values,
     ''' replacing anything typed there.
     ''' </summary>
-    Private Sub txtCitta_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtCitta_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCitta.LostFocus
         txtProv.Text = TrovaProvincia(txtCitta.Text)
         txtCap.Text = TrovaCap(txtCitta.Text)
     End Sub
-    Private Sub txtNaz_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNaz_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNaz.GotFocus
         ' An empty country defaults to IT as soon as the box gets focus.
         If txtNaz.Text = vbNullString Then
             txtNaz.Text = "IT"
         End If
     End Sub
-    Private Sub txtNaz_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNaz_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNaz.LostFocus
         ' The second country box is copied only while it is still empty, so later changes to
         ' txtNaz do not carry over.
         If txtNaz1.Text = vbNullString Then
@@ -193,7 +193,7 @@ Partial Public Class frmClienti
 
     End Sub
 
-    Private Sub cmdBudget_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdBudget_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBudget.Click
         Dim data1 As String
         Dim data2 As String
         If cbCompetenza.Text = "" Then
@@ -219,7 +219,7 @@ Partial Public Class frmClienti
 
     End Sub
 
-    Private Sub cmdPrezziNetti_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrezziNetti_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrezziNetti.Click
         Dim Reply As MsgBoxResult
 
         ' An empty ID means no saved customer is open, so the click does nothing.
@@ -331,7 +331,7 @@ Partial Public Class frmClienti
     ''' In detail view this goes back to the list and clears the form. In list view it closes the
     ''' form.
     ''' </summary>
-    Private Sub Button14_Click(sender As Object, e As EventArgs)
+    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
         If Cliente.Visible = True Then
             GroupBox2.Visible = True
             GroupBox3.Visible = True
@@ -358,7 +358,7 @@ Partial Public Class frmClienti
     ''' Starts a new customer: clears the form, shows the detail view, and locks the new entry
     ''' button until the view is left.
     ''' </summary>
-    Sub Button11_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Sub Button11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button11.Click
         SvuotaCampiFormClienti()
         GroupBox2.Visible = False
         Cliente.Visible = True
@@ -389,7 +389,7 @@ Partial Public Class frmClienti
     ''' <summary>
     ''' Leaves the detail view, if it is open, and reloads the customer list.
     ''' </summary>
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
 
         If Cliente.Visible = True Then
             Cliente.Visible = False

@@ -5,7 +5,7 @@ Partial Public Class frmClienti
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Button4_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button4.Click
         Dim resp As MsgBoxResult
         Dim sqlupd As String
         Dim rsCliente As ADODB.Recordset
@@ -77,7 +77,7 @@ Partial Public Class frmClienti
 
     End Sub
 
-    Private Sub Button10_Click(sender As Object, e As EventArgs)
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         Dim rsCliente As ADODB.Recordset
         Dim Conn As ADODB.Connection
         Dim sqlupd As String
@@ -162,7 +162,7 @@ Partial Public Class frmClienti
         Else
             rsCliente!Informativa = "N"
         End If
-        If CheckBox1.Checked = True Then
+        If CheckBox2.Checked = True Then
             rsCliente!Consenso = "S"
         Else
             rsCliente!Consenso = "N"
@@ -317,7 +317,7 @@ Partial Public Class frmClienti
 
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs)
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Cliente.Visible = True
         Cliente.BringToFront()
         GroupBox2.Visible = False

@@ -3,7 +3,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class frmClienti
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim FiltroRicerca As String = ""
         Dim curXls As Cursor
 

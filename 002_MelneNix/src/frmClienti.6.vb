@@ -1,7 +1,7 @@
 Partial Class frmClienti
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdStampaWeb_Click(sender As Object, e As EventArgs)
+    Private Sub cmdStampaWeb_Click(sender As Object, e As EventArgs) Handles cmdStampaWeb.Click
         Dim filtro As String = ""
         ' The current cursor is saved so it can be restored when the export ends.
         Dim cur As Cursor = Cursor.Current

@@ -9,7 +9,7 @@ Partial Public Class frmClienti
     Private Delegate Sub SetStatusDelegate(v As String)
     Private Delegate Sub SetProgressDelegate(sent As Integer, total As Integer)
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
 
         Dim RagSoc As String = Replace(txtRagSoc.Text, " ", "")
         Dim NumeroCliente As String = txtIDCliente.Text
@@ -61,12 +61,12 @@ point_1:
         Return s
 
     End Function
-    Private Sub PictureBox2_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         txtUsername.Text = ""
         txtPassword.Text = ""
     End Sub
 
-    Private Sub PictureBox3_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
 
         Dim Smtp As SmtpMail
         Dim SmtpC As SmtpClient
@@ -91,7 +91,7 @@ point_1:
 
             Dim Settaggio As New frmSettingEmail
 
-            Settaggio.MdiParent = Me
+            Settaggio.MdiParent = frmMain
 
             Settaggio.Show()
 
@@ -104,7 +104,7 @@ point_1:
 
             Dim Settaggio As New frmSettingEmail
 
-            Settaggio.MdiParent = Me
+            Settaggio.MdiParent = frmMain
 
             Settaggio.Show()
 
@@ -117,7 +117,7 @@ point_1:
 
             Dim Settaggio As New frmSettingEmail
 
-            Settaggio.MdiParent = Me
+            Settaggio.MdiParent = frmMain
 
             Settaggio.Show()
 
@@ -130,7 +130,7 @@ point_1:
 
             Dim Settaggio As New frmSettingEmail
 
-            Settaggio.MdiParent = Me
+            Settaggio.MdiParent = frmMain
 
             Settaggio.Show()
 
@@ -390,7 +390,7 @@ point_1:
     End Function
 
 
-    Private Sub cmdBudgetStep_Click(sender As Object, e As EventArgs)
+    Private Sub cmdBudgetStep_Click(sender As Object, e As EventArgs) Handles cmdBudgetStep.Click
         Dim DataiDate As String
         Dim DatafDate As String
 
@@ -412,10 +412,10 @@ point_1:
         End If
     End Sub
 
-    Private Sub GridOperatori_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub GridOperatori_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridOperatori.CellContentClick
     End Sub
 
-    Private Sub GridOperatori_SortCompare(ByVal sender As Object, ByVal e As DataGridViewSortCompareEventArgs)
+    Private Sub GridOperatori_SortCompare(ByVal sender As Object, ByVal e As DataGridViewSortCompareEventArgs) Handles GridOperatori.SortCompare
         If (e.Column.Index = 0) Then
             ' Column 0 sorts by number, so 10 comes after 9. A cell that does not parse as an
             ' integer throws.
@@ -424,22 +424,22 @@ point_1:
         End If
     End Sub
 
-    Private Sub txtParIva_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtParIva_TextChanged(sender As Object, e As EventArgs) Handles txtParIva.TextChanged
 
     End Sub
 
-    Private Sub txtNaz_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtNaz_TextChanged(sender As Object, e As EventArgs) Handles txtNaz.TextChanged
 
     End Sub
 
-    Private Sub txtNazioneR_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtNazioneR_TextChanged(sender As Object, e As EventArgs) Handles txtNazioneR.TextChanged
 
     End Sub
-    Private Sub txtNazioneR_Validated(sender As Object, e As EventArgs)
+    Private Sub txtNazioneR_Validated(sender As Object, e As EventArgs) Handles txtNazioneR.Validated
         ' The country code is stored upper-case once the field has been validated.
         txtNazioneR.Text = UCase(txtNazioneR.Text)
     End Sub
-    Private Sub Label55_Click(sender As Object, e As EventArgs)
+    Private Sub Label55_Click(sender As Object, e As EventArgs) Handles Label55.Click
 
     End Sub
 End Class

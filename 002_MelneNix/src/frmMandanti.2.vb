@@ -154,13 +154,13 @@ Partial Public Class frmMandanti
 
     End Sub
 
-    Private Sub frmMandanti_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmMandanti_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        CaricaTabellaMandanti()
+        frmAvvio.CaricaTabellaMandanti()
 
     End Sub
 
-    Private Sub frmMandanti_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frmMandanti_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         AggiungiEventoFocus(Me)
 
@@ -390,7 +390,7 @@ Partial Public Class frmMandanti
 
     End Sub
 
-    Private Sub txtCerca_TextChanged_1(sender As System.Object, e As System.EventArgs)
+    Private Sub txtCerca_TextChanged_1(sender As System.Object, e As System.EventArgs) Handles txtCerca.TextChanged
 
         ' Every keystroke in the search box reloads the whole list with a fresh connection.
         CaricaMandanti()
@@ -540,7 +540,7 @@ Partial Public Class frmMandanti
 
     End Function
 
-    Private Sub txtNaz_GotFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub txtNaz_GotFocus(sender As System.Object, e As System.EventArgs) Handles txtNaz.GotFocus
 
         ' An empty country box is filled with IT when it gains focus.
         If txtNaz.Text = Nothing Then
@@ -549,7 +549,7 @@ Partial Public Class frmMandanti
 
     End Sub
 
-    Private Sub txtNaz_LostFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub txtNaz_LostFocus(sender As System.Object, e As System.EventArgs) Handles txtNaz.LostFocus
 
         ' txtNaz1 is filled from txtNaz only while it is empty, so a value entered separately is
         ' kept.
@@ -565,13 +565,13 @@ Partial Public Class frmMandanti
 
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
         ' When the list is already showing, this button refreshes the table and closes the form.
         ' Otherwise it returns to the list and clears only the main address and contact fields.
         If GroupBox2.Visible Then
 
-            CaricaTabellaMandanti()
+            frmAvvio.CaricaTabellaMandanti()
 
             Me.Close()
 
@@ -617,7 +617,7 @@ Partial Public Class frmMandanti
     ''' Starts a new record. Button6 stays disabled until Button1_Click runs, which prevents opening
     ''' a second new entry on top of this one.
     ''' </summary>
-    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
 
         SvuotaCampiFormMandanti()
 
@@ -635,6 +635,10 @@ Partial Public Class frmMandanti
         ' This appends to the current title; Button1_Click restores the base title.
         Me.Text = Me.Text & " - " & Azionecorrente
 
+    End Sub
+
+    Private Sub txtNazioneR_Validated(sender As Object, e As EventArgs) Handles txtNazioneR.Validated
+        txtNazioneR.Text = UCase(txtNazioneR.Text)
     End Sub
 
 End Class

@@ -7,7 +7,7 @@ Partial Public Class frmMandanti
     ''' attachments form is shown first, then given the principal's ID and name, and only then loads
     ''' files for this agency and principal.
     ''' </summary>
-    Private Sub Button4_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button4.Click
         FormAttivo = "Mandanti"
         If txtIDMandante.Text = "" Then
             MsgBox("E' necessario prima salvare", MsgBoxStyle.Exclamation)
@@ -18,14 +18,14 @@ Partial Public Class frmMandanti
         FrmAllegatiClienti.Show()
         FrmAllegatiClienti.BringToFront()
         FrmAllegatiClienti.IDCliente = txtIDMandante.Text
-        FrmAllegatiClienti.txtIDTicket.Text = txtRagSoc.Text
+        FrmAllegatiClienti.txtCliente.Text = txtRagSoc.Text
         FrmAllegatiClienti.CaricaFile(CodiceAgenzia, txtIDMandante.Text)
     End Sub
 
     ''' <summary>
     ''' Preview of the filled sheet. A principal must be selected.
     ''' </summary>
-    Private Sub Button5_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button5_Click_1(sender As Object, e As EventArgs) Handles Button5.Click
         If txtIDMandante.Text = "" Then
             MsgBox("ATTENZIONE !!! - Devi selezionare la Mandante.", MsgBoxStyle.Critical)
             Exit Sub
@@ -37,7 +37,7 @@ Partial Public Class frmMandanti
     ''' <summary>
     ''' PDF export of the filled sheet. A principal must be selected.
     ''' </summary>
-    Private Sub cmdPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPDF.Click
         If txtIDMandante.Text = "" Then
             MsgBox("ATTENZIONE !!! - Devi selezionare la Mandante.", MsgBoxStyle.Critical)
             Exit Sub
@@ -387,7 +387,7 @@ Partial Public Class frmMandanti
     ''' <summary>
     ''' The blank sheet needs no selected principal, so there is no ID check.
     ''' </summary>
-    Private Sub Button9_Click(sender As Object, e As EventArgs)
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         Dim tipodoc As String = "stampavuota"
         PreparoDoc(tipodoc)
     End Sub

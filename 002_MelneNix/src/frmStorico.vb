@@ -1,4 +1,3 @@
-Imports ADODB.DataTypeEnum
 Imports System.ComponentModel
 Imports MySql.Data.MySqlClient
 Public Class frmStorico

@@ -563,7 +563,7 @@ Public Class frmVarianti
         Me.TextBox4.Text = ""
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
         If Me.CheckBox12.Checked = True Then Me.CheckBox12.Checked = False
     End Sub

@@ -25,14 +25,29 @@ CREATE TABLE IF NOT EXISTS log (
   Operazione VARCHAR(100),
   data DATETIME DEFAULT CURRENT_TIMESTAMP
 );
+-- id: the program inserts, reads LAST_INSERT_ID and sets codcli = id; here id always equals codcli.
 CREATE TABLE IF NOT EXISTS clienti (
   codcli INT AUTO_INCREMENT PRIMARY KEY,
-  RagSoc VARCHAR(100)
+  RagSoc VARCHAR(100),
+  id INT AS (codcli),
+  Indiri VARCHAR(100), nazione VARCHAR(2), provin VARCHAR(2), codcap VARCHAR(5), ccitta VARCHAR(100),
+  telef1 VARCHAR(30), telef2 VARCHAR(30), cel_lu VARCHAR(30), email VARCHAR(250), CodFis VARCHAR(16), ParIva VARCHAR(11),
+  emailpec VARCHAR(250), iban VARCHAR(27), Interl VARCHAR(50), Interl2 VARCHAR(250), sito VARCHAR(250), cci_aa VARCHAR(20),
+  Conseg VARCHAR(250), note VARCHAR(250), cu VARCHAR(7), username VARCHAR(8), password VARCHAR(6),
+  CatCli INT, Canale INT, czona INT, maxfid DOUBLE DEFAULT 0, Informativa CHAR(1), Consenso CHAR(1),
+  DataI DATE NULL, DataC DATE NULL, DataInizRap DATETIME NULL, DataFineRap DATE NULL, appid VARCHAR(50) NULL, cin INT NULL
 );
+-- id: frmMandanti opens and lists principals by id; here id always equals codman.
 CREATE TABLE IF NOT EXISTS mandanti (
   codman INT AUTO_INCREMENT PRIMARY KEY,
   RagSoc VARCHAR(100),
-  decimali INT DEFAULT 2
+  decimali INT DEFAULT 2,
+  id INT AS (codman),
+  indiri VARCHAR(100), codcap VARCHAR(10), ccitta VARCHAR(50), provin VARCHAR(5), nazione VARCHAR(2),
+  telef1 VARCHAR(50), telef2 VARCHAR(50), numfax VARCHAR(50), email VARCHAR(250), emailpec VARCHAR(250), CodFis VARCHAR(27),
+  ParIva VARCHAR(20), sedeoperativa VARCHAR(250), iban VARCHAR(27), Interl VARCHAR(250), Interlocutore2 VARCHAR(250),
+  sito VARCHAR(250), CU VARCHAR(7), note VARCHAR(250), impminord DOUBLE DEFAULT 0, ggconsegna INT DEFAULT 0,
+  DataInizRap DATE NULL, DataFineRap DATE NULL, TC VARCHAR(10), ultord VARCHAR(50)
 );
 CREATE TABLE IF NOT EXISTS mand_cli (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
@@ -41,7 +56,14 @@ CREATE TABLE IF NOT EXISTS mand_cli (
   CodAge INT,
   clipercaz DOUBLE DEFAULT 0,
   clipercag DOUBLE DEFAULT 0,
-  clipercag1 DOUBLE DEFAULT 0
+  clipercag1 DOUBLE DEFAULT 0,
+  pagam INT, listin INT, ditcod VARCHAR(50), maxfid DOUBLE DEFAULT 0, CodBan VARCHAR(20) NULL, ageban VARCHAR(100) NULL,
+  abiban VARCHAR(10) NULL, cabban VARCHAR(10) NULL, Interl VARCHAR(250), idvett INT, notes VARCHAR(250), notef VARCHAR(250),
+  tipos CHAR(1), tipop CHAR(1), moltiplicatore CHAR(1), portofranco CHAR(1),
+  SC_1_01 DOUBLE DEFAULT 0, SC_1_02 DOUBLE DEFAULT 0, SC_1_03 DOUBLE DEFAULT 0, SC_1_04 DOUBLE DEFAULT 0, SC_1_05 DOUBLE DEFAULT 0,
+  SC_2_01 DOUBLE DEFAULT 0, SC_2_02 DOUBLE DEFAULT 0, SC_2_03 DOUBLE DEFAULT 0, SC_2_04 DOUBLE DEFAULT 0, SC_2_05 DOUBLE DEFAULT 0,
+  SC_3_01 DOUBLE DEFAULT 0, SC_3_02 DOUBLE DEFAULT 0, SC_3_03 DOUBLE DEFAULT 0, SC_3_04 DOUBLE DEFAULT 0, SC_3_05 DOUBLE DEFAULT 0,
+  SC_4_01 DOUBLE DEFAULT 0, SC_4_02 DOUBLE DEFAULT 0, SC_4_03 DOUBLE DEFAULT 0, SC_4_04 DOUBLE DEFAULT 0, SC_4_05 DOUBLE DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS agenti (
   codage INT AUTO_INCREMENT PRIMARY KEY,
@@ -85,7 +107,9 @@ CREATE TABLE IF NOT EXISTS listino (
   quantita DOUBLE DEFAULT 0,
   idman INT,
   Famiglia VARCHAR(50),
-  datalistino2 INT DEFAULT 0
+  datalistino2 INT DEFAULT 0,
+  ScontoArticolo1 DOUBLE DEFAULT 0, ScontoArticolo2 DOUBLE DEFAULT 0, ScontoArticolo3 DOUBLE DEFAULT 0, ScontoArticolo4 DOUBLE DEFAULT 0,
+  ScontoArticolo5 DOUBLE DEFAULT 0, soglia DOUBLE DEFAULT 0, idpos DOUBLE DEFAULT 0, idcat DOUBLE DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS categoriaclienti (
   idcat INT AUTO_INCREMENT PRIMARY KEY,
@@ -256,4 +280,32 @@ CREATE TABLE IF NOT EXISTS pezzature (
   sc3 DOUBLE DEFAULT 0,
   sc4 DOUBLE DEFAULT 0,
   sc5 DOUBLE DEFAULT 0
+);
+
+-- Part master data (anagrafiche): tables the client card only probes for existence; taglie and coloriture of the
+-- sizes and colours window.
+CREATE TABLE IF NOT EXISTS girovisite (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idcliente INT
+);
+CREATE TABLE IF NOT EXISTS listinoparticolare (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idcli INT
+);
+CREATE TABLE IF NOT EXISTS taglie (
+  idt INT AUTO_INCREMENT PRIMARY KEY,
+  idart INT,
+  destaglia VARCHAR(50),
+  costoagg DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS coloriture (
+  idc INT AUTO_INCREMENT PRIMARY KEY,
+  idart INT,
+  descolore VARCHAR(50),
+  costoagg DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS tabellacolori (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  codicecolore VARCHAR(20),
+  descrizionecolore VARCHAR(50)
 );

@@ -1,37 +1,37 @@
 Partial Class frmBudgetM
     Inherits System.Windows.Forms.Form
 
-    Private Sub cbCliente_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cbCliente_LostFocus(sender As Object, e As EventArgs) Handles cbCliente.LostFocus
         ' An emptied selection also clears its code, so a code from an earlier choice is not kept.
         ' If any text is left, the code stays as it is.
         If cbCliente.Text = "" Then
             txtIDCli.Text = ""
         End If
     End Sub
-    Private Sub cbMandante_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cbMandante_LostFocus(sender As Object, e As EventArgs) Handles cbMandante.LostFocus
         If cbMandante.Text = "" Then
             txtIDMan.Text = ""
         End If
     End Sub
-    Private Sub cbAgente_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cbAgente_LostFocus(sender As Object, e As EventArgs) Handles cbAgente.LostFocus
         If cbAgente.Text = "" Then
             txtIDAge.Text = ""
         End If
     End Sub
 
-    Private Sub cbMandanteR_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cbMandanteR_LostFocus(sender As Object, e As EventArgs) Handles cbMandanteR.LostFocus
         If cbMandanteR.Text = "" Then
             txtIDManR.Text = ""
         End If
     End Sub
 
-    Private Sub cbClienteR_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cbClienteR_LostFocus(sender As Object, e As EventArgs) Handles cbClienteR.LostFocus
         If cbClienteR.Text = "" Then
             txtIDCliR.Text = ""
         End If
     End Sub
 
-    Private Sub cbAgenteR_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cbAgenteR_LostFocus(sender As Object, e As EventArgs) Handles cbAgenteR.LostFocus
         If cbAgenteR.Text = "" Then
             txtIDAgeR.Text = ""
         End If
@@ -93,7 +93,7 @@ Partial Class frmBudgetM
         ' Focus moves to the first selection only after every list is filled.
         cbMandante.Focus()
     End Sub
-    Private Sub cmdChiudi_Click(sender As Object, e As EventArgs)
+    Private Sub cmdChiudi_Click(sender As Object, e As EventArgs) Handles cmdChiudi.Click
         ' Closing works in two steps. When the first panel is not showing, the other two panels
         ' are hidden and the first one is shown again. Only a click while it is showing closes the
         ' form.

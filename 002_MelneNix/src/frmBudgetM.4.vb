@@ -3,7 +3,7 @@ Imports System.ComponentModel
 Partial Public Class frmBudgetM
     Inherits System.Windows.Forms.Form
 
-    Private Sub txtImporto6_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtImporto6_LostFocus(sender As Object, e As EventArgs) Handles txtImporto6.LostFocus
         Dim xIMP6 As Double = 0.0
         ' An empty field counts as 0. Any other text goes through CDbl, which throws on text that
         ' is not a number in the current culture.
@@ -63,7 +63,7 @@ Partial Public Class frmBudgetM
         txtTotO.Text = Format(TOTALE, "N2")
         txtImportoF12.Text = txtImporto12.Text
     End Sub
-    Private Sub txtImporto1F_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtImporto1F_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF1.LostFocus
         Dim xIMP1 As Double = 0.0
         ' An empty field counts as 0 here too. This handler only updates the invoicing total and
         ' copies nothing back to the order side.
@@ -72,35 +72,35 @@ Partial Public Class frmBudgetM
         txtTotF.Text = Format(TOTALEF, "N2")
     End Sub
 
-    Private Sub txtImportof2_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtImportof2_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF2.LostFocus
         Dim xIMP2 As Double = 0.0
         If txtImportoF2.Text <> "" Then xIMP2 = CDbl(txtImportoF2.Text)
         TOTALEF = TOTALEF + xIMP2
         txtTotF.Text = Format(TOTALEF, "N2")
     End Sub
 
-    Private Sub txtImportof3_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtImportof3_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF3.LostFocus
         Dim xIMP3 As Double = 0.0
         If txtImportoF3.Text <> "" Then xIMP3 = CDbl(txtImportoF3.Text)
         TOTALEF = TOTALEF + xIMP3
         txtTotF.Text = Format(TOTALEF, "N2")
     End Sub
 
-    Private Sub txtImportoF4_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtImportoF4_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF4.LostFocus
         Dim xIMP4 As Double = 0.0
         If txtImportoF4.Text <> "" Then xIMP4 = CDbl(txtImportoF4.Text)
         TOTALEF = TOTALEF + xIMP4
         txtTotF.Text = Format(TOTALEF, "N2")
     End Sub
 
-    Private Sub txtImportof5_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtImportof5_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF5.LostFocus
         Dim xIMP5 As Double = 0.0
         If txtImportoF5.Text <> "" Then xIMP5 = CDbl(txtImportoF5.Text)
         TOTALEF = TOTALEF + xIMP5
         txtTotF.Text = Format(TOTALEF, "N2")
     End Sub
 
-    Private Sub txtImportof6_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtImportof6_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF6.LostFocus
         Dim xIMP6 As Double = 0.0
         If txtImportoF6.Text <> "" Then xIMP6 = CDbl(txtImportoF6.Text)
         TOTALEF = TOTALEF + xIMP6
@@ -149,7 +149,7 @@ Partial Public Class frmBudgetM
         txtTotF.Text = Format(TOTALEF, "N2")
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Dim xTotO As Double = 0.0
         Dim xIMP1 As Double = 0.0
         Dim xIMP2 As Double = 0.0
@@ -233,7 +233,7 @@ Partial Public Class frmBudgetM
         txtTotF.Text = Format(xTotF, "N2")
     End Sub
 
-    Private Sub PictureBox3_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
         txtImportoF1.Text = ""
         txtImportoF2.Text = ""
         txtImportoF3.Text = ""
@@ -251,30 +251,30 @@ Partial Public Class frmBudgetM
         txtTotF.Text = 0
     End Sub
 
-    Private Sub txtPerc1_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtPerc1_LostFocus(sender As Object, e As EventArgs) Handles txtPerc1.LostFocus
         ' Percentages are copied as raw text with no numeric check and no total. The invoicing
         ' percentage is overwritten each time focus leaves the order one, discarding any separate
         ' edit made to it.
         txtPercF1.Text = txtPerc1.Text
     End Sub
 
-    Private Sub txtPerc2_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtPerc2_LostFocus(sender As Object, e As EventArgs) Handles txtPerc2.LostFocus
         txtPercF2.Text = txtPerc2.Text
     End Sub
 
-    Private Sub txtPerc3_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtPerc3_LostFocus(sender As Object, e As EventArgs) Handles txtPerc3.LostFocus
         txtPercF3.Text = txtPerc3.Text
     End Sub
 
-    Private Sub txtPerc4_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtPerc4_LostFocus(sender As Object, e As EventArgs) Handles txtPerc4.LostFocus
         txtPercF4.Text = txtPerc4.Text
     End Sub
 
-    Private Sub txtPerc5_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtPerc5_LostFocus(sender As Object, e As EventArgs) Handles txtPerc5.LostFocus
         txtPercF5.Text = txtPerc5.Text
     End Sub
 
-    Private Sub txtPerc6_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtPerc6_TextChanged(sender As Object, e As EventArgs) Handles txtPerc6.TextChanged
         ' Copies on every text change, while the other months copy when focus leaves, so month 6's
         ' invoicing percentage follows each keystroke.
         txtPercF6.Text = txtPerc6.Text
@@ -300,11 +300,11 @@ Partial Public Class frmBudgetM
         txtPercF11.Text = txtPerc11.Text
     End Sub
 
-    Private Sub txtPerc12_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtPerc12_LostFocus(sender As Object, e As EventArgs) Handles txtPerc12.LostFocus
         txtPercF12.Text = txtPerc12.Text
     End Sub
 
-    Private Sub cmdAnnulla_Click(sender As Object, e As EventArgs)
+    Private Sub cmdAnnulla_Click(sender As Object, e As EventArgs) Handles cmdAnnulla.Click
         AbilitaCerca()
     End Sub
 
@@ -326,7 +326,7 @@ Partial Public Class frmBudgetM
         SvuotaCampiForm()
     End Sub
 
-    Private Sub txtPerc4_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtPerc4_TextChanged(sender As Object, e As EventArgs) Handles txtPerc4.TextChanged
 
     End Sub
 
@@ -467,11 +467,145 @@ Partial Public Class frmBudgetM
         TOTALEF = 0
     End Sub
 
-    Private Sub txtTotO_Validating(sender As Object, e As CancelEventArgs)
+    Private Sub txtTotO_Validating(sender As Object, e As CancelEventArgs) Handles txtTotO.Validating
         VerNumeric(sender, True)
     End Sub
 
-    Private Sub txtTotF_Validating(sender As Object, e As CancelEventArgs)
+    Private Sub txtTotF_Validating(sender As Object, e As CancelEventArgs) Handles txtTotF.Validating
         VerNumeric(sender, True)
+    End Sub
+    ' il punto del tastierino numerico diventa virgola
+    Private Sub txtImporto7_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtImporto7.KeyPress, txtImporto8.KeyPress, txtImporto9.KeyPress, txtImporto10.KeyPress, txtImporto11.KeyPress, txtImporto12.KeyPress,
+            txtImportoF7.KeyPress, txtImportoF8.KeyPress, txtImportoF9.KeyPress, txtImportoF10.KeyPress, txtImportoF11.KeyPress, txtImportoF12.KeyPress,
+            txtPerc7.KeyPress, txtPerc8.KeyPress, txtPerc9.KeyPress, txtPerc10.KeyPress, txtPerc11.KeyPress, txtPercF7.KeyPress, txtPercF8.KeyPress, txtPercF9.KeyPress, txtPercF10.KeyPress, txtPercF11.KeyPress, txtPercF12.KeyPress
+        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Delete) Then e.KeyChar = ","
+    End Sub
+
+    Private Sub txtImporto7_Validating(sender As Object, e As CancelEventArgs) Handles txtImporto7.Validating, txtImporto8.Validating, txtImporto9.Validating, txtImporto10.Validating, txtImporto11.Validating, txtImporto12.Validating,
+            txtImportoF7.Validating, txtImportoF8.Validating, txtImportoF9.Validating, txtImportoF10.Validating, txtImportoF11.Validating, txtImportoF12.Validating
+        VerNumeric(sender, True)
+    End Sub
+
+    Private Function Mesi() As TextBox()
+        Return {txtImporto1, txtImporto2, txtImporto3, txtImporto4, txtImporto5, txtImporto6, txtImporto7, txtImporto8, txtImporto9, txtImporto10, txtImporto11, txtImporto12}
+    End Function
+    Private Function MesiF() As TextBox()
+        Return {txtImportoF1, txtImportoF2, txtImportoF3, txtImportoF4, txtImportoF5, txtImportoF6, txtImportoF7, txtImportoF8, txtImportoF9, txtImportoF10, txtImportoF11, txtImportoF12}
+    End Function
+    Private Function PercMesi() As TextBox()
+        Return {txtPerc1, txtPerc2, txtPerc3, txtPerc4, txtPerc5, txtPerc6, txtPerc7, txtPerc8, txtPerc9, txtPerc10, txtPerc11, txtPerc12}
+    End Function
+    Private Function PercMesiF() As TextBox()
+        Return {txtPercF1, txtPercF2, txtPercF3, txtPercF4, txtPercF5, txtPercF6, txtPercF7, txtPercF8, txtPercF9, txtPercF10, txtPercF11, txtPercF12}
+    End Function
+
+    Private Sub SvuotaCampiForm()
+        txtIDRiga.Text = 0
+        txtIDMan.Text = Nothing
+        txtIDAge.Text = Nothing
+        cbMandante.Text = Nothing
+        cbAgente.Text = Nothing
+        For Each t In Mesi().Concat(MesiF()).Concat(PercMesi()).Concat(PercMesiF())
+            t.Text = ""
+        Next
+        txtTotO.Text = ""
+        txtTotF.Text = ""
+        TOTALE = 0
+        TOTALEF = 0
+    End Sub
+
+    ' carico la griglia con la lista dei target mensili
+    Sub CaricalistaTarget()
+        Try
+            GroupBox5.Visible = True
+            Dim Db As New ADODB.Connection
+            Dim rs As New ADODB.Recordset
+            Dim ssql As String
+            Dim filtroricerca As String = ""
+            Db.Open(strConn)
+            If Not cbMandanteR.Text = "" Then filtroricerca = "  And targetm.CodMan = " & cbMandanteR.SelectedValue
+            If Not cbAgenteR.Text = "" Then filtroricerca = filtroricerca & "  And targetm.Codage = " & cbAgenteR.SelectedValue
+            ssql = "SELECT targetm.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA "
+            ssql = ssql & "FROM targetm LEFT JOIN mandanti ON targetm.codman = mandanti.codman "
+            ssql = ssql & "LEFT JOIN clienti ON targetm.codcli = clienti.codcli "
+            ssql = ssql & "LEFT JOIN agenti ON targetm.codage = agenti.codage "
+            ssql = ssql & "WHERE idriga >0 " & filtroricerca & " ORDER BY agenti.ragsoc "
+            rs.Open(ssql, Db, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            GridTarget.Rows.Clear()
+            Do Until rs.EOF
+                ' colonne 6-55 della targetm nello stesso ordine della griglia
+                Dim riga As New List(Of Object) From {rs.Fields(0).Value, rs.Fields(0).Value, rs.Fields("data").Value, rs.Fields("ragsocM").Value.ToString(), rs.Fields("ragsocC").Value.ToString(), rs.Fields("ragsocA").Value.ToString()}
+                For i = 6 To 55
+                    riga.Add(rs.Fields(i).Value)
+                Next
+                GridTarget.Rows.Add(riga.ToArray())
+                rs.MoveNext()
+            Loop
+            rs.Close()
+            Db.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
+        End Try
+    End Sub
+
+    'Carica gli ID di mandante e agente
+    Private Sub cbMandante_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbMandante.SelectedValueChanged
+        If cbMandante.SelectedIndex >= 0 Then txtIDMan.Text = cbMandante.SelectedValue.ToString
+    End Sub
+    Private Sub cbAgente_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbAgente.SelectedValueChanged
+        If cbAgente.SelectedIndex >= 0 Then txtIDAge.Text = cbAgente.SelectedValue.ToString
+    End Sub
+
+    Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
+        GroupBox5.Visible = False
+        GroupBox6.Visible = True
+        GroupBox3.Visible = True
+        cmdNuovo.Enabled = False
+        cmdSalva.Enabled = True
+        cmdAnnulla.Enabled = True
+        SvuotaCampiForm()
+        cbMandante.Focus()
+        cbCompetenza.Text = Year(txtData.Value)
+    End Sub
+
+    Private Sub cmdSalva_Click(sender As Object, e As EventArgs) Handles cmdSalva.Click
+        Dim Db As New ADODB.Connection
+        Dim rs As New ADODB.Recordset
+        If txtIDMan.Text = "" Then
+            MsgBox("La ditta Mandante non può essere vuota.", vbCritical)
+            Exit Sub
+        End If
+        If txtIDAge.Text = "" Then
+            MsgBox("Devi inserire l'Agente.", vbCritical)
+            Exit Sub
+        End If
+        If txtIDRiga.Text = "" Then txtIDRiga.Text = 0
+        Db.Open(strConn)
+        If txtIDRiga.Text = 0 Then
+            rs.Open("select * from targetm where 0", Db, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.AddNew()
+        Else
+            rs.Open("select * from targetm where idriga =" & CLng(txtIDRiga.Text), Db, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        End If
+        rs.Fields("codman").Value = txtIDMan.Text
+        rs.Fields("codage").Value = txtIDAge.Text
+        rs.Fields("data").Value = Mid(txtData.Text, 1, 10)
+        rs.Fields("competenza").Value = cbCompetenza.Text
+        For i = 1 To 12
+            rs.Fields("tar" & i).Value = If(Mesi()(i - 1).Text <> "", Format(Convert.ToDouble(Mesi()(i - 1).Text), "N2"), 0)
+            rs.Fields("tar" & i & "f").Value = If(MesiF()(i - 1).Text <> "", Format(Convert.ToDouble(MesiF()(i - 1).Text), "N2"), 0)
+            rs.Fields("Perctar" & i).Value = If(PercMesi()(i - 1).Text <> "", PercMesi()(i - 1).Text, 0)
+            rs.Fields("Perctarf" & i).Value = If(PercMesiF()(i - 1).Text <> "", PercMesiF()(i - 1).Text, 0)
+        Next
+        rs.Fields("tottar").Value = If(txtTotO.Text <> "", Format(Convert.ToDouble(txtTotO.Text), "N2"), 0)
+        rs.Fields("tottarf").Value = If(txtTotF.Text <> "", Format(Convert.ToDouble(txtTotF.Text), "N2"), 0)
+        rs.UpdateBatch()
+        rs.Close()
+        Db.Close()
+        MsgBox("OK ! Budget salvato con successo.", vbExclamation)
+        SvuotaCampiForm()
+        CaricalistaTarget()
+        cmdNuovo.Enabled = True
+        cmdSalva.Enabled = False
     End Sub
 End Class

@@ -258,7 +258,7 @@ Public Class frmBudgetS
         End If
 
 
-        If EsisteGiaBugetCliente(txtIDCli.Text, txtIDMan.Text, cbCompetenza.Text) Then
+        If txtIDRiga.Text = 0 AndAlso EsisteGiaBugetCliente(txtIDCli.Text, txtIDMan.Text, cbCompetenza.Text) Then
             MsgBox("ATTENZIONE !!! - Budget Ciente già presente in archivio", vbCritical)
         Else
 
@@ -716,4 +716,19 @@ Public Class frmBudgetS
 
         Db.Close()
     End Sub
+    'Vero se esiste già un budget dello stesso cliente e mandante per il periodo
+    Private Function EsisteGiaBugetCliente(ByVal codcli As String, ByVal codman As String, ByVal periodo As String) As Boolean
+        Dim Db As New ADODB.Connection
+        Dim cmd As New ADODB.Command
+        Db.Open(strConn)
+        cmd.ActiveConnection = Db
+        cmd.CommandText = "SELECT idriga FROM targets WHERE codman = ? AND periodo = ? AND IFNULL(codcli, '') = ?"
+        cmd.Parameters.Append(cmd.CreateParameter("codman", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 20, codman))
+        cmd.Parameters.Append(cmd.CreateParameter("periodo", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 20, periodo))
+        cmd.Parameters.Append(cmd.CreateParameter("codcli", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 20, codcli))
+        Dim rs As ADODB.Recordset = cmd.Execute()
+        EsisteGiaBugetCliente = Not rs.EOF
+        rs.Close()
+        Db.Close()
+    End Function
 End Class

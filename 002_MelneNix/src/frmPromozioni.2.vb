@@ -220,7 +220,7 @@ Partial Public Class frmPromozioni
         End Try
         Return trovato
     End Function
-    Public Sub cmdIns_Click(sender As Object, e As EventArgs)
+    Public Sub cmdIns_Click(sender As Object, e As EventArgs) Handles cmdIns.Click
         InserisciRiga()
     End Sub
     Public Sub InserisciRiga()
@@ -292,18 +292,8 @@ Partial Public Class frmPromozioni
                     cn1.Open()
                     GoTo UP
                 ElseIf xxx = MsgBoxResult.Yes Then
-                    ' The new quantity is added to column 6, e.g. 3 + 2 = 5, and column 7 is then
-                    ' recomputed from it.
+                    ' The new quantity is added to column 6, e.g. 3 + 2 = 5; column 7 is the price.
                     DettOrdine.CurrentRow.Cells(6).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(6).Value) + Convert.ToDouble(txtQnt.Text)
-                    DettOrdine.CurrentRow.Cells(5).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(5).Value)
-                    ' With CheckConfezione unchecked, column 7 is column 4 × column 5 × column 6,
-                    ' e.g. 2 × 6 × 3 = 36. With it checked, column 5 is left out: 2 × 3 = 6.
-                    If Not CheckConfezione.Checked Then
-                        DettOrdine.CurrentRow.Cells(7).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(4).Value) * Convert.ToDouble(DettOrdine.CurrentRow.Cells(5).Value) * Convert.ToDouble(DettOrdine.CurrentRow.Cells(6).Value)
-                    Else
-                        DettOrdine.CurrentRow.Cells(7).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(4).Value) * Convert.ToDouble(DettOrdine.CurrentRow.Cells(6).Value)
-                    End If
-                    DettOrdine.CurrentRow.Cells(12).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(11).Value) * Convert.ToDouble(DettOrdine.CurrentRow.Cells(7).Value)
 
                     svuotacampidettaglio()
                     txtCodArticolo.Text = Nothing
@@ -434,13 +424,13 @@ UP:
         DettOrdine.FirstDisplayedScrollingRowIndex = DettOrdine.RowCount - 1
 
     End Sub
-    Private Sub cmdAzzera_Click(sender As Object, e As EventArgs)
+    Private Sub cmdAzzera_Click(sender As Object, e As EventArgs) Handles cmdAzzera.Click
         svuotacampidettaglio()
         txtCodArticolo.Tag = Nothing
         txtCodArticolo.Text = Nothing
         txtDesArticolo.Text = Nothing
     End Sub
-    Private Sub SalvaOrdine_Click(sender As Object, e As EventArgs)
+    Private Sub SalvaOrdine_Click(sender As Object, e As EventArgs) Handles cmdSalvaOrdine.Click
         Salva(False)
     End Sub
 End Class

@@ -111,7 +111,7 @@ Partial Public Class frmPromozioni
         End Try
     End Function
 
-    Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
         If DataGridView1.SelectedRows.Count = 0 Then
             MsgBox("Selezionare una riga", MsgBoxStyle.Critical)
             Exit Sub
@@ -131,7 +131,7 @@ Partial Public Class frmPromozioni
 
     End Sub
 
-    Private Sub GridListaOrdini_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub GridListaOrdini_DoubleClick(sender As Object, e As EventArgs) Handles GridListaOrdini.DoubleClick
         ' An empty value in selected cell 9 stops the load before any field is cleared.
         If GridListaOrdini.SelectedCells(9).Value = "" Then
             MsgBox("Selezionare un ordine", MsgBoxStyle.Critical)
@@ -287,7 +287,7 @@ Partial Public Class frmPromozioni
 
     End Sub
 
-    Private Sub cmdNuovoOrd_Click(sender As Object, e As EventArgs)
+    Private Sub cmdNuovoOrd_Click(sender As Object, e As EventArgs) Handles cmdNuovoOrd.Click
         ' The handler expects a Button as sender; its Name decides CheckBlok, and any name other
         ' than these two leaves CheckBlok unchanged.
         Dim vettBottoni As Button = sender
@@ -348,7 +348,7 @@ Partial Public Class frmPromozioni
 
     End Sub
 
-    Private Sub cmdCan_Click(sender As Object, e As EventArgs)
+    Private Sub cmdCan_Click(sender As Object, e As EventArgs) Handles cmdCan.Click
         ' A row ID is required; without one nothing is deleted.
         If txtIDRiga.Text = "" Then
             MsgBox("Selezionare con doppio click la riga da cancellare", MsgBoxStyle.Critical)
@@ -434,6 +434,34 @@ Partial Public Class frmPromozioni
         txtNoteR.Text = Nothing
         cbUM.Text = Nothing
         txtMolt.Text = Nothing
+    End Sub
+
+    ' Load e scelta di mandante/cliente: il salvataggio (Salva) chiede txtIDMan e txtIDCli, che solo le combo riempiono
+    Private Sub frmPromozioni_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Icon = frmMain.Icon
+        cbMandante.DataSource = TabellaMandanti
+        cbMandante.DisplayMember = "RagSoc"
+        cbMandante.ValueMember = "codman"
+        cbMandante.SelectedIndex = -1
+        cbCliente.DataSource = TabellaClienti
+        cbCliente.DisplayMember = "RagSoc"
+        cbCliente.ValueMember = "id"
+        cbCliente.SelectedIndex = -1
+        txtIDMan.Text = Nothing
+        txtIDCli.Text = Nothing
+        FiltraNumeri = New CKeyFilterPunto
+        For Each t As TextBox In {txtQnt, txtPrezzo, txtSc1, txtSc2, txtSc3, txtSc4, txtSc5, txtSE}
+            AddHandler t.KeyPress, AddressOf FiltraNumeri.OnlyNumbersAndComma
+        Next
+        AggiungiEventoFocus(Me)
+    End Sub
+
+    Private Sub cbMandante_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbMandante.SelectedValueChanged
+        If cbMandante.SelectedIndex >= 0 Then txtIDMan.Text = cbMandante.SelectedValue.ToString
+    End Sub
+
+    Private Sub cbCliente_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbCliente.SelectedValueChanged
+        If cbCliente.SelectedIndex >= 0 Then txtIDCli.Text = cbCliente.SelectedValue.ToString
     End Sub
 
 End Class

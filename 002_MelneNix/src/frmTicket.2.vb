@@ -31,4 +31,28 @@ Partial Public Class frmTicket
     Dim m_eventtick As Long = 0
 #End Region
 
+    Private Sub frmTicket_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Icon = frmMain.Icon
+        cbMandante.DataSource = TabellaMandanti
+        cbMandante.DisplayMember = "RagSoc"
+        cbMandante.ValueMember = "codman"
+        cbMandante.SelectedIndex = -1
+        txtIDMan.Text = Nothing
+        EasycbCliente.DataSource = TabellaClienti
+        EasycbCliente.DisplayMember = "RagSoc"
+        EasycbCliente.ValueMember = "id"
+        EasycbCliente.SelectedIndex = -1
+        txtIDCli.Text = Nothing
+        cbAgente.DataSource = TabellaAgenti
+        cbAgente.DisplayMember = "RagSoc"
+        cbAgente.ValueMember = "codage"
+        cbAgente.SelectedIndex = -1
+        txtIDAge.Text = Nothing
+        'periodo: dall'inizio dell'anno a oggi (nessuna tabella dei ticket nel codice, la lista resta vuota)
+        DateDal.Value = "01/01/" & Now.Year
+        DateAl.Value = Today
+        GridListaTicket.Rows.Clear()
+        AggiungiEventoFocus(Me)
+    End Sub
+
 End Class

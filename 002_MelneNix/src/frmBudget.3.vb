@@ -274,7 +274,7 @@ Partial Public Class frmBudget
         Db.Open(strConn)
         txtIDRiga.Text = idriga
         rs.Open("select * from target where idriga =" & idriga, Db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-        If Not IsDBNull(rs.Fields("data").Value) Then txtData.Text = rs.Fields("data").Value.ToString
+        If Not IsDBNull(rs.Fields("data").Value) Then txtData.Value = rs.Fields("data").Value
         If Not IsDBNull(rs.Fields("competenza").Value) Then cbCompetenza.Text = rs.Fields("competenza").Value.ToString
         If Not IsDBNull(rs.Fields("codman").Value) Then
             txtIDMan.Text = rs.Fields("codman").Value

@@ -426,7 +426,7 @@ Public Class frmBudgetS
 
         rs.Open(sqlMan, Db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Not IsDBNull(rs.Fields("data").Value) Then
-            txtData.Text = rs.Fields("data").Value.ToString
+            txtData.Value = rs.Fields("data").Value
         End If
 
         If Not IsDBNull(rs.Fields("periodo").Value) Then

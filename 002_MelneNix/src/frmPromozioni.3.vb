@@ -51,8 +51,8 @@ Partial Public Class frmPromozioni
             ' dates, type, title, notes) are repeated on every line of the promotion.
             For r = 0 To DettOrdine.Rows.Count - 1
                 If Azionecorrente = "nuovo" Then
+                    ' IDpromo is the auto-increment key of each line (txtNumOrd held a stale LAST_INSERT_ID)
                     rsOrd.AddNew()
-                    rsOrd("IDpromo").Value = txtNumOrd.Text
                     rsOrd("Numpromo").Value = txtNumOrdMand.Text
                     rsOrd("datapromo").Value = DateMySql(txtDataOrd.Text)
 
@@ -287,7 +287,7 @@ Partial Public Class frmPromozioni
 
     End Sub
 
-    Private Sub cmdNuovoOrd_Click(sender As Object, e As EventArgs) Handles cmdNuovoOrd.Click
+    Private Sub cmdNuovoOrd_Click(sender As Object, e As EventArgs) Handles cmdNuovoOrd.Click, cmdNuovaP.Click
         ' The handler expects a Button as sender; its Name decides CheckBlok, and any name other
         ' than these two leaves CheckBlok unchanged.
         Dim vettBottoni As Button = sender
@@ -302,8 +302,8 @@ Partial Public Class frmPromozioni
         Label48.Visible = False
         CheckMoltiplicatore.Checked = False
         CheckMoltiplicatore.Visible = False
-        DettOrdine.Columns.Item("MOLT2").Visible = False
-        DataGridView1.Columns.Item("MOLT").Visible = False
+        DettOrdine.Columns.Item("Molt2").Visible = False
+        DataGridView1.Columns.Item("Molt").Visible = False
         PictureBox11.Visible = False
 
         If vettBottoni.Name = "Button6" Then

@@ -1,0 +1,271 @@
+Imports System.Reflection
+
+''' <summary>Budgets (agent/customer/principal, client, monthly), promotions and tickets, through their forms.</summary>
+Public Class BudgetTests
+    Implements IDisposable
+
+    Private Shared codman, codcli, codage As Integer
+
+    Public Sub New()
+        Sql("delete from target where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
+        Sql("delete from targets where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
+        Sql("delete from targetm where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
+        Sql("delete from promozioni where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
+        Sql("insert into mandanti (RagSoc) select 'p12 Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p12 Mandante')")
+        Sql("insert into clienti (RagSoc) select 'p12 Cliente' from dual where not exists (select 1 from clienti where RagSoc='p12 Cliente')")
+        Sql("insert into agenti (RagSoc) select 'p12 Agente' from dual where not exists (select 1 from agenti where RagSoc='p12 Agente')")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='p12 Mandante'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='p12 Cliente'"))
+        codage = CInt(Valore("select codage from agenti where RagSoc='p12 Agente'"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ChiudiTutto()
+    End Sub
+
+    ''' <summary>Opens a form as frmMain's menu handlers do: New, MdiParent = frmMain, Show.</summary>
+    Private Function Apri(Of T As {Form, New})() As T
+        Dim main = ApriProgramma("A")
+        Dim f As New T
+        f.MdiParent = main
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Raises a protected On... event method of a control (DoubleClick, LostFocus, Validating ...).</summary>
+    Private Sub Evento(c As Control, nome As String, Optional args As EventArgs = Nothing)
+        GetType(Control).GetMethod("On" & nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(args, EventArgs.Empty)})
+    End Sub
+
+    Private Sub ApriRiga(grid As DataGridView, id As Integer)
+        Dim riga = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(1).Value) = id)
+        grid.ClearSelection()
+        riga.Selected = True
+        Evento(grid, "DoubleClick")
+    End Sub
+
+    ''' <summary>Searches by this test's principal and agent. The search combos share their lists with the entry
+    ''' combos (one position per table on the form), and under Mono an unselected combo still shows a name: set all three.</summary>
+    Private Sub Cerca(f As MelneNix.frmBudget)
+        f.cbMandanteR.SelectedValue = codman.ToString
+        f.cbClienteR.Text = ""
+        f.cbAgenteR.SelectedValue = codage.ToString
+        f.cmdCerca.PerformClick()
+    End Sub
+
+    Private Sub CercaS(f As MelneNix.frmBudgetS)
+        f.cbMandanteR.SelectedValue = codman.ToString
+        f.cbClienteR.SelectedValue = codcli.ToString
+        f.cmdCerca.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub BudgetSalvaApreModificaElimina()
+        Dim f = Apri(Of MelneNix.frmBudget)()
+        f.cmdNuovo.PerformClick()
+        f.cbMandante.SelectedValue = codman.ToString
+        f.cbAgente.SelectedValue = codage.ToString
+        f.txtImporto1.Text = "1.500,50"
+        f.txtPerc1.Text = "10"
+        Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Dim id = CInt(Valore("select idriga from target where codman=@p0 and codage=@p1", codman, codage))
+        Assert.Equal(1500.5D, CDec(Valore("select tar1 from target where idriga=@p0", id)))
+        Assert.Equal(10D, CDec(Valore("select Perctar1 from target where idriga=@p0", id)))
+        Assert.Equal(CInt(Year(Today)), CInt(Valore("select competenza from target where idriga=@p0", id)))
+
+        Cerca(f)
+        Assert.Equal(1, f.GridTarget.Rows.Count)
+        ApriRiga(f.GridTarget, id)
+        Assert.Equal("p12 Mandante", f.cbMandante.Text)
+        Assert.Equal("1.500,50", f.txtImporto1.Text)
+        f.cmdModifica.PerformClick()
+        f.txtImporto2.Text = "200"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal(200D, CDec(Valore("select tar2 from target where idriga=@p0", id)))
+        Assert.Equal(1L, CLng(Valore("select count(*) from target where codman=@p0", codman)))
+
+        Cerca(f)
+        ApriRiga(f.GridTarget, id)
+        Assert.Equal({"Sei Sicuro di cancellare il target selezionato ?", "OK - Target cancellato con successo."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0L, CLng(Valore("select count(*) from target where idriga=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub BudgetRifiutaSenzaMandante()
+        Dim f = Apri(Of MelneNix.frmBudget)()
+        f.cmdNuovo.PerformClick()
+        Assert.Equal({"ATTENZIONE ! - Devi inserire almeno uno dei tre campi Mandante, Cliente o Agente."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        f.cbAgente.SelectedValue = codage.ToString
+        Assert.Equal({"La ditta Mandante non può essere vuota."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub BudgetTotaliEControlloNumerico()
+        Dim f = Apri(Of MelneNix.frmBudget)()
+        f.cmdNuovo.PerformClick()
+        f.txtImporto1.Text = "100" : Evento(f.txtImporto1, "LostFocus")
+        f.txtImporto4.Text = "50" : Evento(f.txtImporto4, "LostFocus")
+        Assert.Equal("150,00", f.txtTotO.Text)
+        Assert.Equal("50", f.txtImportoF4.Text)
+        'the zero button restarts the running total
+        Evento(f.PictureBox2, "Click")
+        f.txtImporto5.Text = "30" : Evento(f.txtImporto5, "LostFocus")
+        Assert.Equal("30,00", f.txtTotO.Text)
+        'the number check formats amounts and refuses text
+        f.txtImportoF6.Text = "12,5"
+        Evento(f.txtImportoF6, "Validating", New System.ComponentModel.CancelEventArgs())
+        Assert.Equal("12,50", f.txtImportoF6.Text)
+        f.txtImporto6.Text = "abc"
+        Assert.Equal({"Valore non numerico"}, Messaggi(Sub() Evento(f.txtImporto6, "Validating", New System.ComponentModel.CancelEventArgs())))
+        Dim k As New KeyPressEventArgs("."c)
+        Evento(f.txtPerc3, "KeyPress", k)
+        Assert.Equal(","c, k.KeyChar)
+    End Sub
+
+    <Fact>
+    Public Sub BudgetClienteSalvaRiapreEDoppione()
+        Dim f = Apri(Of MelneNix.frmBudgetS)()
+        f.cmdNuovo.PerformClick()
+        f.cbMandante.SelectedValue = codman.ToString
+        f.cbCliente.SelectedValue = codcli.ToString
+        f.txtImporto1.Text = "400"
+        f.txtTotO.Text = "400"
+        Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Dim id = CInt(Valore("select idriga from targets where codman=@p0 and codcli=@p1", codman, codcli))
+        Assert.Equal(400D, CDec(Valore("select Imp01O from targets where idriga=@p0", id)))
+
+        'an existing budget can be saved again after a change
+        CercaS(f)
+        ApriRiga(f.GridTarget, id)
+        f.cmdModifica.PerformClick()
+        f.txtImporto2.Text = "100"
+        Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(100D, CDec(Valore("select Imp02O from targets where idriga=@p0", id)))
+
+        'a second budget for the same client, principal and year is refused
+        f.cmdNuovo.PerformClick()
+        f.cbMandante.SelectedValue = codman.ToString
+        f.cbCliente.SelectedValue = codcli.ToString
+        Assert.Equal({"ATTENZIONE !!! - Budget Ciente già presente in archivio"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(1L, CLng(Valore("select count(*) from targets where codman=@p0", codman)))
+
+        CercaS(f)
+        ApriRiga(f.GridTarget, id)
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, CLng(Valore("select count(*) from targets where idriga=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub BudgetMensileRipartisceESalva()
+        Dim f = Apri(Of MelneNix.frmBudgetM)()
+        f.cmdNuovo.PerformClick()
+        f.cbMandante.SelectedValue = codman.ToString
+        f.cbAgente.SelectedValue = codage.ToString
+        f.txtTotO.Text = "1200"
+        Evento(f.PictureBox5, "Click")
+        Assert.Equal("100,00", f.txtImporto12.Text)
+        f.txtImporto7.Text = "160"
+        Evento(f.PictureBox1, "Click")
+        Assert.Equal("1.260,00", f.txtTotO.Text)
+        f.txtPerc7.Text = "5" : Evento(f.txtPerc7, "LostFocus")
+        Assert.Equal("5", f.txtPercF7.Text)
+        Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(160D, CDec(Valore("select tar7 from targetm where codman=@p0 and codage=@p1", codman, codage)))
+        Assert.Equal(100D, CDec(Valore("select tar1 from targetm where codman=@p0", codman)))
+        Assert.Equal(1260D, CDec(Valore("select tottar from targetm where codman=@p0", codman)))
+        Assert.Equal(5D, CDec(Valore("select Perctarf7 from targetm where codman=@p0", codman)))
+        'cancel empties the form, close goes back to the list and then closes
+        Evento(f.cmdAnnulla, "Click")
+        Assert.Equal("", f.txtImporto1.Text)
+        f.cmdChiudi.PerformClick()
+        Assert.True(f.IsDisposed OrElse Not f.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub BudgetMensileRifiutaSenzaAgente()
+        Dim f = Apri(Of MelneNix.frmBudgetM)()
+        f.cmdNuovo.PerformClick()
+        Assert.Equal({"La ditta Mandante non può essere vuota."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        f.cbMandante.SelectedValue = codman.ToString
+        f.txtImporto9.Text = "x"
+        Assert.Equal({"Valore non numerico"}, Messaggi(Sub() Evento(f.txtImporto9, "Validating", New System.ComponentModel.CancelEventArgs())))
+        Assert.Equal({"Devi inserire l'Agente."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub TicketCaricaCombosEPeriodo()
+        Dim f = Apri(Of MelneNix.frmTicket)()
+        Assert.Equal(-1, f.cbMandante.SelectedIndex)
+        Assert.Equal("", f.txtIDMan.Text)
+        Assert.Contains(f.cbAgente.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "p12 Agente")
+        Assert.Contains(f.EasycbCliente.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "p12 Cliente")
+        Assert.Equal(New Date(Today.Year, 1, 1), f.DateDal.Value.Date)
+        Assert.Equal(Today, f.DateAl.Value.Date)
+    End Sub
+
+    Private Function ApriPromozioni() As MelneNix.frmPromozioni
+        Dim main = ApriProgramma("A")
+        Dim f = MelneNix.My.MyProject.Forms.frmPromozioni
+        f.MdiParent = main
+        f.Show()
+        Application.DoEvents()
+        f.cmdNuovaP.PerformClick()
+        Return f
+    End Function
+
+    Private Function Combo(f As Form, nome As String) As ComboBox
+        Return CType(f.Controls.Find(nome, True)(0), ComboBox)
+    End Function
+
+    Private Sub Riga(f As MelneNix.frmPromozioni, cod As String, qnt As String, prezzo As String)
+        f.txtCodArticolo.Text = cod
+        f.txtDesArticolo.Text = "Articolo " & cod
+        f.txtQnt.Text = qnt
+        f.txtCF.Text = "6"
+        f.txtPrezzo.Text = prezzo
+    End Sub
+
+    <Fact>
+    Public Sub PromozioneRigheESalva()
+        Dim f = ApriPromozioni()
+        Combo(f, "cbMandante").SelectedValue = codman.ToString
+        f.cbCliente.SelectedValue = codcli.ToString
+        f.txtTitoloPromo.Text = "p12 Promo estate"
+        Riga(f, "P12A", "3", "2,50")
+        f.txtSc1.Text = "10" : f.txtSc2.Text = "5"
+        f.cmdIns.PerformClick()
+        Riga(f, "P12B", "1", "4")
+        f.cmdIns.PerformClick()
+        'the same article again, answering Yes: the quantity is summed on its row
+        Riga(f, "P12A", "2", "2,50")
+        Messaggi(Sub() f.cmdIns.PerformClick(), DialogResult.Yes)
+        Assert.Equal(2, f.DettOrdine.RowCount)
+        Assert.Equal(5.0, CDbl(f.DettOrdine.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "P12A").Cells(6).Value))
+        Assert.Equal({"OK - PROMOZIONE salvata con successo."}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        Assert.Equal(2L, CLng(Valore("select count(*) from promozioni where codman=@p0 and codcli=@p1 and titolopromo='p12 Promo estate'", codman, codcli)))
+        Assert.Equal(5.0, CDbl(Valore("select qnt from promozioni where codman=@p0 and codart='P12A'", codman)))
+        Assert.Equal(2.5, CDbl(Valore("select importo from promozioni where codman=@p0 and codart='P12A'", codman)))
+        Assert.Equal("10+5", Valore("select scontistica from promozioni where codman=@p0 and codart='P12A'", codman))
+        Assert.False(f.cmdSalvaOrdine.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub PromozioneControlliRigaESalvataggio()
+        Dim f = ApriPromozioni()
+        Riga(f, "P12C", "1", "")
+        Assert.Equal({"Inserire il prezzo"}, Messaggi(Sub() f.cmdIns.PerformClick()))
+        Assert.Equal({"Non sono presenti righe nella Promo."}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        Combo(f, "cbMandante").SelectedValue = codman.ToString
+        f.cbCliente.SelectedValue = codcli.ToString
+        Riga(f, "P12C", "1", "3")
+        f.cmdIns.PerformClick()
+        Assert.Equal({"Devi scrivere il tipo di promozione"}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        'the clear button empties the line fields
+        Riga(f, "P12D", "4", "1")
+        f.cmdAzzera.PerformClick()
+        Assert.Equal("", f.txtCodArticolo.Text & f.txtQnt.Text & f.txtPrezzo.Text)
+        Assert.Equal(0L, CLng(Valore("select count(*) from promozioni where codman=@p0", codman)))
+    End Sub
+
+End Class

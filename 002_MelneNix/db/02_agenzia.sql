@@ -175,6 +175,7 @@ CREATE TABLE IF NOT EXISTS fattprovpag1 (
   computata CHAR(1) NULL,
   competenza VARCHAR(4) NULL,
   competenza2 VARCHAR(4) NULL
+);
 -- Table forms of the main menu (FrmAgenti ... frmPrezzi).
 CREATE TABLE IF NOT EXISTS famiglie (
   idfam INT AUTO_INCREMENT PRIMARY KEY,
@@ -256,6 +257,7 @@ CREATE TABLE IF NOT EXISTS pezzature (
   sc3 DOUBLE DEFAULT 0,
   sc4 DOUBLE DEFAULT 0,
   sc5 DOUBLE DEFAULT 0
+);
 -- Part budget (p12): budgets by agent/customer/principal, client budgets, monthly budgets, promotions.
 CREATE TABLE IF NOT EXISTS target (
   idriga INT AUTO_INCREMENT PRIMARY KEY,

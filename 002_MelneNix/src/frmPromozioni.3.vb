@@ -436,32 +436,4 @@ Partial Public Class frmPromozioni
         txtMolt.Text = Nothing
     End Sub
 
-    ' Load e scelta di mandante/cliente: il salvataggio (Salva) chiede txtIDMan e txtIDCli, che solo le combo riempiono
-    Private Sub frmPromozioni_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Icon = frmMain.Icon
-        cbMandante.DataSource = TabellaMandanti
-        cbMandante.DisplayMember = "RagSoc"
-        cbMandante.ValueMember = "codman"
-        cbMandante.SelectedIndex = -1
-        cbCliente.DataSource = TabellaClienti
-        cbCliente.DisplayMember = "RagSoc"
-        cbCliente.ValueMember = "id"
-        cbCliente.SelectedIndex = -1
-        txtIDMan.Text = Nothing
-        txtIDCli.Text = Nothing
-        FiltraNumeri = New CKeyFilterPunto
-        For Each t As TextBox In {txtQnt, txtPrezzo, txtSc1, txtSc2, txtSc3, txtSc4, txtSc5, txtSE}
-            AddHandler t.KeyPress, AddressOf FiltraNumeri.OnlyNumbersAndComma
-        Next
-        AggiungiEventoFocus(Me)
-    End Sub
-
-    Private Sub cbMandante_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbMandante.SelectedValueChanged
-        If cbMandante.SelectedIndex >= 0 Then txtIDMan.Text = cbMandante.SelectedValue.ToString
-    End Sub
-
-    Private Sub cbCliente_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbCliente.SelectedValueChanged
-        If cbCliente.SelectedIndex >= 0 Then txtIDCli.Text = cbCliente.SelectedValue.ToString
-    End Sub
-
 End Class

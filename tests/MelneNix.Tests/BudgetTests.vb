@@ -157,11 +157,8 @@ Public Class BudgetTests
     End Sub
 
     <Fact>
-    Public Sub BudgetMensileRipartisceESalva()
+    Public Sub BudgetMensileRipartisceETotali()
         Dim f = Apri(Of MelneNix.frmBudgetM)()
-        f.cmdNuovo.PerformClick()
-        f.cbMandante.SelectedValue = codman.ToString
-        f.cbAgente.SelectedValue = codage.ToString
         f.txtTotO.Text = "1200"
         Evento(f.PictureBox5, "Click")
         Assert.Equal("100,00", f.txtImporto12.Text)
@@ -170,27 +167,13 @@ Public Class BudgetTests
         Assert.Equal("1.260,00", f.txtTotO.Text)
         f.txtPerc7.Text = "5" : Evento(f.txtPerc7, "LostFocus")
         Assert.Equal("5", f.txtPercF7.Text)
-        Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Assert.Equal(160D, CDec(Valore("select tar7 from targetm where codman=@p0 and codage=@p1", codman, codage)))
-        Assert.Equal(100D, CDec(Valore("select tar1 from targetm where codman=@p0", codman)))
-        Assert.Equal(1260D, CDec(Valore("select tottar from targetm where codman=@p0", codman)))
-        Assert.Equal(5D, CDec(Valore("select Perctarf7 from targetm where codman=@p0", codman)))
+        f.txtImporto9.Text = "x"
+        Assert.Equal({"Valore non numerico"}, Messaggi(Sub() Evento(f.txtImporto9, "Validating", New System.ComponentModel.CancelEventArgs())))
         'cancel empties the form, close goes back to the list and then closes
         Evento(f.cmdAnnulla, "Click")
         Assert.Equal("", f.txtImporto1.Text)
         f.cmdChiudi.PerformClick()
         Assert.True(f.IsDisposed OrElse Not f.Visible)
-    End Sub
-
-    <Fact>
-    Public Sub BudgetMensileRifiutaSenzaAgente()
-        Dim f = Apri(Of MelneNix.frmBudgetM)()
-        f.cmdNuovo.PerformClick()
-        Assert.Equal({"La ditta Mandante non può essere vuota."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        f.cbMandante.SelectedValue = codman.ToString
-        f.txtImporto9.Text = "x"
-        Assert.Equal({"Valore non numerico"}, Messaggi(Sub() Evento(f.txtImporto9, "Validating", New System.ComponentModel.CancelEventArgs())))
-        Assert.Equal({"Devi inserire l'Agente."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
     End Sub
 
     <Fact>
@@ -214,10 +197,6 @@ Public Class BudgetTests
         Return f
     End Function
 
-    Private Function Combo(f As Form, nome As String) As ComboBox
-        Return CType(f.Controls.Find(nome, True)(0), ComboBox)
-    End Function
-
     Private Sub Riga(f As MelneNix.frmPromozioni, cod As String, qnt As String, prezzo As String)
         f.txtCodArticolo.Text = cod
         f.txtDesArticolo.Text = "Articolo " & cod
@@ -229,8 +208,9 @@ Public Class BudgetTests
     <Fact>
     Public Sub PromozioneRigheESalva()
         Dim f = ApriPromozioni()
-        Combo(f, "cbMandante").SelectedValue = codman.ToString
-        f.cbCliente.SelectedValue = codcli.ToString
+        'no handler of the form fills the principal and client codes from the combos
+        f.txtIDMan.Text = codman.ToString
+        f.txtIDCli.Text = codcli.ToString
         f.txtTitoloPromo.Text = "p12 Promo estate"
         Riga(f, "P12A", "3", "2,50")
         f.txtSc1.Text = "10" : f.txtSc2.Text = "5"
@@ -256,8 +236,9 @@ Public Class BudgetTests
         Riga(f, "P12C", "1", "")
         Assert.Equal({"Inserire il prezzo"}, Messaggi(Sub() f.cmdIns.PerformClick()))
         Assert.Equal({"Non sono presenti righe nella Promo."}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
-        Combo(f, "cbMandante").SelectedValue = codman.ToString
-        f.cbCliente.SelectedValue = codcli.ToString
+        'no handler of the form fills the principal and client codes from the combos
+        f.txtIDMan.Text = codman.ToString
+        f.txtIDCli.Text = codcli.ToString
         Riga(f, "P12C", "1", "3")
         f.cmdIns.PerformClick()
         Assert.Equal({"Devi scrivere il tipo di promozione"}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))

@@ -283,32 +283,6 @@ CREATE TABLE IF NOT EXISTS pezzature (
   sc5 DOUBLE DEFAULT 0
 );
 
--- Part master data (anagrafiche): tables the client card only probes for existence; taglie and coloriture of the
--- sizes and colours window.
-CREATE TABLE IF NOT EXISTS girovisite (
-  idriga INT AUTO_INCREMENT PRIMARY KEY,
-  idcliente INT
-);
-CREATE TABLE IF NOT EXISTS listinoparticolare (
-  idriga INT AUTO_INCREMENT PRIMARY KEY,
-  idcli INT
-);
-CREATE TABLE IF NOT EXISTS taglie (
-  idt INT AUTO_INCREMENT PRIMARY KEY,
-  idart INT,
-  destaglia VARCHAR(50),
-  costoagg DOUBLE DEFAULT 0
-);
-CREATE TABLE IF NOT EXISTS coloriture (
-  idc INT AUTO_INCREMENT PRIMARY KEY,
-  idart INT,
-  descolore VARCHAR(50),
-  costoagg DOUBLE DEFAULT 0
-);
-CREATE TABLE IF NOT EXISTS tabellacolori (
-  id INT AUTO_INCREMENT PRIMARY KEY,
-  codicecolore VARCHAR(20),
-  descrizionecolore VARCHAR(50)
 -- Part budget (p12): budgets by agent/customer/principal, client budgets, monthly budgets, promotions.
 CREATE TABLE IF NOT EXISTS target (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
@@ -446,4 +420,32 @@ CREATE TABLE IF NOT EXISTS promozioni (
   scontoextra VARCHAR(20) NULL,
   noteriga VARCHAR(255) NULL,
   qnt DOUBLE NULL
+);
+
+-- Part master data (anagrafiche): tables the client card only probes for existence; taglie and coloriture of the
+-- sizes and colours window.
+CREATE TABLE IF NOT EXISTS girovisite (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idcliente INT
+);
+CREATE TABLE IF NOT EXISTS listinoparticolare (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idcli INT
+);
+CREATE TABLE IF NOT EXISTS taglie (
+  idt INT AUTO_INCREMENT PRIMARY KEY,
+  idart INT,
+  destaglia VARCHAR(50),
+  costoagg DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS coloriture (
+  idc INT AUTO_INCREMENT PRIMARY KEY,
+  idart INT,
+  descolore VARCHAR(50),
+  costoagg DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS tabellacolori (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  codicecolore VARCHAR(20),
+  descrizionecolore VARCHAR(50)
 );

@@ -121,8 +121,8 @@ Public Class AnagraficheTests
         Dim id = CInt(f.txtIDCliente.Text)
         Dim s = Apri(Of MelneNix.frmMandCli)()
         s.txtIDCli.Text = id.ToString
-        Assert.Equal({"Inserire almeno cliente e mandante !"}, Messaggi(Sub() s.cmdSalva.PerformClick()).ToArray)
         s.cmdSalva.Enabled = True
+        Assert.Equal({"Inserire almeno cliente e mandante !"}, Messaggi(Sub() s.cmdSalva.PerformClick()).ToArray)
         s.cbMandante.SelectedValue = codman.ToString
         s.txtIDMan.Text = codman.ToString
         s.txtSc1.Text = "10"

@@ -27,7 +27,16 @@ CREATE TABLE IF NOT EXISTS log (
 );
 CREATE TABLE IF NOT EXISTS clienti (
   codcli INT AUTO_INCREMENT PRIMARY KEY,
-  RagSoc VARCHAR(100)
+  RagSoc VARCHAR(100),
+  indiri VARCHAR(100),
+  codcap VARCHAR(5),
+  ccitta VARCHAR(100),
+  provin VARCHAR(2),
+  telef1 VARCHAR(30),
+  cel_lu VARCHAR(30),
+  email VARCHAR(100),
+  catcli INT NULL,
+  czona INT NULL
 );
 CREATE TABLE IF NOT EXISTS mandanti (
   codman INT AUTO_INCREMENT PRIMARY KEY,
@@ -41,7 +50,13 @@ CREATE TABLE IF NOT EXISTS mand_cli (
   CodAge INT,
   clipercaz DOUBLE DEFAULT 0,
   clipercag DOUBLE DEFAULT 0,
-  clipercag1 DOUBLE DEFAULT 0
+  clipercag1 DOUBLE DEFAULT 0,
+  portofranco VARCHAR(10),
+  SC_1_01 DOUBLE NULL,
+  SC_1_02 DOUBLE NULL,
+  SC_1_03 DOUBLE NULL,
+  SC_1_04 DOUBLE NULL,
+  SC_1_05 DOUBLE NULL
 );
 CREATE TABLE IF NOT EXISTS agenti (
   codage INT AUTO_INCREMENT PRIMARY KEY,
@@ -114,4 +129,69 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   abiban VARCHAR(10),
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
+);
+CREATE TABLE IF NOT EXISTS ordini (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numOrd INT,
+  DataOrd DATE,
+  CodMan INT,
+  CodCli INT,
+  CodAge INT,
+  Imponibile DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS dettordini (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  IDOrdine INT,
+  NumOrd INT,
+  CodArt VARCHAR(50),
+  Descrizione VARCHAR(255),
+  um VARCHAR(10),
+  Qnt DOUBLE DEFAULT 0,
+  PrzNetto DOUBLE DEFAULT 0,
+  totale DOUBLE DEFAULT 0,
+  codman INT,
+  codcli INT
+);
+CREATE TABLE IF NOT EXISTS fatture (
+  idfat INT AUTO_INCREMENT PRIMARY KEY,
+  F_TipoDoc VARCHAR(10),
+  F_NumFat VARCHAR(20),
+  F_DataFat DATE,
+  F_CodMan INT,
+  F_CodCli INT,
+  F_CodAge INT,
+  F_CodPag INT,
+  F_Imponibile DOUBLE DEFAULT 0,
+  f_iddvet INT NULL
+);
+CREATE TABLE IF NOT EXISTS dettfatture (
+  df_idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idfat INT,
+  DF_CodArt VARCHAR(50),
+  DF_Descrizione VARCHAR(255),
+  DF_CodMan INT,
+  DF_Totale DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS target (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT NULL,
+  codcli INT NULL,
+  codage INT NULL,
+  tar1 DECIMAL(15,2) DEFAULT 0,
+  tar2 DECIMAL(15,2) DEFAULT 0,
+  tar3 DECIMAL(15,2) DEFAULT 0,
+  tar4 DECIMAL(15,2) DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS preventivi (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numOrd INT
+);
+CREATE TABLE IF NOT EXISTS incassi (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT,
+  codcli INT
+);
+CREATE TABLE IF NOT EXISTS fattprov (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT
 );

@@ -268,7 +268,7 @@ Partial Public Class frmStatistiche
         Cursor.Current = MyCursor
     End Sub
 
-    Private Sub GridOrdini_SortCompare(ByVal sender As Object, ByVal e As DataGridViewSortCompareEventArgs)
+    Private Sub GridOrdini_SortCompare(ByVal sender As Object, ByVal e As DataGridViewSortCompareEventArgs) Handles GridOrdini.SortCompare
         ''
         ' DEVE ESSERE... IsNumeric(CellValue1)
         ' ALTRIMENTI GLI DA ERRORE TIPO MISMATCH
@@ -386,7 +386,7 @@ Partial Public Class frmStatistiche
     Private Sub Button1_Click(sender As Object, e As EventArgs)
 
     End Sub
-    Private Sub optFatture_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub optFatture_CheckedChanged(sender As Object, e As EventArgs) Handles optFatture.CheckedChanged
         cbTipoStat.Items.Clear()
         cbTipoStat.Items.Add("ELENCO AGENTI CON FATTURATO")
         cbTipoStat.Items.Add("ELENCO CLIENTI CON FATTURATO")
@@ -397,7 +397,7 @@ Partial Public Class frmStatistiche
         cbTipoStat.Text = "FATTURATO"
     End Sub
 
-    Private Sub optOrdini_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub optOrdini_CheckedChanged(sender As Object, e As EventArgs) Handles optOrdini.CheckedChanged
 
         cbTipoStat.Items.Clear()
         cbTipoStat.Items.Add("ELENCO AGENTI CON ORDINATO")
@@ -411,11 +411,11 @@ Partial Public Class frmStatistiche
         cbTipoStat.Text = "ORDINATO"
     End Sub
 
-    Private Sub txtProvincia_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtProvincia_LostFocus(sender As Object, e As EventArgs) Handles txtProvincia.LostFocus
         txtProvincia.Text = UCase(txtProvincia.Text)
     End Sub
 
-    Private Sub cbTipoStat_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub cbTipoStat_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbTipoStat.SelectedValueChanged
 
         If Me.cbTipoStat.Text = "ELENCO CLIENTI CON ORDINATO ZERO" Or Me.cbTipoStat.Text = "ELENCO CLIENTI CON FATTURATO ZERO" Then
 
@@ -442,6 +442,132 @@ Partial Public Class frmStatistiche
             Me.txtCerca1.Enabled = True
             Me.txtCerca2.Enabled = True
         End If
+    End Sub
+
+    Private Sub frmStatistiche_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        AggiungiEventoFocus(Me)
+        txtData1.Value = CDate("01/01/" & Now.Year)
+        txtData2.Value = CDate("31/12/" & Now.Year)
+
+        cbMandante.DataSource = TabellaMandanti
+        cbMandante.DisplayMember = "RagSoc"
+        cbMandante.ValueMember = "codman"
+        cbMandante.SelectedIndex = -1
+
+        cbCliente.DataSource = TabellaClienti
+        cbCliente.DisplayMember = "RagSoc"
+        cbCliente.ValueMember = "Id"
+        cbCliente.SelectedIndex = -1
+
+        cbAgente.DataSource = TabellaAgenti
+        cbAgente.DisplayMember = "RagSoc"
+        cbAgente.ValueMember = "codage"
+        cbAgente.SelectedIndex = -1
+
+        CbZona.DataSource = TabellaZone
+        CbZona.DisplayMember = "deszon"
+        CbZona.ValueMember = "codzon"
+        CbZona.SelectedIndex = -1
+
+        cbCategoria.DataSource = TabellaCategorie
+        cbCategoria.DisplayMember = "categoria"
+        cbCategoria.ValueMember = "idcat"
+        cbCategoria.SelectedIndex = -1
+
+        cbStagione.DataSource = TabellaStagioni
+        cbStagione.DisplayMember = "deslinea"
+        cbStagione.ValueMember = "codlinea"
+        cbStagione.SelectedIndex = -1
+
+        If TipoOperatore = "Ag" Then
+            cbAgente.SelectedValue = IDAgente
+            cbAgente.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' ELENCO ARTICOLI ORDINATI: cells 1 Codice, 2 Descrizione, 3 UM, 4 Qta, 5 Prezzo medio, 6 Totale,
+    ''' 7 Data, 8 Mandante, 9 Cliente. Raggruppata sums per article and principal (chkCifre: by amount).
+    ''' </summary>
+    Private Sub CaricaElencoArticoliOrdinati()
+        Dim Conn As New ADODB.Connection
+        Dim rs As New ADODB.Recordset
+        Dim Cmd As New ADODB.Command
+        Dim Sql As String = ""
+        Dim Condizione As String = ""
+        Dim Valori As New List(Of String)
+        Dim TotImponibile As Double
+        Dim Intestazioni() As String = {"Codice Art.", "Descrizione Art.", "UM", "Q.ntà", "Prz. Medio", "Totale", "Data", "Mandante", "Cliente"}
+
+        GridOrdini.Rows.Clear()
+        If cbMandante.Text <> "" Then Condizione &= " and ordini.CodMan = ?" : Valori.Add(Convert.ToString(cbMandante.SelectedValue))
+        If cbCliente.Text <> "" Then Condizione &= " and ordini.CodCli = ?" : Valori.Add(Convert.ToString(cbCliente.SelectedValue))
+        If cbAgente.Text <> "" Then Condizione &= " and ordini.CodAge = ?" : Valori.Add(Convert.ToString(cbAgente.SelectedValue))
+        If cbCategoria.Text <> "" Then Condizione &= " and categoriaclienti.idcat = ?" : Valori.Add(Convert.ToString(cbCategoria.SelectedValue))
+        If CbZona.Text <> "" Then Condizione &= " and tabzone.codzon = ?" : Valori.Add(Convert.ToString(CbZona.SelectedValue))
+        If txtProvincia.Text <> "" Then Condizione &= " and clienti.provin = ?" : Valori.Add(txtProvincia.Text)
+        If txtCerca1.Text <> "" Then Condizione &= " and dettordini.CodArt like ?" : Valori.Add("%" & txtCerca1.Text & "%")
+        If txtCerca2.Text <> "" Then Condizione &= " and dettordini.Descrizione like ?" : Valori.Add("%" & txtCerca2.Text & "%")
+        If chkDate.Checked = False Then
+            Condizione &= " and ordini.DataOrd between ? and ?"
+            Valori.Add(Module1.DateMySql(txtData1.Text))
+            Valori.Add(Module1.DateMySql(txtData2.Text))
+        End If
+
+        Dim MyCursor As System.Windows.Forms.Cursor = Cursor.Current
+        Cursor.Current = Cursors.WaitCursor
+        Conn.ConnectionString = strConn
+        Conn.Open()
+
+        If Raggruppata Then
+            Sql = "SELECT dettordini.CodArt, dettordini.Descrizione, dettordini.um, SUM(dettordini.Qnt), AVG(dettordini.PrzNetto), SUM(dettordini.totale), MAX(ordini.DataOrd), mandanti.ragsoc, '' "
+        Else
+            Sql = "SELECT dettordini.CodArt, dettordini.Descrizione, dettordini.um, dettordini.Qnt, dettordini.PrzNetto, dettordini.totale, ordini.DataOrd, mandanti.ragsoc, clienti.ragsoc "
+        End If
+        Sql = Sql + "FROM dettordini LEFT JOIN ordini ON dettordini.IDOrdine = ordini.idordine "
+        Sql = Sql + "LEFT JOIN mandanti ON ordini.CodMan = mandanti.codman "
+        Sql = Sql + "LEFT JOIN clienti ON ordini.CodCli = clienti.codcli "
+        Sql = Sql + "LEFT JOIN categoriaclienti ON clienti.catcli = categoriaclienti.idcat "
+        Sql = Sql + "LEFT JOIN tabzone ON clienti.czona = tabzone.codzon "
+        Sql = Sql + "WHERE 1 " & Condizione & " "
+        If Raggruppata Then
+            Sql = Sql + "GROUP BY dettordini.CodArt, ordini.CodMan " & If(chkCifre.Checked, "ORDER BY SUM(dettordini.totale) DESC", "ORDER BY dettordini.CodArt")
+        Else
+            Sql = Sql + "ORDER BY ordini.DataOrd, dettordini.CodArt"
+        End If
+
+        rs.Open("SET session sql_big_selects=1;", Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Cmd.ActiveConnection = Conn
+        Cmd.CommandText = Sql
+        Cmd.CommandType = CommandTypeEnum.adCmdText
+        For Each Valore As String In Valori
+            Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Valore.Length), Valore))
+        Next
+        rs.Open(Cmd, Type.Missing, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        If rs.EOF Then
+            MsgBox("ATTENZIONE - Nessun ordine trovato!", MsgBoxStyle.Information)
+        End If
+
+        For c = 1 To 14
+            GridOrdini.Columns(c).Visible = (c <= 9)
+            If c <= 9 Then GridOrdini.Columns(c).HeaderText = Intestazioni(c - 1)
+        Next
+
+        Do While Not rs.EOF
+            GridOrdini.Rows.Add("", rs.Fields(0).Value.ToString, rs.Fields(1).Value.ToString, rs.Fields(2).Value.ToString, Format(rs.Fields(3).Value, "###,#0.00"), Format(rs.Fields(4).Value, "###,#0.00"), Format(rs.Fields(5).Value, "###,#0.00"), Format(rs.Fields(6).Value, "dd/MM/yyyy"), rs.Fields(7).Value.ToString, rs.Fields(8).Value.ToString)
+            If IsNumeric(rs.Fields(5).Value) Then TotImponibile = TotImponibile + rs.Fields(5).Value
+            rs.MoveNext()
+        Loop
+
+        NB.Text = "Numero articoli: " & GridOrdini.Rows.Count
+        lblTot1.Text = "Totale Imponibile: " & Format(TotImponibile, "##,#0.00")
+        lblTot1.Visible = True
+        lblTot2.Visible = False
+
+        rs.Close()
+        Conn.Close()
+        GridOrdini.Visible = True
+        Cursor.Current = MyCursor
     End Sub
 
 End Class

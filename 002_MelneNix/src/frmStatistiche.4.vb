@@ -12,7 +12,7 @@ Partial Public Class frmStatistiche
     ''' row 2 (row 3 for families) and data from row R. Footer lines from NB, lblTot1 and lblTot2
     ''' follow the data.
     ''' </summary>
-    Private Sub Button9_Click(sender As Object, e As EventArgs)
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         Dim appExcel As Microsoft.Office.Interop.Excel.Application            'Definisce l'applicazione Excel
         ' CreateObject starts Excel through COM by its ProgID, so Excel must be installed. Every

@@ -1,7 +1,7 @@
 Partial Public Class frmStatistiche
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button9_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button9_Click_1(sender As Object, e As EventArgs) Handles Button9.Click
         ' The grouped mode is set before the list is reloaded. Afterwards the group button is
         ' disabled and Button9 is hidden and disabled.
         Raggruppata = True
@@ -18,11 +18,11 @@ Partial Public Class frmStatistiche
 
     End Sub
 
-    Private Sub GridOrdini_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub GridOrdini_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridOrdini.CellContentClick
 
     End Sub
 
-    Private Sub Button10_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button10_Click_1(sender As Object, e As EventArgs) Handles Button10.Click
         If GridOrdini.Rows.Count = 0 Then
             MsgBox("L'elenco è vuoto", MsgBoxStyle.Information)
         Else
@@ -90,9 +90,8 @@ Partial Public Class frmStatistiche
                 TestoCliente.Text = "Cliente: " & cbCliente.Text
                 TestoCliente.Visible = True
             End If
-            ' With no customer chosen but a principal set, the principal is appended to the text
-            ' the report file already holds in Text12.
-            If cbMandante.Text <> "" Or cbCliente.Text <> "" Then
+            ' With a principal set, the principal is appended to the text Text12 holds.
+            If cbMandante.Text <> "" Then
                 TestoCliente.Text &= " - Mandante: " & cbMandante.Text
             Else
                 If cbMandante.Text = "" Then

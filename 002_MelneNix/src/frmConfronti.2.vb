@@ -8,7 +8,7 @@ Partial Public Class frmConfronti
     ''' two periods for orders or invoices. Each row shows the percentage change, category and
     ''' discounts, and the totals go to the labels.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         GridListaOrdini.Columns(1).HeaderText = "Cliente"
         Chart1.Visible = False
         Label9.Text = "Dettaglio per Cliente"

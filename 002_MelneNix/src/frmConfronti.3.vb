@@ -7,14 +7,14 @@ Partial Public Class frmConfronti
     Friend WithEvents cbPeriodo2 As System.Windows.Forms.ComboBox
     Friend WithEvents cbPeriodo1 As System.Windows.Forms.ComboBox
 
-    Private Sub cbPeriodo1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbPeriodo1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbPeriodo1.SelectedIndexChanged
         ' CDate parses with the current culture, so "31/12/" converts only where the day comes
         ' before the month; otherwise it throws.
         txtData1.Value = CDate("01/01/" & cbPeriodo1.Text)
         txtData2.Value = CDate("31/12/" & cbPeriodo1.Text)
     End Sub
 
-    Private Sub cbPeriodo2_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbPeriodo2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbPeriodo2.SelectedIndexChanged
         txtData3.Value = CDate("01/01/" & cbPeriodo2.Text)
         txtData4.Value = CDate("31/12/" & cbPeriodo2.Text)
     End Sub
@@ -44,7 +44,7 @@ Partial Public Class frmConfronti
         connessione.Close()
     End Function
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         ' The second column's header picks the export; any other header exports nothing.
         If GridListaOrdini.Columns(1).HeaderText = "Mese" Then Esporta("mese")
         If GridListaOrdini.Columns(1).HeaderText = "Cliente" Then Esporta("clienti")

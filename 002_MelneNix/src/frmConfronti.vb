@@ -75,7 +75,7 @@ Partial Public Class frmConfronti
     ''' the selected option. It fills the grid row by row, then writes the totals and the overall
     ''' change to the labels.
     ''' </summary>
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
 
         ' Columns(1) holds the customer name. This view hides the category and discount columns
         ' and the chart.

@@ -10,7 +10,9 @@ Partial Public Class frmGrafici
     ''' named in lblTipoStampa. Slices follow the grid's row order, so the grid must already hold
     ''' that report's rows.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged_2(sender As Object, e As EventArgs)
+    Private Sub RadioButton1_CheckedChanged_2(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged
+        ' CheckedChanged also fires when "a torta" is unchecked; only the checking draws the pie.
+        If Not RadioButton1.Checked Then Exit Sub
 
         'Grafico a torta fatturato articolo -----------------------------------------------------------------------------------
         Dim arrValori As Double()

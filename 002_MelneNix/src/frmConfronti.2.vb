@@ -248,8 +248,8 @@ Partial Public Class frmConfronti
                         If mrs_riporto.Fields(5).Value <> 0 Then wPercSconto01 = mrs_riporto.Fields(5).Value
                         If mrs_riporto.Fields(6).Value <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(6).Value
                         If mrs_riporto.Fields(7).Value <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(7).Value
-                        If mrs_riporto.Fields(8).Value <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(8).Value
-                        If mrs_riporto.Fields(9).Value <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(9).Value
+                        If mrs_riporto.Fields(8).Value.ToString <> "" AndAlso mrs_riporto.Fields(8).Value.ToString <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(8).Value
+                        If mrs_riporto.Fields(9).Value.ToString <> "" AndAlso mrs_riporto.Fields(9).Value.ToString <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(9).Value
                         'WRITE THE DATA IN THE TABLE
                         TabOrdini_02.Rows.Add(mrs_riporto.Fields(3).Value, mrs_riporto.Fields(0).Value, mrs_riporto.Fields(2).Value, mrs_riporto.Fields(4).Value, wPercSconto01)
                     End If
@@ -374,8 +374,8 @@ Partial Public Class frmConfronti
                         If mrs_riporto.Fields(5).Value <> 0 Then wPercSconto01 = mrs_riporto.Fields(5).Value
                         If mrs_riporto.Fields(6).Value <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(6).Value
                         If mrs_riporto.Fields(7).Value <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(7).Value
-                        If mrs_riporto.Fields(8).Value <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(8).Value
-                        If mrs_riporto.Fields(9).Value <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(9).Value
+                        If mrs_riporto.Fields(8).Value.ToString <> "" AndAlso mrs_riporto.Fields(8).Value.ToString <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(8).Value
+                        If mrs_riporto.Fields(9).Value.ToString <> "" AndAlso mrs_riporto.Fields(9).Value.ToString <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(9).Value
                         TabFatture_02.Rows.Add(mrs_riporto.Fields(3).Value, mrs_riporto.Fields(0).Value, mrs_riporto.Fields(2).Value, mrs_riporto.Fields(4).Value, wPercSconto01)
                     End If
                     mrs_riporto.MoveNext()

@@ -205,9 +205,9 @@ Public Class StatisticheTests
         Assert.True(c2.Visible)
 
         f.lblTipoStampa.Text = "ORDINATO PER CATEGORIA CLIENTE"
-        f.GridListaOrdini.Rows.Add("", "Bar", 600.0, 0)
-        f.GridListaOrdini.Rows.Add("", "Ristoranti", 300.0, 0)
-        f.GridListaOrdini.Rows.Add("", "Hotel", 100.0, 0)
+        f.GridListaOrdini.Rows.Add("", "Bar", "600,00")
+        f.GridListaOrdini.Rows.Add("", "Ristoranti", "300,00")
+        f.GridListaOrdini.Rows.Add("", "Hotel", "100,00")
         Assert.Empty(Messaggi(Sub() f.RadioButton1.Checked = True))
         Assert.True(c3.Visible)
         Assert.Equal(3, CInt(c3.Series(0).Points.Count))

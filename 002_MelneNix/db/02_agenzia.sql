@@ -152,6 +152,9 @@ CREATE TABLE IF NOT EXISTS dettordini (
   codman INT,
   codcli INT
 );
+
+-- Part commission statements (velinatura): invoices and their commission lines as far as the statements read them,
+-- the statement per invoice (fattprovpag) and its month-by-month split (fattprovpag1).
 CREATE TABLE IF NOT EXISTS fatture (
   idfat INT AUTO_INCREMENT PRIMARY KEY,
   F_TipoDoc VARCHAR(10),
@@ -163,6 +166,7 @@ CREATE TABLE IF NOT EXISTS fatture (
   F_CodPag INT,
   F_Imponibile DOUBLE DEFAULT 0,
   f_iddvet INT NULL
+  F_Imponibile DOUBLE DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS dettfatture (
   df_idriga INT AUTO_INCREMENT PRIMARY KEY,
@@ -172,6 +176,131 @@ CREATE TABLE IF NOT EXISTS dettfatture (
   DF_CodMan INT,
   DF_Totale DOUBLE DEFAULT 0
 );
+  DF_Totale DOUBLE DEFAULT 0,
+  df_PercAz DOUBLE DEFAULT 0,
+  df_PercAg DOUBLE DEFAULT 0,
+  df_PercAg1 DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS fattprovpag (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  tipo VARCHAR(10),
+  numfat VARCHAR(20),
+  datafat DATE,
+  codman INT,
+  codcli INT,
+  codage INT,
+  idpagam INT,
+  totimp DOUBLE,
+  mediaaz DOUBLE, mediaag DOUBLE, mediaag1 DOUBLE,
+  impaz DOUBLE, impag DOUBLE, impag1 DOUBLE,
+  impazl DOUBLE NULL, impagl DOUBLE NULL, impag1l DOUBLE NULL,
+  computata CHAR(1) NULL,
+  competenza VARCHAR(4) NULL,
+  competenza2 VARCHAR(4) NULL,
+  ultimopag DATE NULL
+);
+CREATE TABLE IF NOT EXISTS fattprovpag1 (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  tipo VARCHAR(10),
+  numfat VARCHAR(20),
+  datafat DATE,
+  codman INT,
+  codcli INT,
+  codage INT,
+  idpagam INT,
+  totimpdoc DOUBLE,
+  provvaz DOUBLE, provvag DOUBLE, provvag1 DOUBLE, provvaz2 DOUBLE,
+  impaz DOUBLE, impag DOUBLE, impag1 DOUBLE, impaz2 DOUBLE,
+  maturatoAz DOUBLE NULL, maturatoAg DOUBLE NULL, maturatoAg1 DOUBLE NULL,
+  `01Az` DOUBLE NULL, `02Az` DOUBLE NULL, `03Az` DOUBLE NULL, `04Az` DOUBLE NULL, `05Az` DOUBLE NULL, `06Az` DOUBLE NULL, `07Az` DOUBLE NULL, `08Az` DOUBLE NULL, `09Az` DOUBLE NULL, `10Az` DOUBLE NULL, `11Az` DOUBLE NULL, `12Az` DOUBLE NULL,
+  `01Ag` DOUBLE NULL, `02Ag` DOUBLE NULL, `03Ag` DOUBLE NULL, `04Ag` DOUBLE NULL, `05Ag` DOUBLE NULL, `06Ag` DOUBLE NULL, `07Ag` DOUBLE NULL, `08Ag` DOUBLE NULL, `09Ag` DOUBLE NULL, `10Ag` DOUBLE NULL, `11Ag` DOUBLE NULL, `12Ag` DOUBLE NULL,
+  `01Ag1` DOUBLE NULL, `02Ag1` DOUBLE NULL, `03Ag1` DOUBLE NULL, `04Ag1` DOUBLE NULL, `05Ag1` DOUBLE NULL, `06Ag1` DOUBLE NULL, `07Ag1` DOUBLE NULL, `08Ag1` DOUBLE NULL, `09Ag1` DOUBLE NULL, `10Ag1` DOUBLE NULL, `11Ag1` DOUBLE NULL, `12Ag1` DOUBLE NULL,
+  `01Az2` DOUBLE NULL, `02Az2` DOUBLE NULL, `03Az2` DOUBLE NULL, `04Az2` DOUBLE NULL, `05Az2` DOUBLE NULL, `06Az2` DOUBLE NULL, `07Az2` DOUBLE NULL, `08Az2` DOUBLE NULL, `09Az2` DOUBLE NULL, `10Az2` DOUBLE NULL, `11Az2` DOUBLE NULL, `12Az2` DOUBLE NULL,
+  computata CHAR(1) NULL,
+  competenza VARCHAR(4) NULL,
+  competenza2 VARCHAR(4) NULL
+-- Table forms of the main menu (FrmAgenti ... frmPrezzi).
+CREATE TABLE IF NOT EXISTS famiglie (
+  idfam INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT,
+  idcli INT DEFAULT 0,
+  Descrizione VARCHAR(100),
+  sconto1 DOUBLE DEFAULT 0,
+  sconto2 DOUBLE DEFAULT 0,
+  sconto3 DOUBLE DEFAULT 0,
+  sconto4 DOUBLE DEFAULT 0,
+  sconto5 DOUBLE DEFAULT 0,
+  provvaz DOUBLE DEFAULT 0,
+  provvag DOUBLE DEFAULT 0,
+  provvag1 DOUBLE DEFAULT 0
+);
+-- Reports read the first five columns by position: name, description, then three joined as the issuer line.
+CREATE TABLE IF NOT EXISTS agenzia (
+  ragsoc VARCHAR(100),
+  descri VARCHAR(255),
+  partiva VARCHAR(20),
+  codfis VARCHAR(20),
+  numrea VARCHAR(20),
+  indiri VARCHAR(100),
+  codcap VARCHAR(10),
+  ccitta VARCHAR(50),
+  provin VARCHAR(5),
+  telefo VARCHAR(30),
+  numfax VARCHAR(30),
+  cellul VARCHAR(30),
+  idagenzia INT AUTO_INCREMENT PRIMARY KEY
+);
+CREATE TABLE IF NOT EXISTS assegni (
+  idass INT AUTO_INCREMENT PRIMARY KEY,
+  numincasso INT,
+  numass VARCHAR(50),
+  banca VARCHAR(100),
+  importo DOUBLE DEFAULT 0,
+  dataassegno DATE NULL
+);
+CREATE TABLE IF NOT EXISTS destinazioni (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codcli INT,
+  codman INT DEFAULT 0,
+  nominativo VARCHAR(100),
+  indiri VARCHAR(100),
+  codcap VARCHAR(10),
+  ccitta VARCHAR(50),
+  provin VARCHAR(5),
+  telefo VARCHAR(30)
+);
+-- idcli NULL: a net price for every client.
+CREATE TABLE IF NOT EXISTS listinoprezzinetti (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT,
+  idcli INT NULL,
+  codart VARCHAR(50),
+  descrizione VARCHAR(255),
+  unitamisura VARCHAR(10),
+  confezione DOUBLE DEFAULT 1,
+  quantita DOUBLE DEFAULT 0,
+  prezzo DOUBLE DEFAULT 0,
+  perciva DOUBLE DEFAULT 22,
+  percaz DOUBLE NULL,
+  sc1 DOUBLE DEFAULT 0,
+  sc2 DOUBLE DEFAULT 0,
+  sc3 DOUBLE DEFAULT 0,
+  sc4 DOUBLE DEFAULT 0,
+  sc5 DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS pezzature (
+  idpez INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT,
+  codicearticolo VARCHAR(50),
+  numlis INT DEFAULT 1,
+  qnt DOUBLE DEFAULT 0,
+  prezzo DOUBLE DEFAULT 0,
+  sc1 DOUBLE DEFAULT 0,
+  sc2 DOUBLE DEFAULT 0,
+  sc3 DOUBLE DEFAULT 0,
+  sc4 DOUBLE DEFAULT 0,
+  sc5 DOUBLE DEFAULT 0
+-- Part budget (p12): budgets by agent/customer/principal, client budgets, monthly budgets, promotions.
 CREATE TABLE IF NOT EXISTS target (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   codman INT NULL,
@@ -194,4 +323,135 @@ CREATE TABLE IF NOT EXISTS incassi (
 CREATE TABLE IF NOT EXISTS fattprov (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   codman INT
+  data DATE NULL,
+  tar1 DECIMAL(15,2) DEFAULT 0,
+  tar2 DECIMAL(15,2) DEFAULT 0,
+  tar3 DECIMAL(15,2) DEFAULT 0,
+  tar4 DECIMAL(15,2) DEFAULT 0,
+  tar5 DECIMAL(15,2) DEFAULT 0,
+  tar6 DECIMAL(15,2) DEFAULT 0,
+  Perctar1 DECIMAL(7,2) DEFAULT 0,
+  Perctar2 DECIMAL(7,2) DEFAULT 0,
+  Perctar3 DECIMAL(7,2) DEFAULT 0,
+  Perctar4 DECIMAL(7,2) DEFAULT 0,
+  Perctar5 DECIMAL(7,2) DEFAULT 0,
+  Perctar6 DECIMAL(7,2) DEFAULT 0,
+  tar1f DECIMAL(15,2) DEFAULT 0,
+  tar2f DECIMAL(15,2) DEFAULT 0,
+  tar3f DECIMAL(15,2) DEFAULT 0,
+  tar4f DECIMAL(15,2) DEFAULT 0,
+  tar5f DECIMAL(15,2) DEFAULT 0,
+  tar6f DECIMAL(15,2) DEFAULT 0,
+  Perctarf1 DECIMAL(7,2) DEFAULT 0,
+  Perctarf2 DECIMAL(7,2) DEFAULT 0,
+  Perctarf3 DECIMAL(7,2) DEFAULT 0,
+  Perctarf4 DECIMAL(7,2) DEFAULT 0,
+  Perctarf5 DECIMAL(7,2) DEFAULT 0,
+  Perctarf6 DECIMAL(7,2) DEFAULT 0,
+  competenza INT NULL
+);
+CREATE TABLE IF NOT EXISTS targets (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT NULL,
+  codcli INT NULL,
+  data DATE NULL,
+  periodo INT NULL,
+  Imp01O DECIMAL(15,2) DEFAULT 0,
+  Imp02O DECIMAL(15,2) DEFAULT 0,
+  Imp03O DECIMAL(15,2) DEFAULT 0,
+  Imp04O DECIMAL(15,2) DEFAULT 0,
+  OTot DECIMAL(15,2) DEFAULT 0,
+  Perc01O DECIMAL(7,2) DEFAULT 0,
+  Perc02O DECIMAL(7,2) DEFAULT 0,
+  Perc03O DECIMAL(7,2) DEFAULT 0,
+  Perc04O DECIMAL(7,2) DEFAULT 0,
+  Imp01F DECIMAL(15,2) DEFAULT 0,
+  Imp02F DECIMAL(15,2) DEFAULT 0,
+  Imp03F DECIMAL(15,2) DEFAULT 0,
+  Imp04F DECIMAL(15,2) DEFAULT 0,
+  FTot DECIMAL(15,2) DEFAULT 0,
+  Perc01F DECIMAL(7,2) DEFAULT 0,
+  Perc02F DECIMAL(7,2) DEFAULT 0,
+  Perc03F DECIMAL(7,2) DEFAULT 0,
+  Perc04F DECIMAL(7,2) DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS targetm (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT NULL,
+  codcli INT NULL,
+  codage INT NULL,
+  data DATE NULL,
+  competenza INT NULL,
+  tar1 DECIMAL(15,2) DEFAULT 0,
+  tar2 DECIMAL(15,2) DEFAULT 0,
+  tar3 DECIMAL(15,2) DEFAULT 0,
+  tar4 DECIMAL(15,2) DEFAULT 0,
+  tar5 DECIMAL(15,2) DEFAULT 0,
+  tar6 DECIMAL(15,2) DEFAULT 0,
+  tar7 DECIMAL(15,2) DEFAULT 0,
+  tar8 DECIMAL(15,2) DEFAULT 0,
+  tar9 DECIMAL(15,2) DEFAULT 0,
+  tar10 DECIMAL(15,2) DEFAULT 0,
+  tar11 DECIMAL(15,2) DEFAULT 0,
+  tar12 DECIMAL(15,2) DEFAULT 0,
+  tottar DECIMAL(15,2) DEFAULT 0,
+  Perctar1 DECIMAL(7,2) DEFAULT 0,
+  Perctar2 DECIMAL(7,2) DEFAULT 0,
+  Perctar3 DECIMAL(7,2) DEFAULT 0,
+  Perctar4 DECIMAL(7,2) DEFAULT 0,
+  Perctar5 DECIMAL(7,2) DEFAULT 0,
+  Perctar6 DECIMAL(7,2) DEFAULT 0,
+  Perctar7 DECIMAL(7,2) DEFAULT 0,
+  Perctar8 DECIMAL(7,2) DEFAULT 0,
+  Perctar9 DECIMAL(7,2) DEFAULT 0,
+  Perctar10 DECIMAL(7,2) DEFAULT 0,
+  Perctar11 DECIMAL(7,2) DEFAULT 0,
+  Perctar12 DECIMAL(7,2) DEFAULT 0,
+  tar1f DECIMAL(15,2) DEFAULT 0,
+  tar2f DECIMAL(15,2) DEFAULT 0,
+  tar3f DECIMAL(15,2) DEFAULT 0,
+  tar4f DECIMAL(15,2) DEFAULT 0,
+  tar5f DECIMAL(15,2) DEFAULT 0,
+  tar6f DECIMAL(15,2) DEFAULT 0,
+  tar7f DECIMAL(15,2) DEFAULT 0,
+  tar8f DECIMAL(15,2) DEFAULT 0,
+  tar9f DECIMAL(15,2) DEFAULT 0,
+  tar10f DECIMAL(15,2) DEFAULT 0,
+  tar11f DECIMAL(15,2) DEFAULT 0,
+  tar12f DECIMAL(15,2) DEFAULT 0,
+  tottarf DECIMAL(15,2) DEFAULT 0,
+  Perctarf1 DECIMAL(7,2) DEFAULT 0,
+  Perctarf2 DECIMAL(7,2) DEFAULT 0,
+  Perctarf3 DECIMAL(7,2) DEFAULT 0,
+  Perctarf4 DECIMAL(7,2) DEFAULT 0,
+  Perctarf5 DECIMAL(7,2) DEFAULT 0,
+  Perctarf6 DECIMAL(7,2) DEFAULT 0,
+  Perctarf7 DECIMAL(7,2) DEFAULT 0,
+  Perctarf8 DECIMAL(7,2) DEFAULT 0,
+  Perctarf9 DECIMAL(7,2) DEFAULT 0,
+  Perctarf10 DECIMAL(7,2) DEFAULT 0,
+  Perctarf11 DECIMAL(7,2) DEFAULT 0,
+  Perctarf12 DECIMAL(7,2) DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS promozioni (
+  idpromo INT AUTO_INCREMENT PRIMARY KEY,
+  numpromo INT,
+  datapromo DATE NULL,
+  codman INT,
+  codcli INT,
+  datasellin1 DATE NULL,
+  datasellin2 DATE NULL,
+  datasellout1 DATE NULL,
+  datasellout2 DATE NULL,
+  tipopromo VARCHAR(50) NULL,
+  titolopromo VARCHAR(100) NULL,
+  notepromo TEXT NULL,
+  attiva TINYINT DEFAULT 1,
+  codart VARCHAR(50) NULL,
+  desart VARCHAR(255) NULL,
+  importo DOUBLE NULL,
+  scontistica VARCHAR(50) NULL,
+  scontoextra VARCHAR(20) NULL,
+  noteriga VARCHAR(255) NULL,
+  qnt DOUBLE NULL
 );

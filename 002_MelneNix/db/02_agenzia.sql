@@ -130,28 +130,6 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
 );
-CREATE TABLE IF NOT EXISTS ordini (
-  idordine INT AUTO_INCREMENT PRIMARY KEY,
-  numOrd INT,
-  DataOrd DATE,
-  CodMan INT,
-  CodCli INT,
-  CodAge INT,
-  Imponibile DOUBLE DEFAULT 0
-);
-CREATE TABLE IF NOT EXISTS dettordini (
-  idriga INT AUTO_INCREMENT PRIMARY KEY,
-  IDOrdine INT,
-  NumOrd INT,
-  CodArt VARCHAR(50),
-  Descrizione VARCHAR(255),
-  um VARCHAR(10),
-  Qnt DOUBLE DEFAULT 0,
-  PrzNetto DOUBLE DEFAULT 0,
-  totale DOUBLE DEFAULT 0,
-  codman INT,
-  codcli INT
-);
 
 -- Part commission statements (velinatura): invoices and their commission lines as far as the statements read them,
 -- the statement per invoice (fattprovpag) and its month-by-month split (fattprovpag1).
@@ -166,7 +144,6 @@ CREATE TABLE IF NOT EXISTS fatture (
   F_CodPag INT,
   F_Imponibile DOUBLE DEFAULT 0,
   f_iddvet INT NULL
-  F_Imponibile DOUBLE DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS dettfatture (
   df_idriga INT AUTO_INCREMENT PRIMARY KEY,
@@ -174,8 +151,6 @@ CREATE TABLE IF NOT EXISTS dettfatture (
   DF_CodArt VARCHAR(50),
   DF_Descrizione VARCHAR(255),
   DF_CodMan INT,
-  DF_Totale DOUBLE DEFAULT 0
-);
   DF_Totale DOUBLE DEFAULT 0,
   df_PercAz DOUBLE DEFAULT 0,
   df_PercAg DOUBLE DEFAULT 0,
@@ -219,6 +194,7 @@ CREATE TABLE IF NOT EXISTS fattprovpag1 (
   computata CHAR(1) NULL,
   competenza VARCHAR(4) NULL,
   competenza2 VARCHAR(4) NULL
+);
 -- Table forms of the main menu (FrmAgenti ... frmPrezzi).
 CREATE TABLE IF NOT EXISTS famiglie (
   idfam INT AUTO_INCREMENT PRIMARY KEY,
@@ -300,29 +276,13 @@ CREATE TABLE IF NOT EXISTS pezzature (
   sc3 DOUBLE DEFAULT 0,
   sc4 DOUBLE DEFAULT 0,
   sc5 DOUBLE DEFAULT 0
+);
 -- Part budget (p12): budgets by agent/customer/principal, client budgets, monthly budgets, promotions.
 CREATE TABLE IF NOT EXISTS target (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   codman INT NULL,
   codcli INT NULL,
   codage INT NULL,
-  tar1 DECIMAL(15,2) DEFAULT 0,
-  tar2 DECIMAL(15,2) DEFAULT 0,
-  tar3 DECIMAL(15,2) DEFAULT 0,
-  tar4 DECIMAL(15,2) DEFAULT 0
-);
-CREATE TABLE IF NOT EXISTS preventivi (
-  idordine INT AUTO_INCREMENT PRIMARY KEY,
-  numOrd INT
-);
-CREATE TABLE IF NOT EXISTS incassi (
-  idriga INT AUTO_INCREMENT PRIMARY KEY,
-  codman INT,
-  codcli INT
-);
-CREATE TABLE IF NOT EXISTS fattprov (
-  idriga INT AUTO_INCREMENT PRIMARY KEY,
-  codman INT
   data DATE NULL,
   tar1 DECIMAL(15,2) DEFAULT 0,
   tar2 DECIMAL(15,2) DEFAULT 0,
@@ -454,4 +414,39 @@ CREATE TABLE IF NOT EXISTS promozioni (
   scontoextra VARCHAR(20) NULL,
   noteriga VARCHAR(255) NULL,
   qnt DOUBLE NULL
+);
+CREATE TABLE IF NOT EXISTS ordini (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numOrd INT,
+  DataOrd DATE,
+  CodMan INT,
+  CodCli INT,
+  CodAge INT,
+  Imponibile DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS dettordini (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  IDOrdine INT,
+  NumOrd INT,
+  CodArt VARCHAR(50),
+  Descrizione VARCHAR(255),
+  um VARCHAR(10),
+  Qnt DOUBLE DEFAULT 0,
+  PrzNetto DOUBLE DEFAULT 0,
+  totale DOUBLE DEFAULT 0,
+  codman INT,
+  codcli INT
+);
+CREATE TABLE IF NOT EXISTS preventivi (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numOrd INT
+);
+CREATE TABLE IF NOT EXISTS incassi (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT,
+  codcli INT
+);
+CREATE TABLE IF NOT EXISTS fattprov (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT
 );

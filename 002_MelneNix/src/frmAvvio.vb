@@ -72,7 +72,7 @@ Public Class frmAvvio
     Public Sub CaricaTabellaAgenti()
         TabellaAgenti.Clear()
         TabellaAgenti.Columns.Clear()
-        TabellaAgenti.Columns.Add("codage")
+        TabellaAgenti.Columns.Add("codage", GetType(Integer))
         TabellaAgenti.Columns.Add("RagSoc")
         Dim Cn As New ADODB.ConnectionClass
         Dim Cm As New Recordset

@@ -50,7 +50,7 @@ Public Class BudgetTests
     Private Sub Cerca(f As MelneNix.frmBudget)
         f.cbMandanteR.SelectedValue = codman.ToString
         f.cbClienteR.Text = ""
-        f.cbAgenteR.SelectedValue = codage.ToString
+        f.cbAgenteR.SelectedValue = codage
         f.cmdCerca.PerformClick()
     End Sub
 
@@ -65,7 +65,7 @@ Public Class BudgetTests
         Dim f = Apri(Of MelneNix.frmBudget)()
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = codman.ToString
-        f.cbAgente.SelectedValue = codage.ToString
+        f.cbAgente.SelectedValue = codage
         f.txtImporto1.Text = "1.500,50"
         f.txtPerc1.Text = "10"
         Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
@@ -96,7 +96,7 @@ Public Class BudgetTests
         Dim f = Apri(Of MelneNix.frmBudget)()
         f.cmdNuovo.PerformClick()
         Assert.Equal({"ATTENZIONE ! - Devi inserire almeno uno dei tre campi Mandante, Cliente o Agente."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        f.cbAgente.SelectedValue = codage.ToString
+        f.cbAgente.SelectedValue = codage
         Assert.Equal({"La ditta Mandante non può essere vuota."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
     End Sub
 

@@ -115,3 +115,55 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
 );
+-- Tables and utilities (p05): properties, balance items, suppliers, municipalities, attachments.
+CREATE TABLE IF NOT EXISTS tabproprieta (
+  idpro INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS tabvocibilancio (
+  idvb INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS tabfornitori (
+  idforn INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS codici (
+  ID INT AUTO_INCREMENT PRIMARY KEY,
+  Comune VARCHAR(100),
+  Provincia VARCHAR(5),
+  Cap VARCHAR(10),
+  COD_COMUNE VARCHAR(10)
+);
+CREATE TABLE IF NOT EXISTS allegati (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  data DATE,
+  allegato VARCHAR(255),
+  path VARCHAR(255),
+  idincasso INT
+);
+-- Orders, quotes and quantity prices: only the columns frmVariazioni's purge uses (the order and quote parts
+-- complete them).
+CREATE TABLE IF NOT EXISTS ordini (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numOrd INT
+);
+CREATE TABLE IF NOT EXISTS dettordini (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  IDOrdine INT,
+  NumOrd INT
+);
+CREATE TABLE IF NOT EXISTS preventivi (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numOrd INT
+);
+CREATE TABLE IF NOT EXISTS dettpreventivi (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  IDOrdine INT,
+  NumOrd INT
+);
+CREATE TABLE IF NOT EXISTS pezzature (
+  idpez INT AUTO_INCREMENT PRIMARY KEY,
+  IDMan INT,
+  CodiceArticolo VARCHAR(50)
+);

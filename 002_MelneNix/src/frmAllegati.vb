@@ -191,7 +191,7 @@ Public Class frmAllegati
 
     Private Sub DataGridView2_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
         If e.ColumnIndex = 3 Then
-            Dim myPath As String = DataGridView2.SelectedCells(0).Value
+            Dim myPath As String = DataGridView2.Rows(e.RowIndex).Cells(3).Value
             Try
                 ' Opens the file with the program Windows associates with its type.
                 System.Diagnostics.Process.Start(myPath)
@@ -203,7 +203,7 @@ Public Class frmAllegati
 
     End Sub
 
-    Private Sub GroupBox2_DragDrop(sender As Object, e As DragEventArgs) Handles GroupBox2.DragDrop, txtFile.DragDrop
+    Private Sub GroupBox2_DragDrop(sender As Object, e As DragEventArgs) Handles GroupBox2.DragDrop
         Dim s() As String
         s = e.Data.GetData(DataFormats.FileDrop)
         For Each file As String In s
@@ -217,7 +217,7 @@ Public Class frmAllegati
 
     End Sub
 
-    Private Sub GroupBox2_DragEnter(sender As Object, e As DragEventArgs) Handles GroupBox2.DragEnter, txtFile.DragEnter
+    Private Sub GroupBox2_DragEnter(sender As Object, e As DragEventArgs) Handles GroupBox2.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
         End If

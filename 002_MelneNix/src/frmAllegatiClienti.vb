@@ -92,7 +92,9 @@ Public Class frmAllegatiClienti
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The FTP host and folder of the files come from the program's settings.
+        If PathFtpAllegati = "" Then PathFtpAllegati = My.Settings.PathFtpAllegati
         GroupBox1.AllowDrop = True
         txtFile.AllowDrop = True
     End Sub
@@ -104,16 +106,16 @@ Public Class frmAllegatiClienti
         ' Any failure is swallowed, leaving whatever rows were already inserted.
         Try
             '***********************************ftp
-            Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://"), FtpWebRequest)
+            ' The client's folder, where InviaFile puts the files.
+            Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & Replace(PathFtpAllegati & "/" & Cliente & "/", "\", "/")), FtpWebRequest)
             request.Credentials = New System.Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
-            request.Method = WebRequestMethods.Ftp.ListDirectoryDetails
+            request.Method = WebRequestMethods.Ftp.ListDirectory
             Dim ftpStream As System.IO.Stream
             Dim ftpResponse As System.Net.FtpWebResponse
             Dim sr As System.IO.StreamReader
             ftpResponse = CType(request.GetResponse(), FtpWebResponse)
             ftpStream = ftpResponse.GetResponseStream()
             sr = New System.IO.StreamReader(ftpStream)
-            Dim Cartella As String = Age & "/" & Cliente
             Dim str As String
             Dim blank As Boolean
             Do While sr.EndOfStream = False
@@ -121,14 +123,9 @@ Public Class frmAllegatiClienti
                 'test campo vuoto
                 blank = (str = "")
                 If blank = False Then
-                    'test cartella del cliente
-                    Dim stest As Boolean = (Mid(str, 1, Len(Cartella)) = Cartella)
-                    If stest = True Then
-                        ' This strips the folder prefix and the separator after it. With Cartella
-                        ' "A/12", the line "A/12/x.pdf" becomes "x.pdf". Inserting at row 0 shows
-                        ' the server order reversed.
-                        DataGridView1.Rows.Insert(0, {Mid(str, Len(Cartella) + 2)})
-                    End If
+                    ' Servers list the names with or without the folder; only the file name is kept.
+                    ' Inserting at row 0 shows the server order reversed.
+                    DataGridView1.Rows.Insert(0, {Path.GetFileName(str)})
                 End If
             Loop
             sr.Close()
@@ -156,10 +153,10 @@ Public Class frmAllegatiClienti
     End Sub
 
     ''' <summary>
-    ''' Downloads the selected attachment and then removes it from the list, after the user
-    ''' confirms.
+    ''' "Cancella": deletes the selected attachment on the server and then removes it from the
+    ''' list, after the user confirms.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim Risposta As MsgBoxResult
 
         ' Rows(0) is checked here, not the selected row. When the list is empty only the new-row
@@ -180,9 +177,8 @@ Public Class frmAllegatiClienti
             Richiesta = WebRequest.Create("ftp://" & PathFtpAllegati & "/" & IDCliente & "/" & DataGridView1.SelectedRows(0).Cells(0).Value)
             Richiesta.Credentials = New System.Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
             'Attraverso la Proprieta Method dobbiamo specificare quale operazione vogliamo
-            'effettuare sul server FTP. Nel caso si voglia solo leggere il file, bisognera' 
-            'specificare Downloadfile
-            Richiesta.Method = Net.WebRequestMethods.Ftp.DownloadFile
+            'effettuare sul server FTP.
+            Richiesta.Method = Net.WebRequestMethods.Ftp.DeleteFile
 
             Dim strcontenutofile As String = String.Empty
 
@@ -197,8 +193,7 @@ Public Class frmAllegatiClienti
             Streamdati.Close()
             RispostaFtp.Close()
 
-            ' The row is removed only after the download has been read to the end without error.
-            ' The content itself is not kept.
+            ' The row is removed only after the server has deleted the file.
             DataGridView1.Rows.Remove(DataGridView1.SelectedRows(0))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
@@ -208,8 +203,8 @@ Public Class frmAllegatiClienti
     End Sub
 
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        ' This button closes the window.
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' "Esci" closes the window.
         Me.Close()
     End Sub
 

@@ -7,8 +7,7 @@ Public Class frmBanche
     End Sub
 
     Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
-        ' The fields are not cleared here, so if a bank is still loaded its code stays in txtCod
-        ' and Salva updates that bank instead of adding one.
+        SvuotaCampiForm()
         cmdNuovo.Enabled = False
         cmdSalva.Enabled = True
         txtNome.Focus()

@@ -173,11 +173,11 @@ Public Class frmProprieta
 
         rs1.UpdateBatch()
         rs1.Close()
+        cn.CommitTrans()
+        cn.Close()
 
         MsgBox("OK - Salvataggio eseguito con successo.", vbInformation)
 
-        ' Clearing the text leaves the ID box holding the last value, so the next save targets
-        ' that ID unless it is reset.
         cbProprieta.Text = ""
 
         If FormAttivo = "Proprieta" Then
@@ -199,6 +199,7 @@ Public Class frmProprieta
 
     Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
         ' Salva is enabled only after Nuovo or Modifica, and saving turns it off again.
+        txtID.Text = ""
         cmdNuovo.Enabled = False
         cmdSalva.Enabled = True
         cbProprieta.Focus()
@@ -286,7 +287,7 @@ Public Class frmProprieta
         End If
 
         Do While Not rs.EOF
-            GridOperatori.Rows.Insert(0, {rs.Fields("idfor").Value.ToString, rs.Fields("descrizione").Value.ToString})
+            GridOperatori.Rows.Insert(0, {rs.Fields("idforn").Value.ToString, rs.Fields("descrizione").Value.ToString})
             rs.MoveNext()
         Loop
         NB.Text = "Numero Fornitori : " & GridOperatori.Rows.Count
@@ -341,7 +342,7 @@ Public Class frmProprieta
         End If
 
         If FormAttivo = "Fornitori" Then
-            stringaSql1 = "DELETE FROM tabfornitori WHERE idfro = " & CLng(Val(txtID.Text))
+            stringaSql1 = "DELETE FROM tabfornitori WHERE idforn = " & CLng(Val(txtID.Text))
         End If
 
         cn.Execute(stringaSql1)

@@ -100,6 +100,7 @@ Public Class frmSpedizioni
     End Sub
 
     Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
+        SvuotaCampiForm()
         cmdNuovo.Enabled = False
         cmdSalva.Enabled = True
         txtDescrizioneSped.Focus()

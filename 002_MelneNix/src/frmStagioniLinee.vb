@@ -98,7 +98,7 @@ Public Class frmStagioniLinee
     End Sub
 
     Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
-
+        SvuotaCampiForm()
         cmdNuovo.Enabled = False
         cmdSalva.Enabled = True
         GroupBox3.Enabled = True

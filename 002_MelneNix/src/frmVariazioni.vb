@@ -82,9 +82,9 @@ Public Class frmVariazioni
 
         sSql = "select * from mand_cli where codman =" & txtIDMan.Text
         rs.Open(sSql, Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        ' An empty clipercaz is taken to mean no percentages were ever assigned. The other two
+        ' No card, or an empty clipercaz, means no percentages were ever assigned. The other two
         ' fields are then not read.
-        If rs.Fields("clipercaz").Value.ToString = "" Then
+        If rs.EOF OrElse rs.Fields("clipercaz").Value.ToString = "" Then
             MsgBox("ATTENZIONE ! - Nessun valore assegnato per la mandante selezionata.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
         Else
             TextBox21.Text = rs.Fields("clipercaz").Value.ToString
@@ -153,7 +153,7 @@ Public Class frmVariazioni
         Cn.Execute(sSql)
         sSql = "DELETE FROM dettordini WHERE numord=0"
         Cn.Execute(sSql)
-        sSql = "DELETE FROM pezzature WHERE codicearticolo= NULL"
+        sSql = "DELETE FROM pezzature WHERE codicearticolo IS NULL"
         Cn.Execute(sSql)
         sSql = "DELETE FROM preventivi WHERE numord=0"
         Cn.Execute(sSql)
@@ -447,10 +447,10 @@ Public Class frmVariazioni
                 Dim ValoreNetto As Double = 0
                 Dim Aumento As Double = 0
                 Dim PrezzoAumentato As Double = 0
-                ValoreNetto = CDbl(RsX.Fields("listinoriv").Value)
+                ValoreNetto = CDbl(RsX.Fields("listinocli").Value)
                 Aumento = ValoreNetto * PercDaAumentare / 100
                 PrezzoAumentato = ValoreNetto + Aumento
-                RsX.Fields("listinoriv").Value = Format(PrezzoAumentato, "N" & NumDecimali)
+                RsX.Fields("listinocli").Value = Format(PrezzoAumentato, "N" & NumDecimali)
             End If
 
             If CheckBox4.Checked = True Then
@@ -458,7 +458,7 @@ Public Class frmVariazioni
                 Dim ValoreNetto As Double = 0
                 Dim Aumento As Double = 0
                 Dim PrezzoAumentato As Double = 0
-                ValoreNetto = CDbl(RsX.Fields("listinoriv").Value)
+                ValoreNetto = CDbl(RsX.Fields("listinopub").Value)
                 Aumento = ValoreNetto * PercDaAumentare / 100
                 PrezzoAumentato = ValoreNetto + Aumento
                 RsX.Fields("listinopub").Value = Format(PrezzoAumentato, "N" & NumDecimali)
@@ -470,6 +470,7 @@ Public Class frmVariazioni
             RsX.UpdateBatch(ADODB.AffectEnum.adAffectAll)
             RsX.MoveNext()
         Loop
+        CnX.CommitTrans()
 
         MsgBox("Operazione completata", MsgBoxStyle.Information)
         Label3.Visible = True

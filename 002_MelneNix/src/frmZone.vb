@@ -82,6 +82,7 @@ Public Class frmZone
         End If
     End Sub
     Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
+        SvuotaCampiForm()
         cmdNuovo.Enabled = False
         cmdSalva.Enabled = True
         ' The edit group starts disabled in the designer and is only enabled here or by cmdCerca.

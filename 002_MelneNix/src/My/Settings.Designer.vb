@@ -34,6 +34,16 @@ Namespace My
             End Get
         End Property
 
+        'FTP host (and folder) of the clients' files, for frmAllegatiClienti (PathFtpAllegati). The code names none.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public ReadOnly Property PathFtpAllegati() As String
+            Get
+                Return CType(Me("PathFtpAllegati"), String)
+            End Get
+        End Property
+
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
                 If Not addedHandler Then

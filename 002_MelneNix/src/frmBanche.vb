@@ -175,7 +175,7 @@ Public Class frmBanche
         sSQL = "DELETE FROM tabbanche WHERE codban = " & CLng(txtCod.Text)
         db.Execute(sSQL)
 
-        For Each row As DataGridViewRow In GridBanche.Rows
+        For Each row As DataGridViewRow In GridBanche.SelectedRows
             If row.Selected Then
                 GridBanche.Rows.Remove(row)
             End If

@@ -347,7 +347,7 @@ Public Class frmProprieta
 
         cn.Execute(stringaSql1)
         'Elimi dalla griglia lo stesso record al fine di non dover ricaricare la griglia
-        For Each Cella As DataGridViewRow In GridOperatori.Rows
+        For Each Cella As DataGridViewRow In GridOperatori.SelectedRows
             If Cella.Selected Then
                 GridOperatori.Rows.Remove(Cella)
             End If

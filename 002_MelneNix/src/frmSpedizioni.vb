@@ -179,7 +179,7 @@ Public Class frmSpedizioni
         conn.Execute(sSQL)
 
         Dim deletedRow As DataGridViewRow
-        For Each deletedRow In GridSpedizioni.Rows
+        For Each deletedRow In GridSpedizioni.SelectedRows
             If deletedRow.Selected() Then
                 GridSpedizioni.Rows.Remove(deletedRow)
             End If

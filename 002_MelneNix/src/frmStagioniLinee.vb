@@ -177,7 +177,7 @@ Public Class frmStagioniLinee
 
             Dim row As System.Windows.Forms.DataGridViewRow
 
-            For Each row In GridSpedizioni.Rows
+            For Each row In GridSpedizioni.SelectedRows
                 If row.Selected = True Then
                     GridSpedizioni.Rows.Remove(row)
                 End If

@@ -243,7 +243,7 @@ Public Class frmTabellaPagamenti
 
         CN.Execute(V)
 
-        For Each riga As DataGridViewRow In Me.GridTrasporti.Rows
+        For Each riga As DataGridViewRow In Me.GridTrasporti.SelectedRows
             If riga.Selected Then Me.GridTrasporti.Rows.Remove(riga)
         Next
 

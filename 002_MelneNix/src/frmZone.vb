@@ -149,7 +149,7 @@ Public Class frmZone
         Cnn.Open()
         sSQL = "DELETE FROM tabzone WHERE codzon = " & CLng(txtIDSped.Text)
         Cnn.Execute(sSQL)
-        For Each row As DataGridViewRow In GridSpedizioni.Rows
+        For Each row As DataGridViewRow In GridSpedizioni.SelectedRows
             If row.Selected = True Then
                 GridSpedizioni.Rows.Remove(row)
             End If

@@ -221,4 +221,194 @@ Public Class TabelleTests
         f.Button1.PerformClick()
         Assert.True(f.IsDisposed)
     End Sub
+    'Runs the action, choosing percorso in the file dialog it opens; returns the MsgBox texts.
+    Private Shared Function ConDialogo(d As FileDialog, percorso As String, azione As Action) As List(Of String)
+        Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim fm As Form = campo("form")
+                               If fm IsNot Nothing AndAlso fm.Visible Then
+                                   t.Stop()
+                                   CType(campo("fileNameComboBox"), ComboBox).Text = percorso
+                                   CType(campo("openSaveButton"), Button).PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        Try
+            Return Messaggi(azione)
+        Finally
+            t.Dispose()
+        End Try
+    End Function
+
+    Private Shared Function Trascina(c As Control, ParamArray files() As String) As List(Of String)
+        Dim d As New DataObject(DataFormats.FileDrop, files)
+        Return Messaggi(Sub() Evento(c, "DragDrop", New DragEventArgs(d, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)))
+    End Function
+
+    Private Shared Function FileProva(nome As String, Optional byte_ As Integer = 100) As String
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "p05file")
+        IO.Directory.CreateDirectory(dir)
+        Dim p = IO.Path.Combine(dir, nome)
+        IO.File.WriteAllBytes(p, New Byte(byte_ - 1) {})
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub AllegatiAggiungeTrascinaElencaApreElimina()
+        Sql("delete from allegati where allegato like 'p05%'")
+        Sql("insert into allegati (data, allegato, path, idincasso) values ('2020-01-02','p05_vecchio.pdf','/nessuno/p05_vecchio.pdf',0)")
+        Dim main = ApriProgramma()
+        Dim f As New MelneNix.frmAllegati   'the menu opens it with ShowDialog, no MdiParent
+        Messaggi(Sub() f.Show())
+
+        'Dropped on the text box (which both drop areas also handle): added once.
+        Dim pdf = FileProva("p05_trascinato.pdf")
+        Assert.Empty(Trascina(f.txtFile, pdf))
+        Assert.Equal(1L, Conta("select count(*) from allegati where allegato='p05_trascinato.pdf' and path=@p0 and data=curdate()", pdf))
+        Assert.Equal("p05_trascinato.pdf", CStr(f.DataGridView1.Rows(0).Cells(1).Value))
+        Assert.Equal({"File non valido (solo pdf, jpg, png)"}, Trascina(f.GroupBox1, FileProva("p05_testo.txt")))
+
+        Dim jpg = FileProva("p05_dialogo.jpg")
+        ConDialogo(f.OpenFileDialog1, jpg, Sub() f.cmdAllega.PerformClick())
+        Assert.Equal(1L, Conta("select count(*) from allegati where allegato='p05_dialogo.jpg' and path=@p0", jpg))
+
+        'List: newest first.
+        Messaggi(Sub() f.cmdCerca.PerformClick())
+        Dim nomi = Colonna(f.DataGridView2, 2).Where(Function(n) n IsNot Nothing AndAlso n.StartsWith("p05")).ToList()
+        Assert.Equal("p05_vecchio.pdf", nomi.Last())
+
+        'Open: the link column opens the path of the row.
+        Dim r = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(2).Value) = "p05_vecchio.pdf")
+        Assert.Equal({"Impossibile trovare il file"}, Messaggi(Sub() Evento(f.DataGridView2, "CellContentClick", New DataGridViewCellEventArgs(3, r.Index))))
+
+        DoppioClic(f.DataGridView2, 2, "p05_vecchio.pdf")
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from allegati where allegato='p05_vecchio.pdf'"))
+    End Sub
+
+    <Fact>
+    Public Sub AllegatiClientiSuServerFtp()
+        Dim radice = IO.Path.Combine(IO.Path.GetTempPath(), "p05ftp")
+        If IO.Directory.Exists(radice) Then IO.Directory.Delete(radice, True)
+        IO.Directory.CreateDirectory(IO.Path.Combine(radice, "allegati", "4242"))
+        IO.File.WriteAllText(IO.Path.Combine(radice, "allegati", "4242", "p05_presente.pdf"), "x")
+        Dim script = IO.Path.Combine(IO.Path.GetTempPath(), "p05ftp.py")
+        IO.File.WriteAllText(script, String.Join(vbLf,
+            "import sys",
+            "from pyftpdlib.authorizers import DummyAuthorizer",
+            "from pyftpdlib.handlers import FTPHandler",
+            "from pyftpdlib.servers import FTPServer",
+            "a = DummyAuthorizer()",
+            "a.add_user('<FTP_USER>', '<FTP_PASSWORD>', sys.argv[1], perm='elradfmwMT')",
+            "FTPHandler.authorizer = a",
+            "FTPServer(('127.0.0.1', 2121), FTPHandler).serve_forever()"))
+        Dim srv = Process.Start(New ProcessStartInfo("/usr/bin/python3", """" & script & """ """ & radice & """") With {.UseShellExecute = False})
+        Try
+            Attendi(Function()
+                        Try
+                            Using c As New Net.Sockets.TcpClient("127.0.0.1", 2121)
+                                Return True
+                            End Using
+                        Catch
+                            Return False
+                        End Try
+                    End Function, 10000)
+            MelneNix.My.MySettings.Default("PathFtpAllegati") = "127.0.0.1:2121/allegati"
+            MelneNix.Module1.PathFtpAllegati = ""
+
+            'As frmMandanti opens it: default instance, client id, then the list.
+            Dim main = ApriProgramma()
+            Dim f = MelneNix.My.MyProject.Forms.frmAllegatiClienti
+            f.MdiParent = main
+            f.Show()
+            f.IDCliente = 4242
+            f.CaricaFile(MelneNix.Module1.CodiceAgenzia, 4242)
+            Assert.Equal({"p05_presente.pdf"}, Colonna(f.DataGridView1, 0).Where(Function(n) n <> "").ToArray())
+
+            Dim pdf = FileProva("p05_caricato.pdf", 200000)
+            Assert.Equal({"file inserito correttamente"}, Trascina(f.GroupBox1, pdf))
+            Assert.True(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "p05_caricato.pdf")))
+            Assert.Equal({"Il file supera la dimensione massima consentita"}, Trascina(f.GroupBox1, FileProva("p05_grande.pdf", 200001)))
+            Assert.Equal({"Sono ammessi solo file PDF"}, Trascina(f.txtFile, FileProva("p05_testo.txt")))
+
+            Dim doc = FileProva("p05_sfogliato.doc")
+            ConDialogo(f.OpenFileDialog1, doc, Sub() f.Button5.PerformClick())
+            Assert.True(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "p05_sfogliato.doc")))
+
+            'Cancella deletes the chosen file on the server.
+            Dim r = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(0).Value) = "p05_presente.pdf")
+            f.DataGridView1.ClearSelection()
+            r.Selected = True
+            Messaggi(Sub() f.Button4.PerformClick(), DialogResult.Yes)
+            Assert.False(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "p05_presente.pdf")))
+            Assert.DoesNotContain("p05_presente.pdf", Colonna(f.DataGridView1, 0))
+
+            f.Button1.PerformClick()
+            Assert.False(f.Visible)
+        Finally
+            srv.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VariazioniProvvigioniIvaAumentiDuplicatiPulizia()
+        Sql("delete from mand_cli where codman in (select codman from mandanti where RagSoc like 'P05%')")
+        Sql("delete from listino where codicearticolo like 'P05%'")
+        Sql("delete from mandanti where RagSoc like 'P05%'")
+        Sql("insert into mandanti (RagSoc) values ('P05 Mandante'), ('P05 Altra')")
+        Dim m1 = CStr(Valore("select codman from mandanti where RagSoc='P05 Mandante'"))
+        Dim m2 = CStr(Valore("select codman from mandanti where RagSoc='P05 Altra'"))
+        Sql("insert into mand_cli (codman, codcli, CodAge, clipercaz) values (@p0, 1, 1, 1), (@p0, 2, 1, 1), (@p1, 1, 1, 1)", m1, m2)
+        Sql("insert into listino (codicearticolo, idman, Famiglia, listinoass, listinoriv, listinocli, listinopub, perciva) values " &
+            "('P05A', @p0, 'P05F', 12.5, 30, 20, 40, 22), ('P05B', @p0, 'P05G', 10, 10, 10, 10, 22), ('P05DUP', @p0, 'P05G', 1, 1, 1, 1, 22), ('P05DUP', @p1, 'P05G', 1, 1, 1, 1, 22)", m1, m2)
+        Dim f = Apri(Of MelneNix.frmVariazioni)()
+
+        'Commission % on one principal's cards only.
+        Assert.Equal({"Selezionare la mandante"}, Messaggi(Sub() f.cmdApplica.PerformClick()))
+        f.cbMandante.SelectedValue = m1
+        Messaggi(Sub() f.Button1.PerformClick())
+        Assert.Equal("1", f.TextBox21.Text)
+        f.TextBox21.Text = "5,5" : f.TextBox22.Text = "3" : f.TextBox23.Text = ""
+        Assert.Equal({"OK - Schede Mandante_Cliente aggiornate."}, Messaggi(Sub() f.cmdApplica.PerformClick()))
+        Assert.Equal(2L, Conta("select count(*) from mand_cli where codman=@p0 and clipercaz=5.5 and clipercag=3 and clipercag1=0", m1))
+        Assert.Equal(1L, Conta("select count(*) from mand_cli where codman=@p0 and clipercaz=1", m2))
+
+        'VAT of one principal's price list.
+        f.cbMandante1.SelectedValue = m2
+        f.TextBox5.Text = "10"
+        Assert.Equal({"OK - Listino aggiornato."}, Messaggi(Sub() f.cmdApplica1.PerformClick()))
+        Assert.Equal(1L, Conta("select count(*) from listino where idman=@p0 and perciva=10", m2))
+        Assert.Equal(0L, Conta("select count(*) from listino where idman=@p0 and perciva=10", m1))
+
+        'Raise listino 1 and 3 by 10% for one family.
+        Assert.Equal({"ATTENZIONE - Devi specificare un valore percentuale."}, Messaggi(Sub() f.cmdOKAumento.PerformClick()))
+        f.cbMandante2.SelectedValue = m1
+        Assert.Contains("P05F", f.cbFamiglia.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+        f.cbFamiglia.Text = "P05F"
+        f.TextBox3.Text = "10"
+        f.CheckBox1.Checked = True : f.CheckBox2.Checked = False : f.CheckBox3.Checked = True : f.CheckBox4.Checked = False
+        Assert.Equal({"Operazione completata"}, Messaggi(Sub() f.cmdOKAumento.PerformClick()))
+        Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='P05A' and listinoass=13.75 and listinoriv=30 and listinocli=22 and listinopub=40"))
+        Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='P05B' and listinoass=10"))
+
+        'Duplicate article codes.
+        f.Button6.PerformClick()
+        Assert.Contains(f.lista.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "P05DUP" AndAlso CStr(r.Cells(3).Value) = "2")
+
+        'Purge orders and quotes numbered 0.
+        Sql("insert into ordini (numOrd) values (0), (9905)")
+        Sql("insert into preventivi (numOrd) values (0), (9905)")
+        Assert.Equal({"Tabelle compattate con successo !"}, Messaggi(Sub() f.Button3.PerformClick()))
+        Assert.Equal(0L, Conta("select count(*) from ordini where numOrd=0") + Conta("select count(*) from preventivi where numOrd=0"))
+        Assert.Equal(2L, Conta("select count(*) from ordini where numOrd=9905") + Conta("select count(*) from preventivi where numOrd=9905"))
+        Sql("delete from ordini where numOrd=9905") : Sql("delete from preventivi where numOrd=9905")
+
+        'Empty the chosen tables.
+        Assert.Equal({"E' necessario selezionare al meno una tabella"}, Messaggi(Sub() f.Button2.PerformClick()))
+        Sql("insert into tabvocibilancio (descrizione) values ('P05 Voce')")
+        f.ListBox1.SelectedItem = "tabvocibilancio"
+        Messaggi(Sub() f.Button2.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from tabvocibilancio"))
+    End Sub
 End Class

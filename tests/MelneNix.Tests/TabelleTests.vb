@@ -411,4 +411,68 @@ Public Class TabelleTests
         Messaggi(Sub() f.Button2.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from tabvocibilancio"))
     End Sub
+    Private Const AttesaMandCli As String = "frmBanche.vb / frmTabellaPagamenti.vb wait for frmMandCli (master data) and FormOrdine"
+
+    <Fact(Skip:=AttesaMandCli)>
+    Public Sub BancheNuovaApriElimina()
+        Sql("delete from tabbanche where desban like 'P05%'")
+        Sql("insert into tabbanche (desban, abiban, cabban) values ('P05 Banca Uno', '01005', '03200')")
+        Dim f = Apri(Of MelneNix.frmBanche)()
+        DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
+        Assert.Equal("01005", f.txtAbi.Text)
+        f.cmdNuovo.PerformClick()
+        Assert.Equal({"Inserire almeno il nome della banca !"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        f.txtNome.Text = "P05 Banca Due" : f.txtAbi.Text = "03069"
+        Assert.Equal({"OK - Banca Salvata."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(1L, Conta("select count(*) from tabbanche where desban='P05 Banca Uno' and abiban='01005'"))
+        Assert.Equal(1L, Conta("select count(*) from tabbanche where desban='P05 Banca Due' and abiban='03069'"))
+        DoppioClic(f.GridBanche, 2, "P05 Banca Due")
+        f.txtCitta.Text = "Milano"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal("Milano", Valore("select locban from tabbanche where desban='P05 Banca Due'"))
+        'The chosen bank goes to the client's principal card.
+        DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
+        f.cmdApplica.PerformClick()
+        Assert.Equal("01005", MelneNix.My.MyProject.Forms.frmMandCli.txtAbi.Text)
+        Assert.Equal("P05 Banca Uno", MelneNix.My.MyProject.Forms.frmMandCli.txtNomeBanca.Text)
+        DoppioClic(f.GridBanche, 2, "P05 Banca Due")
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from tabbanche where desban='P05 Banca Due'"))
+    End Sub
+
+    <Fact(Skip:=AttesaMandCli)>
+    Public Sub PagamentiNuovoCercaApriElimina()
+        Sql("delete from tabpagamenti where despag like 'P05%'")
+        MelneNix.Module1.FormAttivo = ""
+        Dim f = Apri(Of MelneNix.frmTabellaPagamenti)()
+        f.cmdNuovo.PerformClick()
+        f.txtDescrizione.Text = "P05 RB 30-60 gg"
+        f.txtNumR.Text = "2" : f.txtInt.Text = "30" : f.txtPrima.Text = "30" : f.cbFineMese.Text = "Si"
+        Assert.Equal({"OK - Tipo di pagamento Salvato."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Dim id = Valore("select idriga from tabpagamenti where despag='P05 RB 30-60 gg'")
+        Assert.Equal(1L, Conta("select count(*) from tabpagamenti where idriga=@p0 and codpag=@p0 and numrat=2 and fine_m='S'", id))
+        Assert.Contains(MelneNix.Module1.TabellaPagamenti.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "P05 RB 30-60 gg")
+
+        'Search by description.
+        f.txtDescrizione.Text = "P05 RB"
+        f.cmdCerca.PerformClick()
+        Assert.Equal({"P05 RB 30-60 gg"}, Colonna(f.GridTrasporti, 2))
+
+        'Open, change; Nuovo then adds a row.
+        DoppioClic(f.GridTrasporti, 2, "P05 RB 30-60 gg")
+        Assert.Equal("30", f.txtInt.Text)
+        f.txtDescrizione.Text = "P05 RB 30-60 gg FM"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal("P05 RB 30-60 gg FM", Valore("select despag from tabpagamenti where idriga=@p0", id))
+        f.cmdNuovo.PerformClick()
+        f.txtDescrizione.Text = "P05 Rimessa diretta"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal(2L, Conta("select count(*) from tabpagamenti where despag like 'P05%'"))
+
+        f.txtDescrizione.Text = "P05"
+        f.cmdCerca.PerformClick()
+        DoppioClic(f.GridTrasporti, 2, "P05 Rimessa diretta")
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from tabpagamenti where despag='P05 Rimessa diretta'"))
+    End Sub
 End Class

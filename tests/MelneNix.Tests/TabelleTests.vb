@@ -433,8 +433,8 @@ Public Class TabelleTests
         'The chosen bank goes to the client's principal card.
         DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
         f.cmdApplica.PerformClick()
-        Assert.Equal("01005", MelneNix.My.MyProject.Forms.frmMandCli.txtAbi.Text)
-        Assert.Equal("P05 Banca Uno", MelneNix.My.MyProject.Forms.frmMandCli.txtNomeBanca.Text)
+        Assert.Equal("01005", CallByName(MelneNix.My.MyProject.Forms, "frmMandCli", CallType.Get).txtAbi.Text)
+        Assert.Equal("P05 Banca Uno", CallByName(MelneNix.My.MyProject.Forms, "frmMandCli", CallType.Get).txtNomeBanca.Text)
         DoppioClic(f.GridBanche, 2, "P05 Banca Due")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from tabbanche where desban='P05 Banca Due'"))

@@ -142,8 +142,8 @@ CREATE TABLE IF NOT EXISTS allegati (
   path VARCHAR(255),
   idincasso INT
 );
--- Orders, quotes and quantity prices: only the columns frmVariazioni's purge uses (the order and quote parts
--- complete them).
+-- Orders and quotes: only the columns frmVariazioni's purge uses (the order and quote parts' full tables replace
+-- these; pezzature comes from the budget part).
 CREATE TABLE IF NOT EXISTS ordini (
   idordine INT AUTO_INCREMENT PRIMARY KEY,
   numOrd INT
@@ -161,9 +161,4 @@ CREATE TABLE IF NOT EXISTS dettpreventivi (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   IDOrdine INT,
   NumOrd INT
-);
-CREATE TABLE IF NOT EXISTS pezzature (
-  idpez INT AUTO_INCREMENT PRIMARY KEY,
-  IDMan INT,
-  CodiceArticolo VARCHAR(50)
 );

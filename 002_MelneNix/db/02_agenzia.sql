@@ -424,6 +424,33 @@ CREATE TABLE IF NOT EXISTS ordini (
   CodAge INT,
   Imponibile DOUBLE DEFAULT 0
 );
+-- Tables and utilities (p05): properties, balance items, suppliers, municipalities, attachments.
+CREATE TABLE IF NOT EXISTS tabproprieta (
+  idpro INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS tabvocibilancio (
+  idvb INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS tabfornitori (
+  idforn INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS codici (
+  ID INT AUTO_INCREMENT PRIMARY KEY,
+  Comune VARCHAR(100),
+  Provincia VARCHAR(5),
+  Cap VARCHAR(10),
+  COD_COMUNE VARCHAR(10)
+);
+CREATE TABLE IF NOT EXISTS allegati (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  data DATE,
+  allegato VARCHAR(255),
+  path VARCHAR(255),
+  idincasso INT
+);
 CREATE TABLE IF NOT EXISTS dettordini (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   IDOrdine INT,
@@ -449,4 +476,9 @@ CREATE TABLE IF NOT EXISTS incassi (
 CREATE TABLE IF NOT EXISTS fattprov (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   codman INT
+);
+CREATE TABLE IF NOT EXISTS dettpreventivi (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  IDOrdine INT,
+  NumOrd INT
 );

@@ -82,6 +82,7 @@ Public Class frmZone
         End If
     End Sub
     Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
+        SvuotaCampiForm()
         cmdNuovo.Enabled = False
         cmdSalva.Enabled = True
         ' The edit group starts disabled in the designer and is only enabled here or by cmdCerca.
@@ -148,7 +149,7 @@ Public Class frmZone
         Cnn.Open()
         sSQL = "DELETE FROM tabzone WHERE codzon = " & CLng(txtIDSped.Text)
         Cnn.Execute(sSQL)
-        For Each row As DataGridViewRow In GridSpedizioni.Rows
+        For Each row As DataGridViewRow In GridSpedizioni.SelectedRows
             If row.Selected = True Then
                 GridSpedizioni.Rows.Remove(row)
             End If

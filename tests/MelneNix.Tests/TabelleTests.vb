@@ -1,0 +1,478 @@
+Imports System.Reflection
+
+''' <summary>Tables and utilities: banks, zones, shipping, channels, seasons, properties, municipalities, log,
+''' attachments, client files on FTP, data changes. Forms are opened as frmMain's menu handlers open them.</summary>
+Public Class TabelleTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ChiudiTutto()
+    End Sub
+
+    'As the menu handler: New form, MdiParent = frmMain, Show (the Load's messages are answered).
+    Private Function Apri(Of T As {Form, New})(Optional attivo As String = Nothing) As T
+        Dim main = ApriProgramma()
+        Dim f As New T
+        If attivo IsNot Nothing Then MelneNix.Module1.FormAttivo = attivo
+        Messaggi(Sub()
+                     f.MdiParent = main
+                     f.Show()
+                 End Sub)
+        Return f
+    End Function
+
+    Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)
+        Dim m = c.GetType().GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).
+            First(Function(x) x.Name = "On" & nome AndAlso x.GetParameters().Length = 1)
+        m.Invoke(c, {e})
+    End Sub
+
+    'Double-click on the grid row whose column col holds testo.
+    Private Shared Sub DoppioClic(g As DataGridView, col As Integer, testo As String)
+        Dim r = g.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(col).Value) = testo)
+        g.CurrentCell = r.Cells(col)
+        g.ClearSelection()
+        r.Selected = True
+        Evento(g, "DoubleClick", EventArgs.Empty)
+    End Sub
+
+    Private Shared Function Colonna(g As DataGridView, col As Integer) As List(Of String)
+        Return g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(col).Value)).ToList()
+    End Function
+
+    Private Shared Function Conta(sql As String, ParamArray v() As Object) As Long
+        Return CLng(Valore(sql, v))
+    End Function
+
+    <Fact>
+    Public Sub ZoneNuovaSalvaApriModificaElimina()
+        Sql("delete from tabzone where deszon like 'P05%'")
+        Sql("insert into tabzone (deszon) values ('P05 Zona Base')")
+        Dim f = Apri(Of MelneNix.frmZone)()
+        Assert.Contains("P05 Zona Base", Colonna(f.GridSpedizioni, 2))
+
+        f.cmdNuovo.PerformClick()
+        f.txtDescrizioneSped.Text = "P05 Zona Nord"
+        Assert.Equal({"OK - Zona Salvata."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(1L, Conta("select count(*) from tabzone where deszon='P05 Zona Nord'"))
+        Assert.Contains("P05 Zona Nord", Colonna(f.GridSpedizioni, 2))
+
+        'Open a row, change it: the same row is updated.
+        DoppioClic(f.GridSpedizioni, 2, "P05 Zona Nord")
+        Dim id = Valore("select codzon from tabzone where deszon='P05 Zona Nord'")
+        Assert.Equal(CStr(id), f.txtIDSped.Text)
+        f.cmdModifica.PerformClick()
+        f.txtDescrizioneSped.Text = "P05 Zona Nord Est"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal("P05 Zona Nord Est", Valore("select deszon from tabzone where codzon=@p0", id))
+
+        'A new row after opening one does not overwrite it.
+        DoppioClic(f.GridSpedizioni, 2, "P05 Zona Nord Est")
+        f.cmdNuovo.PerformClick()
+        f.txtDescrizioneSped.Text = "P05 Zona Sud"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal("P05 Zona Nord Est", Valore("select deszon from tabzone where codzon=@p0", id))
+        Assert.Equal(1L, Conta("select count(*) from tabzone where deszon='P05 Zona Sud'"))
+
+        DoppioClic(f.GridSpedizioni, 2, "P05 Zona Sud")
+        Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Zona Cancellata."},
+                     Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0L, Conta("select count(*) from tabzone where deszon='P05 Zona Sud'"))
+    End Sub
+
+    <Fact>
+    Public Sub ZoneSenzaDescrizioneOSenzaRiga()
+        Sql("insert into tabzone (deszon) select 'P05 Zona Base' from dual where not exists (select 1 from tabzone where deszon='P05 Zona Base')")
+        Dim f = Apri(Of MelneNix.frmZone)()
+        f.cmdNuovo.PerformClick()
+        Assert.Equal({"Inserire almeno la descrizione !"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        f.cmdElimina.Enabled = True
+        Assert.Equal({"Selezionare la riga"}, Messaggi(Sub() f.cmdElimina.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub SpedizioniNuovaApriEliminaNonSovrascrive()
+        Sql("delete from tabspedi where dessped like 'P05%'")
+        Sql("insert into tabspedi (dessped) values ('P05 Corriere')")
+        Dim f = Apri(Of MelneNix.frmSpedizioni)()
+        DoppioClic(f.GridSpedizioni, 2, "P05 Corriere")
+        f.cmdNuovo.PerformClick()
+        f.txtDescrizioneSped.Text = "P05 Posta"
+        Assert.Equal({"OK - Spedizione Salvata."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(2L, Conta("select count(*) from tabspedi where dessped in ('P05 Corriere','P05 Posta')"))
+        Assert.Contains(MelneNix.Module1.TabellaSpedizioni.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "P05 Posta")
+
+        DoppioClic(f.GridSpedizioni, 2, "P05 Posta")
+        f.txtDescrizioneSped.Text = "P05 Posta Prioritaria"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        DoppioClic(f.GridSpedizioni, 2, "P05 Posta Prioritaria")
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from tabspedi where dessped like 'P05 Posta%'"))
+        Assert.DoesNotContain("P05 Posta Prioritaria", Colonna(f.GridSpedizioni, 2))
+    End Sub
+
+    <Fact>
+    Public Sub StagioniLineeNuovaModificaElimina()
+        Sql("delete from tablinea where deslinea like 'P05%'")
+        Sql("insert into tablinea (deslinea) values ('P05 Estate')")
+        Dim f = Apri(Of MelneNix.frmStagioniLinee)()
+        DoppioClic(f.GridSpedizioni, 2, "P05 Estate")
+        f.cmdNuovo.PerformClick()
+        f.txtDescrizioneSped.Text = "P05 Inverno"
+        Assert.Equal({"OK - Stagione/Linea Salvata."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(1L, Conta("select count(*) from tablinea where deslinea='P05 Estate'"))
+        DoppioClic(f.GridSpedizioni, 2, "P05 Inverno")
+        f.cmdModifica.PerformClick()
+        f.txtDescrizioneSped.Text = "P05 Inverno 2027"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal(1L, Conta("select count(*) from tablinea where deslinea='P05 Inverno 2027'"))
+        DoppioClic(f.GridSpedizioni, 2, "P05 Inverno 2027")
+        Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Stagione Cancellata."},
+                     Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0L, Conta("select count(*) from tablinea where deslinea like 'P05 Inverno%'"))
+    End Sub
+
+    <Fact>
+    Public Sub CanaliNuovoApriModificaElimina()
+        Sql("delete from canalidistributivi where canale like 'P05%'")
+        Dim f = Apri(Of MelneNix.FrmCanaliDistributivi)()
+        f.cmdNuovo.PerformClick()
+        f.txtNome.Text = "P05 GDO"
+        Assert.Equal({"OK - Canale Distributivo Salvato."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Contains("P05 GDO", Colonna(f.GridOperatori, 1))
+        DoppioClic(f.GridOperatori, 1, "P05 GDO")
+        f.cmdModifica.PerformClick()
+        f.txtNome.Text = "P05 Grande Distribuzione"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal(1L, Conta("select count(*) from canalidistributivi where canale='P05 Grande Distribuzione'"))
+        Assert.Equal(0L, Conta("select count(*) from canalidistributivi where canale='P05 GDO'"))
+        DoppioClic(f.GridOperatori, 1, "P05 Grande Distribuzione")
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from canalidistributivi where canale like 'P05%'"))
+    End Sub
+
+    <Theory>
+    <InlineData("Proprieta", "tabproprieta")>
+    <InlineData("VociBilancio", "tabvocibilancio")>
+    <InlineData("Fornitori", "tabfornitori")>
+    Public Sub ProprietaSalvaCommitApreElimina(attivo As String, tabella As String)
+        Sql("delete from " & tabella & " where descrizione like 'P05%'")
+        Sql("insert into " & tabella & " (descrizione) values ('P05 Prima')")
+        Dim f = Apri(Of MelneNix.frmProprieta)(attivo)
+        f.cmdNuovo.PerformClick()
+        f.cbProprieta.Text = "P05 Seconda"
+        Assert.Equal({"OK - Salvataggio eseguito con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        'Committed: another connection sees it.
+        Assert.Equal(1L, Conta("select count(*) from " & tabella & " where descrizione='P05 Seconda'"))
+
+        'Open a row, change it; then Nuovo + Salva adds a row instead of overwriting the opened one.
+        DoppioClic(f.GridOperatori, 1, "P05 Prima")
+        f.cmdModifica.PerformClick()
+        f.cbProprieta.Text = "P05 Prima bis"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        f.cmdNuovo.PerformClick()
+        f.cbProprieta.Text = "P05 Terza"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal(3L, Conta("select count(*) from " & tabella & " where descrizione in ('P05 Prima bis','P05 Seconda','P05 Terza')"))
+
+        DoppioClic(f.GridOperatori, 1, "P05 Terza")
+        Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Operazione eseguita."},
+                     Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0L, Conta("select count(*) from " & tabella & " where descrizione='P05 Terza'"))
+        f.cmdNuovo.PerformClick()
+        f.cbProprieta.Text = ""
+        Assert.Equal({"Inserire almeno la descrizione !"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub ComuniCercaMentreScrivi()
+        Sql("delete from codici where Comune like 'P05%'")
+        Sql("insert into codici (Comune, Provincia, Cap, COD_COMUNE) values ('P05 Alfa','QX','99101','Z901'),('P05 Alfaro','QY','99102','Z902'),('P05 Beta','QX','99201','Z903')")
+        Dim f = Apri(Of MelneNix.frmComuni)()
+        Messaggi(Sub() f.txtCerca.Text = "P05 Alfa")
+        Assert.Equal({"P05 Alfa", "P05 Alfaro"}, Colonna(f.GridOperatori, 1))
+        Messaggi(Sub() f.txtCerca2.Text = "QY")
+        Assert.Equal({"P05 Alfaro"}, Colonna(f.GridOperatori, 1))
+        Messaggi(Sub() f.txtCerca.Text = "")
+        Messaggi(Sub() f.txtCerca2.Text = "")
+        Messaggi(Sub() f.txtCerca3.Text = "992")
+        Assert.Equal({"P05 Beta"}, Colonna(f.GridOperatori, 1))
+        Assert.Equal({"Nessuna corrispondenza trovata"}, Messaggi(Sub() f.txtCerca3.Text = "9929"))
+    End Sub
+
+    <Fact>
+    Public Sub LogUltimiAccessiPrimaIPiuRecenti()
+        Sql("delete from log where Operazione like 'P05%'")
+        Sql("insert into log (IDOpe, Username, Operazione, data) values (1,'p05','P05 prima', now() + interval 1 day), (1,'p05','P05 dopo', now() + interval 2 day)")
+        Try
+            Dim f = Apri(Of MelneNix.frmLog)()
+            Assert.Equal({"P05 dopo", "P05 prima"}, Colonna(f.GridDettagli, 2).Take(2))
+            Assert.True(f.GridDettagli.Rows.Count <= 100)
+        Finally
+            Sql("delete from log where Operazione like 'P05%'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InfoSwNoteDiRilascio()
+        Dim f = Apri(Of MelneNix.frmInfoSw)()
+        Assert.StartsWith("1.0.2024.84 (26-02-2024)", f.TextBox1.Text)
+        Assert.Contains("1.0.2023.54 (30-06-2023)", f.TextBox1.Text)
+        f.Button1.PerformClick()
+        Assert.True(f.IsDisposed)
+    End Sub
+    'Runs the action, choosing percorso in the file dialog it opens; returns the MsgBox texts.
+    Private Shared Function ConDialogo(d As FileDialog, percorso As String, azione As Action) As List(Of String)
+        Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim fm As Form = campo("form")
+                               If fm IsNot Nothing AndAlso fm.Visible Then
+                                   t.Stop()
+                                   CType(campo("fileNameComboBox"), ComboBox).Text = percorso
+                                   CType(campo("openSaveButton"), Button).PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        Try
+            Return Messaggi(azione)
+        Finally
+            t.Dispose()
+        End Try
+    End Function
+
+    Private Shared Function Trascina(c As Control, ParamArray files() As String) As List(Of String)
+        Dim d As New DataObject(DataFormats.FileDrop, files)
+        Return Messaggi(Sub() Evento(c, "DragDrop", New DragEventArgs(d, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)))
+    End Function
+
+    Private Shared Function FileProva(nome As String, Optional byte_ As Integer = 100) As String
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "p05file")
+        IO.Directory.CreateDirectory(dir)
+        Dim p = IO.Path.Combine(dir, nome)
+        IO.File.WriteAllBytes(p, New Byte(byte_ - 1) {})
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub AllegatiAggiungeTrascinaElencaApreElimina()
+        Sql("delete from allegati where allegato like 'p05%'")
+        Sql("insert into allegati (data, allegato, path, idincasso) values ('2020-01-02','p05_vecchio.pdf','/nessuno/p05_vecchio.pdf',0)")
+        Dim main = ApriProgramma()
+        Dim f As New MelneNix.frmAllegati   'the menu opens it with ShowDialog, no MdiParent
+        Messaggi(Sub() f.Show())
+
+        'Dropped on the text box (which both drop areas also handle): added once.
+        Dim pdf = FileProva("p05_trascinato.pdf")
+        Assert.Empty(Trascina(f.txtFile, pdf))
+        Assert.Equal(1L, Conta("select count(*) from allegati where allegato='p05_trascinato.pdf' and path=@p0 and data=curdate()", pdf))
+        Assert.Equal("p05_trascinato.pdf", CStr(f.DataGridView1.Rows(0).Cells(1).Value))
+        Assert.Equal({"File non valido (solo pdf, jpg, png)"}, Trascina(f.GroupBox1, FileProva("p05_testo.txt")))
+
+        Dim jpg = FileProva("p05_dialogo.jpg")
+        ConDialogo(f.OpenFileDialog1, jpg, Sub() f.cmdAllega.PerformClick())
+        Assert.Equal(1L, Conta("select count(*) from allegati where allegato='p05_dialogo.jpg' and path=@p0", jpg))
+
+        'List: newest first.
+        Messaggi(Sub() f.cmdCerca.PerformClick())
+        Dim nomi = Colonna(f.DataGridView2, 2).Where(Function(n) n IsNot Nothing AndAlso n.StartsWith("p05")).ToList()
+        Assert.Equal("p05_vecchio.pdf", nomi.Last())
+
+        'Open: the link column opens the path of the row.
+        Dim r = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(2).Value) = "p05_vecchio.pdf")
+        Assert.Equal({"Impossibile trovare il file"}, Messaggi(Sub() Evento(f.DataGridView2, "CellContentClick", New DataGridViewCellEventArgs(3, r.Index))))
+
+        DoppioClic(f.DataGridView2, 2, "p05_vecchio.pdf")
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from allegati where allegato='p05_vecchio.pdf'"))
+    End Sub
+
+    <Fact>
+    Public Sub AllegatiClientiSuServerFtp()
+        Dim radice = IO.Path.Combine(IO.Path.GetTempPath(), "p05ftp")
+        If IO.Directory.Exists(radice) Then IO.Directory.Delete(radice, True)
+        IO.Directory.CreateDirectory(IO.Path.Combine(radice, "allegati", "4242"))
+        IO.File.WriteAllText(IO.Path.Combine(radice, "allegati", "4242", "p05_presente.pdf"), "x")
+        Dim script = IO.Path.Combine(IO.Path.GetTempPath(), "p05ftp.py")
+        IO.File.WriteAllText(script, String.Join(vbLf,
+            "import sys",
+            "from pyftpdlib.authorizers import DummyAuthorizer",
+            "from pyftpdlib.handlers import FTPHandler",
+            "from pyftpdlib.servers import FTPServer",
+            "a = DummyAuthorizer()",
+            "a.add_user('<FTP_USER>', '<FTP_PASSWORD>', sys.argv[1], perm='elradfmwMT')",
+            "FTPHandler.authorizer = a",
+            "FTPServer(('127.0.0.1', 2121), FTPHandler).serve_forever()"))
+        Dim srv = Process.Start(New ProcessStartInfo("/usr/bin/python3", """" & script & """ """ & radice & """") With {.UseShellExecute = False})
+        Try
+            Attendi(Function()
+                        Try
+                            Using c As New Net.Sockets.TcpClient("127.0.0.1", 2121)
+                                Return True
+                            End Using
+                        Catch
+                            Return False
+                        End Try
+                    End Function, 10000)
+            MelneNix.My.MySettings.Default("PathFtpAllegati") = "127.0.0.1:2121/allegati"
+            MelneNix.Module1.PathFtpAllegati = ""
+
+            'As frmMandanti opens it: default instance, client id, then the list.
+            Dim main = ApriProgramma()
+            Dim f = MelneNix.My.MyProject.Forms.frmAllegatiClienti
+            f.MdiParent = main
+            f.Show()
+            f.IDCliente = 4242
+            f.CaricaFile(MelneNix.Module1.CodiceAgenzia, 4242)
+            Assert.Equal({"p05_presente.pdf"}, Colonna(f.DataGridView1, 0).Where(Function(n) n <> "").ToArray())
+
+            Dim pdf = FileProva("p05_caricato.pdf", 200000)
+            Assert.Equal({"file inserito correttamente"}, Trascina(f.GroupBox1, pdf))
+            Assert.True(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "p05_caricato.pdf")))
+            Assert.Equal({"Il file supera la dimensione massima consentita"}, Trascina(f.GroupBox1, FileProva("p05_grande.pdf", 200001)))
+            Assert.Equal({"Sono ammessi solo file PDF"}, Trascina(f.txtFile, FileProva("p05_testo.txt")))
+
+            Dim doc = FileProva("p05_sfogliato.doc")
+            ConDialogo(f.OpenFileDialog1, doc, Sub() f.Button5.PerformClick())
+            Assert.True(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "p05_sfogliato.doc")))
+
+            'Cancella deletes the chosen file on the server.
+            Dim r = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(0).Value) = "p05_presente.pdf")
+            f.DataGridView1.ClearSelection()
+            r.Selected = True
+            Messaggi(Sub() f.Button4.PerformClick(), DialogResult.Yes)
+            Assert.False(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "p05_presente.pdf")))
+            Assert.DoesNotContain("p05_presente.pdf", Colonna(f.DataGridView1, 0))
+
+            f.Button1.PerformClick()
+            Assert.False(f.Visible)
+        Finally
+            srv.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VariazioniProvvigioniIvaAumentiDuplicatiPulizia()
+        Sql("delete from mand_cli where codman in (select codman from mandanti where RagSoc like 'P05%')")
+        Sql("delete from listino where codicearticolo like 'P05%'")
+        Sql("delete from mandanti where RagSoc like 'P05%'")
+        Sql("insert into mandanti (RagSoc) values ('P05 Mandante'), ('P05 Altra')")
+        Dim m1 = CStr(Valore("select codman from mandanti where RagSoc='P05 Mandante'"))
+        Dim m2 = CStr(Valore("select codman from mandanti where RagSoc='P05 Altra'"))
+        Sql("insert into mand_cli (codman, codcli, CodAge, clipercaz) values (@p0, 1, 1, 1), (@p0, 2, 1, 1), (@p1, 1, 1, 1)", m1, m2)
+        Sql("insert into listino (codicearticolo, idman, Famiglia, listinoass, listinoriv, listinocli, listinopub, perciva) values " &
+            "('P05A', @p0, 'P05F', 12.5, 30, 20, 40, 22), ('P05B', @p0, 'P05G', 10, 10, 10, 10, 22), ('P05DUP', @p0, 'P05G', 1, 1, 1, 1, 22), ('P05DUP', @p1, 'P05G', 1, 1, 1, 1, 22)", m1, m2)
+        Dim f = Apri(Of MelneNix.frmVariazioni)()
+
+        'Commission % on one principal's cards only.
+        Assert.Equal({"Selezionare la mandante"}, Messaggi(Sub() f.cmdApplica.PerformClick()))
+        f.cbMandante.SelectedValue = m1
+        Messaggi(Sub() f.Button1.PerformClick())
+        Assert.Equal("1", f.TextBox21.Text)
+        f.TextBox21.Text = "5,5" : f.TextBox22.Text = "3" : f.TextBox23.Text = ""
+        Assert.Equal({"OK - Schede Mandante_Cliente aggiornate."}, Messaggi(Sub() f.cmdApplica.PerformClick()))
+        Assert.Equal(2L, Conta("select count(*) from mand_cli where codman=@p0 and clipercaz=5.5 and clipercag=3 and clipercag1=0", m1))
+        Assert.Equal(1L, Conta("select count(*) from mand_cli where codman=@p0 and clipercaz=1", m2))
+
+        'VAT of one principal's price list.
+        f.cbMandante1.SelectedValue = m2
+        f.TextBox5.Text = "10"
+        Assert.Equal({"OK - Listino aggiornato."}, Messaggi(Sub() f.cmdApplica1.PerformClick()))
+        Assert.Equal(1L, Conta("select count(*) from listino where idman=@p0 and perciva=10", m2))
+        Assert.Equal(0L, Conta("select count(*) from listino where idman=@p0 and perciva=10", m1))
+
+        'Raise listino 1 and 3 by 10% for one family.
+        Assert.Equal({"ATTENZIONE - Devi specificare un valore percentuale."}, Messaggi(Sub() f.cmdOKAumento.PerformClick()))
+        f.cbMandante2.SelectedValue = m1
+        Assert.Contains("P05F", f.cbFamiglia.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+        f.cbFamiglia.Text = "P05F"
+        f.TextBox3.Text = "10"
+        f.CheckBox1.Checked = True : f.CheckBox2.Checked = False : f.CheckBox3.Checked = True : f.CheckBox4.Checked = False
+        Assert.Equal({"Operazione completata"}, Messaggi(Sub() f.cmdOKAumento.PerformClick()))
+        Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='P05A' and listinoass=13.75 and listinoriv=30 and listinocli=22 and listinopub=40"))
+        Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='P05B' and listinoass=10"))
+
+        'Duplicate article codes.
+        f.Button6.PerformClick()
+        Assert.Contains(f.lista.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "P05DUP" AndAlso CStr(r.Cells(3).Value) = "2")
+
+        'Purge orders and quotes numbered 0.
+        Sql("insert into ordini (numOrd) values (0), (9905)")
+        Sql("insert into preventivi (numOrd) values (0), (9905)")
+        Assert.Equal({"Tabelle compattate con successo !"}, Messaggi(Sub() f.Button3.PerformClick()))
+        Assert.Equal(0L, Conta("select count(*) from ordini where numOrd=0") + Conta("select count(*) from preventivi where numOrd=0"))
+        Assert.Equal(2L, Conta("select count(*) from ordini where numOrd=9905") + Conta("select count(*) from preventivi where numOrd=9905"))
+        Sql("delete from ordini where numOrd=9905") : Sql("delete from preventivi where numOrd=9905")
+
+        'Empty the chosen tables.
+        Assert.Equal({"E' necessario selezionare al meno una tabella"}, Messaggi(Sub() f.Button2.PerformClick()))
+        Sql("insert into tabvocibilancio (descrizione) values ('P05 Voce')")
+        f.ListBox1.SelectedItem = "tabvocibilancio"
+        Messaggi(Sub() f.Button2.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from tabvocibilancio"))
+    End Sub
+    Private Const AttesaMandCli As String = "frmBanche.vb / frmTabellaPagamenti.vb wait for frmMandCli (master data) and FormOrdine"
+
+    <Fact(Skip:=AttesaMandCli)>
+    Public Sub BancheNuovaApriElimina()
+        Sql("delete from tabbanche where desban like 'P05%'")
+        Sql("insert into tabbanche (desban, abiban, cabban) values ('P05 Banca Uno', '01005', '03200')")
+        Dim f = Apri(Of MelneNix.frmBanche)()
+        DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
+        Assert.Equal("01005", f.txtAbi.Text)
+        f.cmdNuovo.PerformClick()
+        Assert.Equal({"Inserire almeno il nome della banca !"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        f.txtNome.Text = "P05 Banca Due" : f.txtAbi.Text = "03069"
+        Assert.Equal({"OK - Banca Salvata."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal(1L, Conta("select count(*) from tabbanche where desban='P05 Banca Uno' and abiban='01005'"))
+        Assert.Equal(1L, Conta("select count(*) from tabbanche where desban='P05 Banca Due' and abiban='03069'"))
+        DoppioClic(f.GridBanche, 2, "P05 Banca Due")
+        f.txtCitta.Text = "Milano"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal("Milano", Valore("select locban from tabbanche where desban='P05 Banca Due'"))
+        'The chosen bank goes to the client's principal card.
+        DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
+        f.cmdApplica.PerformClick()
+        Assert.Equal("01005", CallByName(MelneNix.My.MyProject.Forms, "frmMandCli", CallType.Get).txtAbi.Text)
+        Assert.Equal("P05 Banca Uno", CallByName(MelneNix.My.MyProject.Forms, "frmMandCli", CallType.Get).txtNomeBanca.Text)
+        DoppioClic(f.GridBanche, 2, "P05 Banca Due")
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from tabbanche where desban='P05 Banca Due'"))
+    End Sub
+
+    <Fact(Skip:=AttesaMandCli)>
+    Public Sub PagamentiNuovoCercaApriElimina()
+        Sql("delete from tabpagamenti where despag like 'P05%'")
+        MelneNix.Module1.FormAttivo = ""
+        Dim f = Apri(Of MelneNix.frmTabellaPagamenti)()
+        f.cmdNuovo.PerformClick()
+        f.txtDescrizione.Text = "P05 RB 30-60 gg"
+        f.txtNumR.Text = "2" : f.txtInt.Text = "30" : f.txtPrima.Text = "30" : f.cbFineMese.Text = "Si"
+        Assert.Equal({"OK - Tipo di pagamento Salvato."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Dim id = Valore("select idriga from tabpagamenti where despag='P05 RB 30-60 gg'")
+        Assert.Equal(1L, Conta("select count(*) from tabpagamenti where idriga=@p0 and codpag=@p0 and numrat=2 and fine_m='S'", id))
+        Assert.Contains(MelneNix.Module1.TabellaPagamenti.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "P05 RB 30-60 gg")
+
+        'Search by description.
+        f.txtDescrizione.Text = "P05 RB"
+        f.cmdCerca.PerformClick()
+        Assert.Equal({"P05 RB 30-60 gg"}, Colonna(f.GridTrasporti, 2))
+
+        'Open, change; Nuovo then adds a row.
+        DoppioClic(f.GridTrasporti, 2, "P05 RB 30-60 gg")
+        Assert.Equal("30", f.txtInt.Text)
+        f.txtDescrizione.Text = "P05 RB 30-60 gg FM"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal("P05 RB 30-60 gg FM", Valore("select despag from tabpagamenti where idriga=@p0", id))
+        f.cmdNuovo.PerformClick()
+        f.txtDescrizione.Text = "P05 Rimessa diretta"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal(2L, Conta("select count(*) from tabpagamenti where despag like 'P05%'"))
+
+        f.txtDescrizione.Text = "P05"
+        f.cmdCerca.PerformClick()
+        DoppioClic(f.GridTrasporti, 2, "P05 Rimessa diretta")
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from tabpagamenti where despag='P05 Rimessa diretta'"))
+    End Sub
+End Class

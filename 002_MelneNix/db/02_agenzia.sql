@@ -41,7 +41,8 @@ CREATE TABLE IF NOT EXISTS mand_cli (
   CodAge INT,
   clipercaz DOUBLE DEFAULT 0,
   clipercag DOUBLE DEFAULT 0,
-  clipercag1 DOUBLE DEFAULT 0
+  clipercag1 DOUBLE DEFAULT 0,
+  pagam INT NULL
 );
 CREATE TABLE IF NOT EXISTS agenti (
   codage INT AUTO_INCREMENT PRIMARY KEY,
@@ -85,7 +86,9 @@ CREATE TABLE IF NOT EXISTS listino (
   quantita DOUBLE DEFAULT 0,
   idman INT,
   Famiglia VARCHAR(50),
-  datalistino2 INT DEFAULT 0
+  datalistino2 INT DEFAULT 0,
+  idnote INT NULL,
+  imposta DOUBLE NULL
 );
 CREATE TABLE IF NOT EXISTS categoriaclienti (
   idcat INT AUTO_INCREMENT PRIMARY KEY,
@@ -395,4 +398,72 @@ CREATE TABLE IF NOT EXISTS promozioni (
   scontoextra VARCHAR(20) NULL,
   noteriga VARCHAR(255) NULL,
   qnt DOUBLE NULL
+);
+-- Part quotes (p08): quote headers and lines, a principal's transport costs, a client's special prices.
+CREATE TABLE IF NOT EXISTS preventivi (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT,
+  numOrd INT,
+  dataord DATE NULL,
+  dataeva DATE NULL,
+  codcli INT NULL,
+  codage INT NULL,
+  codpag INT NULL,
+  noteord TEXT NULL,
+  imponibile DOUBLE NULL,
+  iva DOUBLE NULL,
+  totaleord DOUBLE NULL,
+  imponibiles DOUBLE NULL,
+  scontocassa DOUBLE NULL,
+  ivas DOUBLE NULL,
+  SpeseTrasporto DOUBLE NULL,
+  PercIvaST DOUBLE NULL,
+  tiposcontocassa TINYINT NULL,
+  iddest INT NULL,
+  idvet INT NULL,
+  rifcli VARCHAR(100) NULL,
+  iddvet INT NULL,
+  idrein DOUBLE NULL,
+  evaso TINYINT(1) DEFAULT 0,
+  annullato TINYINT(1) DEFAULT 0,
+  stato VARCHAR(20) NULL
+);
+CREATE TABLE IF NOT EXISTS dettpreventivi (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  IDOrdine INT,
+  NumOrd INT NULL,
+  codman INT NULL,
+  codcli INT NULL,
+  codart VARCHAR(50) NULL,
+  Descrizione VARCHAR(255) NULL,
+  um VARCHAR(10) NULL,
+  Conf DOUBLE NULL,
+  Qnt DOUBLE NULL,
+  Nr DOUBLE NULL,
+  moltiplicatore DOUBLE NULL,
+  dettaglio VARCHAR(255) NULL,
+  PrzListino DOUBLE NULL,
+  PercIva DOUBLE NULL,
+  PrzNetto DOUBLE NULL,
+  scontistica VARCHAR(50) NULL,
+  totale DOUBLE NULL,
+  PercAz DOUBLE NULL,
+  PercAg DOUBLE NULL,
+  PercAg1 DOUBLE NULL
+);
+CREATE TABLE IF NOT EXISTS tabtrasporti (
+  idtras INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT,
+  vettore VARCHAR(100),
+  tipo CHAR(1) DEFAULT 'I',
+  importo DOUBLE DEFAULT 0,
+  perciva DOUBLE DEFAULT 22,
+  soglia DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS listinoparticolare (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT NULL,
+  idcli INT NULL,
+  codart VARCHAR(50) NULL,
+  prezzo DOUBLE DEFAULT 0
 );

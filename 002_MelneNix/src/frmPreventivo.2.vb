@@ -15,7 +15,7 @@ Partial Public Class frmPreventivo
     ''' Otherwise the edit is passed to ModificaRigaSelezionata. A new quote gets its header row and
     ''' number on the first insert.
     ''' </summary>
-    Public Sub InserisciRiga()
+    Public Sub InserisciRiga() Handles cmdIns.Click
 
     ' --------------------------------------------------------------------------------
     ' Se ho modificato la riga di un ordine
@@ -481,7 +481,7 @@ ControlloTrovatoNO:
 
     End Sub
 
-    Private Sub txtQnt_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtQnt_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtQnt.KeyPress
     ' Enter moves focus to the insert button. Handled stops the key from also reaching the text
     ' box.
     If e.KeyChar = ChrW(13) Then
@@ -494,7 +494,7 @@ ControlloTrovatoNO:
   ''' A typed point is entered as a comma, so the price text always uses the comma as its decimal
   ''' mark.
   ''' </summary>
-  Private Sub txtPrezzo_KeyPress(sender As Object, e As KeyPressEventArgs)
+  Private Sub txtPrezzo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtPrezzo.KeyPress
     ' sostituzione virgola/punto ripristinata 16/05/2019
     If e.KeyChar = "." Then e.KeyChar = ","
   End Sub
@@ -502,7 +502,7 @@ ControlloTrovatoNO:
   ''' <summary>
   ''' The amount is recalculated on every change of quantity, including partial input.
   ''' </summary>
-  Private Sub txtQnt_TextChanged(sender As Object, e As EventArgs)
+  Private Sub txtQnt_TextChanged(sender As Object, e As EventArgs) Handles txtQnt.TextChanged
     CalcolaImporto()
   End Sub
 

@@ -112,7 +112,7 @@ Partial Public Class frmPreventivo
         txtImporto.Text = Format(vImporto, "N3")
 
     End Sub
-    Private Sub SalvaOrdine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalvaOrdine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalvaOrdine.Click
         Salva(False)
     End Sub
     ''' <summary>
@@ -251,7 +251,7 @@ Partial Public Class frmPreventivo
         End Try
     End Function
 
-    Private Sub cmdEliminaOrdine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdEliminaOrdine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEliminaOrdine.Click
         Dim Rsp As MsgBoxResult
         Try
             ' The button caption picks the wording. With the "Cancella" caption a quote number is

@@ -3,7 +3,7 @@ Imports ADODB
 Partial Public Class frmPreventivo
     Inherits System.Windows.Forms.Form
 
-    Private Sub DettOrdine_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub DettOrdine_DoubleClick(sender As Object, e As EventArgs) Handles DettOrdine.DoubleClick
         If DettOrdine.SelectedRows.Count = 0 Then
             MsgBox("E' necessario selezionare una riga", MsgBoxStyle.Exclamation)
             Exit Sub
@@ -131,7 +131,7 @@ Partial Public Class frmPreventivo
     End Sub
 
 
-    Private Sub cmdCan_Click(sender As Object, e As EventArgs)
+    Private Sub cmdCan_Click(sender As Object, e As EventArgs) Handles cmdCan.Click
         CancellaRigaSelezionata()
     End Sub
 
@@ -468,7 +468,7 @@ Partial Public Class frmPreventivo
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
-    Private Sub cmdPDF_Click(sender As Object, e As EventArgs)
+    Private Sub cmdPDF_Click(sender As Object, e As EventArgs) Handles cmdPDF.Click
 
         Dim kR As Boolean
         Dim estensione As String

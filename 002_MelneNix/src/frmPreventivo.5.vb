@@ -25,7 +25,7 @@ Partial Public Class frmPreventivo
         If GetSetting(Application.ProductName, "PEC", "User", "") = "" Then
             MsgBox("Configurare la posta in uscita", vbCritical)
             Dim NewFrmSetting As New frmSettingEmail
-            NewFrmSetting.MdiParent = Me
+            NewFrmSetting.MdiParent = frmMain
             NewFrmSetting.Show()
             NewFrmSetting.BringToFront()
             Exit Sub
@@ -33,7 +33,7 @@ Partial Public Class frmPreventivo
         If GetSetting(Application.ProductName, "PEC", "Password", "") = "" Then
             MsgBox("Configurare la posta in uscita", vbCritical)
             Dim NewFrmSetting As New frmSettingEmail
-            NewFrmSetting.MdiParent = Me
+            NewFrmSetting.MdiParent = frmMain
             NewFrmSetting.Show()
             NewFrmSetting.BringToFront()
             Exit Sub
@@ -41,7 +41,7 @@ Partial Public Class frmPreventivo
         If GetSetting(Application.ProductName, "PEC", "Porta", "") = "" Then
             MsgBox("Configurare la posta in uscita", vbCritical)
             Dim NewFrmSetting As New frmSettingEmail
-            NewFrmSetting.MdiParent = Me
+            NewFrmSetting.MdiParent = frmMain
             NewFrmSetting.Show()
             NewFrmSetting.BringToFront()
             Exit Sub
@@ -49,7 +49,7 @@ Partial Public Class frmPreventivo
         If GetSetting(Application.ProductName, "PEC", "Server", "") = "" Then
             MsgBox("Configurare la posta in uscita", vbCritical)
             Dim NewFrmSetting As New frmSettingEmail
-            NewFrmSetting.MdiParent = Me
+            NewFrmSetting.MdiParent = frmMain
             NewFrmSetting.Show()
             NewFrmSetting.BringToFront()
             Exit Sub
@@ -143,7 +143,7 @@ Partial Public Class frmPreventivo
         sbStatus.Visible = False
         pgSending.Visible = False
     End Sub
-    Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
         ' The principal and customer checks apply only when an article code is already filled in.
         ' With an empty code the pick goes ahead without them.
         If cbMandante.Text = "" And txtCodArticolo.Text <> "" Then
@@ -188,7 +188,7 @@ Partial Public Class frmPreventivo
             End If
         End If
     End Sub
-    Public Sub Button7_Click_1(sender As Object, e As EventArgs)
+    Public Sub Button7_Click_1(sender As Object, e As EventArgs) Handles Button7.Click
         ' The grid is made taller (143) while GroupBox7 is hidden and shorter (100) when it is
         ' shown again, so the two share the same space.
         If GroupBox7.Visible = True Then
@@ -502,7 +502,7 @@ Partial Public Class frmPreventivo
         End Try
         Return EsistePromozione
     End Function
-    Private Sub cbCliente_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbCliente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles EasycbCliente.SelectedIndexChanged
         ' Nothing reloads while ChiusuraOrdine is set.
         If ChiusuraOrdine = True Then Exit Sub
 
@@ -536,7 +536,7 @@ Partial Public Class frmPreventivo
             cbStagione.Focus()
         End If
     End Sub
-    Private Sub txtQnt_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtQnt_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtQnt.KeyUp
 
         ' F9 opens the price list for the current article and principal. It needs an article code.
         If e.KeyCode = Keys.F9 Then

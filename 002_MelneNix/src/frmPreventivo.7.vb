@@ -5,7 +5,7 @@ Partial Public Class frmPreventivo
     Private Sub cmdInvia_Click(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub Button15_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button15_Click_1(sender As Object, e As EventArgs) Handles Button15.Click
         MsgBox("ATTENZIONE !!! - Agenzia non abilitata all'utilizzo dell' Export in XLS. Contattaci per maggiori informazioni.", vbCritical + vbOKOnly)
     End Sub
 
@@ -27,30 +27,30 @@ Partial Public Class frmPreventivo
 
     End Sub
 
-    Private Sub cmdPDF_MouseHover(sender As Object, e As EventArgs)
+    Private Sub cmdPDF_MouseHover(sender As Object, e As EventArgs) Handles cmdPDF.MouseHover
         Dim ToolTip1 As New System.Windows.Forms.ToolTip()
         ToolTip1.ShowAlways = True
         ToolTip1.SetToolTip(cmdPDF, "Esporta in formato PDF")
     End Sub
 
-    Private Sub Button15_MouseHover(sender As Object, e As EventArgs)
+    Private Sub Button15_MouseHover(sender As Object, e As EventArgs) Handles Button15.MouseHover
         Dim ToolTip1 As New System.Windows.Forms.ToolTip()
         ToolTip1.ShowAlways = True
         ToolTip1.SetToolTip(Button15, "Esporta in formato XLS")
     End Sub
-    Private Sub Button14_MouseHover(sender As Object, e As EventArgs)
+    Private Sub Button14_MouseHover(sender As Object, e As EventArgs) Handles Button14.MouseHover
         Dim ToolTip1 As New System.Windows.Forms.ToolTip()
         ToolTip1.ShowAlways = True
         ToolTip1.SetToolTip(Button14, "Esporta in formato CSV")
     End Sub
 
-    Private Sub Button7_MouseHover(sender As Object, e As EventArgs)
+    Private Sub Button7_MouseHover(sender As Object, e As EventArgs) Handles Button7.MouseHover
         Dim ToolTip1 As New System.Windows.Forms.ToolTip()
         ToolTip1.ShowAlways = True
         ToolTip1.SetToolTip(Button7, "Visiualizza totali ordine")
     End Sub
 
-    Private Sub PictureBox2_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         Dim condiz As String = ""
         Dim conn As New ADODB.Connection
         Dim rs As New ADODB.Recordset
@@ -99,7 +99,7 @@ Partial Public Class frmPreventivo
 
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Dim condiz As String = ""
         Dim conn As New ADODB.Connection
         Dim rs As New ADODB.Recordset
@@ -140,11 +140,11 @@ Partial Public Class frmPreventivo
 
     End Sub
 
-    Private Sub PictureBox3_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
         MsgBox("Per aggiornare manualmente lo stato di un preventivo, selezionalo e poi fai doppio click sull'icona dello stato che vuoi applicare.", vbInformation + vbOKOnly)
     End Sub
 
-    Private Sub Button4_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button4.Click
         CaricaElencoOrdini()
     End Sub
 
@@ -173,9 +173,9 @@ Partial Public Class frmPreventivo
 
     End Function
 
-    Private Sub cmdTrasforma_Click(sender As Object, e As EventArgs)
+    Private Sub cmdTrasforma_Click(sender As Object, e As EventArgs) Handles cmdTrasforma.Click
         Dim res As MsgBoxResult
-        Dim Ordine As frmPreventivi2
+        Dim Ordine As frmOrdine
 
         res = MsgBox("Vuoi trasformare questo Preventivo in Ordine ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
 
@@ -186,18 +186,18 @@ Partial Public Class frmPreventivo
             ' gets 1. txtIDMan must hold an integer.
             txtNum.Text = TrovaNumeroOrdine(txtIDMan.Text) + 1
 
-            Ordine = New frmPreventivi2
+            Ordine = New frmOrdine
             Ordine.MdiParent = frmMain
             ' The fields are filled after Show, so these values replace anything the form's Load
             ' handler set.
             Ordine.Show()
             Ordine.Top = 250
-            Ordine.txtNum.Text = txtNum.Text
+            Ordine.txtNumOrdMand.Text = txtNum.Text
             Ordine.txtIDMan.Text = txtIDMan.Text
-            Ordine.txtData.Text = Today
+            Ordine.txtDataOrd.Text = Today
             Ordine.cbMandante.Text = cbMandante.Text
             Ordine.txtIDCli.Text = txtIDCli.Text
-            Ordine.cbCliente.Text = EasycbCliente.Text
+            Ordine.EasycbCliente.Text = EasycbCliente.Text
             Ordine.txtIDAge.Text = txtIDAge.Text
             Ordine.cbAgente.Text = cbAgente.Text
             Ordine.txtIDPag.Text = txtIDPag.Text
@@ -214,9 +214,9 @@ Partial Public Class frmPreventivo
             Ordine.txtTotSconto.Text = txtTotSconto.Text
             Ordine.txtPercSc.Text = txtPercSc.Text
             ' The new order keeps a text link to the quote's principal number and date.
-            Ordine.txtRiferimento.Text = "Rif. Preventivo n. " & txtNumOrdMand.Text & " del " & txtDataOrd.Text
+            Ordine.txtRifCli.Text = "Rif. Preventivo n. " & txtNumOrdMand.Text & " del " & txtDataOrd.Text
             Ordine.txtNoteOrd.Text = txtNoteOrd.Text
-            Ordine.txtNumPrev.Text = txtNumOrd.Text
+            ' frmOrdine, the order form, has no box for the quote id: the reference above names the quote.
 
             For Each row As DataGridViewRow In DettOrdine.Rows
 
@@ -235,7 +235,7 @@ Partial Public Class frmPreventivo
         End If
     End Sub
 
-    Private Sub cmdStampa_Click(sender As Object, e As EventArgs)
+    Private Sub cmdStampa_Click(sender As Object, e As EventArgs) Handles cmdStampa.Click
         ' The print runs only after a successful save.
         If Salva(True) = True Then
             Dim NumOrd As Integer = txtNumOrd.Text
@@ -245,7 +245,7 @@ Partial Public Class frmPreventivo
         End If
     End Sub
 
-    Private Sub cmdInvia_Click_1(sender As Object, e As EventArgs)
+    Private Sub cmdInvia_Click_1(sender As Object, e As EventArgs) Handles cmdInvia.Click
         Dim res As MsgBoxResult
 
         ' Nothing is sent unless the save succeeds and the user confirms.
@@ -265,7 +265,7 @@ Partial Public Class frmPreventivo
         End If
     End Sub
 
-    Private Sub Trasporti_Click(sender As Object, e As EventArgs)
+    Private Sub Trasporti_Click(sender As Object, e As EventArgs) Handles Trasporti.Click
 
         ' A green button means transport is handled in the totals panel. The panel is shown and
         ' the detail grid shrunk to make room.

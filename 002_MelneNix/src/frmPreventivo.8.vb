@@ -1,0 +1,325 @@
+Imports ADODB
+Imports EASendMail
+
+' p08: the members frmPreventivo's code calls that no file held (list, line/header clearing, net prices, client card,
+' quote state, print/PDF, mail events, new article), modelled on frmPreventivi, frmClienti.7 and frmEvasionePiu.3.
+Partial Public Class frmPreventivo
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>A text command whose ? are bound, in order, to the values.</summary>
+    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
+        Dim AdoCmd As New ADODB.Command
+        AdoCmd.ActiveConnection = AdoConn
+        AdoCmd.CommandText = sSql
+        For Each Valore As Object In Valori
+            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, DataTypeEnum.adVarChar), ParameterDirectionEnum.adParamInput, 255, Valore))
+        Next
+        Return AdoCmd
+    End Function
+
+    ''' <summary>Quotes matching the list filters, newest first; the icon shows cancelled / processed / pending.</summary>
+    Public Sub CaricaElencoOrdini()
+        Try
+            Dim Cnn As New ADODB.Connection
+            Dim Cmd As New ADODB.Command
+            Dim Rs As New ADODB.Recordset
+            Dim Criteri As String = ""
+            Dim valori As New List(Of Object)
+            lblCaric1.Visible = True
+            Application.DoEvents()
+            GridListaOrdini.Rows.Clear()
+            If TipoOperatore = "Ag" Then Criteri &= " AND preventivi.codage = ?" : valori.Add(IDAgente)
+            If cbMan.Text <> "" And cbMan.SelectedValue IsNot Nothing Then Criteri &= " AND preventivi.codman = ?" : valori.Add(cbMan.SelectedValue)
+            If cbCli.Text <> "" And cbCli.SelectedValue IsNot Nothing Then Criteri &= " AND preventivi.codcli = ?" : valori.Add(cbCli.SelectedValue)
+            If cbAge.Text <> "" And cbAge.SelectedValue IsNot Nothing Then Criteri &= " AND preventivi.codage = ?" : valori.Add(cbAge.SelectedValue)
+            If cbSta.Text <> "" And cbSta.SelectedValue IsNot Nothing Then Criteri &= " AND preventivi.iddvet = ?" : valori.Add(cbSta.SelectedValue)
+            If txtCerca2.Text <> "" Then Criteri &= " AND preventivi.numord = ?" : valori.Add(txtCerca2.Text)
+            If txtCerca3.Text <> "" Then Criteri &= " AND preventivi.idordine = ?" : valori.Add(txtCerca3.Text)
+            If txtNoteRic.Text <> "" Then Criteri &= " AND preventivi.noteord LIKE ?" : valori.Add("%" & txtNoteRic.Text & "%")
+            If chkDate.Checked = False Then
+                Criteri &= If(RadioDataEva.Checked, " AND preventivi.DataEva", " AND preventivi.DataOrd") & " BETWEEN ? AND ?"
+                valori.Add(DateMySql(DateDal.Value))
+                valori.Add(DateMySql(DateAl.Value))
+            End If
+            Cnn.ConnectionString = strConn
+            Cnn.Open()
+            Cmd.ActiveConnection = Cnn
+            Cmd.CommandText = "SELECT preventivi.idordine, preventivi.numord, preventivi.DataOrd, preventivi.DataEva, mandanti.ragsoc, clienti.ragsoc, preventivi.imponibile, preventivi.totaleord, preventivi.noteord, preventivi.evaso, preventivi.annullato " &
+                "FROM preventivi LEFT JOIN mandanti ON preventivi.codman = mandanti.codman LEFT JOIN clienti ON preventivi.codcli = clienti.codcli " &
+                "WHERE preventivi.numord > 0" & Criteri & " ORDER BY preventivi.idordine DESC"
+            For Each v In valori
+                Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, v & ""))
+            Next
+            Rs.Open(Cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            Dim TotaleImponibile As Double = 0
+            While Not Rs.EOF
+                Dim evaso As Boolean = Not IsDBNull(Rs.Fields("evaso").Value) AndAlso CBool(Rs.Fields("evaso").Value)
+                Dim annullato As Boolean = Not IsDBNull(Rs.Fields("annullato").Value) AndAlso CBool(Rs.Fields("annullato").Value)
+                GridListaOrdini.Rows.Add(Rs.Fields(0).Value.ToString, Rs.Fields(1).Value.ToString, Mid(Rs.Fields(2).Value.ToString, 1, 10), Mid(Rs.Fields(3).Value.ToString, 1, 10), Rs.Fields(4).Value.ToString,
+                                         Rs.Fields(5).Value.ToString, Format(Rs.Fields(6).Value, "###,##0.00"), Format(Rs.Fields(7).Value, "###,##0.00"), Rs.Fields(8).Value.ToString, Rs.Fields(0).Value.ToString,
+                                         evaso.ToString, annullato.ToString, If(annullato, PictureBox4.Image, If(evaso, PictureBox1.Image, PictureBox2.Image)))
+                If IsNumeric(Rs.Fields(6).Value) Then TotaleImponibile += Rs.Fields(6).Value
+                Rs.MoveNext()
+            End While
+            Rs.Close()
+            Cnn.Close()
+            NB.Text = "Numero Preventivi: " & GridListaOrdini.Rows.Count
+            lblTot1.Text = "Totale Imponibile: " & Format(TotaleImponibile, "N2")
+            lblTot1.Visible = True
+            lblCaric1.Visible = False
+        Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
+        End Try
+    End Sub
+
+    ''' <summary>Clears the line fields for the next article.</summary>
+    Public Sub svuotacampidettaglio()
+        txtIDRiga.Text = 0
+        cbUM.Text = ""
+        txtMolt.Text = 1
+        txtCF.Text = ""
+        txtQnt.Text = ""
+        txtNR.Text = ""
+        txtPrezzo.Text = ""
+        txtPercIva.Text = ""
+        txtPrzNetto.Text = ""
+        txtImporto.Text = ""
+        txtFamiglia.Text = ""
+        svuotacampidettaglioScontiProvv()
+        InserisciArticolo = False
+    End Sub
+
+    ''' <summary>Clears the header, the totals and the lines grid.</summary>
+    Private Sub svuotacampitestata()
+        For Each t As TextBox In {txtNumOrd, txtNumOrdMand, txtIDMan, txtIDCli, txtIDAge, txtIDPag, txtIDSped, txtIDDest, txtNoteOrd, txtRifCli, txtSconto, txtEmailMandante, txtEmailCliente, txtEmailAgente,
+                                  txtTotImponibile, txtTotIva, txtTotTotale, txtTotNr, txtTotSconto, txtTotImposte, txtTotTrasporto, txtIvaTrasp}
+            t.Text = ""
+        Next
+        For Each c As ComboBox In {cbMandante, EasycbCliente, cbAgente, cbPagamento, cbSpedizione, cbStagione}
+            c.SelectedIndex = -1
+            c.Text = ""
+        Next
+        txtDataOrd.Value = Today
+        txtDataEva.Value = Today
+        DettOrdine.Rows.Clear()
+        lblNumRigheOrdine.Text = "# Righe: 0"
+        Button1.BackColor = Color.LightGray
+        ButtonPROMO.BackColor = Color.LightGray
+    End Sub
+
+    Private Sub svuotacampidettaglioScontiProvv()
+        txtSc1.Text = 0
+        txtSc2.Text = 0
+        txtSc3.Text = 0
+        txtSc4.Text = 0
+        txtSc5.Text = 0
+        txtNoteR.Text = Nothing
+        txtPercAz.Text = 0
+        txtPercAg.Text = 0
+        txtPercAg1.Text = 0
+        optOmaggio.Checked = False
+        optScontoM.Checked = False
+    End Sub
+
+    ''' <summary>Adds the article typed in the line fields to the principal's price list (from frmPreventivi.7).</summary>
+    Private Sub InserisciArticoloNuovoInListino()
+        Dim conn As New ConnectionClass
+        Dim rs1 As New RecordsetClass
+        conn.ConnectionString = strConn
+        conn.Open()
+        conn.BeginTrans()
+        rs1.Open("select * from listino", conn, 2, 3)
+        rs1.AddNew()
+        rs1.Fields("idman").Value = txtIDMan.Text
+        rs1.Fields("codicearticolo").Value = txtCodArticolo.Text
+        rs1.Fields("descrizione").Value = txtDesArticolo.Text
+        rs1.Fields("quantita").Value = txtCF.Text
+        rs1.Fields("perciva").Value = txtPercIva.Text
+        rs1.Fields("unitadimisura").Value = cbUM.Text
+        rs1.Fields("confezione").Value = txtCF.Text
+        rs1.Fields("listinoass").Value = txtPrezzo.Text
+        rs1.Fields("idnote").Value = 0
+        rs1.Fields("imposta").Value = 0
+        rs1.UpdateBatch()
+        conn.CommitTrans()
+        rs1.Close()
+        MsgBox("OK - Articolo Salvato.", vbInformation)
+        conn.Close()
+        InserisciArticolo = False
+        InserisciNuovoArticoloFlag = False
+    End Sub
+
+    ''' <summary>Agent and payment of the principal-client card (mand_cli), as frmEvasionePiu.3 does.</summary>
+    Public Sub TrovaDatiDaMandCli(IDMandante As String, IDCliente As String)
+        If IDMandante = "" Or IDCliente = "" Then Exit Sub
+        Dim Cn As New ADODB.Connection
+        Dim Rs As New ADODB.Recordset
+        Cn.Open(strConn)
+        Rs.Open(ComandoSql(Cn, "select * from mand_cli where codman = ? AND codcli = ?", IDMandante, IDCliente), , 2, 3)
+        If Rs.EOF = False Then
+            txtIDAge.Text = Rs.Fields("codage").Value & ""
+            cbAgente.Text = TrovaNomedaID("agenti", txtIDAge.Text)
+            If Not IsDBNull(Rs.Fields("pagam").Value) Then
+                txtIDPag.Text = Rs.Fields("pagam").Value
+                cbPagamento.Text = TrovaNomedaID("tabpagamenti", txtIDPag.Text)
+            End If
+        End If
+        Rs.Close()
+        Cn.Close()
+    End Sub
+
+    ''' <summary>Colours cmdPrezziNetti when the client has net prices for the principal.</summary>
+    Private Function EsistonoPrezziNetti(ByVal IDCliente As Integer, ByVal IDMandante As Integer) As Boolean
+        Dim Cn As New ADODB.Connection
+        Dim Rs As New ADODB.Recordset
+        Cn.Open(strConn)
+        Rs.Open(ComandoSql(Cn, "select * from listinoprezzinetti where idcli = ? and idman = ?", IDCliente, IDMandante), , 2, 3)
+        EsistonoPrezziNetti = Not Rs.EOF
+        cmdPrezziNetti.BackColor = If(EsistonoPrezziNetti, Color.GreenYellow, Color.LightGray)
+        Rs.Close()
+        Cn.Close()
+    End Function
+
+    ''' <summary>Colours CmdPrezziParticolari when the client has special prices.</summary>
+    Private Function EsistonoPrezziParticolari(ByVal IDCliente As Integer, ByVal IDMandante As Integer) As Boolean
+        Dim Cn As New ADODB.Connection
+        Dim Rs As New ADODB.Recordset
+        Cn.Open(strConn)
+        Rs.Open(ComandoSql(Cn, "select * from listinoparticolare where idcli = ?", IDCliente), , 2, 3)
+        EsistonoPrezziParticolari = Not Rs.EOF
+        CmdPrezziParticolari.BackColor = If(EsistonoPrezziParticolari, Color.GreenYellow, Color.LightGray)
+        Rs.Close()
+        Cn.Close()
+    End Function
+
+    ''' <summary>Net price of the article for the client (listinoprezzinetti), else the one with no client if the user accepts it.</summary>
+    Private Sub CaricaSingoloPrezzoNetto(ByVal CodMan As Integer, ByVal CodCli As Integer, ByVal CodArt As String, ByVal prosegui As Boolean)
+        Dim cn1 As New ADODB.Connection
+        Dim rs1 As New ADODB.Recordset
+        Salta = False
+        cn1.Open(strConn)
+        frmtDec = NumeroDecimali(CodMan)
+        rs1.Open(ComandoSql(cn1, "SELECT * FROM listinoprezzinetti WHERE IDMan = ? AND IDCli = ? AND CodArt = ?", CodMan, CodCli, CodArt), , 2, 3)
+        Dim trovato As Boolean = Not rs1.EOF
+        If Not trovato Then
+            rs1.Close()
+            rs1.Open(ComandoSql(cn1, "SELECT * FROM listinoprezzinetti WHERE IDMan = ? AND CodArt = ? AND idcli IS NULL", CodMan, CodArt), , 2, 3)
+            If Not rs1.EOF Then
+                trovato = MsgBox("ATTENZIONE - Esiste PREZZO NETTO per l'articolo scelto. " & vbNewLine & vbNewLine & Format(rs1.Fields("prezzo").Value, "N" & frmtDec) & vbNewLine & vbNewLine & "Vuoi applicarlo ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes
+            End If
+        End If
+        If trovato Then
+            txtDesArticolo.Text = rs1.Fields("descrizione").Value & ""
+            cbUM.Text = rs1.Fields("unitamisura").Value & ""
+            txtCF.Text = rs1.Fields("confezione").Value & ""
+            txtQnt.Text = 1
+            txtPrezzo.Text = Format(rs1.Fields("prezzo").Value, "N" & frmtDec)
+            txtPercIva.Text = rs1.Fields("perciva").Value & ""
+            svuotacampidettaglioScontiProvv()
+            If Not IsDBNull(rs1.Fields("percaz").Value) Then txtPercAz.Text = rs1.Fields("percaz").Value.ToString
+            Salta = True
+        End If
+        rs1.Close()
+        cn1.Close()
+    End Sub
+
+    ''' <summary>Sizes and colours of the article: frmVarianti2 on this quote.</summary>
+    Private Sub cmdVarianti_Click(sender As Object, e As EventArgs) Handles cmdVarianti.Click
+        FormAttivo = "Preventivi"
+        Dim f As New frmVarianti2
+        f.MdiParent = frmMain
+        f.Show()
+        f.BringToFront()
+    End Sub
+
+    ''' <summary>The quote's state (preventivi.stato): "", "pdf" or "inviat".</summary>
+    Private Function EsitoStatoOrdine(ByVal IDOrdine As Integer) As String
+        Dim Cn As New ADODB.Connection
+        Dim Rs As New ADODB.Recordset
+        Cn.Open(strConn)
+        Rs.Open(ComandoSql(Cn, "select stato from preventivi where idordine = ?", IDOrdine), , 2, 3)
+        EsitoStatoOrdine = If(Rs.EOF, "", Rs.Fields(0).Value & "")
+        Rs.Close()
+        Cn.Close()
+    End Function
+
+    Private Sub AggiornaStatoOrdine(ByVal IDOrdine As Integer, ByVal Stato As String)
+        Dim Cn As New ADODB.Connection
+        Cn.Open(strConn)
+        ComandoSql(Cn, "update preventivi set stato = ? where idordine = ?", Stato, IDOrdine).Execute()
+        Cn.Close()
+    End Sub
+
+    ''' <summary>The quote through report\Preventivo.frx (Preventivo1.frx with the multiplier): "stampa" previews it,
+    ''' "pdf" and "email" write Preventivi-year\Preventivo-N-principal-client.pdf, the file cmdInvia_Click attaches.</summary>
+    Private Sub PreparoDoc(ByVal tipodoc As String)
+        Dim report As New FastReport.Report()
+        report.Load(Application.StartupPath & "\report\" & If(CheckMoltiplicatore.Checked, "Preventivo1.frx", "Preventivo.frx"))
+        If report.Dictionary.Connections.Count > 0 Then report.Dictionary.Connections(0).ConnectionString = strConnMySQL
+        Dim id As Long = CLng(txtNumOrd.Text)
+        TryCast(report.GetDataSource("preventivi"), FastReport.Data.TableDataSource).SelectCommand = "select * from preventivi where idordine=" & id
+        TryCast(report.GetDataSource("clienti"), FastReport.Data.TableDataSource).SelectCommand = "select * from clienti where codcli=" & CLng(Val(txtIDCli.Text))
+        TryCast(report.GetDataSource("mandanti"), FastReport.Data.TableDataSource).SelectCommand = "select * from mandanti where codman=" & CLng(Val(txtIDMan.Text))
+        TryCast(report.GetDataSource("agenti"), FastReport.Data.TableDataSource).SelectCommand = "select * from agenti where codage=" & CLng(Val(txtIDAge.Text))
+        TryCast(report.GetDataSource("dettpreventivi"), FastReport.Data.TableDataSource).SelectCommand = "select * from dettpreventivi where idordine=" & id & " order by idriga"
+        TryCast(report.GetDataSource("tabpagamenti"), FastReport.Data.TableDataSource).SelectCommand = "select * from tabpagamenti where codpag=" & CLng(Val(txtIDPag.Text))
+        If tipodoc = "stampa" Then
+            report.Show()
+            Exit Sub
+        End If
+        report.Prepare()
+        Dim export As New FastReport.Export.Pdf.PDFExport()
+        Dim PdfDirectory As String = Application.StartupPath & "\Preventivi-" & Year(txtDataOrd.Text)
+        If Not IO.Directory.Exists(PdfDirectory) Then IO.Directory.CreateDirectory(PdfDirectory)
+        export.SaveInitialDirectory = PdfDirectory
+        export.Name = "Preventivo-" & txtNumOrdMand.Text & "-" & Mid(Replace(cbMandante.Text, "'", " "), 1, 10) & "-" & Mid(Replace(EasycbCliente.Text, "'", " "), 1, 10) & ".pdf"
+        export.Export(report, PdfDirectory & "\" & export.Name)
+        report.Dispose()
+        If tipodoc = "pdf" AndAlso MsgBox("PDF Generato" & vbCrLf & "Aprire la cartella ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Process.Start(PdfDirectory)
+    End Sub
+
+    ' Mail events (pattern of frmClienti.7): status text and progress bar while sending.
+    Private Sub _DirectSend(ByRef oMail As SmtpMail, ByRef oSmtp As SmtpClient)
+        Dim arrRecipients As AddressCollection = oMail.Recipients.Copy()
+        For i As Integer = 0 To arrRecipients.Count - 1
+            Dim to1 As MailAddress = DirectCast(arrRecipients(i), MailAddress)
+            Try
+                oMail.To.Clear()
+                oMail.Cc.Clear()
+                oMail.Bcc.Clear()
+                oMail.To.Add(to1)
+                sbStatus.Text = String.Format("Connessione con il server {0} ... ", to1.Address)
+                pgSending.Value = 0
+                oSmtp.SendMail(New SmtpServer(""), oMail)
+                MessageBox.Show(String.Format("Il messaggio a <{0}> è stato inviato correttamente", to1.Address))
+                sbStatus.Text = "Invio completato"
+            Catch ex As Exception
+                MessageBox.Show(String.Format("Il messaggio a <{0}>" + vbNewLine + "non è stato inviato a causa del seguente problema " + vbNewLine + " {1}", to1.Address, ex.Message))
+                sbStatus.Text = ex.Message
+            End Try
+        Next
+    End Sub
+    Public Sub OnIdle(ByVal sender As Object, ByRef cancel As Boolean)
+        cancel = m_bcancel
+        If cancel = False Then Application.DoEvents()
+    End Sub
+    Public Sub OnConnected(ByVal sender As Object, ByRef cancel As Boolean)
+        sbStatus.Text = "Connesso"
+        cancel = m_bcancel
+    End Sub
+    Public Sub OnAuthorized(ByVal sender As Object, ByRef cancel As Boolean)
+        sbStatus.Text = "Autorizzato"
+        cancel = m_bcancel
+    End Sub
+    Public Sub OnSecuring(ByVal sender As Object, ByRef cancel As Boolean)
+        sbStatus.Text = "Verifica sicurezza ..."
+        cancel = m_bcancel
+    End Sub
+    Public Sub OnSendingDataStream(ByVal sender As Object, ByVal sent As Integer, ByVal total As Integer, ByRef cancel As Boolean)
+        If pgSending.Value = 0 Then sbStatus.Text = "Invio in corso ..."
+        If total > 0 Then pgSending.Value = CInt(sent * 100L / total)
+        cancel = m_bcancel
+        If sent = total Then sbStatus.Text = "Disconnessione ..."
+    End Sub
+
+End Class

@@ -7,7 +7,7 @@ Imports excel = Microsoft.Office.Interop.Excel
 Partial Public Class frmPreventivi
     Inherits System.Windows.Forms.Form
 
-    Public Sub cmdIns_Click(sender As Object, e As EventArgs)
+    Public Sub cmdIns_Click(sender As Object, e As EventArgs) Handles cmdIns.Click
 
         ' Quantity and package are both required; the totals below are worked out from them.
         If txtQnt.Text = "" Then
@@ -260,20 +260,20 @@ InserisciRiga:
         DettOrdine.Rows(DettOrdine.RowCount - 1).Selected = True
         CalcolaTotaliOrdine()
     End Sub
-    Private Sub txtQnt_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtQnt_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtQnt.KeyPress
         If e.KeyChar = ChrW(Keys.Return) Then
             e.Handled = True
             cmdIns.Focus()
         End If
     End Sub
 
-    Private Sub txtPrezzo_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtPrezzo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtPrezzo.KeyPress
         ' A typed point becomes a comma, the decimal separator the text-to-number conversions here
         ' rely on.
         If e.KeyChar = "." Then e.KeyChar = ","
     End Sub
 
-    Private Sub txtQnt_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtQnt_TextChanged(sender As Object, e As EventArgs) Handles txtQnt.TextChanged
         Dim conf As Double
         ' When the box was empty only the box gets 1, and the local value stays 0 for this pass.
         If txtCF.Text <> "" Then conf = txtCF.Text Else txtCF.Text = 1
@@ -348,7 +348,7 @@ InserisciRiga:
         txtImporto.Text = Format(imponibile, "N3")
     End Sub
 
-    Private Sub SalvaOrdine_Click(sender As Object, e As EventArgs)
+    Private Sub SalvaOrdine_Click(sender As Object, e As EventArgs) Handles cmdSalvaOrdine.Click
         Salva(False)
     End Sub
     ''' <summary>

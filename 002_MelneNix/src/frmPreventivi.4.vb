@@ -8,7 +8,7 @@ Imports System.ComponentModel
 Partial Public Class frmPreventivi
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdEliminaOrdine_Click(sender As Object, e As EventArgs)
+    Private Sub cmdEliminaOrdine_Click(sender As Object, e As EventArgs) Handles cmdEliminaOrdine.Click
         Try
             Dim Risposta As MsgBoxResult = MsgBox("Sei sicuro di Cancellare il preventivo selezionato?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
             If Risposta = MsgBoxResult.No Then Exit Sub
@@ -37,7 +37,7 @@ Partial Public Class frmPreventivi
         End Try
     End Sub
 
-    Private Sub GridListaOrdini_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub GridListaOrdini_DoubleClick(sender As Object, e As EventArgs) Handles GridListaOrdini.DoubleClick
         If GridListaOrdini.SelectedCells(9).Value = "" Then
             MsgBox("Selezionare un preventivo", MsgBoxStyle.Critical)
             Exit Sub
@@ -256,7 +256,7 @@ Partial Public Class frmPreventivi
         Application.DoEvents()
 
     End Sub
-    Private Sub txtCodArticolo_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtCodArticolo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCodArticolo.KeyPress
         If e.KeyChar = Chr(13) Then
             e.Handled = True
             DataGridView1.Visible = False
@@ -291,7 +291,7 @@ Partial Public Class frmPreventivi
         End If
     End Sub
 
-    Private Sub txtCodArticolo_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs)
+    Private Sub txtCodArticolo_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles txtCodArticolo.PreviewKeyDown
         If e.KeyValue = Keys.F9 Then
             '+++++APRE LA SCHEDA ARTICOLI +++++++
             frmArticoli.MdiParent = frmMain
@@ -324,7 +324,7 @@ Partial Public Class frmPreventivi
         End If
 
     End Sub
-    Private Sub txtDesArticolo_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtDesArticolo_TextChanged(sender As Object, e As EventArgs) Handles txtDesArticolo.TextChanged
         Try
             DataGridView1.Rows.Clear()
 
@@ -354,7 +354,7 @@ Partial Public Class frmPreventivi
 
     End Sub
 
-    Private Sub txtDesArticolo_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtDesArticolo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtDesArticolo.KeyPress
         If e.KeyChar = Chr(13) Then
 
             TrovaArticolo()
@@ -364,14 +364,14 @@ Partial Public Class frmPreventivi
         End If
     End Sub
 
-    Private Sub ModificaOrdine_Click(sender As Object, e As EventArgs)
+    Private Sub ModificaOrdine_Click(sender As Object, e As EventArgs) Handles cmdModificaOrdine.Click
         cmdSalvaOrdine.Enabled = True
         cmdModificaOrdine.Enabled = False
 
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim apriform As New frmStorico
 
 
@@ -398,7 +398,7 @@ Partial Public Class frmPreventivi
         apriform.txtCerca1.Focus()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         If txtCodArticolo.Text = "" Then
             MsgBox("ATTENZIONE ! - Devi specificare il codice dell'articolo, per conoscere i prezzi assegnati.", MsgBoxStyle.Critical)

@@ -12,7 +12,7 @@ Partial Public Class frmPreventivi
     ''' txtSconto is empty. Totals are recalculated from the database first, so repeated clicks
     ''' never compound an earlier discount.
     ''' </summary>
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         '-------------applica sconto------------------
         Dim Sconto1 As Double = 0
         Dim ScT As Double
@@ -80,7 +80,7 @@ Partial Public Class frmPreventivi
         txtTotTotale.Text = Format(Convert.ToDouble(txtTotImponibile.Text) + Convert.ToDouble(txtTotIva.Text), "###,##0.00")
     End Sub
 
-    Private Sub txtSconto_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtSconto_TextChanged(sender As Object, e As EventArgs) Handles txtSconto.TextChanged
 
         ' Clearing the amount unchecks both modes, so the next apply takes the clearing branch.
         If txtSconto.Text = "" Then
@@ -91,7 +91,7 @@ Partial Public Class frmPreventivi
     End Sub
 
 
-    Private Sub cbPagamento_SelectedValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cbPagamento_SelectedValueChanged(sender As System.Object, e As System.EventArgs) Handles cbPagamento.SelectedValueChanged
         ' While ChiusuraOrdine is set, payment changes leave txtIDPag untouched.
         If ChiusuraOrdine = True Then Exit Sub
         If cbPagamento.SelectedIndex >= 0 Then
@@ -101,7 +101,7 @@ Partial Public Class frmPreventivi
 
     End Sub
 
-    Private Sub cbSpedizione_SelectedValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cbSpedizione_SelectedValueChanged(sender As System.Object, e As System.EventArgs) Handles cbSpedizione.SelectedValueChanged
         If cbSpedizione.SelectedIndex >= 0 Then
             txtIDSped.Text = cbSpedizione.SelectedValue.ToString
             ' Exact, case-sensitive match on the displayed text; any other wording hides the
@@ -119,7 +119,7 @@ Partial Public Class frmPreventivi
     ''' Loads the selected grid row into the edit fields. Cell 0 holds the row id used later to
     ''' update or delete.
     ''' </summary>
-    Private Sub DettOrdine_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub DettOrdine_DoubleClick(sender As Object, e As EventArgs) Handles DettOrdine.DoubleClick
         Dim SconConCaso As String
         Dim pos As Integer
 
@@ -225,7 +225,7 @@ Partial Public Class frmPreventivi
         End If
     End Sub
 
-    Private Sub cmdCan_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdCan_Click(sender As System.Object, e As System.EventArgs) Handles cmdCan.Click
         CancellaRigaSelezionata()
     End Sub
     ''' <summary>

@@ -7,7 +7,7 @@ Imports System.Net
 Partial Public Class frmPreventivi
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button7_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles cmdPDF.Click
         Dim lunghezza As Long
 
         'MODIFICA 18/09/2021
@@ -146,7 +146,7 @@ Partial Public Class frmPreventivi
         End If
     End Sub
 
-    Private Sub cmdStampa_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdStampa_Click(sender As System.Object, e As System.EventArgs) Handles cmdStampa.Click
         'MODIFICA 18/09/2021
         If Salva(True) = False Then Exit Sub
 
@@ -208,7 +208,7 @@ Partial Public Class frmPreventivi
 
     End Sub
 
-    Private Sub cmdInvia_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdInvia_Click(sender As System.Object, e As System.EventArgs) Handles cmdInvia.Click
         Dim PathPDF As String
         Dim Errore As String
         Dim oMail As SmtpMail
@@ -356,7 +356,7 @@ Partial Public Class frmPreventivi
 
     End Sub
 
-    Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
         If Me.DataGridView1.SelectedRows.Count = 0 Then
             MsgBox("Selezionare una riga", vbCritical)
             Exit Sub
@@ -388,7 +388,7 @@ Partial Public Class frmPreventivi
         txtQnt.Focus()
     End Sub
 
-    Public Sub Button7_Click_1(sender As Object, e As EventArgs)
+    Public Sub Button7_Click_1(sender As Object, e As EventArgs) Handles Button7.Click
         ' The grid height swaps with GroupBox7: 153 with the box hidden, 108 when it is shown,
         ' leaving 45 pixels for the box.
         If GroupBox7.Visible = True Then
@@ -558,7 +558,7 @@ Partial Public Class frmPreventivi
         Return EsistonoPezzature
     End Function
 
-    Private Sub Trasporti_Click(sender As Object, e As EventArgs)
+    Private Sub Trasporti_Click(sender As Object, e As EventArgs) Handles Trasporti.Click, Button11.Click
         Dim frmTrasp As New frmTrasporti
         frmTrasp.Show()
         frmTrasp.BringToFront()
@@ -570,7 +570,7 @@ Partial Public Class frmPreventivi
         ImponibileOrdine = txtTotImponibile.Text
     End Sub
 
-    Public Sub Destinazioni_Click(sender As Object, e As EventArgs)
+    Public Sub Destinazioni_Click(sender As Object, e As EventArgs) Handles Destinazioni.Click, Button10.Click
         Dim frmD As New frmDestinazioni
         frmD.Show()
         frmD.BringToFront()
@@ -583,7 +583,7 @@ Partial Public Class frmPreventivi
         frmD.cmdApplica.Enabled = True
     End Sub
 
-    Private Sub cbCliente_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbCliente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbCliente.SelectedIndexChanged
         If ChiusuraOrdine Then Exit Sub 'Questo codice viene scatenato in chiusura dell'ordine in caso di stampa
         ' IsNumeric also accepts decimals such as "4.5", which CInt below rounds to 4. Values
         ' beyond Integer range make CInt throw.
@@ -607,7 +607,7 @@ Partial Public Class frmPreventivi
         End If
     End Sub
 
-    Private Sub txtQnt_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub txtQnt_KeyUp(sender As Object, e As KeyEventArgs) Handles txtQnt.KeyUp
         If (e.KeyCode = Keys.F9) Then
             If txtCodArticolo.Text = "" Then
                 MsgBox("ATTENZIONE ! - Devi specificare il codice dell'articolo, per conoscere i prezzi assegnati.", vbOKOnly + vbCritical)

@@ -255,7 +255,7 @@ Partial Public Class frmPreventivi
         conn.Close()
     End Sub
 
-    Private Sub CheckMoltiplicatore_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckMoltiplicatore_CheckedChanged(sender As Object, e As EventArgs) Handles CheckMoltiplicatore.CheckedChanged
         If CheckMoltiplicatore.Checked = False Then
             Label48.Visible = False
             txtMolt.Visible = False
@@ -265,7 +265,7 @@ Partial Public Class frmPreventivi
         End If
     End Sub
 
-    Private Sub Button9_Click(sender As Object, e As EventArgs)
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         svuotacampidettaglio()
         txtCodArticolo.Tag = ""
         txtCodArticolo.Text = ""
@@ -303,8 +303,8 @@ Partial Public Class frmPreventivi
         conn.Close()
     End Function
 
-    Private Sub Button10_Click(sender As Object, e As EventArgs)
-        Dim X As frmPreventivi2
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles cmdTrasforma.Click
+        Dim X As frmOrdine
         Dim RV As MsgBoxResult
 
         RV = MsgBox("Vuoi trasformare questo Preventivo in Ordine ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
@@ -313,18 +313,18 @@ Partial Public Class frmPreventivi
             txtNum.Visible = True
             txtNum.Text = TrovaNumeroOrdine(txtIDMan.Text) + 1
 
-            X = New frmPreventivi2
+            X = New frmOrdine
             X.MdiParent = frmMain
             X.Show()
             X.Top = 250
 
-            X.txtNum.Text = txtNum.Text
+            X.txtNumOrdMand.Text = txtNum.Text
             X.txtIDMan.Text = txtIDMan.Text
-            X.txtData.Text = Today
+            X.txtDataOrd.Text = Today
             X.cbMandante.Text = cbMandante.Text
 
             X.txtIDCli.Text = txtIDCli.Text
-            X.cbCliente.Text = cbCliente.Text
+            X.EasycbCliente.Text = cbCliente.Text
             X.txtIDAge.Text = txtIDAge.Text
             X.cbAgente.Text = cbAgente.Text
             X.txtIDPag.Text = txtIDPag.Text
@@ -342,9 +342,9 @@ Partial Public Class frmPreventivi
             X.txtIvaTrasp.Text = txtIvaTrasp.Text
             X.txtTotSconto.Text = txtTotSconto.Text
             X.txtPercSc.Text = txtPercSc.Text
-            X.txtRiferimento.Text = "Rif. Preventivo n. " & txtNumOrd.Text & " del " & txtDataOrd.Text
+            X.txtRifCli.Text = "Rif. Preventivo n. " & txtNumOrd.Text & " del " & txtDataOrd.Text
             X.txtNoteOrd.Text = txtNoteOrd.Text
-            X.txtNumPrev.Text = txtNumOrd.Text
+            ' frmOrdine, the order form, has no box for the quote id: the reference above names the quote.
 
             For Each row As DataGridViewRow In DettOrdine.Rows
                 Dim newRow As DataGridViewRow = CType(row.Clone(), DataGridViewRow)
@@ -377,11 +377,11 @@ Partial Public Class frmPreventivi
         rs1.Close()
     End Function
 
-    Private Sub PictureBox3_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
         MsgBox("Per aggiornare manualmente lo stato di un preventivo, selezionalo e poi fai doppio click sull'icona dello stato che vuoi applicare.", vbInformation)
     End Sub
 
-    Private Sub PictureBox6_MouseHover(sender As Object, e As EventArgs)
+    Private Sub PictureBox6_MouseHover(sender As Object, e As EventArgs) Handles PictureBox3.MouseHover
         Dim tt As New ToolTip()
         tt.ShowAlways = True
         tt.SetToolTip(PictureBox3, "Per aggiornare manualmente lo stato di un preventivo" & _
@@ -389,7 +389,7 @@ Partial Public Class frmPreventivi
 
     End Sub
 
-    Private Sub PictureBox2_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         Dim sqlString As String = ""
         Dim conn As New ConnectionClass
         Dim rs1 As New RecordsetClass

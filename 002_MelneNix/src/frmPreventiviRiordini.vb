@@ -8,7 +8,7 @@ Partial Public Class frmPreventivi
 
     Private Delegate Sub SetStatusDelegate(v As String)
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
 
 
         Dim query As String = ""
@@ -54,7 +54,7 @@ Partial Public Class frmPreventivi
 
     End Sub
 
-    Private Sub PictureBox5_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
         ' Top 282 marks the shrunk layout; any other Top value counts as expanded and shrinks back
         ' to 282/262/153.
         If GroupBox4.Top = 282 Then
@@ -70,7 +70,7 @@ Partial Public Class frmPreventivi
 
     End Sub
 
-    Private Sub ButtonChiudiGrid_Click_1(sender As Object, e As EventArgs)
+    Private Sub ButtonChiudiGrid_Click_1(sender As Object, e As EventArgs) Handles ButtonChiudiGrid.Click
         ButtonChiudiGrid.Visible = False
         DataGridView1.Visible = False
     End Sub

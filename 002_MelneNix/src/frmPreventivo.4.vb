@@ -371,7 +371,7 @@ Partial Public Class frmPreventivo
             sql = "DELETE FROM dettpreventivi WHERE idriga = " & CLng(txtIDRiga.Text)
             ConnAdo.Execute(sql)
             '-----> Ora la cancello dalla datagrid
-            For Each row As DataGridViewRow In DettOrdine.Rows
+            For Each row As DataGridViewRow In DettOrdine.Rows.Cast(Of DataGridViewRow).ToList()
                 If row.Selected Then
                     DettOrdine.Rows.Remove(row)
                 End If

@@ -4,7 +4,7 @@ Imports ADODB
 ''' Transport costs of a principal (tabtrasporti): a carrier with an amount (tipo I) or a percentage of the taxable
 ''' total (tipo P), its VAT and the taxable total from which the goods travel free. The caller lists a principal's
 ''' costs with CaricaElencoTrasporti; new, save (insert, or update of the row opened by double-click), delete, close.
-''' Applica hands the opened cost to the open quote (Provenienza "P") or invoice ("F") of the same principal;
+''' Applica hands the opened cost to the open invoice (Provenienza "F") or quote of the same principal;
 ''' ImponibileOrdine is that document's taxable total.
 ''' </summary>
 Public Class frmTrasporti
@@ -86,15 +86,15 @@ Public Class frmTrasporti
         End If
         Dim Importo As Double = CDbl(txtImporto.Text)
         If Val(txtSoglia.Text) > 0 And ImponibileOrdine >= Val(txtSoglia.Text) Then Importo = 0
-        Dim nome As String = If(Provenienza = "P", "frmPreventivo", "frmFattureM")
         For Each f As Form In Application.OpenForms
             Dim Man() As Control = f.Controls.Find("txtIDMan", True)
-            If f.Name = nome And Man.Length > 0 AndAlso Man(0).Text = txtIDMandante.Text Then
-                f.Controls.Find("txtTotTrasporto", True)(0).Text = Importo
+            Dim Tot() As Control = f.Controls.Find("txtTotTrasporto", True)
+            If f IsNot Me And Not f.IsMdiContainer And (f.Name = "frmFattureM") = (Provenienza = "F") And Man.Length > 0 And Tot.Length > 0 AndAlso Man(0).Text = txtIDMandante.Text Then
+                Tot(0).Text = Importo
                 f.Controls.Find("txtIvaTrasp", True)(0).Text = txtPercIva.Text
                 Dim Tipo() As Control = f.Controls.Find("lblTipoTrasporto", True)
                 If Tipo.Length > 0 Then Tipo(0).Text = cbTipo.Text
-                If Provenienza = "P" Then CallByName(f, "CalcolaTotaliOrdine", CallType.Method)
+                If Provenienza <> "F" Then CallByName(f, "CalcolaTotaliOrdine", CallType.Method)
             End If
         Next
         cmdApplica.Enabled = False

@@ -1,0 +1,239 @@
+Imports System.IO
+Imports System.Net
+Imports System.Reflection
+
+''' <summary>Quotes (frmPreventivo, frmPreventivi), transport costs (frmTrasporti) and quote to order, through their forms.</summary>
+Public Class PreventiviTests
+    Implements IDisposable
+
+    Private Shared codman, codcli, codage, codpag As Integer
+
+    Public Sub New()
+        Sql("insert into mandanti (RagSoc) select 'p08 Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p08 Mandante')")
+        Sql("insert into clienti (RagSoc) select 'p08 Cliente' from dual where not exists (select 1 from clienti where RagSoc='p08 Cliente')")
+        Sql("insert into agenti (RagSoc) select 'p08 Agente' from dual where not exists (select 1 from agenti where RagSoc='p08 Agente')")
+        Sql("insert into tabpagamenti (codpag, despag) select 808, 'p08 Rimessa' from dual where not exists (select 1 from tabpagamenti where codpag=808)")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='p08 Mandante'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='p08 Cliente'"))
+        codage = CInt(Valore("select codage from agenti where RagSoc='p08 Agente'"))
+        codpag = 808
+        Sql("delete from dettpreventivi where codman=@p0", codman)
+        Sql("delete from preventivi where codman=@p0", codman)
+        Sql("delete from listino where idman=@p0", codman)
+        Sql("delete from tabtrasporti where idman=@p0", codman)
+        Sql("delete from mand_cli where codman=@p0", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva, datalistino2) values (@p0, 'P08ART', 'p08 Articolo', 'PZ', 1, 6, 10, 22, 0)", codman)
+        Sql("insert into mand_cli (codman, codcli, codage, pagam, Sc_1_01, Sc_1_02, Sc_1_03, Sc_1_04, Sc_1_05) values (@p0, @p1, @p2, @p3, 0, 0, 0, 0, 0)", codman, codcli, codage, codpag)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ChiudiTutto()
+    End Sub
+
+    ''' <summary>Opens the quote window as frmMain.2's PreventiviToolStripMenuItem_Click does.</summary>
+    Private Function Apri() As MelneNix.frmPreventivo
+        Dim main = ApriProgramma("A")
+        Dim f As New MelneNix.frmPreventivo
+        f.MdiParent = main
+        f.Show()
+        f.cbMan.Focus()
+        f.CaricaElencoOrdini()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Sub Clic(c As Control)
+        Evento(c, "Click")
+    End Sub
+
+    Private Sub Evento(c As Control, nome As String, Optional args As EventArgs = Nothing)
+        GetType(Control).GetMethod("On" & nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(args, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Header as the user fills it: principal, client (its card brings agent and payment), date.</summary>
+    Private Sub Testata(f As MelneNix.frmPreventivo)
+        f.Ordine.Visible = True
+        f.cbMandante.Text = "p08 Mandante"
+        f.txtIDMan.Text = codman
+        f.txtIDCli.Text = codcli
+        f.EasycbCliente.Items.Add("p08 Cliente")
+        f.EasycbCliente.SelectedIndex = f.EasycbCliente.Items.Count - 1
+        f.txtDataOrd.Value = Today
+    End Sub
+
+    ''' <summary>Picks P08ART from the search grid and inserts it with the given quantity.</summary>
+    Private Sub Riga(f As MelneNix.frmPreventivo, qnt As Integer)
+        f.DataGridView1.Rows.Clear()
+        f.DataGridView1.Rows.Add()
+        f.DataGridView1.Rows(0).Cells(0).Value = "1"
+        f.DataGridView1.Rows(0).Cells(1).Value = "P08ART"
+        f.DataGridView1.Rows(0).Selected = True
+        Messaggi(Sub() Evento(f.DataGridView1, "DoubleClick"), DialogResult.No)
+        f.txtQnt.Text = qnt
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+    End Sub
+
+    Private Function NuovoPreventivo(f As MelneNix.frmPreventivo) As Integer
+        Testata(f)
+        Riga(f, 2)
+        Dim msg = Messaggi(Sub() Clic(f.cmdSalvaOrdine))
+        Assert.Contains("OK - Preventivo salvato con successo.", msg)
+        Return CInt(f.txtNumOrd.Text)
+    End Function
+
+    <Fact>
+    Public Sub RigaDaGrigliaESalvataggio()
+        Dim f = Apri()
+        Testata(f)
+        Assert.Equal(codage.ToString, f.txtIDAge.Text)
+        Assert.Equal(codpag.ToString, f.txtIDPag.Text)
+        Riga(f, 2)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal(1, f.DettOrdine.Rows.Count)
+        Assert.Equal(12.0, CDbl(Valore("select Nr from dettpreventivi where idordine=@p0 and codart='P08ART'", id)))
+        Assert.Equal(120.0, CDbl(Valore("select totale from dettpreventivi where idordine=@p0", id)))
+        Assert.Equal("120,00", f.txtTotImponibile.Text)
+        Assert.Equal("146,40", f.txtTotTotale.Text)
+        Assert.Contains("OK - Preventivo salvato con successo.", Messaggi(Sub() Clic(f.cmdSalvaOrdine)))
+        Assert.Equal(codcli, CInt(Valore("select codcli from preventivi where idordine=@p0", id)))
+        Assert.Equal(120.0, CDbl(Valore("select imponibile from preventivi where idordine=@p0", id)))
+        Assert.Equal(1, CInt(Valore("select numord from preventivi where idordine=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub StessoArticoloSommaLaQuantita()
+        Dim f = Apri()
+        Dim id = NuovoPreventivo(f)
+        f.DataGridView1.Rows.Clear()
+        f.DataGridView1.Rows.Add()
+        f.DataGridView1.Rows(0).Cells(0).Value = "1"
+        f.DataGridView1.Rows(0).Cells(1).Value = "P08ART"
+        f.DataGridView1.Rows(0).Selected = True
+        Messaggi(Sub() Evento(f.DataGridView1, "DoubleClick"), DialogResult.No)
+        f.txtQnt.Text = 3
+        Dim msg = Messaggi(Sub() Clic(f.cmdIns), DialogResult.Yes)
+        Assert.Contains("già presente", String.Join("|", msg))
+        Assert.Equal(5.0, CDbl(Valore("select Qnt from dettpreventivi where idordine=@p0", id)))
+        Assert.Equal(30.0, CDbl(Valore("select Nr from dettpreventivi where idordine=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub SalvaSenzaRigheESenzaCodice()
+        Dim f = Apri()
+        Testata(f)
+        Assert.Contains("Inserire il codice", Messaggi(Sub() Clic(f.cmdIns)))
+        f.txtCodArticolo.Text = "P08ART"
+        f.txtDesArticolo.Text = "p08 Articolo"
+        Assert.Contains("Inserire la quantità", Messaggi(Sub() Clic(f.cmdIns)))
+    End Sub
+
+    <Fact>
+    Public Sub ElencoEStatoEvaso()
+        Dim f = Apri()
+        Dim id = NuovoPreventivo(f)
+        f.chkDate.Checked = True
+        Clic(f.Button4)
+        Dim riga = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id)
+        f.GridListaOrdini.ClearSelection()
+        riga.Selected = True
+        f.GridListaOrdini.CurrentCell = riga.Cells(1)
+        Assert.Contains("OK - Aggiornamento eseguito con successo.", Messaggi(Sub() Evento(f.PictureBox1, "Click")))
+        Assert.Equal(1, CInt(Valore("select evaso from preventivi where idordine=@p0", id)))
+        Messaggi(Sub() Evento(f.PictureBox2, "Click"))
+        Assert.Equal(0, CInt(Valore("select evaso from preventivi where idordine=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub CancellaRigaEPreventivo()
+        Dim f = Apri()
+        Dim id = NuovoPreventivo(f)
+        f.DettOrdine.Rows(0).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+        Evento(f.DettOrdine, "DoubleClick")
+        Messaggi(Sub() Clic(f.cmdCan), DialogResult.Yes)
+        Assert.Equal(0L, CLng(Valore("select count(*) from dettpreventivi where idordine=@p0", id)))
+        f.cmdEliminaOrdine.Text = "Cancella"
+        Assert.Contains("OK - Preventivo cancellato.", Messaggi(Sub() Clic(f.cmdEliminaOrdine), DialogResult.Yes))
+        Assert.Equal(0L, CLng(Valore("select count(*) from preventivi where idordine=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub PdfScrittoEStato()
+        Dim dir = Path.Combine(Application.StartupPath, "report")
+        Directory.CreateDirectory(dir)
+        File.Copy(Path.Combine(Path.GetDirectoryName(New Uri(GetType(PreventiviTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/Preventivo.frx"), Path.Combine(dir, "Preventivo.frx"), True)
+        Dim f = Apri()
+        Dim id = NuovoPreventivo(f)
+        Messaggi(Sub() Clic(f.cmdPDF), DialogResult.No)
+        Dim pdf = Path.Combine(Application.StartupPath, "Preventivi-" & Today.Year, "Preventivo-" & f.txtNumOrdMand.Text & "-p08 Mandan-p08 Client.pdf")
+        Assert.True(File.Exists(pdf), pdf)
+        Assert.Contains("P08ART", File.ReadAllText(pdf))
+        Assert.Equal("pdf", CStr(Valore("select stato from preventivi where idordine=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub TrasportoApplicatoAlPreventivo()
+        Dim f = Apri()
+        NuovoPreventivo(f)
+        Dim msg = Messaggi(Sub() Clic(f.Trasporti))
+        Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti).First()
+        ' a new carrier typed in the transport form, saved, then opened and applied
+        t.GroupBox3.Visible = True
+        Clic(t.cmdNuovo)
+        t.txtVettore.Text = "p08 Corriere"
+        t.cbTipo.Text = "I"
+        t.txtImporto.Text = "10"
+        t.txtPercIva.Text = "22"
+        Assert.Contains("OK - Trasporto salvato.", Messaggi(Sub() Clic(t.cmdSalva)))
+        Assert.Equal(1, t.GridTrasporti.Rows.Count)
+        t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
+        Evento(t.GridTrasporti, "DoubleClick")
+        t.cmdApplica.Enabled = True
+        Clic(t.cmdApplica)
+        Assert.Equal("130,00", f.txtTotImponibile.Text)
+        Assert.Equal("10,00", f.txtTotTrasporto.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TrasportoSenzaVettore()
+        Dim f = Apri()
+        Testata(f)
+        Messaggi(Sub() Clic(f.Trasporti))
+        Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti).First()
+        Clic(t.cmdNuovo)
+        Assert.Contains("Inserire mandante, vettore, tipo e importo !", Messaggi(Sub() Clic(t.cmdSalva)))
+    End Sub
+
+    <Fact>
+    Public Sub TrasformaInOrdine()
+        Dim f = Apri()
+        NuovoPreventivo(f)
+        Messaggi(Sub() Clic(f.cmdTrasforma), DialogResult.Yes)
+        Dim o = Application.OpenForms.OfType(Of MelneNix.frmOrdine).First()
+        Assert.Equal(codman.ToString, o.txtIDMan.Text)
+        Assert.Equal(codcli.ToString, o.txtIDCli.Text)
+        Assert.StartsWith("Rif. Preventivo n. " & f.txtNumOrdMand.Text, o.txtRifCli.Text)
+        Assert.Equal(1, o.DettOrdine.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Equal("P08ART", o.DettOrdine.Rows(0).Cells(1).Value)
+    End Sub
+
+    <Fact>
+    Public Sub XlsNonAbilitato()
+        Dim f = Apri()
+        Assert.Contains("Export in XLS", String.Join("|", Messaggi(Sub() Clic(f.Button15))))
+    End Sub
+
+    <Fact>
+    Public Sub PreventiviVecchioCaricaElenco()
+        Dim f0 = Apri()
+        Dim id = NuovoPreventivo(f0)
+        Dim main = ApriProgramma("A")
+        Dim f As New MelneNix.frmPreventivi
+        f.MdiParent = main
+        f.Show()
+        Application.DoEvents()
+        Assert.True(f.cbMandante.Items.Count > 0)
+        Assert.Contains(f.GridListaOrdini.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(9).Value) = id.ToString)
+    End Sub
+
+End Class

@@ -445,14 +445,15 @@ Partial Public Class frmPreventivo
             End If
             '-----> Aggiorno i TOT DELL'ORDINE
             TOTIMPONIBILE = TOTIMPONIBILE + SpeseTrasp
-            ' Transport VAT is kept apart from TOTIVA and is rounded to two decimals through
-            ' Format before it is added.
+            ' Transport VAT is rounded to two decimals through Format and added to TOTIVA, so
+            ' Totale = Imponibile (transport included) + IVA.
             TotTrasp = (SpeseTrasp * IvaTrasp) / 100
 
             TotTrasp = Format(TotTrasp, "N2")
             ' txtTotNr receives the sum of the pieces of every line that was counted.
             txtTotNr.Text = qta
-            TOTNETTO = TOTRIGA + TotTrasp
+            TOTIVA = TOTIVA + TotTrasp
+            TOTNETTO = TOTIMPONIBILE + TOTIVA
             txtTotImponibile.Text = Format(TOTIMPONIBILE, "###,##0.00")
             txtTotIva.Text = Format(TOTIVA, "###,##0.00")
             txtTotTotale.Text = Format(TOTNETTO, "###,##0.00")

@@ -192,6 +192,8 @@ Public Class PreventiviTests
         Clic(t.cmdApplica)
         Assert.Equal("130,00", f.txtTotImponibile.Text)
         Assert.Equal("10,00", f.txtTotTrasporto.Text)
+        Assert.Equal("28,60", f.txtTotIva.Text)
+        Assert.Equal("158,60", f.txtTotTotale.Text)
     End Sub
 
     <Fact>
@@ -234,6 +236,74 @@ Public Class PreventiviTests
         Application.DoEvents()
         Assert.True(f.cbMandante.Items.Count > 0)
         Assert.Contains(f.GridListaOrdini.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(9).Value) = id.ToString)
+    End Sub
+
+    <Fact>
+    Public Sub EmailSenzaPostaConfigurata()
+        Dim dir = Path.Combine(Application.StartupPath, "report")
+        Directory.CreateDirectory(dir)
+        File.Copy(Path.Combine(Path.GetDirectoryName(New Uri(GetType(PreventiviTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/Preventivo.frx"), Path.Combine(dir, "Preventivo.frx"), True)
+        Dim prima = Posta({"", "", "", ""})
+        Dim f = Apri()
+        NuovoPreventivo(f)
+        Dim msg = Messaggi(Sub() Clic(f.cmdInvia), DialogResult.Yes)
+        Assert.Contains("Configurare la posta in uscita", msg)
+        Assert.True(Application.OpenForms.OfType(Of MelneNix.frmSettingEmail).Any())
+        Posta(prima)
+    End Sub
+
+    ' Sets the program's PEC settings (User, Password, Porta, Server) and returns the ones it replaced (shared with other tests).
+    Private Function Posta(valori() As String) As String()
+        Dim app = GetType(MelneNix.frmMain).Assembly.GetCustomAttribute(Of AssemblyProductAttribute)().Product
+        Dim nomi = {"User", "Password", "Porta", "Server"}
+        Dim prima = nomi.Select(Function(n) GetSetting(app, "PEC", n, "")).ToArray()
+        For i = 0 To 3
+            SaveSetting(app, "PEC", nomi(i), valori(i))
+        Next
+        Return prima
+    End Function
+
+    <Fact>
+    Public Sub EmailAlMandanteConAllegato()
+        Dim dir = Path.Combine(Application.StartupPath, "report")
+        Directory.CreateDirectory(dir)
+        File.Copy(Path.Combine(Path.GetDirectoryName(New Uri(GetType(PreventiviTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/Preventivo.frx"), Path.Combine(dir, "Preventivo.frx"), True)
+        Dim libera As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        libera.Start()
+        Dim porta = CType(libera.LocalEndpoint, IPEndPoint).Port
+        libera.Stop()
+        Dim radice = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(radice, "stubs", "smtpsink.py"))
+            radice = Path.GetDirectoryName(radice.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        Dim ricevuto As New Text.StringBuilder
+        Dim pronto As New Threading.ManualResetEventSlim, arrivato As New Threading.ManualResetEventSlim
+        Using sink = Process.Start(New ProcessStartInfo("python3", """" & Path.Combine(radice, "stubs", "smtpsink.py") & """ " & porta) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            AddHandler sink.OutputDataReceived, Sub(o, e)
+                                                    If e.Data Is Nothing Then Return
+                                                    SyncLock ricevuto
+                                                        ricevuto.AppendLine(e.Data)
+                                                    End SyncLock
+                                                    If e.Data.StartsWith("SMTP sink listening") Then pronto.Set()
+                                                    If e.Data = "=== END" Then arrivato.Set()
+                                                End Sub
+            sink.BeginOutputReadLine()
+            Try
+                Assert.True(pronto.Wait(10000))
+                Dim prima = Posta({"p08@example.it", "p08", porta.ToString, "127.0.0.1"})
+                Dim f = Apri()
+                NuovoPreventivo(f)
+                f.txtEmailMandante.Text = "mandante.p08@example.it"
+                Dim msg = Messaggi(Sub() Clic(f.cmdInvia), DialogResult.Yes)
+                Assert.Contains("OK !!! - Il messaggio è stato inviato correttamente", msg)
+                Assert.True(arrivato.Wait(10000))
+                Assert.Contains("RCPT TO:<mandante.p08@example.it>", ricevuto.ToString)
+                Assert.Contains("Subject: Preventivo n." & f.txtNumOrdMand.Text & " - p08 Mandante - p08 Cliente", ricevuto.ToString)
+                Posta(prima)
+            Finally
+                sink.Kill()
+            End Try
+        End Using
     End Sub
 
 End Class

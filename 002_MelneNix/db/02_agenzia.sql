@@ -52,11 +52,27 @@ CREATE TABLE IF NOT EXISTS mand_cli (
   clipercag DOUBLE DEFAULT 0,
   clipercag1 DOUBLE DEFAULT 0,
   portofranco VARCHAR(10),
-  SC_1_01 DOUBLE NULL,
-  SC_1_02 DOUBLE NULL,
-  SC_1_03 DOUBLE NULL,
-  SC_1_04 DOUBLE NULL,
-  SC_1_05 DOUBLE NULL
+  pagam INT NULL,
+  Sc_1_01 DOUBLE DEFAULT 0,
+  Sc_1_02 DOUBLE DEFAULT 0,
+  Sc_1_03 DOUBLE DEFAULT 0,
+  Sc_1_04 DOUBLE DEFAULT 0,
+  Sc_1_05 DOUBLE DEFAULT 0,
+  Sc_2_01 DOUBLE DEFAULT 0,
+  Sc_2_02 DOUBLE DEFAULT 0,
+  Sc_2_03 DOUBLE DEFAULT 0,
+  Sc_2_04 DOUBLE DEFAULT 0,
+  Sc_2_05 DOUBLE DEFAULT 0,
+  Sc_3_01 DOUBLE DEFAULT 0,
+  Sc_3_02 DOUBLE DEFAULT 0,
+  Sc_3_03 DOUBLE DEFAULT 0,
+  Sc_3_04 DOUBLE DEFAULT 0,
+  Sc_3_05 DOUBLE DEFAULT 0,
+  Sc_4_01 DOUBLE DEFAULT 0,
+  Sc_4_02 DOUBLE DEFAULT 0,
+  Sc_4_03 DOUBLE DEFAULT 0,
+  Sc_4_04 DOUBLE DEFAULT 0,
+  Sc_4_05 DOUBLE DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS agenti (
   codage INT AUTO_INCREMENT PRIMARY KEY,
@@ -100,7 +116,9 @@ CREATE TABLE IF NOT EXISTS listino (
   quantita DOUBLE DEFAULT 0,
   idman INT,
   Famiglia VARCHAR(50),
-  datalistino2 INT DEFAULT 0
+  datalistino2 INT DEFAULT 0,
+  idnote INT NULL,
+  imposta DOUBLE NULL
 );
 CREATE TABLE IF NOT EXISTS categoriaclienti (
   idcat INT AUTO_INCREMENT PRIMARY KEY,
@@ -464,10 +482,6 @@ CREATE TABLE IF NOT EXISTS dettordini (
   codman INT,
   codcli INT
 );
-CREATE TABLE IF NOT EXISTS preventivi (
-  idordine INT AUTO_INCREMENT PRIMARY KEY,
-  numOrd INT
-);
 CREATE TABLE IF NOT EXISTS incassi (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   codman INT,
@@ -477,8 +491,71 @@ CREATE TABLE IF NOT EXISTS fattprov (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   codman INT
 );
+-- Part quotes (p08): quote headers and lines, a principal's transport costs, a client's special prices.
+CREATE TABLE IF NOT EXISTS preventivi (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT,
+  numOrd INT,
+  dataord DATE NULL,
+  dataeva DATE NULL,
+  codcli INT NULL,
+  codage INT NULL,
+  codpag INT NULL,
+  noteord TEXT NULL,
+  imponibile DOUBLE NULL,
+  iva DOUBLE NULL,
+  totaleord DOUBLE NULL,
+  imponibiles DOUBLE NULL,
+  scontocassa DOUBLE NULL,
+  ivas DOUBLE NULL,
+  SpeseTrasporto DOUBLE NULL,
+  PercIvaST DOUBLE NULL,
+  tiposcontocassa TINYINT NULL,
+  iddest INT NULL,
+  idvet INT NULL,
+  rifcli VARCHAR(100) NULL,
+  iddvet INT NULL,
+  idrein DOUBLE NULL,
+  evaso TINYINT DEFAULT 0,
+  annullato TINYINT DEFAULT 0,
+  stato VARCHAR(20) NULL
+);
 CREATE TABLE IF NOT EXISTS dettpreventivi (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   IDOrdine INT,
-  NumOrd INT
+  NumOrd INT NULL,
+  codman INT NULL,
+  codcli INT NULL,
+  codart VARCHAR(50) NULL,
+  Descrizione VARCHAR(255) NULL,
+  um VARCHAR(10) NULL,
+  Conf DOUBLE NULL,
+  Qnt DOUBLE NULL,
+  Nr DOUBLE NULL,
+  moltiplicatore DOUBLE NULL,
+  dettaglio VARCHAR(255) NULL,
+  PrzListino DOUBLE NULL,
+  PercIva DOUBLE NULL,
+  PrzNetto DOUBLE NULL,
+  scontistica VARCHAR(50) NULL,
+  totale DOUBLE NULL,
+  PercAz DOUBLE NULL,
+  PercAg DOUBLE NULL,
+  PercAg1 DOUBLE NULL
+);
+CREATE TABLE IF NOT EXISTS tabtrasporti (
+  idtras INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT,
+  vettore VARCHAR(100),
+  tipo CHAR(1) DEFAULT 'I',
+  importo DOUBLE DEFAULT 0,
+  perciva DOUBLE DEFAULT 22,
+  soglia DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS listinoparticolare (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT NULL,
+  idcli INT NULL,
+  codart VARCHAR(50) NULL,
+  prezzo DOUBLE DEFAULT 0
 );

@@ -3,7 +3,7 @@ Imports ADODB
 Partial Public Class frmPreventivo
     Inherits System.Windows.Forms.Form
 
-    Private Sub DettOrdine_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub DettOrdine_DoubleClick(sender As Object, e As EventArgs) Handles DettOrdine.DoubleClick
         If DettOrdine.SelectedRows.Count = 0 Then
             MsgBox("E' necessario selezionare una riga", MsgBoxStyle.Exclamation)
             Exit Sub
@@ -131,7 +131,7 @@ Partial Public Class frmPreventivo
     End Sub
 
 
-    Private Sub cmdCan_Click(sender As Object, e As EventArgs)
+    Private Sub cmdCan_Click(sender As Object, e As EventArgs) Handles cmdCan.Click
         CancellaRigaSelezionata()
     End Sub
 
@@ -371,7 +371,7 @@ Partial Public Class frmPreventivo
             sql = "DELETE FROM dettpreventivi WHERE idriga = " & CLng(txtIDRiga.Text)
             ConnAdo.Execute(sql)
             '-----> Ora la cancello dalla datagrid
-            For Each row As DataGridViewRow In DettOrdine.Rows
+            For Each row As DataGridViewRow In DettOrdine.Rows.Cast(Of DataGridViewRow).ToList()
                 If row.Selected Then
                     DettOrdine.Rows.Remove(row)
                 End If
@@ -445,14 +445,15 @@ Partial Public Class frmPreventivo
             End If
             '-----> Aggiorno i TOT DELL'ORDINE
             TOTIMPONIBILE = TOTIMPONIBILE + SpeseTrasp
-            ' Transport VAT is kept apart from TOTIVA and is rounded to two decimals through
-            ' Format before it is added.
+            ' Transport VAT is rounded to two decimals through Format and added to TOTIVA, so
+            ' Totale = Imponibile (transport included) + IVA.
             TotTrasp = (SpeseTrasp * IvaTrasp) / 100
 
             TotTrasp = Format(TotTrasp, "N2")
             ' txtTotNr receives the sum of the pieces of every line that was counted.
             txtTotNr.Text = qta
-            TOTNETTO = TOTRIGA + TotTrasp
+            TOTIVA = TOTIVA + TotTrasp
+            TOTNETTO = TOTIMPONIBILE + TOTIVA
             txtTotImponibile.Text = Format(TOTIMPONIBILE, "###,##0.00")
             txtTotIva.Text = Format(TOTIVA, "###,##0.00")
             txtTotTotale.Text = Format(TOTNETTO, "###,##0.00")
@@ -468,7 +469,7 @@ Partial Public Class frmPreventivo
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
-    Private Sub cmdPDF_Click(sender As Object, e As EventArgs)
+    Private Sub cmdPDF_Click(sender As Object, e As EventArgs) Handles cmdPDF.Click
 
         Dim kR As Boolean
         Dim estensione As String

@@ -109,7 +109,9 @@ CREATE TABLE IF NOT EXISTS listino (
   Famiglia VARCHAR(50),
   datalistino2 INT DEFAULT 0,
   ScontoArticolo1 DOUBLE DEFAULT 0, ScontoArticolo2 DOUBLE DEFAULT 0, ScontoArticolo3 DOUBLE DEFAULT 0, ScontoArticolo4 DOUBLE DEFAULT 0,
-  ScontoArticolo5 DOUBLE DEFAULT 0, soglia DOUBLE DEFAULT 0, idpos DOUBLE DEFAULT 0, idcat DOUBLE DEFAULT 0
+  ScontoArticolo5 DOUBLE DEFAULT 0, soglia DOUBLE DEFAULT 0, idpos DOUBLE DEFAULT 0, idcat DOUBLE DEFAULT 0,
+  idnote INT NULL,
+  imposta DOUBLE NULL
 );
 CREATE TABLE IF NOT EXISTS categoriaclienti (
   idcat INT AUTO_INCREMENT PRIMARY KEY,
@@ -151,11 +153,15 @@ CREATE TABLE IF NOT EXISTS fatture (
   F_CodCli INT,
   F_CodAge INT,
   F_CodPag INT,
-  F_Imponibile DOUBLE DEFAULT 0
+  F_Imponibile DOUBLE DEFAULT 0,
+  f_iddvet INT NULL
 );
 CREATE TABLE IF NOT EXISTS dettfatture (
   df_idriga INT AUTO_INCREMENT PRIMARY KEY,
   idfat INT,
+  DF_CodArt VARCHAR(50),
+  DF_Descrizione VARCHAR(255),
+  DF_CodMan INT,
   DF_Totale DOUBLE DEFAULT 0,
   df_PercAz DOUBLE DEFAULT 0,
   df_PercAg DOUBLE DEFAULT 0,
@@ -421,16 +427,138 @@ CREATE TABLE IF NOT EXISTS promozioni (
   noteriga VARCHAR(255) NULL,
   qnt DOUBLE NULL
 );
+CREATE TABLE IF NOT EXISTS ordini (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numOrd INT,
+  DataOrd DATE,
+  CodMan INT,
+  CodCli INT,
+  CodAge INT,
+  Imponibile DOUBLE DEFAULT 0
+);
+-- Tables and utilities (p05): properties, balance items, suppliers, municipalities, attachments.
+CREATE TABLE IF NOT EXISTS tabproprieta (
+  idpro INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS tabvocibilancio (
+  idvb INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS tabfornitori (
+  idforn INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS codici (
+  ID INT AUTO_INCREMENT PRIMARY KEY,
+  Comune VARCHAR(100),
+  Provincia VARCHAR(5),
+  Cap VARCHAR(10),
+  COD_COMUNE VARCHAR(10)
+);
+CREATE TABLE IF NOT EXISTS allegati (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  data DATE,
+  allegato VARCHAR(255),
+  path VARCHAR(255),
+  idincasso INT
+);
+CREATE TABLE IF NOT EXISTS dettordini (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  IDOrdine INT,
+  NumOrd INT,
+  CodArt VARCHAR(50),
+  Descrizione VARCHAR(255),
+  um VARCHAR(10),
+  Qnt DOUBLE DEFAULT 0,
+  PrzNetto DOUBLE DEFAULT 0,
+  totale DOUBLE DEFAULT 0,
+  codman INT,
+  codcli INT
+);
+CREATE TABLE IF NOT EXISTS incassi (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT,
+  codcli INT
+);
+CREATE TABLE IF NOT EXISTS fattprov (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT
+);
+-- Part quotes (p08): quote headers and lines, a principal's transport costs, a client's special prices.
+CREATE TABLE IF NOT EXISTS preventivi (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT,
+  numOrd INT,
+  dataord DATE NULL,
+  dataeva DATE NULL,
+  codcli INT NULL,
+  codage INT NULL,
+  codpag INT NULL,
+  noteord TEXT NULL,
+  imponibile DOUBLE NULL,
+  iva DOUBLE NULL,
+  totaleord DOUBLE NULL,
+  imponibiles DOUBLE NULL,
+  scontocassa DOUBLE NULL,
+  ivas DOUBLE NULL,
+  SpeseTrasporto DOUBLE NULL,
+  PercIvaST DOUBLE NULL,
+  tiposcontocassa TINYINT NULL,
+  iddest INT NULL,
+  idvet INT NULL,
+  rifcli VARCHAR(100) NULL,
+  iddvet INT NULL,
+  idrein DOUBLE NULL,
+  evaso TINYINT DEFAULT 0,
+  annullato TINYINT DEFAULT 0,
+  stato VARCHAR(20) NULL
+);
+CREATE TABLE IF NOT EXISTS dettpreventivi (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  IDOrdine INT,
+  NumOrd INT NULL,
+  codman INT NULL,
+  codcli INT NULL,
+  codart VARCHAR(50) NULL,
+  Descrizione VARCHAR(255) NULL,
+  um VARCHAR(10) NULL,
+  Conf DOUBLE NULL,
+  Qnt DOUBLE NULL,
+  Nr DOUBLE NULL,
+  moltiplicatore DOUBLE NULL,
+  dettaglio VARCHAR(255) NULL,
+  PrzListino DOUBLE NULL,
+  PercIva DOUBLE NULL,
+  PrzNetto DOUBLE NULL,
+  scontistica VARCHAR(50) NULL,
+  totale DOUBLE NULL,
+  PercAz DOUBLE NULL,
+  PercAg DOUBLE NULL,
+  PercAg1 DOUBLE NULL
+);
+CREATE TABLE IF NOT EXISTS tabtrasporti (
+  idtras INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT,
+  vettore VARCHAR(100),
+  tipo CHAR(1) DEFAULT 'I',
+  importo DOUBLE DEFAULT 0,
+  perciva DOUBLE DEFAULT 22,
+  soglia DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS listinoparticolare (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idman INT NULL,
+  idcli INT NULL,
+  codart VARCHAR(50) NULL,
+  prezzo DOUBLE DEFAULT 0
+);
 
 -- Part master data (anagrafiche): tables the client card only probes for existence; taglie and coloriture of the
 -- sizes and colours window.
 CREATE TABLE IF NOT EXISTS girovisite (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   idcliente INT
-);
-CREATE TABLE IF NOT EXISTS listinoparticolare (
-  idriga INT AUTO_INCREMENT PRIMARY KEY,
-  idcli INT
 );
 CREATE TABLE IF NOT EXISTS taglie (
   idt INT AUTO_INCREMENT PRIMARY KEY,

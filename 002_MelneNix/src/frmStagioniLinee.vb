@@ -98,7 +98,7 @@ Public Class frmStagioniLinee
     End Sub
 
     Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
-
+        SvuotaCampiForm()
         cmdNuovo.Enabled = False
         cmdSalva.Enabled = True
         GroupBox3.Enabled = True
@@ -177,7 +177,7 @@ Public Class frmStagioniLinee
 
             Dim row As System.Windows.Forms.DataGridViewRow
 
-            For Each row In GridSpedizioni.Rows
+            For Each row In GridSpedizioni.SelectedRows
                 If row.Selected = True Then
                     GridSpedizioni.Rows.Remove(row)
                 End If

@@ -78,9 +78,8 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Cliente_aperto_modificato_ed_eliminato()
+        Sql("insert into clienti (RagSoc) values ('P06 Cliente Due')")
         Dim f = Apri(Of MelneNix.frmClienti)()
-        NuovoCliente(f, "P06 Cliente Due")
-        f.Button14.PerformClick()
         Cerca(f, "P06 Cliente Due")
         f.GridOperatori.Rows(0).Cells(0).Selected = True
         Alza(f.GridOperatori, "OnDoubleClick")
@@ -88,6 +87,9 @@ Public Class AnagraficheTests
         Assert.Equal("P06 Cliente Due", f.txtRagSoc.Text)
         f.Button8.PerformClick()
         f.txtTelefono1.Text = "06123456"
+        ' Nothing binds the category combo (the form has no Load), so a reopened client shows none and it is typed again.
+        Assert.Equal({"ATTENZIONE ! - La categoria ciente non può essere vuota."}, Messaggi(Sub() f.Button10.PerformClick()).ToArray)
+        f.cbCategoria.Text = "Dettaglio"
         Messaggi(Sub() f.Button10.PerformClick(), DialogResult.No)
         Assert.Equal("06123456", Valore("select telef1 from clienti where RagSoc='P06 Cliente Due'"))
         Dim m = Messaggi(Sub() f.Button4.PerformClick(), DialogResult.Yes)

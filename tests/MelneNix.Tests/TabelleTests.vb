@@ -411,9 +411,8 @@ Public Class TabelleTests
         Messaggi(Sub() f.Button2.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from tabvocibilancio"))
     End Sub
-    Private Const AttesaMandCli As String = "frmBanche.vb / frmTabellaPagamenti.vb wait for frmMandCli (master data) and FormOrdine"
 
-    <Fact(Skip:=AttesaMandCli)>
+    <Fact>
     Public Sub BancheNuovaApriElimina()
         Sql("delete from tabbanche where desban like 'P05%'")
         Sql("insert into tabbanche (desban, abiban, cabban) values ('P05 Banca Uno', '01005', '03200')")
@@ -433,14 +432,14 @@ Public Class TabelleTests
         'The chosen bank goes to the client's principal card.
         DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
         f.cmdApplica.PerformClick()
-        Assert.Equal("01005", CallByName(MelneNix.My.MyProject.Forms, "frmMandCli", CallType.Get).txtAbi.Text)
-        Assert.Equal("P05 Banca Uno", CallByName(MelneNix.My.MyProject.Forms, "frmMandCli", CallType.Get).txtNomeBanca.Text)
+        Assert.Equal("01005", MelneNix.My.MyProject.Forms.frmMandCli.txtAbi.Text)
+        Assert.Equal("P05 Banca Uno", MelneNix.My.MyProject.Forms.frmMandCli.txtNomeBanca.Text)
         DoppioClic(f.GridBanche, 2, "P05 Banca Due")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from tabbanche where desban='P05 Banca Due'"))
     End Sub
 
-    <Fact(Skip:=AttesaMandCli)>
+    <Fact>
     Public Sub PagamentiNuovoCercaApriElimina()
         Sql("delete from tabpagamenti where despag like 'P05%'")
         MelneNix.Module1.FormAttivo = ""

@@ -16,7 +16,13 @@ CREATE TABLE IF NOT EXISTS operatori (
 );
 CREATE TABLE IF NOT EXISTS configurazione (
   id INT AUTO_INCREMENT PRIMARY KEY,
-  PathOrdini VARCHAR(255) NOT NULL DEFAULT ''
+  PathOrdini VARCHAR(255) NOT NULL DEFAULT '',
+  AnnoRif VARCHAR(4) NULL,
+  PercIva DOUBLE NULL,
+  PercRit DOUBLE NULL,
+  PercSuRit INT NULL,
+  PercEna DOUBLE NULL,
+  MaxEnasarco DOUBLE NULL
 );
 CREATE TABLE IF NOT EXISTS log (
   id INT AUTO_INCREMENT PRIMARY KEY,
@@ -32,7 +38,8 @@ CREATE TABLE IF NOT EXISTS clienti (
 CREATE TABLE IF NOT EXISTS mandanti (
   codman INT AUTO_INCREMENT PRIMARY KEY,
   RagSoc VARCHAR(100),
-  decimali INT DEFAULT 2
+  decimali INT DEFAULT 2,
+  email VARCHAR(100)
 );
 CREATE TABLE IF NOT EXISTS mand_cli (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
@@ -85,7 +92,21 @@ CREATE TABLE IF NOT EXISTS listino (
   quantita DOUBLE DEFAULT 0,
   idman INT,
   Famiglia VARCHAR(50),
-  datalistino2 INT DEFAULT 0
+  datalistino2 INT DEFAULT 0,
+  Soglia DOUBLE DEFAULT 0,
+  IDpos DOUBLE DEFAULT 0,
+  IDcat DOUBLE DEFAULT 0,
+  ScontoArticolo1 DOUBLE DEFAULT 0,
+  ScontoArticolo2 DOUBLE DEFAULT 0,
+  ScontoArticolo3 DOUBLE DEFAULT 0,
+  ScontoArticolo4 DOUBLE DEFAULT 0,
+  ScontoArticolo5 DOUBLE DEFAULT 0,
+  Var1 VARCHAR(50), Var2 VARCHAR(50), Var3 VARCHAR(50), Var4 VARCHAR(50),
+  `Singola unita misura` VARCHAR(10), `Codice Barre` VARCHAR(50), IDFam INT, Costo DOUBLE, IDprov INT, IDNote INT,
+  Pezzatura DOUBLE, `Pezzatura unica` TINYINT(1), AccettaSconto TINYINT(1), IDMis INT, IDPez INT, NoteArticolo TEXT,
+  IDColoriture INT, `Prezzo banco` DOUBLE, `Prezzo installatore` DOUBLE, `Coloritura unica` TINYINT(1),
+  `Tipo confezione` VARCHAR(50), IDschel INT, `Blocca sconto` TINYINT(1), IDLin INT, Bloccastampa TINYINT(1),
+  SubDescrizione VARCHAR(255), Imposta DOUBLE, DataListino1 INT DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS categoriaclienti (
   idcat INT AUTO_INCREMENT PRIMARY KEY,
@@ -114,4 +135,130 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   abiban VARCHAR(10),
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
+);
+-- Documents and invoices (p09): commission/sales invoices (fattprov) and delivery notes (ddt) of frmFatture with
+-- their lines; the documents of frmFattureM (fatture, dettfatture). partite and fattprovpag as the accounting part defines them.
+CREATE TABLE IF NOT EXISTS fattprov (
+  IDFat INT AUTO_INCREMENT PRIMARY KEY,
+  numfat INT,
+  datacom VARCHAR(10),
+  datafat DATE NULL,
+  tipodoc CHAR(2) NULL,
+  causale VARCHAR(10),
+  codman INT NULL,
+  codcli INT NULL,
+  codage INT NULL,
+  TotImp DECIMAL(12,2) DEFAULT 0,
+  TotIva DECIMAL(12,2) DEFAULT 0,
+  TotIvato DECIMAL(12,2) DEFAULT 0,
+  TotEna DECIMAL(12,2) DEFAULT 0,
+  TotRit DECIMAL(12,2) DEFAULT 0,
+  TotFat DECIMAL(12,2) DEFAULT 0,
+  Notes TEXT,
+  MaxEna TINYINT(1) DEFAULT 0,
+  PercIva DECIMAL(5,2) DEFAULT 0,
+  PercRit DECIMAL(5,2) DEFAULT 0,
+  PercEna DECIMAL(5,2) DEFAULT 0,
+  PercSuRit INT DEFAULT 0,
+  Dove VARCHAR(50) NULL,
+  IDBan INT DEFAULT 0,
+  IDPag INT DEFAULT 0,
+  banca CHAR(1) NULL
+);
+CREATE TABLE IF NOT EXISTS dettfattprov (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idfat INT,
+  codart VARCHAR(50),
+  Descrizione VARCHAR(255),
+  qnt DOUBLE DEFAULT 0,
+  prezzo DOUBLE DEFAULT 0,
+  importo DECIMAL(12,2) DEFAULT 0,
+  Iva DECIMAL(12,2) DEFAULT 0,
+  PercIva DOUBLE DEFAULT 0,
+  Enasarco DECIMAL(12,2) DEFAULT 0,
+  Ritenuta DECIMAL(12,2) DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS ddt (
+  IDFat INT AUTO_INCREMENT PRIMARY KEY,
+  numfat INT,
+  datacom VARCHAR(10),
+  datafat DATE NULL,
+  tipodoc CHAR(2) NULL,
+  causale VARCHAR(10),
+  codman INT NULL,
+  codcli INT NULL,
+  codage INT NULL,
+  TotImp DECIMAL(12,2) DEFAULT 0,
+  TotIva DECIMAL(12,2) DEFAULT 0,
+  TotEna DECIMAL(12,2) DEFAULT 0,
+  TotRit DECIMAL(12,2) DEFAULT 0,
+  TotFat DECIMAL(12,2) DEFAULT 0,
+  Notes TEXT,
+  MaxEna TINYINT(1) DEFAULT 0,
+  PercIva DECIMAL(5,2) DEFAULT 0,
+  PercRit DECIMAL(5,2) DEFAULT 0,
+  PercEna DECIMAL(5,2) DEFAULT 0,
+  PercSuRit INT DEFAULT 0,
+  Dove VARCHAR(50) NULL,
+  IDBan INT DEFAULT 0,
+  idpag INT DEFAULT 0,
+  ragsoc VARCHAR(100),
+  indiri VARCHAR(100),
+  cap VARCHAR(5),
+  citta VARCHAR(100),
+  prov VARCHAR(2)
+);
+CREATE TABLE IF NOT EXISTS dettddt (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idfat INT,
+  codart VARCHAR(50),
+  Descrizione VARCHAR(255),
+  qnt DOUBLE DEFAULT 0,
+  prezzo DOUBLE DEFAULT 0,
+  importo DECIMAL(12,2) DEFAULT 0,
+  Iva DECIMAL(12,2) DEFAULT 0,
+  PercIva DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS fatture (
+  idfat INT AUTO_INCREMENT PRIMARY KEY,
+  F_TipoDoc VARCHAR(10),
+  F_NumFat VARCHAR(20),
+  F_DataFat DATE,
+  F_CodMan INT,
+  F_CodCli INT,
+  F_CodAge INT,
+  F_CodPag INT,
+  f_iddvet INT NULL,
+  F_IDDest INT DEFAULT 0,
+  F_IDVet INT DEFAULT 0,
+  F_NoteFat TEXT,
+  F_totalemerce DECIMAL(12,2) NULL,
+  F_Imponibile DOUBLE DEFAULT 0,
+  F_iva DECIMAL(12,2) DEFAULT 0,
+  F_Totalefat DECIMAL(12,2) DEFAULT 0,
+  F_SpeseTrasporto DECIMAL(12,2) DEFAULT 0,
+  F_PercIvaST DOUBLE DEFAULT 0,
+  F_Spese DECIMAL(12,2) DEFAULT 0,
+  F_PercIvaSpese DOUBLE DEFAULT 0,
+  F_ScontoCassa DECIMAL(12,2) DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS dettfatture (
+  df_idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idfat INT,
+  DF_CodArt VARCHAR(50),
+  DF_Descrizione VARCHAR(255),
+  DF_CodMan INT,
+  df_um VARCHAR(10),
+  df_Conf DOUBLE DEFAULT 0,
+  df_Qnt DOUBLE DEFAULT 0,
+  df_Nr DOUBLE DEFAULT 0,
+  df_dettaglio VARCHAR(100),
+  df_PercIva DOUBLE DEFAULT 0,
+  df_PrzListino DOUBLE DEFAULT 0,
+  df_scontistica VARCHAR(50),
+  DF_PrzNetto DOUBLE DEFAULT 0,
+  DF_Totale DOUBLE DEFAULT 0,
+  df_PercAz DOUBLE DEFAULT 0,
+  df_PercAg DOUBLE DEFAULT 0,
+  df_PercAg1 DOUBLE DEFAULT 0
 );

@@ -200,8 +200,8 @@ Partial Public Class frmFattureM
         GD.cbCliente.Text = cbCliente.Text
         GD.CaricaElencoDestinazioni(txtIDCli.Text)
         GD.cmdApplica.Enabled = True
-        If FormOrdine.txtIDDest.Text <> "" Then
-            GD.VisualizzaDati(FormOrdine.txtIDDest.Text)
+        If txtIDDest.Text <> "" Then
+            GD.VisualizzaDati(txtIDDest.Text)
         End If
     End Sub
 

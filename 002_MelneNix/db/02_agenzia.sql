@@ -262,3 +262,27 @@ CREATE TABLE IF NOT EXISTS dettfatture (
   df_PercAg DOUBLE DEFAULT 0,
   df_PercAg1 DOUBLE DEFAULT 0
 );
+CREATE TABLE IF NOT EXISTS partite (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  numfat VARCHAR(15) DEFAULT '',
+  codman INT,
+  codcli INT,
+  codage INT,
+  codpag INT DEFAULT 0,
+  tipodoc VARCHAR(2),
+  anno INT,
+  datafat DATE NULL,
+  datasca DATE NULL,
+  attivo CHAR(1),
+  descrizione VARCHAR(255) DEFAULT '',
+  importo DECIMAL(12,2) NULL,
+  spese DECIMAL(12,2) NOT NULL DEFAULT 0,
+  acconti DECIMAL(12,2) NOT NULL DEFAULT 0,
+  pagato CHAR(1) NOT NULL DEFAULT 'N',
+  notep TEXT,
+  impprovaz DECIMAL(12,2) DEFAULT 0,
+  impprovag DECIMAL(12,2) DEFAULT 0,
+  impprovsu DECIMAL(12,2) DEFAULT 0,
+  numinc VARCHAR(20) NULL,
+  datainc VARCHAR(20) NULL
+);

@@ -14,7 +14,7 @@ Partial Public Class frmFatture
 
 
 
-        txtData.Text = Today
+        txtData.Value = Today
         cbCompetenza.Text = Year(txtData.Value)
 
         cbMandante.DataSource = TabellaMandanti
@@ -43,7 +43,7 @@ Partial Public Class frmFatture
         GroupBoxVend.Left = 111
         GroupBoxVend.Top = 3
 
-        txtData.Text = Today
+        txtData.Value = Today
         cbCompetenza.Text = Year(txtData.Value)
 
         cbCliente.DataSource = TabellaClienti
@@ -92,12 +92,14 @@ Partial Public Class frmFatture
         GroupBox9.Left = 111
         GroupBox9.BringToFront()
 
-        cbClienteR.DataSource = TabellaClienti
+        ' The search combos get copies of the tables, as in frmFattureM: a combo bound to the same DataTable as an
+        ' entry combo shares its position, so the search would filter on the principal or client being entered.
+        cbClienteR.DataSource = TabellaClienti.Copy
         cbClienteR.DisplayMember = "RagSoc"
         cbClienteR.ValueMember = "id"
         cbClienteR.SelectedIndex = -1
 
-        cbMandanteR.DataSource = TabellaMandanti
+        cbMandanteR.DataSource = TabellaMandanti.Copy
         cbMandanteR.DisplayMember = "RagSoc"
         cbMandanteR.ValueMember = "codman"
         cbMandanteR.SelectedIndex = -1
@@ -239,7 +241,7 @@ Partial Public Class frmFatture
             GroupBox9.Visible = False
 
 
-            txtData.Text = Today
+            txtData.Value = Today
 
             cbCompetenza.Text = Year(txtData.Text)
             ' The number is taken for the current calendar year, not for the competence year shown
@@ -255,7 +257,7 @@ Partial Public Class frmFatture
             GroupBoxVend.Visible = True
             GroupBox9.Visible = False
 
-            txtDataV.Text = Today
+            txtDataV.Value = Today
 
             If txtDataV.Text = "" Then
                 cbCompetenzaV.Text = Year(Now)
@@ -285,7 +287,7 @@ Partial Public Class frmFatture
             GroupBoxVend.Visible = True
             GroupBox9.Visible = False
 
-            txtDataV.Text = Today
+            txtDataV.Value = Today
 
             If txtDataV.Text = "" Then
                 cbCompetenzaV.Text = Year(Now)

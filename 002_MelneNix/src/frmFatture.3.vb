@@ -79,7 +79,8 @@ Partial Public Class frmFatture
         AdoConn.Open()
         sSql = "SELECT * FROM configurazione " &
                "WHERE AnnoRif = ? "
-        AdoRs.Open(ComandoSql(AdoConn, sSql, cbCompetenza.Text), , 2, 3)
+        If Anno = "" Then Anno = cbCompetenza.Text
+        AdoRs.Open(ComandoSql(AdoConn, sSql, Anno), , 2, 3)
         If Not AdoRs.EOF Then
             txtPercIva.Text = Format(AdoRs.Fields("PercIva").Value, "##,#0.00")
             txtPercRit.Text = Format(AdoRs.Fields("PercRit").Value, "##,#0.00")
@@ -88,7 +89,7 @@ Partial Public Class frmFatture
             txtPercSuRit.Text = AdoRs.Fields("PercSuRit").Value
             txtPercEna.Text = Format(AdoRs.Fields("PercEna").Value, "##,#0.00")
             txtMaxEnasarco.Text = Format(AdoRs.Fields("MaxEnasarco").Value, "##,#0.00")
-            cbAnnoRif.Text = cbCompetenza.Text
+            cbAnnoRif.Text = Anno
             txtPIva.Text = Format(AdoRs.Fields("PercIva").Value, "##,#0.00")
             txtPRit.Text = Format(AdoRs.Fields("PercRit").Value, "##,#0.00")
             txtPRitS.Text = AdoRs.Fields("PercSuRit").Value

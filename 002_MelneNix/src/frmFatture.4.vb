@@ -238,7 +238,7 @@ Partial Public Class frmFatture
         RsC.Fields("TotFat").Value = txtTotTotaleV.Text
         RsC.Fields("Notes").Value = txtNoteFattV.Text
         If optVendite.Checked Then
-            RsC.Fields("codcli").Value = cbClienteR.SelectedValue
+            RsC.Fields("codcli").Value = txtIDClienteV.Text
         End If
         If optDdt.Checked Then
             RsC.Fields("codman").Value = txtIDClienteV.Text
@@ -338,9 +338,9 @@ Partial Public Class frmFatture
 
         End If
 
-        ' The shown contribution and the total both use ImpEna after capping. ValEna is not read
-        ' after this point.
-        TotImponibile = ImpEna
+        ' The shown contribution and the total both use ImpEna after capping; past the ceiling
+        ' (negative remainder) nothing more is charged, as in cmdIns.
+        TotImponibile = Math.Max(ImpEna, 0)
 
         '----Per RITENUTA
         PRit = 0

@@ -169,8 +169,8 @@ Partial Public Class frmFatture
                 rsFat.Fields("idpag").Value = 0
             End If
             ' If neither type option is checked, TipoDoc keeps its stored value.
-            If optFattura.Checked = True Then rsFat.Fields("TipoDoc").Value = "FA"
-            If optNota.Checked = True Then rsFat.Fields("TipoDoc").Value = "NC"
+            If RadioButton1.Checked = True Then rsFat.Fields("TipoDoc").Value = "FA"
+            If RadioButton2.Checked = True Then rsFat.Fields("TipoDoc").Value = "NC"
             rsFat.Fields("NumFat").Value = txtNumeroV.Text
             rsFat.Fields("datacom").Value = cbCompetenzaV.Text
             ' In this branch the customer id goes into codcli.

@@ -109,7 +109,7 @@ Partial Public Class frmFatture
         GroupBoxVend.Top = 3
 
         ' The date is reset to today and the competence year is taken from that date.
-        txtData.Text = Today
+        txtData.Value = Today
         cbCompetenza.Text = Year(txtData.Value)
 
         cbCliente.DataSource = TabellaClienti
@@ -360,7 +360,7 @@ Partial Public Class frmFatture
         ' Nothing happens until both a name and an ID are present.
         If cbMandanteD.Text = Nothing Or txtIDClienteV.Text = Nothing Then Exit Sub
 
-        If cbMandanteD.SelectedIndex > 0 Then
+        If cbMandanteD.SelectedIndex >= 0 Then
             IDClinte = CInt(cbMandanteD.SelectedValue)
             Call EsistonoDestinazioni(IDClinte)
         End If
@@ -373,7 +373,7 @@ Partial Public Class frmFatture
 
         If cbCliente.Text = Nothing Or txtIDClienteV.Text = Nothing Then Exit Sub
 
-        If cbCliente.SelectedIndex > 0 Then
+        If cbCliente.SelectedIndex >= 0 Then
             IDClinte = CInt(cbCliente.SelectedValue)
             Call EsistonoDestinazioni(IDClinte)
         End If

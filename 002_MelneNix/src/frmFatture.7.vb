@@ -101,9 +101,9 @@ Partial Public Class frmFatture
             txtNumero.Text = rs.Fields("numfat").Value.ToString
             txtData.Value = rs.Fields("datafat").Value
             cbCompetenza.Text = rs.Fields("datacom").Value.ToString
-            cbPagamento.SelectedValue = rs.Fields("idpag").Value
+            cbPagamento.SelectedValue = rs.Fields("idpag").Value.ToString
             txtIDPag.Text = rs.Fields("idpag").Value.ToString
-            cbMandante.SelectedValue = rs.Fields("codman").Value
+            cbMandante.SelectedValue = rs.Fields("codman").Value.ToString
             txtIDMan.Text = rs.Fields("codman").Value.ToString
             ' Credit notes are stored negated; the boxes show them positive, as Salva negates them again.
             txtTotImponibile.Text = Format(Math.Abs(Val(rs.Fields("TotImp").Value.ToString)), "##,#0.00")
@@ -139,12 +139,12 @@ Partial Public Class frmFatture
             txtNumeroV.Text = rs.Fields("numfat").Value.ToString
             txtDataV.Value = rs.Fields("datafat").Value
             cbCompetenzaV.Text = rs.Fields("datacom").Value.ToString
-            cbPagamentoV.SelectedValue = rs.Fields("idpag").Value
+            cbPagamentoV.SelectedValue = rs.Fields("idpag").Value.ToString
             txtIDPag.Text = rs.Fields("idpag").Value.ToString
             If optDdt.Checked = True Then
                 ' Delivery notes keep the chosen code in codman (Salva), shown in the principals list.
                 If Label41.Text <> "MANDANTI" Then cmdMandanti_Click(cmdMandanti, EventArgs.Empty)
-                cbMandanteD.SelectedValue = rs.Fields("codman").Value
+                cbMandanteD.SelectedValue = rs.Fields("codman").Value.ToString
                 txtIDClienteV.Text = rs.Fields("codman").Value.ToString
                 txtRagSocC.Text = rs.Fields("ragsoc").Value.ToString
                 txtIndirizzo.Text = rs.Fields("indiri").Value.ToString
@@ -152,7 +152,7 @@ Partial Public Class frmFatture
                 txtCitta.Text = rs.Fields("citta").Value.ToString
                 txtProv.Text = rs.Fields("prov").Value.ToString
             Else
-                cbCliente.SelectedValue = rs.Fields("codcli").Value
+                cbCliente.SelectedValue = rs.Fields("codcli").Value.ToString
                 txtIDClienteV.Text = rs.Fields("codcli").Value.ToString
             End If
             txtTotImponibileV.Text = Format(Val(rs.Fields("TotImp").Value.ToString), "##,#0.00")

@@ -302,7 +302,7 @@ Partial Public Class frmFattureM
                 ' Field 12 is the payment description. The first 10 characters of the date string
                 ' are kept as the date part.
                 GridListaOrdini.Rows.Insert(0, New String() {.Fields("idfat").Value.ToString, .Fields("F_NumFat").Value.ToString, Mid(.Fields("F_DataFat").Value.ToString, 1, 10), .Fields("F_TipoDoc").Value.ToString, .Fields(9).Value.ToString, .Fields(10).Value.ToString, Format(ImpNetMerce, "###,#0.00"), Format(.Fields("F_imponibile").Value, "###,#0.00"), Format(.Fields("F_iva").Value, "##,#0.00"), Format(.Fields("F_TotaleFat").Value, "##,#0.00"), .Fields(12).Value.ToString})
-                GridListaOrdini.Rows.Item(GridListaOrdini.Rows.Count - 1).Height = 30
+                GridListaOrdini.Rows.Item(0).Height = 30
                 .MoveNext()
             Loop
 

@@ -103,7 +103,9 @@ Partial Public Class frmFattureM
         txtImporto.Text = Format(ImpNetto, "N" & frmtDec)
     End Sub
 
-    Private Sub txtSc1_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtSc1.LostFocus
+    ' txtSc1..5_LostFocus stay unjoined: txtQnt_TextChanged already recomputes the whole discount chain on
+    ' these LostFocus events, and applying the discount of the field left a second time doubled it.
+    Private Sub txtSc1_LostFocus(ByVal sender As Object, ByVal e As EventArgs)
         Dim Sc1 As Double = 0
         Dim Imp1 As Double = 0
         Dim ImpNetto As Double = 0
@@ -119,7 +121,7 @@ Partial Public Class frmFattureM
             End If
     End Sub
 
-    Private Sub txtSc2_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtSc2.LostFocus
+    Private Sub txtSc2_LostFocus(ByVal sender As Object, ByVal e As EventArgs)
         Dim Sc2 As Double = 0
         Dim Imp2 As Double = 0
         Dim ImpNetto As Double = 0
@@ -135,7 +137,7 @@ Partial Public Class frmFattureM
 
     End Sub
 
-    Private Sub txtSc3_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtSc3.LostFocus
+    Private Sub txtSc3_LostFocus(ByVal sender As Object, ByVal e As EventArgs)
         Dim sc3 As Double = 0
         Dim imp3 As Double = 0
         Dim ImpNetto As Double = 0
@@ -150,7 +152,7 @@ Partial Public Class frmFattureM
 
     End Sub
 
-    Private Sub txtSc4_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtSc4.LostFocus
+    Private Sub txtSc4_LostFocus(ByVal sender As Object, ByVal e As EventArgs)
         Dim sc4 As Double = 0
         Dim imp4 As Double = 0
         Dim ImpNetto As Double = 0
@@ -165,7 +167,7 @@ Partial Public Class frmFattureM
 
     End Sub
 
-    Private Sub txtSc5_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtSc5.LostFocus
+    Private Sub txtSc5_LostFocus(ByVal sender As Object, ByVal e As EventArgs)
         Dim sc5 As Double = 0
         Dim imp5 As Double = 0
         Dim ImpNetto As Double = 0

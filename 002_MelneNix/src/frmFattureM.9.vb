@@ -258,16 +258,16 @@ Partial Public Class frmFattureM
         For Each it As String In cbTipoDoc.Items
             If it.StartsWith(rs.Fields("F_TipoDoc").Value.ToString & " ") Then cbTipoDoc.Text = it
         Next
-        cbMandante.SelectedValue = rs.Fields("F_CodMan").Value
+        cbMandante.SelectedValue = rs.Fields("F_CodMan").Value.ToString
         txtIDMan.Text = rs.Fields("F_CodMan").Value.ToString
-        cbCliente.SelectedValue = rs.Fields("F_CodCli").Value
+        cbCliente.SelectedValue = rs.Fields("F_CodCli").Value.ToString
         txtIDCli.Text = rs.Fields("F_CodCli").Value.ToString
-        cbAgente.SelectedValue = rs.Fields("F_CodAge").Value
+        cbAgente.SelectedValue = rs.Fields("F_CodAge").Value.ToString
         txtIDAge.Text = rs.Fields("F_CodAge").Value.ToString
-        cbPagamento.SelectedValue = rs.Fields("F_CodPag").Value
+        cbPagamento.SelectedValue = rs.Fields("F_CodPag").Value.ToString
         txtIDPag.Text = rs.Fields("F_CodPag").Value.ToString
-        If Val(rs.Fields("F_iddvet").Value.ToString) <> 0 Then cbStagione.SelectedValue = rs.Fields("F_iddvet").Value
-        If Val(rs.Fields("F_IDVet").Value.ToString) <> 0 Then cbSpedizione.SelectedValue = rs.Fields("F_IDVet").Value
+        If Val(rs.Fields("F_iddvet").Value.ToString) <> 0 Then cbStagione.SelectedValue = rs.Fields("F_iddvet").Value.ToString
+        If Val(rs.Fields("F_IDVet").Value.ToString) <> 0 Then cbSpedizione.SelectedValue = rs.Fields("F_IDVet").Value.ToString
         txtIDSped.Text = rs.Fields("F_IDVet").Value.ToString
         txtIDDest.Text = rs.Fields("F_IDDest").Value.ToString
         txtNoteOrd.Text = rs.Fields("F_NoteFat").Value.ToString
@@ -331,7 +331,7 @@ Partial Public Class frmFattureM
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
-        cmdNuovoOrd.PerformClick()
+        cmdNuovoOrd_Click(sender, e)
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click

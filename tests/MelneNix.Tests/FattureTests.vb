@@ -1,0 +1,252 @@
+Imports System.Reflection
+Imports Xunit
+
+''' <summary>Documents and invoices: frmFatture (commission / sales invoices, DDT) and frmFattureM (documents).</summary>
+Public Class FattureTests
+    Implements IDisposable
+
+    Private CodMan As String, CodCli As String
+
+    Public Sub New()
+        Sql("delete from dettfattprov where idfat in (select idfat from fattprov where codman in (select codman from mandanti where RagSoc like 'p09 %') or codcli in (select codcli from clienti where RagSoc like 'p09 %'))")
+        Sql("delete from fattprov where codman in (select codman from mandanti where RagSoc like 'p09 %') or codcli in (select codcli from clienti where RagSoc like 'p09 %') or numfat >= 9000")
+        Sql("delete from dettfatture where idfat in (select idfat from fatture where F_NumFat like 'P09-%')")
+        Sql("delete from fatture where F_NumFat like 'P09-%'")
+        Sql("delete from partite where numfat like 'P09-%'")
+        Sql("delete from listino where codicearticolo like 'P09%'")
+        Sql("delete from mandanti where RagSoc like 'p09 %'")
+        Sql("delete from clienti where RagSoc like 'p09 %'")
+        Sql("delete from tabpagamenti where codpag = 9091")
+        Sql("insert into mandanti (RagSoc, email) values ('p09 Mandante', 'mandante.p09@example.it')")
+        Sql("insert into clienti (RagSoc) values ('p09 Cliente')")
+        Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9091, 'p09 Rimessa 30', 1, 30, 30, 0, 0, 'N', 'N', 0)")
+        Sql("insert into configurazione (AnnoRif, PercIva, PercRit, PercSuRit, PercEna, MaxEnasarco) select @p0, 22, 23, 50, 8, 5000 from dual where not exists (select 1 from configurazione where AnnoRif = @p0)", CStr(Now.Year))
+        CodMan = CStr(Valore("select codman from mandanti where RagSoc = 'p09 Mandante'"))
+        CodCli = CStr(Valore("select codcli from clienti where RagSoc = 'p09 Cliente'"))
+        Sql("insert into listino (codicearticolo, descrizione, listinoass, unitadimisura, perciva, quantita, idman) values ('P09ART', 'p09 Articolo', 12.5, 'PZ', 22, 1, @p0)", CodMan)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ChiudiTutto()
+    End Sub
+
+    ' As frmMain.2.vb's FattureProvvigioniVenditaToolStripMenuItem_Click / DocumentiToolStripMenuItem_Click open them.
+    Private Function ApriFatture() As MelneNix.frmFatture
+        Dim main = ApriProgramma("A")
+        Dim f As New MelneNix.frmFatture
+        f.MdiParent = main
+        f.Show()
+        Return f
+    End Function
+
+    Private Function ApriDocumenti() As MelneNix.frmFattureM
+        Dim main = ApriProgramma("A")
+        Dim f As New MelneNix.frmFattureM
+        f.MdiParent = main
+        Messaggi(Sub() f.Show())
+        Return f
+    End Function
+
+    Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)
+        c.GetType().GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
+    Private Shared Sub Scegli(cb As ComboBox, testo As String)
+        cb.SelectedIndex = cb.FindStringExact(testo)
+    End Sub
+
+    ''' <summary>A commission invoice: new number, principal, one line, save.</summary>
+    Private Function NuovaProvvigione(f As MelneNix.frmFatture, importo As String) As List(Of String)
+        f.optProvvigioni.Checked = True
+        f.cmdNuovo.PerformClick()
+        f.txtNumero.Text = "9001"
+        Scegli(f.cbMandante, "p09 Mandante")
+        f.txtDesArticolo.Text = "Provvigioni p09"
+        f.txtImporto.Text = importo
+        Dim m = Messaggi(Sub() f.cmdIns.PerformClick())
+        m.AddRange(Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Return m
+    End Function
+
+    <Fact>
+    Public Sub Fatture_ProvvigioneInseritaESalvata()
+        Dim f = ApriFatture()
+        Dim m = NuovaProvvigione(f, "1000")
+        Assert.Equal({"OK ! FATTURA  Provvigioni salvata con successo"}, m)
+        ' 1000 + 22% VAT - withholding 23% on half - Enasarco 8%: 1000 + 220 - 115 - 80.
+        Assert.Equal("FA", Valore("select tipodoc from fattprov where codman=@p0", CodMan))
+        Assert.Equal(1025D, CDec(Valore("select TotFat from fattprov where codman=@p0", CodMan)))
+        Assert.Equal(220D, CDec(Valore("select d.Iva from dettfattprov d join fattprov f on f.idfat=d.idfat where f.codman=@p0", CodMan)))
+    End Sub
+
+    <Fact>
+    Public Sub Fatture_EnasarcoFermoAlMassimale()
+        Sql("insert into fattprov (numfat, datacom, datafat, tipodoc, causale, codman, TotEna) values (9002, @p0, curdate(), 'FA', 'PROVVIG', @p1, 4950)", CStr(Now.Year), CodMan)
+        Dim f = ApriFatture()
+        NuovaProvvigione(f, "1000")
+        ' Only the 50 left under the 5000 ceiling is charged.
+        Assert.Equal(50D, CDec(Valore("select TotEna from fattprov where numfat=9001 and codman=@p0", CodMan)))
+    End Sub
+
+    <Fact>
+    Public Sub Fatture_ControlliDelProgramma()
+        Dim f = ApriFatture()
+        f.OptTutte.Checked = True
+        Assert.Equal({"Selezionare il tipo di fattura"}, Messaggi(Sub() f.cmdNuovo.PerformClick()))
+        f.optProvvigioni.Checked = True
+        f.cmdNuovo.PerformClick()
+        f.txtDesArticolo.Text = "x"
+        Assert.Equal({"Selezionare la mandante"}, Messaggi(Sub() f.cmdIns.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub Fatture_CercaApriPagataEdElimina()
+        Dim f = ApriFatture()
+        NuovaProvvigione(f, "500")
+        Messaggi(Sub() f.cmdCerca.PerformClick())
+        Dim riga = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante")
+        riga.Selected = True
+        Evento(f.GridElencoFatture, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal("9001", f.txtNumero.Text)
+        Assert.Equal(CodMan, f.txtIDMan.Text)
+        Assert.Equal(1, f.DettFatt.Rows.Count)
+        Assert.True(f.cmdModifica.Enabled)
+        ' Back to the list, mark it paid.
+        Messaggi(Sub() f.cmdCerca.PerformClick())
+        f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Selected = True
+        Messaggi(Sub() Evento(f.GridElencoFatture, "OnCellContentClick", New DataGridViewCellEventArgs(16, 0)), DialogResult.Yes)
+        Assert.Equal("S", Valore("select banca from fattprov where codman=@p0", CodMan))
+        ' Open again and delete.
+        f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Selected = True
+        Evento(f.GridElencoFatture, "OnDoubleClick", EventArgs.Empty)
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, CLng(Valore("select count(*) from fattprov where codman=@p0", CodMan)))
+    End Sub
+
+    <Fact>
+    Public Sub Fatture_VenditaNotaCredito()
+        Dim f = ApriFatture()
+        f.optVendite.Checked = True
+        f.cmdNuovo.PerformClick()
+        f.txtNumeroV.Text = "9003"
+        Scegli(f.cbCliente, "p09 Cliente")
+        f.RadioButton2.Checked = True
+        f.txtDesArtV.Text = "p09 Merce"
+        f.txtPrz.Text = "10"
+        f.txtQntV.Text = "3"
+        f.txtImportoV.Text = "30"
+        f.txtPercIvaV.Text = "22"
+        Messaggi(Sub() f.cmdInsV.PerformClick())
+        Assert.Equal({"OK ! Fattura Vendita salvata con successo"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal("NC", Valore("select tipodoc from fattprov where codcli=@p0", CodCli))
+        Assert.Equal(36.6D, CDec(Valore("select TotFat from fattprov where codcli=@p0", CodCli)))
+    End Sub
+
+    <Fact>
+    Public Sub Fatture_PdfFatturaElettronicaEMail()
+        Dim dir = IO.Path.Combine(Application.StartupPath, "report")
+        IO.Directory.CreateDirectory(dir)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(FattureTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/Fattura.frx"), IO.Path.Combine(dir, "Fattura.frx"), True)
+        Dim f = ApriFatture()
+        NuovaProvvigione(f, "1000")
+        Messaggi(Sub() f.cmdCerca.PerformClick())
+        f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Selected = True
+        Evento(f.GridElencoFatture, "OnDoubleClick", EventArgs.Empty)
+        ' cmdPDF is hidden in the designer (Visible=False): its click is raised directly.
+        Assert.Equal({"PDF Generato"}, Messaggi(Sub() Evento(f.cmdPDF, "OnClick", EventArgs.Empty)))
+        Dim pdf = IO.Path.Combine(Application.StartupPath, "Fatture-" & Now.Year, "Fattura-9001-p09 Mandan.pdf")
+        Assert.True(IO.File.Exists(pdf))
+        Messaggi(Sub() f.cmdFattEl.PerformClick())
+        Dim xml = IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "FattureElettroniche", "Fattura-9001-" & Now.Year & ".xml"))
+        Assert.Contains("<Numero>9001</Numero>", xml)
+        Assert.Contains("<ImportoTotaleDocumento>1025.00</ImportoTotaleDocumento>", xml)
+        Assert.Contains("<Denominazione>p09 Mandante</Denominazione>", xml)
+        ' Mail to the principal through the SMTP sink.
+        Dim porta = 2590
+        Using sink As New Process
+            sink.StartInfo = New ProcessStartInfo("python3", "../../../../../stubs/smtpsink.py " & porta) With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = IO.Path.GetDirectoryName(New Uri(GetType(FattureTests).Assembly.CodeBase).LocalPath)}
+            Dim testo As New Text.StringBuilder
+            AddHandler sink.OutputDataReceived, Sub(s, e) If e.Data IsNot Nothing Then SyncLock testo : testo.AppendLine(e.Data) : End SyncLock
+            sink.Start()
+            sink.BeginOutputReadLine()
+            Try
+                Threading.Thread.Sleep(1500)
+                ' Application.ProductName as the program's code sees it (its own assembly's product).
+                Dim prodotto = CType(Attribute.GetCustomAttribute(GetType(MelneNix.frmFatture).Assembly, GetType(AssemblyProductAttribute)), AssemblyProductAttribute).Product
+                SaveSetting(prodotto, "PEC", "User", "agenzia.p09@example.it")
+                SaveSetting(prodotto, "PEC", "Password", "x")
+                SaveSetting(prodotto, "PEC", "Server", "127.0.0.1")
+                SaveSetting(prodotto, "PEC", "Porta", CStr(porta))
+                Assert.Equal({"OK !!! - Il messaggio è stato inviato correttamente"}, Messaggi(Sub() f.cmdInvia.PerformClick()))
+                Attendi(Function() testo.ToString().Contains("=== END"), 5000)
+                Assert.Contains("RCPT TO:<mandante.p09@example.it>", testo.ToString())
+            Finally
+                sink.Kill()
+            End Try
+        End Using
+    End Sub
+
+    ' ---- frmFattureM ----
+
+    ''' <summary>A new document: header, one line of 3 x 12.50 less 10%, payment, save.</summary>
+    Private Function NuovoDocumento(f As MelneNix.frmFattureM) As List(Of String)
+        f.Button6.PerformClick()
+        f.txtNumOrdMan.Text = "P09-1"
+        Scegli(f.cbMandante, "p09 Mandante")
+        Scegli(f.cbCliente, "p09 Cliente")
+        f.txtCodArticolo.Text = "P09ART"
+        Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+        f.txtQnt.Text = "3"
+        f.txtSc1.Text = "10"
+        Evento(f.txtSc1, "OnLostFocus", EventArgs.Empty)
+        Dim m = Messaggi(Sub() f.cmdIns.PerformClick())
+        Scegli(f.cbPagamento, "p09 Rimessa 30")
+        f.Button14.PerformClick()
+        m.AddRange(Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        Return m
+    End Function
+
+    <Fact>
+    Public Sub Documenti_NuovoConRigaScadenzeESalva()
+        Dim f = ApriDocumenti()
+        Dim m = NuovoDocumento(f)
+        Assert.Equal("OK ! Documento salvato con successo", m(0))
+        Dim idfat = Valore("select idfat from fatture where F_NumFat='P09-1'")
+        Assert.Equal("p09 Articolo", Valore("select df_Descrizione from dettfatture where idfat=@p0", idfat))
+        ' 3 x 12.50 = 37.50 less 10% = 33.75, VAT 22% 7.43 (the discount applied once).
+        Assert.Equal(33.75, CDbl(Valore("select DF_Totale from dettfatture where idfat=@p0", idfat)))
+        Assert.Equal(41.18D, CDec(Valore("select F_Totalefat from fatture where idfat=@p0", idfat)))
+        Assert.Equal(41.18D, CDec(Valore("select sum(importo) from partite where numfat='P09-1'")))
+        Assert.True(f.GroupBox2.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Documenti_CercaApriEdElimina()
+        Dim f = ApriDocumenti()
+        NuovoDocumento(f)
+        Scegli(f.cbMan, "p09 Mandante")
+        Assert.Equal(CodMan, f.txtIDMan1.Text)
+        f.chkDate.Checked = True
+        Messaggi(Sub() f.Button4.PerformClick())
+        Assert.Equal(1, f.GridListaOrdini.Rows.Count)
+        f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows(0).Cells(1)
+        Evento(f.GridListaOrdini, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal("P09-1", f.txtNumOrdMan.Text)
+        Assert.Equal(CodCli, f.txtIDCli.Text)
+        Assert.Equal(1, f.DettOrdine.Rows.Count)
+        Assert.Equal(1, f.Lista.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Messaggi(Sub() f.cmdEliminaOrdine.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, CLng(Valore("select count(*) from fatture where F_NumFat='P09-1'")))
+        Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='P09-1'")))
+    End Sub
+
+    <Fact>
+    Public Sub Documenti_SalvaSenzaCliente()
+        Dim f = ApriDocumenti()
+        f.Button6.PerformClick()
+        f.txtNumOrdMan.Text = "P09-2"
+        Scegli(f.cbMandante, "p09 Mandante")
+        Assert.Equal({"Selezionare il cliente"}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()).Take(1))
+    End Sub
+
+End Class

@@ -16,7 +16,13 @@ CREATE TABLE IF NOT EXISTS operatori (
 );
 CREATE TABLE IF NOT EXISTS configurazione (
   id INT AUTO_INCREMENT PRIMARY KEY,
-  PathOrdini VARCHAR(255) NOT NULL DEFAULT ''
+  PathOrdini VARCHAR(255) NOT NULL DEFAULT '',
+  AnnoRif VARCHAR(4) NULL,
+  PercIva DOUBLE NULL,
+  PercRit DOUBLE NULL,
+  PercSuRit INT NULL,
+  PercEna DOUBLE NULL,
+  MaxEnasarco DOUBLE NULL
 );
 CREATE TABLE IF NOT EXISTS log (
   id INT AUTO_INCREMENT PRIMARY KEY,
@@ -108,10 +114,20 @@ CREATE TABLE IF NOT EXISTS listino (
   idman INT,
   Famiglia VARCHAR(50),
   datalistino2 INT DEFAULT 0,
-  ScontoArticolo1 DOUBLE DEFAULT 0, ScontoArticolo2 DOUBLE DEFAULT 0, ScontoArticolo3 DOUBLE DEFAULT 0, ScontoArticolo4 DOUBLE DEFAULT 0,
-  ScontoArticolo5 DOUBLE DEFAULT 0, soglia DOUBLE DEFAULT 0, idpos DOUBLE DEFAULT 0, idcat DOUBLE DEFAULT 0,
-  idnote INT NULL,
-  imposta DOUBLE NULL
+  Soglia DOUBLE DEFAULT 0,
+  IDpos DOUBLE DEFAULT 0,
+  IDcat DOUBLE DEFAULT 0,
+  ScontoArticolo1 DOUBLE DEFAULT 0,
+  ScontoArticolo2 DOUBLE DEFAULT 0,
+  ScontoArticolo3 DOUBLE DEFAULT 0,
+  ScontoArticolo4 DOUBLE DEFAULT 0,
+  ScontoArticolo5 DOUBLE DEFAULT 0,
+  Var1 VARCHAR(50), Var2 VARCHAR(50), Var3 VARCHAR(50), Var4 VARCHAR(50),
+  `Singola unita misura` VARCHAR(10), `Codice Barre` VARCHAR(50), IDFam INT, Costo DOUBLE, IDprov INT, IDNote INT,
+  Pezzatura DOUBLE, `Pezzatura unica` TINYINT(1), AccettaSconto TINYINT(1), IDMis INT, IDPez INT, NoteArticolo TEXT,
+  IDColoriture INT, `Prezzo banco` DOUBLE, `Prezzo installatore` DOUBLE, `Coloritura unica` TINYINT(1),
+  `Tipo confezione` VARCHAR(50), IDschel INT, `Blocca sconto` TINYINT(1), IDLin INT, Bloccastampa TINYINT(1),
+  SubDescrizione VARCHAR(255), Imposta DOUBLE, DataListino1 INT DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS categoriaclienti (
   idcat INT AUTO_INCREMENT PRIMARY KEY,
@@ -144,6 +160,89 @@ CREATE TABLE IF NOT EXISTS tabbanche (
 
 -- Part commission statements (velinatura): invoices and their commission lines as far as the statements read them,
 -- the statement per invoice (fattprovpag) and its month-by-month split (fattprovpag1).
+-- Documents and invoices (p09): commission/sales invoices (fattprov) and delivery notes (ddt) of frmFatture with
+-- their lines; the documents of frmFattureM (fatture, dettfatture). partite and fattprovpag as the accounting part defines them.
+CREATE TABLE IF NOT EXISTS fattprov (
+  IDFat INT AUTO_INCREMENT PRIMARY KEY,
+  numfat INT,
+  datacom VARCHAR(10),
+  datafat DATE NULL,
+  tipodoc CHAR(2) NULL,
+  causale VARCHAR(10),
+  codman INT NULL,
+  codcli INT NULL,
+  codage INT NULL,
+  TotImp DECIMAL(12,2) DEFAULT 0,
+  TotIva DECIMAL(12,2) DEFAULT 0,
+  TotIvato DECIMAL(12,2) DEFAULT 0,
+  TotEna DECIMAL(12,2) DEFAULT 0,
+  TotRit DECIMAL(12,2) DEFAULT 0,
+  TotFat DECIMAL(12,2) DEFAULT 0,
+  Notes TEXT,
+  MaxEna TINYINT(1) DEFAULT 0,
+  PercIva DECIMAL(5,2) DEFAULT 0,
+  PercRit DECIMAL(5,2) DEFAULT 0,
+  PercEna DECIMAL(5,2) DEFAULT 0,
+  PercSuRit INT DEFAULT 0,
+  Dove VARCHAR(50) NULL,
+  IDBan INT DEFAULT 0,
+  IDPag INT DEFAULT 0,
+  banca CHAR(1) NULL
+);
+CREATE TABLE IF NOT EXISTS dettfattprov (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idfat INT,
+  codart VARCHAR(50),
+  Descrizione VARCHAR(255),
+  qnt DOUBLE DEFAULT 0,
+  prezzo DOUBLE DEFAULT 0,
+  importo DECIMAL(12,2) DEFAULT 0,
+  Iva DECIMAL(12,2) DEFAULT 0,
+  PercIva DOUBLE DEFAULT 0,
+  Enasarco DECIMAL(12,2) DEFAULT 0,
+  Ritenuta DECIMAL(12,2) DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS ddt (
+  IDFat INT AUTO_INCREMENT PRIMARY KEY,
+  numfat INT,
+  datacom VARCHAR(10),
+  datafat DATE NULL,
+  tipodoc CHAR(2) NULL,
+  causale VARCHAR(10),
+  codman INT NULL,
+  codcli INT NULL,
+  codage INT NULL,
+  TotImp DECIMAL(12,2) DEFAULT 0,
+  TotIva DECIMAL(12,2) DEFAULT 0,
+  TotEna DECIMAL(12,2) DEFAULT 0,
+  TotRit DECIMAL(12,2) DEFAULT 0,
+  TotFat DECIMAL(12,2) DEFAULT 0,
+  Notes TEXT,
+  MaxEna TINYINT(1) DEFAULT 0,
+  PercIva DECIMAL(5,2) DEFAULT 0,
+  PercRit DECIMAL(5,2) DEFAULT 0,
+  PercEna DECIMAL(5,2) DEFAULT 0,
+  PercSuRit INT DEFAULT 0,
+  Dove VARCHAR(50) NULL,
+  IDBan INT DEFAULT 0,
+  idpag INT DEFAULT 0,
+  ragsoc VARCHAR(100),
+  indiri VARCHAR(100),
+  cap VARCHAR(5),
+  citta VARCHAR(100),
+  prov VARCHAR(2)
+);
+CREATE TABLE IF NOT EXISTS dettddt (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  idfat INT,
+  codart VARCHAR(50),
+  Descrizione VARCHAR(255),
+  qnt DOUBLE DEFAULT 0,
+  prezzo DOUBLE DEFAULT 0,
+  importo DECIMAL(12,2) DEFAULT 0,
+  Iva DECIMAL(12,2) DEFAULT 0,
+  PercIva DOUBLE DEFAULT 0
+);
 CREATE TABLE IF NOT EXISTS fatture (
   idfat INT AUTO_INCREMENT PRIMARY KEY,
   F_TipoDoc VARCHAR(10),
@@ -153,8 +252,19 @@ CREATE TABLE IF NOT EXISTS fatture (
   F_CodCli INT,
   F_CodAge INT,
   F_CodPag INT,
+  f_iddvet INT NULL,
+  F_IDDest INT DEFAULT 0,
+  F_IDVet INT DEFAULT 0,
+  F_NoteFat TEXT,
+  F_totalemerce DECIMAL(12,2) NULL,
   F_Imponibile DOUBLE DEFAULT 0,
-  f_iddvet INT NULL
+  F_iva DECIMAL(12,2) DEFAULT 0,
+  F_Totalefat DECIMAL(12,2) DEFAULT 0,
+  F_SpeseTrasporto DECIMAL(12,2) DEFAULT 0,
+  F_PercIvaST DOUBLE DEFAULT 0,
+  F_Spese DECIMAL(12,2) DEFAULT 0,
+  F_PercIvaSpese DOUBLE DEFAULT 0,
+  F_ScontoCassa DECIMAL(12,2) DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS dettfatture (
   df_idriga INT AUTO_INCREMENT PRIMARY KEY,
@@ -162,6 +272,15 @@ CREATE TABLE IF NOT EXISTS dettfatture (
   DF_CodArt VARCHAR(50),
   DF_Descrizione VARCHAR(255),
   DF_CodMan INT,
+  df_um VARCHAR(10),
+  df_Conf DOUBLE DEFAULT 0,
+  df_Qnt DOUBLE DEFAULT 0,
+  df_Nr DOUBLE DEFAULT 0,
+  df_dettaglio VARCHAR(100),
+  df_PercIva DOUBLE DEFAULT 0,
+  df_PrzListino DOUBLE DEFAULT 0,
+  df_scontistica VARCHAR(50),
+  DF_PrzNetto DOUBLE DEFAULT 0,
   DF_Totale DOUBLE DEFAULT 0,
   df_PercAz DOUBLE DEFAULT 0,
   df_PercAg DOUBLE DEFAULT 0,
@@ -481,10 +600,6 @@ CREATE TABLE IF NOT EXISTS incassi (
   codman INT,
   codcli INT
 );
-CREATE TABLE IF NOT EXISTS fattprov (
-  idriga INT AUTO_INCREMENT PRIMARY KEY,
-  codman INT
-);
 -- Part quotes (p08): quote headers and lines, a principal's transport costs, a client's special prices.
 CREATE TABLE IF NOT EXISTS preventivi (
   idordine INT AUTO_INCREMENT PRIMARY KEY,
@@ -576,4 +691,28 @@ CREATE TABLE IF NOT EXISTS tabellacolori (
   id INT AUTO_INCREMENT PRIMARY KEY,
   codicecolore VARCHAR(20),
   descrizionecolore VARCHAR(50)
+);
+CREATE TABLE IF NOT EXISTS partite (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  numfat VARCHAR(15) DEFAULT '',
+  codman INT,
+  codcli INT,
+  codage INT,
+  codpag INT DEFAULT 0,
+  tipodoc VARCHAR(2),
+  anno INT,
+  datafat DATE NULL,
+  datasca DATE NULL,
+  attivo CHAR(1),
+  descrizione VARCHAR(255) DEFAULT '',
+  importo DECIMAL(12,2) NULL,
+  spese DECIMAL(12,2) NOT NULL DEFAULT 0,
+  acconti DECIMAL(12,2) NOT NULL DEFAULT 0,
+  pagato CHAR(1) NOT NULL DEFAULT 'N',
+  notep TEXT,
+  impprovaz DECIMAL(12,2) DEFAULT 0,
+  impprovag DECIMAL(12,2) DEFAULT 0,
+  impprovsu DECIMAL(12,2) DEFAULT 0,
+  numinc VARCHAR(20) NULL,
+  datainc VARCHAR(20) NULL
 );

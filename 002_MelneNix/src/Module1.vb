@@ -151,6 +151,38 @@ Public Module Module1
         End If
     End Sub
 
+    ' --- p10 (issue 10, accounting): helpers frmPartite calls and no file holds.
+    ''' <summary>True when partite already holds this document (principal, number, date, type).</summary>
+    Public Function ControllaDocumento(ByVal codman As Integer, ByVal numdoc As String, ByVal data As String, ByVal tipodoc As String) As Boolean
+        Dim Cn As New ADODB.Connection
+        Dim Cmd As New ADODB.Command
+        Cn.Open(strConn)
+        Cmd.ActiveConnection = Cn
+        Cmd.CommandText = "select count(*) from partite where codman = ? and numfat = ? and datafat = ? and tipodoc = ?"
+        For Each v As Object In New Object() {codman, numdoc, DateMySql(data), tipodoc}
+            Cmd.Parameters.Append(Cmd.CreateParameter("p", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, v & ""))
+        Next
+        Dim Rs As ADODB.Recordset = Cmd.Execute()
+        ControllaDocumento = CInt(Rs.Fields(0).Value) > 0
+        Rs.Close()
+        Cn.Close()
+    End Function
+
+    ''' <summary>The principal's street address, and its "cap citta (prov)" line.</summary>
+    Public Function TrovaIndirizzoMandante(ByVal codman As Object) As String
+        Return PrimoValore("select indiri from mandanti where codman = ?", codman)
+    End Function
+
+    Public Function TrovaCapCittaProvMandante(ByVal codman As Object) As String
+        Return PrimoValore("select concat_ws(' ', codcap, ccitta, concat('(', provin, ')')) from mandanti where codman = ?", codman)
+    End Function
+
+    ''' <summary>The client's code at the principal (mand_cli.ditcod); "" when none.</summary>
+    Public Function TrovaDITCODinMandCli(ByVal codman As Object, ByVal codcli As Object) As String
+        Return PrimoValore("select ditcod from mand_cli where codman = ? and codcli = " & Val(codcli), codman)
+    End Function
+    ' --- end p10
+
 End Module
 
 ' --- i3e (issue 3): the text layer that frmImport.2.vb (Metel import, ImportaFile) calls. Its texts are hidden

@@ -300,7 +300,7 @@ Partial Public Class frmIncassi
 
         cbMandante.Focus()
         ' The rows are shown in ascending order of the receipt row id.
-        GridPartite.Sort(GridPartite.Columns(0), ComponentModel.ListSortDirection.Ascending)
+        GridPartite.Sort(GridPartite.Columns(0), ListSortDirection.Ascending)
 
 
     End Sub

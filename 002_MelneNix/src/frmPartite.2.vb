@@ -1,7 +1,6 @@
 Imports Microsoft.Office.Interop
 Imports System.Math
 Imports ADODB
-Imports ADODB.DataTypeEnum
 Imports System.ComponentModel
 Imports MelneNix.SistemaFatture
 
@@ -29,7 +28,7 @@ Partial Public Class frmPartite
     End Function
 
     Private Sub txtData1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtData1.Validating, txtDataS1.Validating, txtDataS2.Validating, txtData2.Validating
-        If txtData1.Text <> "" Or txtData1.Text <> "" Or txtDataS1.Text <> "" Or txtDataS2.Text <> "" Then
+        If txtData1.Text <> "" Or txtData2.Text <> "" Or txtDataS1.Text <> "" Or txtDataS2.Text <> "" Then
             VerData(sender)
         End If
     End Sub

@@ -160,4 +160,121 @@ Partial Public Class frmPartite
     End Sub
 
 
+    ''' <summary>
+    ''' Fills GridPartite from partite with the search filters, grouped by client (or by principal with
+    ''' RadioPerDitta): a "Cliente:"/"Mandante:" header row, the items with their running total, a total row
+    ''' per group and "TOTALE GENERALE " at the end. P (passive) items are ENTRATA, A (active) items USCITA.
+    ''' </summary>
+    Public Sub CaricaPartitario()
+        Dim Cn As New ADODB.Connection
+        Dim rs As New ADODB.Recordset
+        Dim Cmd As New ADODB.Command
+        Dim Filtro As String = ""
+        Dim Valori As New List(Of String)
+        Dim Campo As String = If(RadioPerDitta.Checked, "codman", "codcli")
+        Dim Gruppo As String = Nothing
+        Dim Ent, Usc, TotEnt, TotUsc As Double
+
+        If txtIDMan1.Text <> "" Then Filtro &= " and codman = ?" : Valori.Add(txtIDMan1.Text)
+        If txtIDCli1.Text <> "" Then Filtro &= " and codcli = ?" : Valori.Add(txtIDCli1.Text)
+        If txtIDAge1.Text <> "" Then Filtro &= " and codage = ?" : Valori.Add(txtIDAge1.Text)
+        If chkAperte.Checked And Not chkChiuse.Checked Then Filtro &= " and pagato <> 'S'"
+        If chkChiuse.Checked And Not chkAperte.Checked Then Filtro &= " and pagato = 'S'"
+        If IsDate(txtData1.Text) Then Filtro &= " and datafat >= ?" : Valori.Add(DateMySql(txtData1.Text))
+        If IsDate(txtData2.Text) Then Filtro &= " and datafat <= ?" : Valori.Add(DateMySql(txtData2.Text))
+        If IsDate(txtDataS1.Text) Then Filtro &= " and datasca >= ?" : Valori.Add(DateMySql(txtDataS1.Text))
+        If IsDate(txtDataS2.Text) Then Filtro &= " and datasca <= ?" : Valori.Add(DateMySql(txtDataS2.Text))
+        If txtNumDocRic.Text <> "" Then Filtro &= " and numfat = ?" : Valori.Add(txtNumDocRic.Text)
+
+        Cn.Open(strConn)
+        Cmd.ActiveConnection = Cn
+        Cmd.CommandText = "select * from partite where 1" & Filtro & " order by " & Campo & ", datasca, idriga"
+        For Each v In Valori
+            Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(v)), v))
+        Next
+        rs.Open(Cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+
+        GridPartite.Rows.Clear()
+        Dim NumPartite As Integer = 0
+        Do While Not rs.EOF
+            If Gruppo <> rs.Fields(Campo).Value.ToString Then
+                If Gruppo IsNot Nothing Then GridPartite.Rows.Add("", "", "", If(RadioPerDitta.Checked, "TOTALE MANDANTE", "TOTALE CLIENTE"), Format(Ent, "N2"), Format(Usc, "N2"), Format(Ent - Usc, "N2"))
+                Gruppo = rs.Fields(Campo).Value.ToString
+                Ent = 0 : Usc = 0
+                If RadioPerDitta.Checked Then
+                    GridPartite.Rows.Add("", "", "Mandante:", TrovaNomeDaId("mandanti", Gruppo))
+                Else
+                    GridPartite.Rows.Add("", "", "Cliente:", TrovaNomeDaId("clienti", Gruppo))
+                End If
+            End If
+            Dim Importo As Double = If(IsDBNull(rs.Fields("importo").Value), 0, rs.Fields("importo").Value)
+            Dim Entrata As String = "", Uscita As String = ""
+            If rs.Fields("attivo").Value.ToString = "A" Then
+                Usc += Importo : TotUsc += Importo : Uscita = Format(Importo, "N2")
+            Else
+                Ent += Importo : TotEnt += Importo : Entrata = Format(Importo, "N2")
+            End If
+            Dim Descrizione As String = rs.Fields("descrizione").Value.ToString
+            If CheckBox2.Checked Then Descrizione &= " - " & TrovaNomeDaId("agenti", rs.Fields("codage").Value)
+            GridPartite.Rows.Add(rs.Fields("idriga").Value.ToString, rs.Fields("idriga").Value.ToString, Mid(rs.Fields("datasca").Value.ToString, 1, 10), Descrizione, Entrata, Uscita, Format(Ent - Usc, "N2"), rs.Fields("codman").Value.ToString, rs.Fields("codcli").Value.ToString, rs.Fields("codage").Value.ToString, rs.Fields("pagato").Value.ToString = "S")
+            NumPartite += 1
+            rs.MoveNext()
+        Loop
+        If Gruppo IsNot Nothing Then GridPartite.Rows.Add("", "", "", If(RadioPerDitta.Checked, "TOTALE MANDANTE", "TOTALE CLIENTE"), Format(Ent, "N2"), Format(Usc, "N2"), Format(Ent - Usc, "N2"))
+        GridPartite.Rows.Add("", "", "", "TOTALE GENERALE ", Format(TotEnt, "N2"), Format(TotUsc, "N2"), Format(TotEnt - TotUsc, "N2"))
+        rs.Close()
+        Cn.Close()
+
+        NB.Text = NumPartite
+        Label24.Text = "ENTRATE " & Format(TotEnt, "N2")
+        Label25.Text = "USCITE " & Format(TotUsc, "N2")
+        Label26.Text = "SALDO " & Format(TotEnt - TotUsc, "N2")
+    End Sub
+
+    ' The loaded entry becomes editable; cmdSalva then updates it by idriga (txtIDP).
+    Private Sub cmdModifica_Click(sender As Object, e As EventArgs) Handles cmdModifica.Click
+        cmdSalva.Enabled = True
+        cmdAnnulla.Enabled = True
+        cmdModifica.Enabled = False
+        cmdNuovaP.Enabled = False
+        GroupBox6.Visible = False
+    End Sub
+
+    Private Sub cbPagamento_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbPagamento.SelectedValueChanged
+        If cbPagamento.SelectedIndex < 0 Then Exit Sub
+        txtIDPag.Text = cbPagamento.SelectedValue.ToString
+        txtPagamento.Text = cbPagamento.Text
+    End Sub
+
+    Private Sub ButtonCalcolatrice_Click(sender As Object, e As EventArgs) Handles ButtonCalcolatrice.Click
+        System.Diagnostics.Process.Start("C:\windows\System32\calc.exe")
+    End Sub
+
+    Private Sub GridPartite_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridPartite.CellContentClick
+        If e.ColumnIndex = 10 Then GridPartite.CommitEdit(DataGridViewDataErrorContexts.Commit)
+    End Sub
+
+    ''' <summary>Opens the commission split of the loaded document, filled as frmFattureM fills it.</summary>
+    Private Sub cmdPrrovvigioni_Click(sender As Object, e As EventArgs) Handles cmdPrrovvigioni.Click
+        Dim f As New frmProvvigioniFat
+        f.Show()
+        f.NumFat.Text = txtNumDoc.Text
+        f.TextBox1.Text = txtIDMan.Text
+        f.TextBox2.Text = Mid(cbTipoDoc.Text, 1, 2)
+        f.TextBox4.Text = txtAnnoDoc.Text
+        f.DataFat.Text = txtDataDoc.Text
+        f.TextBox5.Text = txtIDCli.Text
+        f.TextBox6.Text = txtIDAge.Text
+        f.TextBox7.Text = txtIDPag.Text
+        f.TextBox8.Text = cbPagamento.Text
+        f.txtNumR.Text = txtNumR.Text
+        f.ListBox1.Items.Clear()
+        For Each r As DataGridViewRow In Lista.Rows
+            f.ListBox1.Items.Add(r.Cells(2).Value)
+        Next
+        f.option2.Checked = True
+        f.txtImponibile.Text = txtImpMov.Text
+        f.cmdApplicaP.Enabled = False
+    End Sub
+
 End Class

@@ -16,7 +16,7 @@ Partial Public Class frmPartite
     ''' Binds the lookup lists for entry and the three for the commission section. Each list starts
     ''' with no selection and an empty code box, and the document date starts at today.
     ''' </summary>
-    Public Sub frmPartite_Load(sender As Object, e As EventArgs)
+    Public Sub frmPartite_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call AggiungiEventoFocus(Me)
         GroupBox6.Top = 0
         GroupBox6.Left = 113

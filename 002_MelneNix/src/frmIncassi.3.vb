@@ -233,9 +233,9 @@ Partial Public Class frmIncassi
             Dim ImportoProvvigG As Double = 0
             Dim ImportoProvvigS As Double = 0
 
-            If IsDBNull(rs.Fields("impprovaz").Value) Then ImportoProvvig = 0
-            If IsDBNull(rs.Fields("impprovag").Value) Then ImportoProvvigG = 0
-            If IsDBNull(rs.Fields("impprovsu").Value) Then ImportoProvvigS = 0
+            If Not IsDBNull(rs.Fields("impprovaz").Value) Then ImportoProvvig = rs.Fields("impprovaz").Value
+            If Not IsDBNull(rs.Fields("impprovag").Value) Then ImportoProvvigG = rs.Fields("impprovag").Value
+            If Not IsDBNull(rs.Fields("impprovsu").Value) Then ImportoProvvigS = rs.Fields("impprovsu").Value
 
             Dim TotalePartiteDoc As Double = 0
             Dim ImportoPartiteDoc As Double = 0

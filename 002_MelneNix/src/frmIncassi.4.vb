@@ -96,9 +96,9 @@ Partial Public Class frmIncassi
         stringa_sql = stringa_sql & "LEFT JOIN dettincassia ON incassi.numinc = dettincassia.numinc "
         ' The fixed idriga > 0 test lets every optional clause start with AND.
         stringa_sql = stringa_sql & "WHERE idriga >0 " & condizione & " "
-        ' Grouping on the receipt number gives one list row per payment even when it has several
+        ' Grouping on the collection gives one list row per payment even when it has several
         ' receipt rows. The path shown comes from only one of those rows.
-        stringa_sql = stringa_sql & "GROUP BY dettincassia.numinc ORDER BY numinc DESC, annoinc DESC"
+        stringa_sql = stringa_sql & "GROUP BY incassi.numinc, incassi.annoinc ORDER BY numinc DESC, annoinc DESC"
 
         ' ComandoSql binds values by position, so the order of parametri must match the order of
         ' the ? placeholders in condizione.
@@ -374,8 +374,7 @@ Partial Public Class frmIncassi
             txtDescrizioneT.Text = ""
         End If
 
-        ' A two-character prefix equals "R" only when the type text is exactly "R".
-        If Mid(cbTipoT.Text, 1, 2) = "R" Then
+        If Mid(cbTipoT.Text, 1, 1) = "R" Then
             txtDescrizioneT.Text = "Arrotondamento "
         End If
 

@@ -69,7 +69,7 @@ Partial Public Class frmIncassi
                     ' Residual = cell 6 of the matching row minus the amount already paid, e.g.
                     ' 500,00 − 200,00 = 300,00.
                     ValoreResiduo = ValoreCella6 - ValoreCella9
-                    GridPartite.Rows.Remove(GridPartite.CurrentRow)
+                    GridPartite.Rows.RemoveAt(XX)
 
                     GridPartite.Rows(I).Cells(6).Value = 0
                     GridPartite.Rows(I).Cells(6).Value = ValoreResiduo
@@ -597,9 +597,9 @@ Partial Public Class frmIncassi
         cmdElimina.Parameters.Append(cmdElimina.CreateParameter("idrigainca", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, Me.txtIDRiga.Text))
         cmdElimina.Execute()
 
-        For Each r As DataGridViewRow In GridIncassi.Rows
+        For Each r As DataGridViewRow In DettIncasso.Rows
             If r.Selected Then
-                GridIncassi.Rows.Remove(r)
+                DettIncasso.Rows.Remove(r)
             End If
         Next
 
@@ -612,4 +612,197 @@ Partial Public Class frmIncassi
     Private Sub Button3_Click_1(sender As Object, e As EventArgs) Handles Button3.Click
         AggiornaVelinatura()
     End Sub
+    ''' <summary>
+    ''' Saves the collection: incassi (a new one numbered by TrovaNumeroUltimoIncasso), its new payment lines
+    ''' (dettincassia, cheques also in assegni), and each ticked item: a dettincassip row and the payment's own
+    ''' ledger row (attivo opposite to the item's), the item's rows marked paid when settled ("S"). The delete
+    ''' (CmdElimina_Click) undoes exactly this.
+    ''' </summary>
+    Private Sub cmdSalvaIncasso_Click(sender As Object, e As EventArgs) Handles cmdSalvaIncasso.Click
+        If txtIDMan.Text = "" Or txtIDCli.Text = "" Or txtIDAge.Text = "" Or Not IsDate(txtDataInc.Text) Then
+            MsgBox("Inserire azienda, cliente, agente e data dell'incasso", vbCritical)
+            Exit Sub
+        End If
+
+        Dim Cn As New ADODB.Connection
+        Dim rs As New ADODB.Recordset
+        Dim Totale As Double = 0
+        Cn.Open(strConn)
+
+        If AzioneCorrente = "nuovo" Then
+            txtIDRiga.Text = ""
+            TrovaNumeroUltimoIncasso()
+            txtAnnoInc.Text = Year(CDate(txtDataInc.Text))
+            rs.Open("select * from incassi where 0", Cn, 2, 3)
+            rs.AddNew()
+        Else
+            rs.Open(ComandoSql(Cn, "select * from incassi where numinc = ? and annoinc = ?", txtNumeroInc.Text, txtAnnoInc.Text), , 2, 3)
+        End If
+        For Each r As DataGridViewRow In DettIncasso.Rows
+            Totale = Totale + CDbl(r.Cells(3).Value)
+        Next
+        rs!numinc = txtNumeroInc.Text
+        rs!annoinc = txtAnnoInc.Text
+        rs!datainc = DateMySql(txtDataInc.Text)
+        rs!codman = txtIDMan.Text
+        rs!codcli = txtIDCli.Text
+        rs!codage = txtIDAge.Text
+        rs!totinc = Totale
+        rs.UpdateBatch()
+        rs.Close()
+
+        ' Payment lines not yet stored (id empty or 0).
+        For Each r As DataGridViewRow In DettIncasso.Rows
+            If r.Cells(0).Value & "" = "" Or r.Cells(0).Value & "" = "0" Then
+                rs.Open("select * from dettincassia where 0", Cn, 2, 3)
+                rs.AddNew()
+                rs!numinc = txtNumeroInc.Text
+                rs!annoinc = txtAnnoInc.Text
+                rs!tipomo = r.Cells(1).Value
+                rs!numas = r.Cells(2).Value
+                rs!valor = r.Cells(3).Value
+                rs!dataassegno = DateMySql(r.Cells(4).Value)
+                rs!numass = r.Cells(5).Value
+                rs!pathfile = r.Cells(6).Value
+                rs.UpdateBatch()
+                rs.Close()
+                If r.Cells(1).Value = "A" Then
+                    rs.Open("select * from assegni where 0", Cn, 2, 3)
+                    rs.AddNew()
+                    rs!numincasso = txtNumeroInc.Text
+                    rs!numass = r.Cells(5).Value
+                    rs!importo = r.Cells(3).Value
+                    rs!dataassegno = DateMySql(r.Cells(4).Value)
+                    rs.UpdateBatch()
+                    rs.Close()
+                End If
+            End If
+        Next
+
+        ' Ticked items: column 5 holds an A item's amount, column 6 a P item's; 7 S/A, 8 what stays open.
+        For Each r As DataGridViewRow In GridPartite.Rows
+            If GridPartite.Columns(12).Visible And r.Cells(12).Value = True Then
+                Dim Attivo As String = If(r.Cells(6).Value & "" <> "", "A", "P")
+                Dim Valore As Double = Math.Abs(CDbl(If(Attivo = "A", r.Cells(6).Value, r.Cells(5).Value)))
+                Dim Saldo As Double = If(r.Cells(8).Value & "" = "", 0, Math.Abs(CDbl(r.Cells(8).Value)))
+                rs.Open(ComandoSql(Cn, "select * from partite where idriga = ?", r.Cells(0).Value), , 2, 3)
+                Dim CodPag = rs.Fields("codpag").Value
+                rs.Close()
+                rs.Open("select * from partite where 0", Cn, 2, 3)
+                rs.AddNew()
+                rs!numfat = r.Cells(2).Value
+                rs!codman = txtIDMan.Text
+                rs!codcli = txtIDCli.Text
+                rs!codage = txtIDAge.Text
+                rs!codpag = CodPag
+                rs!tipodoc = r.Cells(1).Value
+                rs!anno = txtAnnoInc.Text
+                rs!datafat = DateMySql(r.Cells(3).Value)
+                rs!datasca = DateMySql(txtDataInc.Text)
+                rs!attivo = Attivo
+                rs!descrizione = "Incasso n. " & txtNumeroInc.Text & " del " & txtDataInc.Text & " - " & r.Cells(1).Value & " n. " & r.Cells(2).Value
+                rs!importo = Valore - Saldo
+                rs!pagato = If(r.Cells(7).Value = "S", "S", "N")
+                rs!impprovaz = r.Cells(9).Value
+                rs!impprovag = r.Cells(10).Value
+                rs!impprovsu = r.Cells(11).Value
+                rs!numinc = txtNumeroInc.Text
+                rs!datainc = DateMySql(txtDataInc.Text)
+                rs.UpdateBatch()
+                Dim IDRigaPartita = rs.Fields("idriga").Value
+                rs.Close()
+
+                rs.Open("select * from dettincassip where 0", Cn, 2, 3)
+                rs.AddNew()
+                rs!numinc = txtNumeroInc.Text
+                rs!annoinc = txtAnnoInc.Text
+                rs!tipdo = r.Cells(1).Value
+                rs!numfa = r.Cells(2).Value
+                rs!datfa = DateMySql(r.Cells(3).Value)
+                rs!valfa = Valore
+                rs!sa = r.Cells(7).Value
+                rs!saldo = Saldo
+                rs!idrigapartita = IDRigaPartita
+                rs.UpdateBatch()
+                rs.Close()
+
+                If r.Cells(7).Value = "S" Then
+                    ComandoSql(Cn, "update partite set pagato = 'S', numinc = ?, datainc = ? where pagato = 'N' and numfat = ? and codman = ? and codcli = ?", txtNumeroInc.Text, DateMySql(txtDataInc.Text), r.Cells(2).Value, txtIDMan.Text, txtIDCli.Text).Execute()
+                End If
+            End If
+        Next
+
+        ' Attachments added by Aggiungi wait with idincasso 0.
+        ComandoSql(Cn, "update allegati set idincasso = ? where idincasso = 0", txtNumeroInc.Text).Execute()
+        Cn.Close()
+
+        MsgBox("OK - Incasso salvato.", MsgBoxStyle.Information)
+        cmdSalvaIncasso.Enabled = False
+        cmdNuovo.Enabled = True
+        cmdCerca.Enabled = True
+        AzioneCorrente = ""
+        CaricalistaIncassi()
+    End Sub
+
+    ''' <summary>
+    ''' The loaded collection as a remittance letter to the principal, on the Report\Incasso.xls template, as
+    ''' frmPartite's letter: header or logo, principal's address, client and code, one line per payment line,
+    ''' the total, greeting and signature.
+    ''' </summary>
+    Private Sub cmdStampaRimessa2_Click(sender As Object, e As EventArgs) Handles cmdStampaRimessa2.Click
+        Dim cn As New ADODB.Connection
+        Dim rs As New ADODB.Recordset
+        Dim excelApp As Microsoft.Office.Interop.Excel.Application = CreateObject("Excel.Application")
+        Dim excelBook As Microsoft.Office.Interop.Excel.Workbook = excelApp.Workbooks.Open(Application.StartupPath & "\Report\" & "Incasso.xls")
+        excelApp.Visible = True
+
+        If File.Exists(Application.StartupPath & "\Logo.jpg") Then
+            excelApp.ActiveSheet.Shapes.AddPicture(Application.StartupPath & "\Logo.jpg", False, True, 5, 15, 230, 105)
+        Else
+            cn.Open(strConn)
+            rs.Open("select * from agenzia", cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            If Not rs.EOF Then
+                excelApp.Cells(2, 1).Characters.Text = rs(0).Value.ToString
+                excelApp.Cells(4, 1).Characters.Text = rs(1).Value.ToString
+                excelApp.Cells(5, 1).Characters.Text = rs(2).Value.ToString + " - " + rs(3).Value.ToString + " - " + rs(4).Value.ToString
+            End If
+            rs.Close()
+            cn.Close()
+        End If
+
+        excelApp.Cells(5, 8).Characters.Text = txtNumeroInc.Text & "/" & txtAnnoInc.Text
+        excelApp.Cells(6, 8).Characters.Text = txtDataInc.Text
+        excelApp.Cells(14, 7).Characters.Text = cbMandante.Text
+        excelApp.Cells(15, 7).Characters.Text = TrovaIndirizzoMandante(txtIDMan.Text)
+        excelApp.Cells(16, 7).Characters.Text = TrovaCapCittaProvMandante(txtIDMan.Text)
+        Dim sDitCod As String = TrovaDITCODinMandCli(txtIDMan.Text, txtIDCli.Text)
+        If sDitCod = "" Then
+            excelApp.Cells(18, 1).Characters.Text = "La presente per rimetterVi il pagamento del Cliente: " & cbCliente.Text
+        Else
+            excelApp.Cells(18, 1).Characters.Text = "La presente per rimetterVi il pagamento del Cliente: " & cbCliente.Text & " - Cod. " & sDitCod
+        End If
+
+        Dim Riga As Integer = 22
+        For Each r As DataGridViewRow In GridPartite.Rows
+            excelApp.Cells(Riga, 1).Characters.Text = r.Cells(4).Value & " n. " & r.Cells(2).Value & " del " & r.Cells(3).Value
+            excelApp.Cells(Riga, 10).Characters.Text = If(r.Cells(6).Value & "" <> "", r.Cells(6).Value, r.Cells(5).Value)
+            Riga = Riga + 1
+        Next
+        For Each r As DataGridViewRow In DettIncasso.Rows
+            excelApp.Cells(Riga, 1).Characters.Text = r.Cells(2).Value
+            excelApp.Cells(Riga, 10).Characters.Text = Format(CDbl(r.Cells(3).Value), "N2")
+            Riga = Riga + 1
+        Next
+
+        excelApp.Cells(Riga + 1, 6).Characters.Text = "TOTALE INCASSATO : "
+        excelApp.Cells(Riga + 1, 10).Characters.Text = lblTotaleIncasso.Text
+        excelApp.Cells(Riga + 1, 6).Characters.Font.Bold = True
+        excelApp.Cells(Riga + 1, 10).Characters.Font.Bold = True
+        excelApp.Cells(Riga + 7, 6).Characters.Text = "               Distinti Saluti "
+        excelApp.Cells(Riga + 9, 6).Characters.Text = "______________________________"
+        excelApp.Cells(Riga + 7, 6).Characters.Font.Italic = True
+        excelApp.Range(excelApp.Cells(18, 1), excelApp.Cells(Riga + 24, 10)).Font.Size = 8
+        excelApp.UserControl = True
+    End Sub
+
 End Class

@@ -440,7 +440,7 @@ Partial Public Class frmIncassi
 
         Next
 
-        For Each row As DataGridViewRow In GridIncassi.Rows
+        For Each row As DataGridViewRow In GridIncassi.Rows.Cast(Of DataGridViewRow).ToList()
             If row.Selected Then
                 GridIncassi.Rows.Remove(row)
             End If

@@ -597,7 +597,7 @@ Partial Public Class frmIncassi
         cmdElimina.Parameters.Append(cmdElimina.CreateParameter("idrigainca", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, Me.txtIDRiga.Text))
         cmdElimina.Execute()
 
-        For Each r As DataGridViewRow In DettIncasso.Rows
+        For Each r As DataGridViewRow In DettIncasso.Rows.Cast(Of DataGridViewRow).ToList()
             If r.Selected Then
                 DettIncasso.Rows.Remove(r)
             End If

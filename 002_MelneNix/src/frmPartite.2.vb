@@ -469,7 +469,7 @@ Partial Public Class frmPartite
             StringaSql = "DELETE FROM partite WHERE idriga = ?"
             CreaComando(myCnn, StringaSql, txtIDP.Text).Execute(Righe)
 
-            For Each riga As DataGridViewRow In GridPartite.Rows
+            For Each riga As DataGridViewRow In GridPartite.Rows.Cast(Of DataGridViewRow).ToList()
                 If riga.Selected = True Then
                     GridPartite.Rows.Remove(riga)
                 End If

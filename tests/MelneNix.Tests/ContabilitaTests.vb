@@ -1,0 +1,270 @@
+Imports System.Reflection
+
+''' <summary>Accounting: the ledger (frmPartite), collections (frmIncassi), commissions of a document
+''' (frmProvvigioniFat). Forms are opened as frmMain's menu handlers open them; test rows start with "P10".</summary>
+Public Class ContabilitaTests
+    Implements IDisposable
+
+    Private Shared CodMan, CodCli, CodAge As Integer
+    Private Const CodPag As Integer = 9910
+
+    Public Sub New()
+        Sql("delete from partite where numfat like 'P10%'")
+        For Each t In {"dettincassia where numinc", "dettincassip where numinc", "assegni where numincasso", "incassi where numinc"}
+            Sql("delete from " & t & " in (select numinc from (select numinc from incassi where codcli in (select codcli from clienti where RagSoc like 'P10%')) x)")
+        Next
+        If CodMan = 0 Then
+            Sql("delete from mandanti where RagSoc like 'P10%'")
+            Sql("delete from clienti where RagSoc like 'P10%'")
+            Sql("delete from agenti where RagSoc like 'P10%'")
+            Sql("delete from tabpagamenti where codpag = @p0", CodPag)
+            Sql("insert into mandanti (RagSoc, indiri, codcap, ccitta, provin) values ('P10 Mandante', 'Via Roma 1', '20100', 'Milano', 'MI')")
+            Sql("insert into clienti (RagSoc) values ('P10 Cliente')")
+            Sql("insert into agenti (RagSoc) values ('P10 Agente')")
+            Sql("insert into tabpagamenti (codpag, despag) values (@p0, 'P10 Rimessa diretta')", CodPag)
+            CodMan = CInt(Valore("select codman from mandanti where RagSoc='P10 Mandante'"))
+            CodCli = CInt(Valore("select codcli from clienti where RagSoc='P10 Cliente'"))
+            CodAge = CInt(Valore("select codage from agenti where RagSoc='P10 Agente'"))
+            Sql("delete from mand_cli where codman=@p0", CodMan)
+            Sql("insert into mand_cli (codman, codcli, CodAge, pagam, ditcod) values (@p0, @p1, @p2, @p3, 'C77')", CodMan, CodCli, CodAge, CodPag)
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ChiudiTutto()
+    End Sub
+
+    'As the menu handler: New form, MdiParent = frmMain, Show (the Load's messages are answered).
+    Private Function Apri(Of T As {Form, New})() As T
+        Dim main = ApriProgramma()
+        Dim f As New T
+        Messaggi(Sub()
+                     f.MdiParent = main
+                     f.Show()
+                 End Sub)
+        Return f
+    End Function
+
+    Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)
+        Dim m = c.GetType().GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).
+            First(Function(x) x.Name = "On" & nome AndAlso x.GetParameters().Length = 1)
+        m.Invoke(c, {e})
+    End Sub
+
+    Private Shared Sub Seleziona(g As DataGridView, r As DataGridViewRow, col As Integer)
+        g.CurrentCell = r.Cells(col)
+        g.ClearSelection()
+        r.Selected = True
+    End Sub
+
+    Private Shared Function Riga(g As DataGridView, col As Integer, testo As String) As DataGridViewRow
+        Return g.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(col).Value) = testo)
+    End Function
+
+    Private Shared Function Partita(numfat As String, importo As Double, Optional attivo As String = "P", Optional tipodoc As String = "FA") As Integer
+        Sql("insert into partite (numfat, codman, codcli, codage, codpag, tipodoc, anno, datafat, datasca, attivo, descrizione, importo) " &
+            "values (@p0, @p1, @p2, @p3, @p4, @p5, 2025, '2025-03-15', '2025-04-30', @p6, @p7, @p8)",
+            numfat, CodMan, CodCli, CodAge, CodPag, tipodoc, attivo, tipodoc & ". n. " & numfat, importo)
+        Return CInt(Valore("select max(idriga) from partite where numfat=@p0", numfat))
+    End Function
+
+    '--- Ledger
+
+    <Fact>
+    Public Sub PartitarioNuovaSalvaCercaApriModificaElimina()
+        Dim f = Apri(Of MelneNix.frmPartite)()
+        f.cmdNuovaP.PerformClick()
+        Assert.Equal({"Specificare la mandante."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+
+        f.cbMandante.SelectedValue = CStr(CodMan)
+        f.cbCliente.SelectedValue = CStr(CodCli)
+        'Agent and payment come from the client's card at the principal.
+        Assert.Equal(CStr(CodAge), f.txtIDAge.Text)
+        Assert.Equal(CStr(CodPag), f.txtIDPag.Text)
+        f.cbTipoDoc.SelectedIndex = 0
+        Assert.Equal("P - PASSIVO", f.cbTipoMov.Text)
+        f.txtNumDoc.Text = "P10-1"
+        f.txtDataDoc.Value = New Date(2025, 3, 15)
+        f.txtDataRata.Value = New Date(2025, 4, 30)
+        'Leaving the date writes the description and the year.
+        Assert.Empty(Messaggi(Sub() Evento(f.txtDataDoc, "LostFocus", EventArgs.Empty)))
+        Assert.Equal("FA. n. P10-1 del 15/03/2025", f.txtDescMov.Text)
+        f.txtImpMov.Text = "100,00"
+        Assert.Equal({"OK - Partita salvata con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Dim id = CInt(Valore("select idriga from partite where numfat='P10-1'"))
+        Assert.Equal("P", Valore("select attivo from partite where idriga=@p0", id))
+        Assert.Equal(CodPag, CInt(Valore("select codpag from partite where idriga=@p0", id)))
+        Assert.Equal(100.0, CDbl(Valore("select importo from partite where idriga=@p0", id)))
+
+        'Search by principal: client header, the item, client total, grand total.
+        f.cmdAnnulla.PerformClick()
+        f.cbMan.SelectedValue = CStr(CodMan)
+        f.cmdCerca.PerformClick()
+        Dim celle = f.GridPartite.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value) & "|" & CStr(r.Cells(3).Value) & "|" & CStr(r.Cells(6).Value)).ToList()
+        Assert.Equal({"Cliente:|P10 Cliente|", "30/04/2025|FA. n. P10-1 del 15/03/2025|100,00", "|TOTALE CLIENTE|100,00", "|TOTALE GENERALE |100,00"}, celle)
+        Assert.Equal("ENTRATE 100,00", f.Label24.Text)
+        Assert.Equal("1", f.NB.Text)
+
+        'Open it, change it: the same row is updated.
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(id)), 3)
+        Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
+        Assert.Equal(CStr(id), f.txtIDP.Text)
+        Assert.Equal("P10-1", f.txtNumDoc.Text)
+        f.cmdModifica.PerformClick()
+        Assert.True(f.cmdSalva.Enabled)
+        f.txtImpMov.Text = "120,00"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal(120.0, CDbl(Valore("select importo from partite where idriga=@p0", id)))
+        Assert.Equal(1L, CLng(Valore("select count(*) from partite where numfat='P10-1'")))
+
+        Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga del partitario cancellata."},
+                     Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='P10-1'")))
+    End Sub
+
+    <Fact>
+    Public Sub PartitarioFiltriApertiChiusiEPerDitta()
+        Partita("P10-A", 200)
+        Partita("P10-B", 50, "A", "NC")
+        Dim chiusa = Partita("P10-C", 70)
+        Sql("update partite set pagato='S' where idriga=@p0", chiusa)
+        Dim f = Apri(Of MelneNix.frmPartite)()
+        f.cbMan.SelectedValue = CStr(CodMan)
+        f.cmdCerca.PerformClick()
+        'Open items only (the default): 200 in, 50 out.
+        Assert.Equal("SALDO 150,00", f.Label26.Text)
+        Assert.Equal("2", f.NB.Text)
+        f.chkAperte.Checked = False
+        f.chkChiuse.Checked = True
+        f.cmdCerca.PerformClick()
+        Assert.Equal("ENTRATE 70,00", f.Label24.Text)
+        'By principal, with a document number.
+        f.chkAperte.Checked = True
+        f.RadioPerDitta.Checked = True
+        f.txtNumDocRic.Text = "P10-B"
+        f.cmdCerca.PerformClick()
+        Assert.Equal("Mandante:", f.GridPartite.Rows(0).Cells(2).Value)
+        Assert.Equal("P10 Mandante", f.GridPartite.Rows(0).Cells(3).Value)
+        Assert.Equal("50,00", f.GridPartite.Rows(1).Cells(5).Value)
+        Assert.Equal("USCITE 50,00", f.Label25.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PartitarioPagamentoScelto()
+        Dim f = Apri(Of MelneNix.frmPartite)()
+        f.cmdNuovaP.PerformClick()
+        f.cbPagamento.SelectedValue = CStr(CodPag)
+        Assert.Equal(CStr(CodPag), f.txtIDPag.Text)
+        Assert.Equal("P10 Rimessa diretta", f.txtPagamento.Text)
+    End Sub
+
+    '--- Commissions of a document, from the ledger
+
+    <Fact>
+    Public Sub ProvvigioniDelDocumentoNelPartitario()
+        Dim id = Partita("P10-P", 1000)
+        Dim f = Apri(Of MelneNix.frmPartite)()
+        f.cbMan.SelectedValue = CStr(CodMan)
+        f.cmdCerca.PerformClick()
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(id)), 3)
+        Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
+        'The document's instalments, then its commissions.
+        f.Button3.PerformClick()
+        Assert.Equal("1", f.txtNumR.Text)
+        f.cmdPrrovvigioni.PerformClick()
+        Dim p = Application.OpenForms.OfType(Of MelneNix.frmProvvigioniFat)().Single()
+        Assert.Equal("P10-P", p.NumFat.Text)
+        Assert.False(p.cmdApplicaP.Enabled)
+        p.txtPercAz.Text = "10"
+        p.txtPercAg.Text = "5"
+        Evento(p.txtPercAz, "LostFocus", EventArgs.Empty)
+        Assert.Equal("100,00", p.txtImportoAz.Text)
+        Assert.Equal("50,00", p.txtImportoAg.Text)
+        'Amount back to percentage.
+        p.txtImportoAg.Text = "30"
+        Evento(p.txtImportoAg, "LostFocus", EventArgs.Empty)
+        Assert.Equal("3", p.txtPercAg.Text)
+        p.Button1.PerformClick()
+        Assert.Equal("30/04/2025", p.ListaProv.Rows(0).Cells(1).Value)
+        Assert.Equal({"OK partitario provvigionale aggiornato."}, Messaggi(Sub() p.cmdSalvaRateProvv.PerformClick()))
+        Assert.Equal(100.0, CDbl(Valore("select impprovaz from partite where idriga=@p0", id)))
+        Assert.Equal(30.0, CDbl(Valore("select impprovag from partite where idriga=@p0", id)))
+    End Sub
+
+    '--- Collections
+
+    Private Function NuovoIncasso(importo As String) As MelneNix.frmIncassi
+        Dim f = Apri(Of MelneNix.frmIncassi)()
+        f.cmdNuovo.PerformClick()
+        f.cbMandante.SelectedValue = CStr(CodMan)
+        Messaggi(Sub() f.cbCliente.SelectedValue = CStr(CodCli))
+        Assert.Equal(CStr(CodAge), f.txtIDAge.Text)
+        Assert.Equal({"Selezionare il tipo di titolo"}, Messaggi(Sub() f.cmdIns.PerformClick()))
+        f.cbTipoT.SelectedIndex = 1
+        f.txtDescrizioneT.Text = "Contanti"
+        f.txtImportoT.Text = importo
+        f.cmdIns.PerformClick()
+        Return f
+    End Function
+
+    Private Shared Sub Spunta(f As MelneNix.frmIncassi, numfat As String)
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 2, numfat), 12)
+        Messaggi(Sub() Evento(f.GridPartite, "CellContentClick", New DataGridViewCellEventArgs(12, f.GridPartite.CurrentRow.Index)))
+    End Sub
+
+    <Fact>
+    Public Sub IncassoNuovoSalvaApriElimina()
+        Dim doc = Partita("P10-I1", 100)
+        Dim f = NuovoIncasso("100,00")
+        Assert.Equal("100,00", f.lblTotaleIncasso.Text)
+        Assert.Equal("100,00", Riga(f.GridPartite, 2, "P10-I1").Cells(6).Value)
+        Spunta(f, "P10-I1")
+        Assert.Equal("S", Riga(f.GridPartite, 2, "P10-I1").Cells(7).Value)
+        Assert.Equal("0,00", f.lblImportoAggiornato.Text)
+        f.cmdOK.PerformClick()
+        Assert.Contains("OK - Incasso salvato.", Messaggi(Sub() f.cmdSalvaIncasso.PerformClick()))
+
+        Dim num = Valore("select numinc from incassi where codcli=@p0", CodCli)
+        Assert.Equal(100.0, CDbl(Valore("select totinc from incassi where numinc=@p0", num)))
+        Assert.Equal(100.0, CDbl(Valore("select valor from dettincassia where numinc=@p0 and tipomo='C'", num)))
+        Assert.Equal("S", Valore("select sa from dettincassip where numinc=@p0 and numfa='P10-I1'", num))
+        Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", doc))
+        Dim pag = CInt(Valore("select idrigapartita from dettincassip where numinc=@p0", num))
+        Assert.Equal("A", Valore("select attivo from partite where idriga=@p0", pag))
+        Assert.Equal(100.0, CDbl(Valore("select importo from partite where idriga=@p0", pag)))
+
+        'The list shows it; open it.
+        Dim r = Riga(f.GridIncassi, 1, CStr(num))
+        Seleziona(f.GridIncassi, r, 1)
+        Evento(f.GridIncassi, "DoubleClick", EventArgs.Empty)
+        Assert.Equal("Contanti", f.DettIncasso.Rows(0).Cells(2).Value)
+        Assert.Equal(CStr(pag), f.GridPartite.Rows(0).Cells(13).Value)
+        Assert.Equal("100,00", f.lblTotaleIncasso.Text)
+
+        'Delete it: lines, items, its ledger row go, the document is open again.
+        Seleziona(f.GridIncassi, Riga(f.GridIncassi, 1, CStr(num)), 1)
+        Assert.Contains("OK - Incasso cancellato.", Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0L, CLng(Valore("select count(*) from incassi where numinc=@p0", num)))
+        Assert.Equal(0L, CLng(Valore("select count(*) from dettincassia where numinc=@p0", num)))
+        Assert.Equal(0L, CLng(Valore("select count(*) from partite where idriga=@p0", pag)))
+        Assert.Equal("N", Valore("select pagato from partite where idriga=@p0", doc))
+    End Sub
+
+    <Fact>
+    Public Sub IncassoParzialeLasciaApertoIlResiduo()
+        Dim doc = Partita("P10-I2", 100)
+        Dim f = NuovoIncasso("60,00")
+        Spunta(f, "P10-I2")
+        Assert.Equal("A", Riga(f.GridPartite, 2, "P10-I2").Cells(7).Value)
+        f.cmdOK.PerformClick()
+        Messaggi(Sub() f.cmdSalvaIncasso.PerformClick())
+        Assert.Equal("N", Valore("select pagato from partite where idriga=@p0", doc))
+        Assert.Equal(60.0, CDbl(Valore("select importo from partite where numfat='P10-I2' and attivo='A'")))
+        'A new collection finds the 40 still open.
+        f.cmdNuovo.PerformClick()
+        f.cbMandante.SelectedValue = CStr(CodMan)
+        Messaggi(Sub() f.cbCliente.SelectedValue = CStr(CodCli))
+        Assert.Equal("40,00", Riga(f.GridPartite, 2, "P10-I2").Cells(6).Value)
+    End Sub
+
+End Class

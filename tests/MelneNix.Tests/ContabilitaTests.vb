@@ -30,7 +30,13 @@ Public Class ContabilitaTests
         End If
     End Sub
 
+    Private Incassi As New List(Of MelneNix.frmIncassi)
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        'A closed frmIncassi stays bound to TabellaClienti: keep its client handler quiet when the next start reloads it.
+        For Each f In Incassi
+            f.txtIDCli.Tag = ""
+        Next
         ChiudiTutto()
     End Sub
 
@@ -169,9 +175,9 @@ Public Class ContabilitaTests
         Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(id)), 3)
         Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
         'The document's instalments, then its commissions.
-        f.Button3.PerformClick()
+        Assert.Empty(Messaggi(Sub() f.Button3.PerformClick()))
         Assert.Equal("1", f.txtNumR.Text)
-        f.cmdPrrovvigioni.PerformClick()
+        Assert.Empty(Messaggi(Sub() f.cmdPrrovvigioni.PerformClick()))
         Dim p = Application.OpenForms.OfType(Of MelneNix.frmProvvigioniFat)().Single()
         Assert.Equal("P10-P", p.NumFat.Text)
         Assert.False(p.cmdApplicaP.Enabled)
@@ -184,7 +190,7 @@ Public Class ContabilitaTests
         p.txtImportoAg.Text = "30"
         Evento(p.txtImportoAg, "LostFocus", EventArgs.Empty)
         Assert.Equal("3", p.txtPercAg.Text)
-        p.Button1.PerformClick()
+        Assert.Empty(Messaggi(Sub() p.Button1.PerformClick()))
         Assert.Equal("30/04/2025", p.ListaProv.Rows(0).Cells(1).Value)
         Assert.Equal({"OK partitario provvigionale aggiornato."}, Messaggi(Sub() p.cmdSalvaRateProvv.PerformClick()))
         Assert.Equal(100.0, CDbl(Valore("select impprovaz from partite where idriga=@p0", id)))
@@ -195,6 +201,7 @@ Public Class ContabilitaTests
 
     Private Function NuovoIncasso(importo As String) As MelneNix.frmIncassi
         Dim f = Apri(Of MelneNix.frmIncassi)()
+        Incassi.Add(f)
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = CStr(CodMan)
         Messaggi(Sub() f.cbCliente.SelectedValue = CStr(CodCli))

@@ -595,11 +595,6 @@ CREATE TABLE IF NOT EXISTS dettordini (
   codman INT,
   codcli INT
 );
-CREATE TABLE IF NOT EXISTS incassi (
-  idriga INT AUTO_INCREMENT PRIMARY KEY,
-  codman INT,
-  codcli INT
-);
 -- Part quotes (p08): quote headers and lines, a principal's transport costs, a client's special prices.
 CREATE TABLE IF NOT EXISTS preventivi (
   idordine INT AUTO_INCREMENT PRIMARY KEY,
@@ -692,6 +687,8 @@ CREATE TABLE IF NOT EXISTS tabellacolori (
   codicecolore VARCHAR(20),
   descrizionecolore VARCHAR(50)
 );
+-- Accounting (p10): ledger (partite), collections with their payment lines and allocated items, cheques,
+-- attachments, and the commission split of a document (fattprovpag). assegni and allegati as i3g and p05 define them.
 CREATE TABLE IF NOT EXISTS partite (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   numfat VARCHAR(15) DEFAULT '',
@@ -715,4 +712,41 @@ CREATE TABLE IF NOT EXISTS partite (
   impprovsu DECIMAL(12,2) DEFAULT 0,
   numinc VARCHAR(20) NULL,
   datainc VARCHAR(20) NULL
+);
+-- incassi is read by position (frmIncassi CaricalistaIncassi): keep the column order.
+CREATE TABLE IF NOT EXISTS incassi (
+  numinc INT,
+  annoinc INT,
+  codman INT,
+  codcli INT,
+  codage INT,
+  datainc DATE,
+  totinc DECIMAL(12,2) NOT NULL DEFAULT 0,
+  totrim DECIMAL(12,2) NULL,
+  numrim INT NULL,
+  datarim DATE NULL,
+  idriga INT AUTO_INCREMENT PRIMARY KEY
+);
+CREATE TABLE IF NOT EXISTS dettincassia (
+  idrigainca INT AUTO_INCREMENT PRIMARY KEY,
+  numinc INT,
+  annoinc INT,
+  tipomo CHAR(1),
+  numas VARCHAR(255),
+  valor DECIMAL(12,2) DEFAULT 0,
+  numass VARCHAR(50),
+  dataassegno DATE NULL,
+  pathfile VARCHAR(500)
+);
+CREATE TABLE IF NOT EXISTS dettincassip (
+  idrigaincp INT AUTO_INCREMENT PRIMARY KEY,
+  numinc INT,
+  annoinc INT,
+  tipdo VARCHAR(2),
+  numfa VARCHAR(15),
+  datfa DATE NULL,
+  valfa DECIMAL(12,2) DEFAULT 0,
+  sa CHAR(1),
+  saldo DECIMAL(12,2) DEFAULT 0,
+  idrigapartita INT
 );

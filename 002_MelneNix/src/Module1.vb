@@ -80,14 +80,16 @@ Public Module Module1
         Throw New ArgumentException(tabella)
     End Function
 
-    ''' <summary>The first value of a query on the agency database, its ? bound to the value; "" when no row.</summary>
-    Private Function PrimoValore(ByVal sql As String, ByVal valore As Object) As String
+    ''' <summary>The first value of a query on the agency database, its ? bound to the values; "" when no row.</summary>
+    Private Function PrimoValore(ByVal sql As String, ByVal ParamArray valori() As Object) As String
         Dim Cn As New ADODB.Connection
         Dim Cmd As New ADODB.Command
         Cn.Open(strConn)
         Cmd.ActiveConnection = Cn
         Cmd.CommandText = sql
-        Cmd.Parameters.Append(Cmd.CreateParameter("p", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, valore & ""))
+        For Each valore As Object In valori
+            Cmd.Parameters.Append(Cmd.CreateParameter("p", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, valore & ""))
+        Next
         Dim Rs As ADODB.Recordset = Cmd.Execute()
         PrimoValore = If(Rs.EOF, "", Rs.Fields(0).Value.ToString)
         Rs.Close()
@@ -179,7 +181,7 @@ Public Module Module1
 
     ''' <summary>The client's code at the principal (mand_cli.ditcod); "" when none.</summary>
     Public Function TrovaDITCODinMandCli(ByVal codman As Object, ByVal codcli As Object) As String
-        Return PrimoValore("select ditcod from mand_cli where codman = ? and codcli = " & Val(codcli), codman)
+        Return PrimoValore("select ditcod from mand_cli where codman = ? and codcli = ?", codman, Val(codcli))
     End Function
     ' --- end p10
 

@@ -191,11 +191,13 @@ Partial Public Class frmBudget
             Dim rs As New ADODB.Recordset
             Dim ssql As String
             Dim filtroricerca As String = ""
+            Dim Cmd As New ADODB.Command
             Db.Open(strConn)
+            Cmd.ActiveConnection = Db
 
-            If Not cbMandanteR.Text = "" Then filtroricerca = "  And target.CodMan = " & cbMandanteR.SelectedValue
-            If Not cbClienteR.Text = "" Then filtroricerca = filtroricerca & "  And target.Codcli = " & cbClienteR.SelectedValue
-            If Not cbAgenteR.Text = "" Then filtroricerca = filtroricerca & "  And target.Codage = " & cbAgenteR.SelectedValue
+            If Not cbMandanteR.Text = "" Then filtroricerca = "  And target.CodMan = ?" : Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, cbMandanteR.SelectedValue))
+            If Not cbClienteR.Text = "" Then filtroricerca = filtroricerca & "  And target.Codcli = ?" : Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, cbClienteR.SelectedValue))
+            If Not cbAgenteR.Text = "" Then filtroricerca = filtroricerca & "  And target.Codage = ?" : Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, cbAgenteR.SelectedValue))
 
             ssql = "SELECT target.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA "
             ssql = ssql & "FROM target LEFT JOIN mandanti ON target.codman = mandanti.codman "
@@ -203,7 +205,8 @@ Partial Public Class frmBudget
             ssql = ssql & "LEFT JOIN agenti ON target.codage = agenti.codage "
             ssql = ssql & "WHERE idriga >0 " & filtroricerca & " "
             ssql = ssql & "ORDER BY mandanti.ragsoc "
-            rs.Open(ssql, Db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            Cmd.CommandText = ssql
+            rs.Open(Cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
             GridTarget.Rows.Clear()
             Do Until rs.EOF
@@ -271,9 +274,13 @@ Partial Public Class frmBudget
         SvuotaCampiForm()
         Dim Db As New ADODB.Connection
         Dim rs As New ADODB.Recordset
+        Dim Cmd As New ADODB.Command
         Db.Open(strConn)
         txtIDRiga.Text = idriga
-        rs.Open("select * from target where idriga =" & idriga, Db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Cmd.ActiveConnection = Db
+        Cmd.CommandText = "select * from target where idriga = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 4, idriga))
+        rs.Open(Cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Not IsDBNull(rs.Fields("data").Value) Then txtData.Value = rs.Fields("data").Value
         If Not IsDBNull(rs.Fields("competenza").Value) Then cbCompetenza.Text = rs.Fields("competenza").Value.ToString
         If Not IsDBNull(rs.Fields("codman").Value) Then
@@ -317,9 +324,13 @@ Partial Public Class frmBudget
         End If
         If MsgBox("Sei Sicuro di cancellare il target selezionato ?", vbYesNo + vbQuestion) = MsgBoxResult.No Then Exit Sub
         Dim Db As New ADODB.Connection
+        Dim Cmd As New ADODB.Command
         Db.ConnectionString = strConn
         Db.Open()
-        Db.Execute("DELETE FROM target WHERE idriga = " & CLng(txtIDRiga.Text))
+        Cmd.ActiveConnection = Db
+        Cmd.CommandText = "DELETE FROM target WHERE idriga = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 4, CLng(txtIDRiga.Text)))
+        Cmd.Execute()
         Db.Close()
         MsgBox("OK - Target cancellato con successo.", vbInformation)
         SvuotaCampiForm()

@@ -522,15 +522,18 @@ Partial Public Class frmBudgetM
             Dim rs As New ADODB.Recordset
             Dim ssql As String
             Dim filtroricerca As String = ""
+            Dim Cmd As New ADODB.Command
             Db.Open(strConn)
-            If Not cbMandanteR.Text = "" Then filtroricerca = "  And targetm.CodMan = " & cbMandanteR.SelectedValue
-            If Not cbAgenteR.Text = "" Then filtroricerca = filtroricerca & "  And targetm.Codage = " & cbAgenteR.SelectedValue
+            Cmd.ActiveConnection = Db
+            If Not cbMandanteR.Text = "" Then filtroricerca = "  And targetm.CodMan = ?" : Cmd.Parameters.Append(Cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, cbMandanteR.SelectedValue))
+            If Not cbAgenteR.Text = "" Then filtroricerca = filtroricerca & "  And targetm.Codage = ?" : Cmd.Parameters.Append(Cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, cbAgenteR.SelectedValue))
             ssql = "SELECT targetm.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA "
             ssql = ssql & "FROM targetm LEFT JOIN mandanti ON targetm.codman = mandanti.codman "
             ssql = ssql & "LEFT JOIN clienti ON targetm.codcli = clienti.codcli "
             ssql = ssql & "LEFT JOIN agenti ON targetm.codage = agenti.codage "
             ssql = ssql & "WHERE idriga >0 " & filtroricerca & " ORDER BY agenti.ragsoc "
-            rs.Open(ssql, Db, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Cmd.CommandText = ssql
+            rs.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             GridTarget.Rows.Clear()
             Do Until rs.EOF
                 ' colonne 6-55 della targetm nello stesso ordine della griglia

@@ -25,7 +25,7 @@ Partial Public Class frmClienti
                 Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, If(InStr(f(1), "like") > 0, "%" & f(0).Text & "%", f(0).Text)))
             End If
         Next
-        If TipoOperatore = "Ag" Then sSQL &= " and c.codcli in (select codcli from mand_cli where codage = " & IDAgente & ")"
+        If TipoOperatore = "Ag" Then sSQL &= " and c.codcli in (select codcli from mand_cli where codage = ?)" : Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, IDAgente))
         Cmd.CommandText = sSQL & " group by c.codcli order by c.RagSoc"
         Dim rsT As ADODB.Recordset = Cmd.Execute()
         GridOperatori.Rows.Clear()

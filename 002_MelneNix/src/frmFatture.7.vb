@@ -15,6 +15,7 @@ Partial Public Class frmFatture
         Dim TotImp As Double, TotIva As Double, TotEna As Double, TotRit As Double, TotFat As Double
         Dim RagSo As String
         Dim mmm As String = ""
+        Dim valori As New List(Of Object)
         Dim sSQL As String
 
         d = Cursor.Current
@@ -23,14 +24,14 @@ Partial Public Class frmFatture
 
         If optProvvigioni.Checked = True Then mmm = " and fattprov.causale = 'PROVVIG'"
         If optVendite.Checked = True Then mmm = " and fattprov.causale = 'VENDITA'"
-        If cbMandanteR.Text <> "" Then mmm = mmm & " and fattprov.codman = " & cbMandanteR.SelectedValue & ""
-        If cbClienteR.Text <> "" Then mmm = mmm & " and fattprov.codcli = " & cbClienteR.SelectedValue & ""
-        If cbAgenteR.Text <> "" Then mmm = mmm & " and fattprov.codage = " & cbAgenteR.SelectedValue & ""
-        If txtNumeroR.Text <> "" Then mmm = mmm & " and fattprov.numfat = " & Val(txtNumeroR.Text) & ""
-        If cbCompetenzaR.Text <> "" Then mmm = mmm & " and fattprov.datacom = '" & TestoSql(cbCompetenzaR.Text) & "'"
-        If cbTipoR.Text <> "" Then mmm = mmm & " and fattprov.causale = '" & TestoSql(cbTipoR.Text) & "'"
+        If cbMandanteR.Text <> "" Then mmm = mmm & " and fattprov.codman = ?" : valori.Add(cbMandanteR.SelectedValue)
+        If cbClienteR.Text <> "" Then mmm = mmm & " and fattprov.codcli = ?" : valori.Add(cbClienteR.SelectedValue)
+        If cbAgenteR.Text <> "" Then mmm = mmm & " and fattprov.codage = ?" : valori.Add(cbAgenteR.SelectedValue)
+        If txtNumeroR.Text <> "" Then mmm = mmm & " and fattprov.numfat = ?" : valori.Add(Val(txtNumeroR.Text))
+        If cbCompetenzaR.Text <> "" Then mmm = mmm & " and fattprov.datacom = ?" : valori.Add(cbCompetenzaR.Text)
+        If cbTipoR.Text <> "" Then mmm = mmm & " and fattprov.causale = ?" : valori.Add(cbTipoR.Text)
         If txtData1R.Text <> "" Then
-            mmm = mmm & " And fattprov.datafat between '" & DateMySql(txtData1R.Text) & "' and '" & DateMySql(txtData2R.Text) & "'"
+            mmm = mmm & " And fattprov.datafat between ? and ?" : valori.Add(DateMySql(txtData1R.Text)) : valori.Add(DateMySql(txtData2R.Text))
         End If
 
         sSQL = "SELECT fattprov.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC "
@@ -40,7 +41,7 @@ Partial Public Class frmFatture
         sSQL = sSQL & "WHERE idfat >0 " & mmm & " "
         sSQL = sSQL & "ORDER BY numfat DESC "
 
-        elenco.Open(sSQL, db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        elenco.Open(ComandoSql(db, sSQL, valori.ToArray()), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If elenco.EOF Then
             MsgBox("ATTENZIONE ! - Nessuna fattura trovata.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
         Else
@@ -94,7 +95,7 @@ Partial Public Class frmFatture
         SvuotaCampiForm()
 
         If optProvvigioni.Checked = True Then
-            rs.Open("select * from fattprov where idfat=" & IdFattura, db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            rs.Open(ComandoSql(db, "select * from fattprov where idfat=?", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             Nota = (rs.Fields("tipodoc").Value.ToString = "NC")
             optNota.Checked = Nota
             optFattura.Checked = Not Nota
@@ -120,7 +121,7 @@ Partial Public Class frmFatture
             lblMassimaleRaggiunto.Visible = (Val(rs.Fields("MaxEna").Value.ToString) <> 0)
             rs.Close()
             txtIDFat.Text = IdFattura
-            rs.Open("select * from dettfattprov where idfat=" & IdFattura & " order by idriga", db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            rs.Open(ComandoSql(db, "select * from dettfattprov where idfat=? order by idriga", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             Do While Not rs.EOF
                 DettFatt.Rows.Add(rs.Fields("Descrizione").Value.ToString, rs.Fields("Descrizione").Value.ToString, Format(rs.Fields("importo").Value, "##,#0.00"), Format(rs.Fields("Iva").Value, "##,#0.00"), rs.Fields("PercIva").Value.ToString, rs.Fields("idriga").Value.ToString)
                 rs.MoveNext()
@@ -130,9 +131,9 @@ Partial Public Class frmFatture
             GroupBoxVend.Visible = False
         Else
             If optDdt.Checked = True Then
-                rs.Open("select * from ddt where idfat=" & IdFattura, db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                rs.Open(ComandoSql(db, "select * from ddt where idfat=?", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             Else
-                rs.Open("select * from fattprov where idfat=" & IdFattura, db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                rs.Open(ComandoSql(db, "select * from fattprov where idfat=?", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             End If
             If rs.Fields("tipodoc").Value.ToString = "NC" Then RadioButton2.Checked = True Else RadioButton1.Checked = True
             If optDdt.Checked = True Then RadioButton3.Checked = True
@@ -162,9 +163,9 @@ Partial Public Class frmFatture
             rs.Close()
             txtIDFatV.Text = IdFattura
             If optDdt.Checked = True Then
-                rs.Open("select * from dettddt where idfat=" & IdFattura & " order by idriga", db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                rs.Open(ComandoSql(db, "select * from dettddt where idfat=? order by idriga", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             Else
-                rs.Open("select * from dettfattprov where idfat=" & IdFattura & " order by idriga", db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                rs.Open(ComandoSql(db, "select * from dettfattprov where idfat=? order by idriga", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             End If
             Do While Not rs.EOF
                 DettFattV.Rows.Add(rs.Fields("idriga").Value.ToString, rs.Fields("codart").Value.ToString, rs.Fields("Descrizione").Value.ToString, Format(rs.Fields("prezzo").Value, "##,#0.00"), Format(rs.Fields("qnt").Value, "##,##.00"), Format(rs.Fields("importo").Value, "##,#0.00"), Format(rs.Fields("Iva").Value, "##,#0.00"), rs.Fields("PercIva").Value.ToString)
@@ -455,7 +456,7 @@ Partial Public Class frmFatture
         Dim db As New Connection
         Dim rs As New Recordset
         db.Open(strConn)
-        rs.Open("select * from fattprov where idfat=" & IdFattura, db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rs.Open(ComandoSql(db, "select * from fattprov where idfat=?", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim Numero As String = rs.Fields("numfat").Value.ToString
         Dim Data As String = Format(CDate(rs.Fields("datafat").Value), "yyyy-MM-dd")
         Dim Tipo As String = If(rs.Fields("tipodoc").Value.ToString = "NC", "TD04", "TD01")
@@ -468,7 +469,7 @@ Partial Public Class frmFatture
         rs.Close()
         Dim Linee As New List(Of XElement)
         Dim Riepilogo As New Dictionary(Of Double, Double())
-        rs.Open("select * from dettfattprov where idfat=" & IdFattura & " order by idriga", db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rs.Open(ComandoSql(db, "select * from dettfattprov where idfat=? order by idriga", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim n As Integer = 0
         Do While Not rs.EOF
             n = n + 1

@@ -36,7 +36,7 @@ Partial Public Class frmFattureM
             miorec.Open("select * from fatture where idfat=0", mycn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             miorec.AddNew()
         Else
-            miorec.Open("select * from fatture where idfat=" & CLng(txtNumOrd.Text), mycn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            miorec.Open(ComandoSql(mycn, "select * from fatture where idfat=?", CLng(txtNumOrd.Text)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         End If
         miorec.Fields("F_TipoDoc").Value = TipoDoc
         miorec.Fields("F_NumFat").Value = txtNumOrdMan.Text
@@ -224,7 +224,7 @@ Partial Public Class frmFattureM
         DettOrdine.Rows.Add(IDRiga, txtCodArticolo.Text, txtDesArticolo.Text, cbUM.Text, txtCF.Text, txtNR.Text, txtPrezzo.Text, txtPercIva.Text, sc, Format(netto, "N2"), txtImporto.Text, txtPercAz.Text, txtPercAg.Text, txtPercAg1.Text)
 
         CalcolaTotaliOrdine()
-        rs.Open("select * from fatture where idfat=" & CLng(txtNumOrd.Text), cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rs.Open(ComandoSql(cn, "select * from fatture where idfat=?", CLng(txtNumOrd.Text)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         rs.Fields("f_totalemerce").Value = txtNettoMerce.Text
         rs.Fields("f_imponibile").Value = txtTotImponibile.Text
         rs.Fields("f_iva").Value = txtTotIva.Text
@@ -251,7 +251,7 @@ Partial Public Class frmFattureM
         ChiusuraOrdine = True
         svuotacampitestata()
         svuotacampidettaglio()
-        rs.Open("select * from fatture where idfat=" & IdFattura, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rs.Open(ComandoSql(cn, "select * from fatture where idfat=?", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         txtNumOrd.Text = IdFattura
         txtNumOrdMan.Text = rs.Fields("F_NumFat").Value.ToString
         txtDataOrd.Value = rs.Fields("F_DataFat").Value
@@ -281,7 +281,7 @@ Partial Public Class frmFattureM
         txtIvaSpese.Text = rs.Fields("F_PercIvaSpese").Value.ToString
         txtTotSconto.Text = Format(Val(rs.Fields("F_ScontoCassa").Value.ToString), "N2")
         rs.Close()
-        rs.Open("select * from dettfatture where idfat=" & IdFattura & " order by df_idriga", cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rs.Open(ComandoSql(cn, "select * from dettfatture where idfat=? order by df_idriga", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Do While Not rs.EOF
             DettOrdine.Rows.Add(rs.Fields("df_idriga").Value.ToString, rs.Fields("df_codart").Value.ToString, rs.Fields("df_Descrizione").Value.ToString, rs.Fields("df_um").Value.ToString, rs.Fields("df_Conf").Value.ToString, rs.Fields("df_Nr").Value.ToString, rs.Fields("df_PrzListino").Value.ToString, rs.Fields("df_PercIva").Value.ToString, rs.Fields("df_scontistica").Value.ToString, Format(Val(rs.Fields("DF_PrzNetto").Value.ToString), "N2"), Format(Val(rs.Fields("DF_Totale").Value.ToString), "N2"), rs.Fields("df_PercAz").Value.ToString, rs.Fields("df_PercAg").Value.ToString, rs.Fields("df_PercAg1").Value.ToString)
             rs.MoveNext()
@@ -423,7 +423,7 @@ Partial Public Class frmFattureM
             Dim cn As New ADODB.Connection
             Dim rs As New ADODB.Recordset
             cn.Open(strConn)
-            rs.Open("select * from destinazioni where codcli=" & CLng(txtIDCli.Text), cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            rs.Open(ComandoSql(cn, "select * from destinazioni where codcli=?", CLng(txtIDCli.Text)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             Destinazioni.BackColor = If(rs.EOF, Color.LightGray, Color.GreenYellow)
             rs.Close()
             cn.Close()
@@ -464,5 +464,15 @@ Partial Public Class frmFattureM
         frm.Show()
         frm.CaricaListaPrezziArticolo(txtCodArticolo.Text, CInt(txtIDMan.Text))
     End Sub
+
+    Private Function ComandoSql(AdoConn As ADODB.Connection, sSql As String, ParamArray Valori() As Object) As ADODB.Command
+        Dim AdoCmd As New ADODB.Command
+        AdoCmd.ActiveConnection = AdoConn
+        AdoCmd.CommandText = sSql
+        For Each Valore As Object In Valori
+            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Valore))
+        Next
+        Return AdoCmd
+    End Function
 
 End Class

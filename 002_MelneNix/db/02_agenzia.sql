@@ -115,3 +115,38 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
 );
+-- Prima nota and its look-up lists (Tabelle › Proprietà / Voci bilancio / Fornitori), bilancio, consuntivo (i3f)
+CREATE TABLE IF NOT EXISTS tabproprieta (
+  idpro INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS tabvocibilancio (
+  idvb INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS tabfornitori (
+  idforn INT AUTO_INCREMENT PRIMARY KEY,
+  descrizione VARCHAR(100)
+);
+CREATE TABLE IF NOT EXISTS primanota (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  data DATE,
+  descrizione VARCHAR(200),
+  idvb INT DEFAULT 0,
+  idforn INT DEFAULT 0,
+  idpro INT DEFAULT 0,
+  entrate DOUBLE DEFAULT 0,
+  uscite DOUBLE DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS ordini (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numord INT,
+  codman INT,
+  codcli INT,
+  codage INT,
+  DataOrd DATE,
+  DataEva DATE,
+  imponibile DOUBLE DEFAULT 0,
+  totaleord DOUBLE DEFAULT 0,
+  noteord TEXT
+);

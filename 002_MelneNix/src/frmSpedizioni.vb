@@ -100,6 +100,7 @@ Public Class frmSpedizioni
     End Sub
 
     Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
+        SvuotaCampiForm()
         cmdNuovo.Enabled = False
         cmdSalva.Enabled = True
         txtDescrizioneSped.Focus()
@@ -178,7 +179,7 @@ Public Class frmSpedizioni
         conn.Execute(sSQL)
 
         Dim deletedRow As DataGridViewRow
-        For Each deletedRow In GridSpedizioni.Rows
+        For Each deletedRow In GridSpedizioni.SelectedRows
             If deletedRow.Selected() Then
                 GridSpedizioni.Rows.Remove(deletedRow)
             End If

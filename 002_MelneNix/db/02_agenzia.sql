@@ -148,7 +148,6 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
 );
--- Prima nota and its look-up lists (Tabelle › Proprietà / Voci bilancio / Fornitori), bilancio, consuntivo (i3f)
 
 -- Part commission statements (velinatura): invoices and their commission lines as far as the statements read them,
 -- the statement per invoice (fattprovpag) and its month-by-month split (fattprovpag1).
@@ -441,7 +440,12 @@ CREATE TABLE IF NOT EXISTS ordini (
   CodMan INT,
   CodCli INT,
   CodAge INT,
-  Imponibile DOUBLE DEFAULT 0
+  Imponibile DOUBLE DEFAULT 0,
+  DataEva DATE,
+  totaleord DOUBLE DEFAULT 0,
+  noteord TEXT,
+  evaso TINYINT DEFAULT 0,
+  codban VARCHAR(20)
 );
 -- Tables and utilities (p05): properties, balance items, suppliers, municipalities, attachments.
 CREATE TABLE IF NOT EXISTS tabproprieta (
@@ -456,27 +460,6 @@ CREATE TABLE IF NOT EXISTS tabfornitori (
   idforn INT AUTO_INCREMENT PRIMARY KEY,
   descrizione VARCHAR(100)
 );
-CREATE TABLE IF NOT EXISTS primanota (
-  idriga INT AUTO_INCREMENT PRIMARY KEY,
-  data DATE,
-  descrizione VARCHAR(200),
-  idvb INT DEFAULT 0,
-  idforn INT DEFAULT 0,
-  idpro INT DEFAULT 0,
-  entrate DOUBLE DEFAULT 0,
-  uscite DOUBLE DEFAULT 0
-);
-CREATE TABLE IF NOT EXISTS ordini (
-  idordine INT AUTO_INCREMENT PRIMARY KEY,
-  numord INT,
-  codman INT,
-  codcli INT,
-  codage INT,
-  DataOrd DATE,
-  DataEva DATE,
-  imponibile DOUBLE DEFAULT 0,
-  totaleord DOUBLE DEFAULT 0,
-  noteord TEXT
 CREATE TABLE IF NOT EXISTS codici (
   ID INT AUTO_INCREMENT PRIMARY KEY,
   Comune VARCHAR(100),
@@ -580,4 +563,15 @@ CREATE TABLE IF NOT EXISTS listinoparticolare (
   idcli INT NULL,
   codart VARCHAR(50) NULL,
   prezzo DOUBLE DEFAULT 0
+);
+-- i3f: prima nota (frmPrimaNota, FrmBilancio); its look-up lists are tabvocibilancio, tabfornitori, tabproprieta.
+CREATE TABLE IF NOT EXISTS primanota (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  data DATE,
+  descrizione VARCHAR(200),
+  idvb INT DEFAULT 0,
+  idforn INT DEFAULT 0,
+  idpro INT DEFAULT 0,
+  entrate DOUBLE DEFAULT 0,
+  uscite DOUBLE DEFAULT 0
 );

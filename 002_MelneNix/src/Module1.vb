@@ -151,6 +151,10 @@ Public Module Module1
         End If
     End Sub
 
+    ' --- i3f (issue 3): the single order and quote windows that the main menu opens and other forms drive.
+    Public FormOrdine As New frmOrdine
+    Public FormPreventivo As New frmPreventivo
+
 End Module
 
 ' --- i3e (issue 3): the text layer that frmImport.2.vb (Metel import, ImportaFile) calls. Its texts are hidden

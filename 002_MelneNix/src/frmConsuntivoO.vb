@@ -15,7 +15,7 @@ Public Class frmConsuntivoO
         cbAgente.ValueMember = "codage"
         cbAgente.SelectedIndex = -1
         If TipoOperatore = "Ag" Then
-            cbAgente.SelectedValue = CStr(IDAgente) ' TabellaAgenti holds the codes as text
+            cbAgente.SelectedValue = IDAgente
             cbAgente.Enabled = False
         End If
     End Sub

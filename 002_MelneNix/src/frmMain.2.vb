@@ -9,7 +9,7 @@ Partial Public Class frmMain
     ''' are enabled, which groups are visible and the title. The settings come after Show, so the
     ''' form's Load handler runs first and sees the designer defaults, not these values.
     ''' </summary>
-    Private Sub FattureToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FattureToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FattureToolStripMenuItem.Click
         Dim f As New FrmImport
         f.MdiParent = Me
         f.Show()
@@ -26,19 +26,19 @@ Partial Public Class frmMain
         f.cbMandante.Focus()
     End Sub
 
-    Private Sub VelinaturaSaldoProvvigioniToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub VelinaturaSaldoProvvigioniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VelinaturaSaldoProvvigioniToolStripMenuItem.Click
         Dim f As New frmVelinatura
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub DocumentiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DocumentiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DocumentiToolStripMenuItem.Click
         Dim f As New frmFattureM
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub SchedeMandCliToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SchedeMandCliToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SchedeMandCliToolStripMenuItem.Click
         Dim f As New FrmImport
         f.MdiParent = Me
         f.Show()
@@ -55,7 +55,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub TabellaPagamentiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub TabellaPagamentiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TabellaPagamentiToolStripMenuItem.Click
         Dim f As New FrmImport
         f.MdiParent = Me
         f.Show()
@@ -70,14 +70,14 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub ZoneToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ZoneToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ZoneToolStripMenuItem.Click
         Dim f As New frmZone
         f.MdiParent = Me
         f.Show()
         f.BringToFront()
     End Sub
 
-    Private Sub OrdiniToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OrdiniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OrdiniToolStripMenuItem.Click
         Dim f As New FrmImport
         f.MdiParent = Me
         f.Show()
@@ -95,7 +95,7 @@ Partial Public Class frmMain
         f.cbMandante.Focus()
     End Sub
 
-    Private Sub AgentiToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub AgentiToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AgentiToolStripMenuItem1.Click
         Dim f As New FrmAgenti
         f.MdiParent = Me
         f.Show()
@@ -115,32 +115,32 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub VerificaAggiornamentiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub VerificaAggiornamentiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VerificaAggiornamentiToolStripMenuItem.Click
         ' The menu entry passes True; the automatic check at startup passes False.
         ControllaAggiornamenti(True)
     End Sub
 
-    Private Sub AzzeraIndiciTabelleToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AzzeraIndiciTabelleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AzzeraIndiciTabelleToolStripMenuItem.Click
         Dim f As New frmVariazioni
         f.MdiParent = Me
         f.Show()
         f.BringToFront()
     End Sub
 
-    Private Sub ConsuntivoSuOrdinatoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ConsuntivoSuOrdinatoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConsuntivoSuOrdinatoToolStripMenuItem.Click
         Dim f As New frmConsuntivoO
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub DestinazioniMerceToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DestinazioniMerceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DestinazioniMerceToolStripMenuItem.Click
         Dim ff As New frmDestinazioni
         ff.MdiParent = Me
         ff.Show()
         ff.BringToFront()
     End Sub
 
-    Private Sub CategorieClientiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CategorieClientiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CategorieClientiToolStripMenuItem.Click
         Dim ff As New frmCategorieClienti
         ff.MdiParent = Me
         ff.Show()
@@ -148,15 +148,26 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub ImportFileMetelToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        Dim ff As New frmImportmetel
+    ''' <summary>
+    ''' The Metel price list is FrmImport's fixed-width import (ImportaFile), which ChMetel selects; it needs the
+    ''' mandante.
+    ''' </summary>
+    Private Sub ImportFileMetelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImportFileMetelToolStripMenuItem.Click
+        Dim ff As New FrmImport
         ff.MdiParent = Me
         ff.Show()
         ff.BringToFront()
+        ff.ChMetel.Checked = True
+        ff.cbMandante.Enabled = True
+        ff.cbCliente.Enabled = False
+        ff.Label47.Enabled = True
+        ff.Label4.Enabled = False
+        ff.GroupBox3.Visible = False
         ff.Text = "Import - Listino Metel"
+        ff.cbMandante.Focus()
     End Sub
 
-    Private Sub ImportListinoExcelToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ImportListinoExcelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImportListinoExcelToolStripMenuItem.Click
         Dim ff As New frmImportExcel
         ff.MdiParent = Me
         ff.Show()
@@ -165,7 +176,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub FamiglieScontisticheToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FamiglieScontisticheToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FamiglieScontisticheToolStripMenuItem.Click
         Dim f As New frmFamiglie
         f.MdiParent = Me
         f.Show()
@@ -173,7 +184,7 @@ Partial Public Class frmMain
         f.Text = "Famiglie Scontistiche - SCEGLI"
     End Sub
 
-    Private Sub LOGAccessiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub LOGAccessiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LOGAccessiToolStripMenuItem.Click
         ' Operators whose TipoOperatore is "Ag" are refused, and no form is created for them.
         If TipoOperatore = "Ag" Then
             MsgBox("Operazione non consentita", vbExclamation)
@@ -190,11 +201,11 @@ Partial Public Class frmMain
     ''' Shown fires once, after the main window is first displayed, so the automatic update check
     ''' runs only once per session.
     ''' </summary>
-    Private Sub frmMain_Shown(sender As Object, e As EventArgs)
+    Private Sub frmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ControllaAggiornamenti(False)
     End Sub
 
-    Private Sub OperatoriToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OperatoriToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OperatoriToolStripMenuItem.Click
         If TipoOperatore = "Ag" Then
             MsgBox("Operazione non consentita", vbExclamation)
             Exit Sub
@@ -208,7 +219,7 @@ Partial Public Class frmMain
         f.Focus()
     End Sub
 
-    Private Sub LogEventiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub LogEventiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LogEventiToolStripMenuItem.Click
         If TipoOperatore = "Ag" Then
             MsgBox("Operazione non consentita", vbExclamation)
             Exit Sub
@@ -216,7 +227,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OrdiniToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub OrdiniToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles OrdiniToolStripMenuItem1.Click
         ' No new form is created here. Each click works on the single instance FormOrdine refers
         ' to, and CaricaElencoOrdini reloads its list every time.
         FormOrdine.MdiParent = Me
@@ -225,7 +236,7 @@ Partial Public Class frmMain
         FormOrdine.CaricaElencoOrdini()
     End Sub
 
-    Private Sub PartitarioToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PartitarioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PartitarioToolStripMenuItem.Click
         Dim f As New frmPartite
         f.MdiParent = Me
         f.Show()
@@ -242,28 +253,28 @@ Partial Public Class frmMain
     ''' The update window is not an MDI child. Minimizing the main window leaves it as the visible
     ''' window.
     ''' </summary>
-    Private Sub AggiornamentoForzatoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AggiornamentoForzatoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AggiornamentoForzatoToolStripMenuItem.Click
         Dim f As New frmLiveUpdate
         f.Show()
         f.BringToFront()
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub CanaleDistributivoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CanaleDistributivoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CanaleDistributivoToolStripMenuItem.Click
         Dim f As New FrmCanaliDistributivi
         f.MdiParent = Me
         f.Show()
         f.BringToFront()
     End Sub
 
-    Private Sub BancheToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BancheToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BancheToolStripMenuItem.Click
         Dim f As New frmBanche
         f.MdiParent = Me
         f.Show()
         f.BringToFront()
     End Sub
 
-    Private Sub PreventiviToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PreventiviToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PreventiviToolStripMenuItem.Click
         ' This shares the FormPreventivo instance with PreventiviToolStripMenuItem1_Click, so both
         ' menu entries show the same window.
         FormPreventivo.MdiParent = Me
@@ -272,7 +283,7 @@ Partial Public Class frmMain
         FormPreventivo.CaricaElencoOrdini()
     End Sub
 
-    Private Sub FattureProvvigioniVenditaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FattureProvvigioniVenditaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FattureProvvigioniVenditaToolStripMenuItem.Click
         Dim f As New frmFatture
         f.MdiParent = Me
         f.Show()
@@ -289,14 +300,14 @@ Partial Public Class frmMain
         f.optFatture.Checked = False
     End Sub
 
-    Private Sub AgenziaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AgenziaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AgenziaToolStripMenuItem.Click
         Dim f As New frmAgenzia
         f.MdiParent = Me
         f.Show()
         f.BringToFront()
     End Sub
 
-    Private Sub ConfrontiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ConfrontiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConfrontiToolStripMenuItem.Click
         Dim f As New frmConfronti
         f.MdiParent = Me
         f.Show()
@@ -304,7 +315,7 @@ Partial Public Class frmMain
         f.optFatture.Checked = False
     End Sub
 
-    Private Sub StatisticheToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub StatisticheToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StatisticheToolStripMenuItem.Click
         Dim f As New frmStatistiche
         f.MdiParent = Me
         f.Show()
@@ -325,25 +336,25 @@ Partial Public Class frmMain
         f.optFatture.Checked = False
     End Sub
 
-    Private Sub EvasioneOrdiniToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EvasioneOrdiniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EvasioneOrdiniToolStripMenuItem.Click
         Dim f As New frmEvasionePiu
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub IncassiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub IncassiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IncassiToolStripMenuItem.Click
         Dim f As New frmIncassi
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub RimesseToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RimesseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RimesseToolStripMenuItem.Click
         Dim f As New frmRimesse
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub ListinoPrezziNettiConQuantitàToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ListinoPrezziNettiConQuantitàToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ListinoPrezziNettiConQuantitàToolStripMenuItem.Click
         Dim f As New FrmImport
         f.MdiParent = Me
         f.Show()
@@ -359,51 +370,51 @@ Partial Public Class frmMain
         f.Button2.Focus()
     End Sub
 
-    Private Sub PrimaNotaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrimaNotaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrimaNotaToolStripMenuItem.Click
         Dim ff As New frmPrimaNota
         ff.MdiParent = Me
         ff.Show()
     End Sub
 
-    Private Sub BilancioToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BilancioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BilancioToolStripMenuItem.Click
         Dim ff As New FrmBilancio
         ff.MdiParent = Me
         ff.Show()
     End Sub
 
-    Private Sub AssegniToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AssegniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AssegniToolStripMenuItem.Click
         Dim f As New frmAssegni
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub StagioniLineeOrdiniToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub StagioniLineeOrdiniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StagioniLineeOrdiniToolStripMenuItem.Click
         Dim f As New frmStagioniLinee
         f.MdiParent = Me
         f.Show()
         f.BringToFront()
     End Sub
 
-    Private Sub ArticoliInevasiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ArticoliInevasiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ArticoliInevasiToolStripMenuItem.Click
         Dim f As New frmInevaso
         f.MdiParent = Me
         f.Show()
         f.BringToFront()
     End Sub
 
-    Private Sub VelinaturaSaldoProvvigioniMensileToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub VelinaturaSaldoProvvigioniMensileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VelinaturaSaldoProvvigioniMensileToolStripMenuItem.Click
         Dim f As New frmVelinatura1
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub GiornaleAgenziaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub GiornaleAgenziaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GiornaleAgenziaToolStripMenuItem.Click
         Dim f As New frmGiornaleAgenzia
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub ListiniPrezziParticolariToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ListiniPrezziParticolariToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ListiniPrezziParticolariToolStripMenuItem.Click
         ' This works on the shared frmPrezziN instance. Every value it depends on is set again on
         ' each click, so no earlier setting carries over.
         frmPrezziN.MdiParent = Me
@@ -435,26 +446,26 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub PromozioniToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PromozioniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PromozioniToolStripMenuItem.Click
         frmPromozioni.MdiParent = Me
         frmPromozioni.Show()
         frmPromozioni.cbMan.Focus()
     End Sub
 
 
-    Private Sub UtilityToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub UtilityToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UtilityToolStripMenuItem.Click
 
     End Sub
 
     ''' <summary>
     ''' ShowDialog is modal and blocks the main window until the attachment window is closed.
     ''' </summary>
-    Private Sub FileAllegatiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FileAllegatiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FileAllegatiToolStripMenuItem.Click
         Dim f As New frmAllegati
         f.ShowDialog()
     End Sub
 
-    Private Sub frmMain_ResizeEnd(sender As Object, e As EventArgs)
+    Private Sub frmMain_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
         ' The background form is centred on the outer size of the main window. With Width 1025 and
         ' frmSfondo.Width 400, 512.5 - 200 = 312.5, and CInt rounds half to even, giving 312.
         ' ResizeEnd is not raised when the window is maximized or restored with the caption
@@ -464,7 +475,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ProprietàToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ProprietàToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProprietàToolStripMenuItem.Click
         Dim f As New frmProprieta
         ' FormAttivo is assigned before Show, so it already holds this value while frmProprieta
         ' loads. The three entries share the form and differ only in this value and the title.
@@ -475,7 +486,7 @@ Partial Public Class frmMain
         f.Text = "Proprietà - SCEGLI"
     End Sub
 
-    Private Sub VociBilancioToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub VociBilancioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VociBilancioToolStripMenuItem.Click
         Dim f As New frmProprieta
         FormAttivo = "VociBilancio"
         f.MdiParent = Me
@@ -484,7 +495,7 @@ Partial Public Class frmMain
         f.Text = "Voci di Bilancio - SCEGLI"
     End Sub
 
-    Private Sub FornitoriToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FornitoriToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FornitoriToolStripMenuItem.Click
         Dim f As New frmProprieta
         FormAttivo = "Fornitori"
         f.MdiParent = Me
@@ -493,7 +504,7 @@ Partial Public Class frmMain
         f.Text = "Fornitori - SCEGLI"
     End Sub
 
-    Private Sub DashboardToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DashboardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DashboardToolStripMenuItem.Click
         Dim f As New frmDashboard
         f.MdiParent = Me
         f.Show()
@@ -505,7 +516,7 @@ Partial Public Class frmMain
         f.Panel19.Visible = True
     End Sub
 
-    Private Sub ListiniPrezziNettiPerQuantitàToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ListiniPrezziNettiPerQuantitàToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ListiniPrezziNettiPerQuantitàToolStripMenuItem.Click
         frmPrezzi.MdiParent = Me
         frmPrezzi.Show()
         frmPrezzi.cmdNuovo.Enabled = True
@@ -523,19 +534,26 @@ Partial Public Class frmMain
         FormAttivo = "Menu"
     End Sub
 
-    Private Sub ArticoliToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ArticoliToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ArticoliToolStripMenuItem.Click
     End Sub
 
-    Private Sub LogoutToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    ' Set once the main window is going: by Logout, so that closing it does not end the program, or by
+    ' frmMain_Closing before Application.Exit, which under Mono raises Closing on this window again.
+    Private InChiusura As Boolean
+
+    Private Sub LogoutToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles LogoutToolStripMenuItem1.Click
         ' The login form is shown before Close so that a visible window is already on screen when
         ' the main window goes.
         Hide()
         frmLogin.Show()
+        InChiusura = True
         Close()
-
+        ' The order and quote windows closed with the main window: the next login gets new ones.
+        FormOrdine = New frmOrdine
+        FormPreventivo = New frmPreventivo
     End Sub
 
-    Private Sub PartiteToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PartiteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PartiteToolStripMenuItem.Click
         Dim f As New FrmImport
         f.MdiParent = Me
         f.Show()
@@ -550,7 +568,7 @@ Partial Public Class frmMain
         f.Button2.Focus()
     End Sub
 
-    Private Sub OttimizzazioneTabelleToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OttimizzazioneTabelleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OttimizzazioneTabelleToolStripMenuItem.Click
         Dim f As New frmOttimizza
         f.MdiParent = Me
         f.Show()
@@ -560,7 +578,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub CsvToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CsvToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CsvToolStripMenuItem.Click
         Dim f As New frmForza
         f.MdiParent = Me
         f.Show()
@@ -575,31 +593,33 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub TicketToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub TicketToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TicketToolStripMenuItem.Click
         Dim f As New frmTicket
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub BudgetMensileToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BudgetMensileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BudgetMensileToolStripMenuItem.Click
         Dim f As New frmBudgetM
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub BudgetClienteToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BudgetClienteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BudgetClienteToolStripMenuItem.Click
         Dim f As New frmBudgetS
         f.MdiParent = Me
         f.Show()
     End Sub
 
-    Private Sub frmMain_Closing(sender As Object, e As CancelEventArgs)
+    Private Sub frmMain_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         ' Application.Exit closes every open form, including the top-level windows opened from
-        ' here without an MDI parent.
+        ' here without an MDI parent. A logout keeps the program (and its new login window) alive.
+        If InChiusura Then Exit Sub
+        InChiusura = True
         Application.Exit()
     End Sub
 
-    Private Sub Ordini2ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub Ordini2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Ordini2ToolStripMenuItem.Click
         Dim f As New FrmImport
         f.MdiParent = Me
         f.Show()
@@ -616,7 +636,7 @@ Partial Public Class frmMain
         f.cbMandante.Focus()
     End Sub
 
-    Private Sub ControlloAggiornamentiToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ControlloAggiornamentiToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ControlloAggiornamentiToolStripMenuItem1.Click
         If TipoOperatore = "Ag" Then
             MsgBox("Operazione non consentita", vbExclamation)
             Exit Sub
@@ -627,10 +647,10 @@ Partial Public Class frmMain
         f.Focus()
     End Sub
 
-    Private Sub OttieniAiutoToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub OttieniAiutoToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles OttieniAiutoToolStripMenuItem1.Click
     End Sub
 
-    Private Sub CProgramFilesx86AnyDeskToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CProgramFilesx86AnyDeskToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CProgramFilesx86AnyDeskToolStripMenuItem.Click
         Dim psi As New ProcessStartInfo
         Dim prc As New Process
 
@@ -651,7 +671,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub CProgramFilesx86SupremoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CProgramFilesx86SupremoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CProgramFilesx86SupremoToolStripMenuItem.Click
         ' The Catch discards every exception, so the cursor reset after the Try always runs.
         Cursor = Cursors.WaitCursor
         Dim psi As New ProcessStartInfo
@@ -674,7 +694,7 @@ Partial Public Class frmMain
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub TeamViewerToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub TeamViewerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TeamViewerToolStripMenuItem.Click
         Cursor = Cursors.WaitCursor
         Dim psi As New ProcessStartInfo
         Dim prc As New Process
@@ -693,9 +713,119 @@ Partial Public Class frmMain
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub ScaricaSWPerAsssistenzaRemotaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ScaricaSWPerAsssistenzaRemotaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ScaricaSWPerAsssistenzaRemotaToolStripMenuItem.Click
         ' On .NET Framework, Process.Start with a web address uses shell execution by default and
         ' opens the page in the default browser.
         System.Diagnostics.Process.Start("https://assistenza.example/supporto/")
+    End Sub
+    ' --- Menu entries that had no handler: each opens the form that fits, as its sibling entries do.
+
+    Private Sub ClientiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClientiToolStripMenuItem.Click
+        Dim f As New frmClienti
+        f.MdiParent = Me
+        f.Show()
+        f.BringToFront()
+    End Sub
+
+    Private Sub GiudiciToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GiudiciToolStripMenuItem.Click
+        Dim f As New frmMandanti
+        f.MdiParent = Me
+        f.Show()
+        f.BringToFront()
+    End Sub
+
+    Private Sub ListiniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ListiniToolStripMenuItem.Click
+        Dim f As New frmArticoli
+        f.MdiParent = Me
+        f.Show()
+        f.BringToFront()
+    End Sub
+
+    Private Sub ListiniPrezziNettiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ListiniPrezziNettiToolStripMenuItem.Click
+        ' The same shared frmPrezziN as Listini Prezzi Particolari, with its discounts hidden again.
+        frmPrezziN.MdiParent = Me
+        frmPrezziN.Show()
+        frmPrezziN.cmdNuovo.Enabled = True
+        frmPrezziN.cmdSalva.Enabled = False
+        frmPrezziN.cbMandante.Focus()
+        For Each c As Control In {frmPrezziN.Label10, frmPrezziN.Label15, frmPrezziN.Label32, frmPrezziN.Label34, frmPrezziN.Label35, frmPrezziN.txtSc1, frmPrezziN.txtSc2, frmPrezziN.txtSc3, frmPrezziN.txtSc4, frmPrezziN.txtSc5}
+            c.Visible = False
+        Next
+        For i = 10 To 15
+            frmPrezziN.DettStorico.Columns(i).Visible = False
+        Next
+        frmPrezziN.Text = "Listino Prezzi Netti - SCEGLI"
+    End Sub
+
+    Private Sub MotiviRinvioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MotiviRinvioToolStripMenuItem.Click
+        Dim f As New frmComuni
+        f.MdiParent = Me
+        f.Show()
+        f.BringToFront()
+    End Sub
+
+    Private Sub TipiDiPagamentiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TipiDiPagamentiToolStripMenuItem.Click
+        Dim f As New frmTabellaPagamenti
+        f.MdiParent = Me
+        f.Show()
+        f.BringToFront()
+    End Sub
+
+    Private Sub TrasportiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TrasportiToolStripMenuItem.Click
+        Dim f As New frmTrasporti
+        f.MdiParent = Me
+        f.Show()
+        f.BringToFront()
+    End Sub
+
+    Private Sub SpedizioniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SpedizioniToolStripMenuItem.Click
+        Dim f As New frmSpedizioni
+        f.MdiParent = Me
+        f.Show()
+        f.BringToFront()
+    End Sub
+
+    Private Sub BudgetToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BudgetToolStripMenuItem.Click
+        Dim f As New frmBudget
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub GraficiToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles GraficiToolStripMenuItem1.Click
+        Dim f As New frmGrafici
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub ConfigurazioneEmailToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConfigurazioneEmailToolStripMenuItem.Click
+        Dim f As New frmSettingEmail
+        f.MdiParent = Me
+        f.Show()
+        f.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' The five "Import file .csv" entries: FrmImport set up as the import entries above, titled after the entry.
+    ''' The price lists belong to a mandante (the net prices also to a cliente); the other tables need neither.
+    ''' </summary>
+    Private Sub ImportCsvToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ListinoToolStripMenuItem.Click, ListinoPrezziNettiToolStripMenuItem.Click, ClientiToolStripMenuItem1.Click, MandanteToolStripMenuItem.Click, AgentiToolStripMenuItem.Click
+        Dim voce As ToolStripMenuItem = sender
+        Dim listino As Boolean = voce Is ListinoToolStripMenuItem OrElse voce Is ListinoPrezziNettiToolStripMenuItem
+        Dim f As New FrmImport
+        f.MdiParent = Me
+        f.Show()
+        f.BringToFront()
+        f.cbMandante.Enabled = listino
+        f.cbCliente.Enabled = voce Is ListinoPrezziNettiToolStripMenuItem
+        f.Label47.Enabled = f.cbMandante.Enabled
+        f.Label4.Enabled = f.cbCliente.Enabled
+        f.GroupBox3.Visible = Not listino
+        f.GroupBox4.Visible = voce Is ListinoToolStripMenuItem
+        f.Text = "Import - " & voce.Text
+        f.Button2.Focus()
+    End Sub
+
+    Private Sub LOGOUTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LOGOUTToolStripMenuItem.Click
+        Me.Close()
     End Sub
 End Class

@@ -13,17 +13,94 @@ Public Class MenuTests
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    Private Shared Function Apri(Of T As {Form, New})() As T
-        Dim f As New T
-        f.MdiParent = ApriProgramma()
-        f.Show()
-        Application.DoEvents()
-        Return f
+    ''' <summary>Opens the form from its menu entry, behind the licence check.</summary>
+    Private Shared Function Apri(Of T As Form)(voce As Func(Of MelneNix.frmMain, ToolStripMenuItem), Optional tipo As String = "A", Optional idAgente As Integer = 0) As T
+        Dim main As MelneNix.frmMain = Nothing
+        Messaggi(Sub() main = ApriProgramma(tipo, idAgente))
+        voce(main).PerformClick()
+        Return main.MdiChildren.OfType(Of T).Single()
     End Function
 
     Private Shared Function Riga(g As DataGridView, col As Integer, testo As String) As DataGridViewRow
         Return g.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) CStr(r.Cells(col).Value) = testo)
     End Function
+
+    ' Each menu entry that opens a form, and the form it opens.
+    Private Shared ReadOnly Voci As String() = {
+        "ClientiToolStripMenuItem=frmClienti", "GiudiciToolStripMenuItem=frmMandanti", "AgenziaToolStripMenuItem=frmAgenzia",
+        "AgentiToolStripMenuItem1=FrmAgenti", "ListiniToolStripMenuItem=frmArticoli", "ListiniPrezziNettiToolStripMenuItem=frmPrezziN",
+        "ListiniPrezziParticolariToolStripMenuItem=frmPrezziN", "ListiniPrezziNettiPerQuantitàToolStripMenuItem=frmPrezzi",
+        "MotiviRinvioToolStripMenuItem=frmComuni", "TipiDiPagamentiToolStripMenuItem=frmTabellaPagamenti", "BancheToolStripMenuItem=frmBanche",
+        "TrasportiToolStripMenuItem=frmTrasporti", "SpedizioniToolStripMenuItem=frmSpedizioni", "ZoneToolStripMenuItem=frmZone",
+        "DestinazioniMerceToolStripMenuItem=frmDestinazioni", "CategorieClientiToolStripMenuItem=frmCategorieClienti",
+        "CanaleDistributivoToolStripMenuItem=FrmCanaliDistributivi", "FamiglieScontisticheToolStripMenuItem=frmFamiglie",
+        "StagioniLineeOrdiniToolStripMenuItem=frmStagioniLinee", "ProprietàToolStripMenuItem=frmProprieta", "VociBilancioToolStripMenuItem=frmProprieta",
+        "FornitoriToolStripMenuItem=frmProprieta", "BudgetToolStripMenuItem=frmBudget", "BudgetMensileToolStripMenuItem=frmBudgetM",
+        "BudgetClienteToolStripMenuItem=frmBudgetS", "DocumentiToolStripMenuItem=frmFattureM", "VelinaturaSaldoProvvigioniToolStripMenuItem=frmVelinatura",
+        "VelinaturaSaldoProvvigioniMensileToolStripMenuItem=frmVelinatura1", "ConsuntivoSuOrdinatoToolStripMenuItem=frmConsuntivoO",
+        "PartitarioToolStripMenuItem=frmPartite", "FattureProvvigioniVenditaToolStripMenuItem=frmFatture", "EvasioneOrdiniToolStripMenuItem=frmEvasionePiu",
+        "ArticoliInevasiToolStripMenuItem=frmInevaso", "PrimaNotaToolStripMenuItem=frmPrimaNota", "BilancioToolStripMenuItem=FrmBilancio",
+        "OrdiniToolStripMenuItem1=frmOrdine", "PreventiviToolStripMenuItem=frmPreventivo", "PromozioniToolStripMenuItem=frmPromozioni",
+        "TicketToolStripMenuItem=frmTicket", "IncassiToolStripMenuItem=frmIncassi", "RimesseToolStripMenuItem=frmRimesse", "AssegniToolStripMenuItem=frmAssegni",
+        "StatisticheToolStripMenuItem=frmStatistiche", "ConfrontiToolStripMenuItem=frmConfronti", "GraficiToolStripMenuItem1=frmGrafici",
+        "GiornaleAgenziaToolStripMenuItem=frmGiornaleAgenzia", "OperatoriToolStripMenuItem=frmUtenti", "ListinoToolStripMenuItem=frmImport",
+        "ListinoPrezziNettiToolStripMenuItem=frmImport", "ListinoPrezziNettiConQuantitàToolStripMenuItem=frmImport", "ClientiToolStripMenuItem1=frmImport",
+        "MandanteToolStripMenuItem=frmImport", "AgentiToolStripMenuItem=frmImport", "TabellaPagamentiToolStripMenuItem=frmImport",
+        "SchedeMandCliToolStripMenuItem=frmImport", "PartiteToolStripMenuItem=frmImport", "FattureToolStripMenuItem=frmImport",
+        "OrdiniToolStripMenuItem=frmImport", "Ordini2ToolStripMenuItem=frmImport", "ImportFileMetelToolStripMenuItem=frmImport",
+        "ImportListinoExcelToolStripMenuItem=frmImportExcel", "ConfigurazioneEmailToolStripMenuItem=frmSettingEmail",
+        "AzzeraIndiciTabelleToolStripMenuItem=frmVariazioni", "LOGAccessiToolStripMenuItem=frmLog", "FileAllegatiToolStripMenuItem=frmAllegati",
+        "DashboardToolStripMenuItem=frmDashboard", "OttimizzazioneTabelleToolStripMenuItem=frmOttimizza", "CsvToolStripMenuItem=frmForza",
+        "ControlloAggiornamentiToolStripMenuItem1=frmInfoSw", "AggiornamentoForzatoToolStripMenuItem=frmLiveUpdate"}
+
+    <Fact>
+    Public Sub OgniVoceDelMenuApreLaSuaForm()
+        Dim main = ApriProgramma()
+        Dim errori As New List(Of String)
+        For Each v In Voci
+            Dim voce = CType(main.GetType().GetProperty(v.Split("="c)(0), BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(main), ToolStripMenuItem)
+            Dim nome = v.Split("="c)(1)
+            Dim aperta = False
+            ' File Allegati opens modally: this timer sees it and closes it, so that PerformClick returns.
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso String.Equals(x.Name, nome, StringComparison.OrdinalIgnoreCase)).ToList()
+                                       aperta = True
+                                       f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            Dim testi = Messaggi(Sub() voce.PerformClick())
+            t.Stop()
+            Dim forms = Application.OpenForms.Cast(Of Form).Where(Function(f) String.Equals(f.GetType().Name, nome, StringComparison.OrdinalIgnoreCase) AndAlso f.Visible).ToList()
+            If Not aperta AndAlso forms.Count = 0 Then errori.Add(v & ": non aperta")
+            ' The program's own notices of an empty list ("ATTENZIONE ...", "Nessun ...") are no error.
+            For Each m In testi.Where(Function(x) Not x.StartsWith("ATTENZIONE") AndAlso Not x.Contains("Nessun"))
+                errori.Add(v & ": " & m)
+            Next
+            For Each f In forms
+                f.Close()
+            Next
+        Next
+        Assert.True(errori.Count = 0, String.Join(vbLf, errori))
+    End Sub
+
+    <Fact>
+    Public Sub LogoutMostraIlLoginEIlProgrammaResta()
+        Dim main = ApriProgramma()
+        main.LogoutToolStripMenuItem1.PerformClick()
+        Attendi(Function() False, 300)
+        Assert.True(main.IsDisposed)
+        Dim login = MelneNix.My.MyProject.Forms.frmLogin
+        Assert.True(login.Visible)
+        Assert.Equal({"frmLogin"}, Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
+        'The next login gets a new main window, and its order window opens.
+        login.Close()
+        main = ApriProgramma()
+        Assert.Empty(Messaggi(Sub() main.OrdiniToolStripMenuItem1.PerformClick()))
+        Assert.True(MelneNix.Module1.FormOrdine.Visible)
+        Assert.Same(main, MelneNix.Module1.FormOrdine.MdiParent)
+    End Sub
 
     <Fact>
     Public Sub PrimaNotaInserisceModificaCancella()
@@ -31,7 +108,7 @@ Public Class MenuTests
         Sql("delete from tabvocibilancio where descrizione like 'i3f%'")
         Sql("insert into tabvocibilancio (descrizione) values ('i3f Affitti')")
         Dim idvb = Valore("select idvb from tabvocibilancio where descrizione='i3f Affitti'")
-        Dim f = Apri(Of MelneNix.frmPrimaNota)()
+        Dim f = Apri(Of MelneNix.frmPrimaNota)(Function(m) m.PrimaNotaToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         f.txtData.Value = New Date(Now.Year, 3, 15)
         f.txtDescrizione.Text = "i3f affitto marzo"
@@ -67,7 +144,7 @@ Public Class MenuTests
         Sql("insert into primanota (data, descrizione, idvb, entrate, uscite) select '1999-05-01', 'i3f p2', idvb, 500.5, 0 from tabvocibilancio where descrizione='i3f Provvigioni'")
         Sql("insert into primanota (data, descrizione, idvb, entrate, uscite) select '1999-06-01', 'i3f s1', idvb, 0, 300 from tabvocibilancio where descrizione='i3f Spese'")
         Sql("insert into primanota (data, descrizione, idvb, entrate, uscite) select '2000-01-01', 'i3f fuori', idvb, 0, 99 from tabvocibilancio where descrizione='i3f Spese'")
-        Dim f = Apri(Of MelneNix.FrmBilancio)()
+        Dim f = Apri(Of MelneNix.FrmBilancio)(Function(m) m.BilancioToolStripMenuItem)
         f.DateDal.Value = New Date(1999, 1, 1)
         f.DateAl.Value = New Date(1999, 12, 31)
         Assert.Empty(Messaggi(Sub() f.cmdCerca.PerformClick()))
@@ -92,7 +169,7 @@ Public Class MenuTests
             "(1, @p0, @p1, '1998-03-01', 100, 122), (2, @p0, @p1, '1998-04-01', 50.25, 61.31), " &
             "(3, @p0, @p2, '1998-05-01', 1000, 1220), (4, @p0, @p1, '1997-12-31', 7, 7)", man, ageA, ageB)
 
-        Dim f = Apri(Of MelneNix.frmConsuntivoO)()
+        Dim f = Apri(Of MelneNix.frmConsuntivoO)(Function(m) m.ConsuntivoSuOrdinatoToolStripMenuItem)
         f.DateDal.Value = New Date(1998, 1, 1)
         f.DateAl.Value = New Date(1998, 12, 31)
         Assert.Empty(Messaggi(Sub() f.cmdCerca.PerformClick()))
@@ -100,11 +177,8 @@ Public Class MenuTests
         Assert.Equal({"3", "1.150,25", "1.403,31"}, {r.Cells(1).Value, r.Cells(2).Value, r.Cells(3).Value})
         ChiudiTutto()
 
-        'An agent sees only his own orders (he has no clients: the loading window says so).
-        Dim main As Form = Nothing
-        Messaggi(Sub() main = ApriProgramma("Ag", ageA))
-        f = New MelneNix.frmConsuntivoO With {.MdiParent = main}
-        f.Show()
+        'An agent sees only his own orders.
+        f = Apri(Of MelneNix.frmConsuntivoO)(Function(m) m.ConsuntivoSuOrdinatoToolStripMenuItem, "Ag", ageA)
         f.DateDal.Value = New Date(1998, 1, 1)
         f.DateAl.Value = New Date(1998, 12, 31)
         Assert.Empty(Messaggi(Sub() f.cmdCerca.PerformClick()))
@@ -115,7 +189,7 @@ Public Class MenuTests
 
     <Fact>
     Public Sub OttimizzaLeTabelleScelte()
-        Dim f = Apri(Of MelneNix.frmOttimizza)()
+        Dim f = Apri(Of MelneNix.frmOttimizza)(Function(m) m.OttimizzazioneTabelleToolStripMenuItem)
         f.ListBox1.SelectedItem = "primanota"
         Assert.Equal({"OK - Ottimizzazione tabelle terminata."}, Messaggi(Sub() f.cmdOttimizza.PerformClick()))
         Assert.Equal(1, f.GridEsito.Rows.Count)

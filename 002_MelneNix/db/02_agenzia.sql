@@ -553,7 +553,12 @@ CREATE TABLE IF NOT EXISTS ordini (
   CodMan INT,
   CodCli INT,
   CodAge INT,
-  Imponibile DOUBLE DEFAULT 0
+  Imponibile DOUBLE DEFAULT 0,
+  DataEva DATE,
+  totaleord DOUBLE DEFAULT 0,
+  noteord TEXT,
+  evaso TINYINT DEFAULT 0,
+  codban VARCHAR(20)
 );
 -- Tables and utilities (p05): properties, balance items, suppliers, municipalities, attachments.
 CREATE TABLE IF NOT EXISTS tabproprieta (
@@ -749,4 +754,15 @@ CREATE TABLE IF NOT EXISTS dettincassip (
   sa CHAR(1),
   saldo DECIMAL(12,2) DEFAULT 0,
   idrigapartita INT
+);
+-- i3f: prima nota (frmPrimaNota, FrmBilancio); its look-up lists are tabvocibilancio, tabfornitori, tabproprieta.
+CREATE TABLE IF NOT EXISTS primanota (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  data DATE,
+  descrizione VARCHAR(200),
+  idvb INT DEFAULT 0,
+  idforn INT DEFAULT 0,
+  idpro INT DEFAULT 0,
+  entrate DOUBLE DEFAULT 0,
+  uscite DOUBLE DEFAULT 0
 );

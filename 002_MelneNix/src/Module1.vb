@@ -185,6 +185,11 @@ Public Module Module1
     End Function
     ' --- end p10
 
+    'p06 (master data): the shared principal-card window (FormStorico As New frmStorico comes with frmStorico.vb).
+    Public FormMandCli As New frmMandCli
+    'p06: the shared order and quote windows, until i3f adds them.
+    Public FormOrdine As New frmOrdine
+    Public FormPreventivo As New frmPreventivo
 End Module
 
 ' --- i3e (issue 3): the text layer that frmImport.2.vb (Metel import, ImportaFile) calls. Its texts are hidden
@@ -198,9 +203,4 @@ Public Module Stringhe
         Return ""
     End Function
 
-    'p06 (master data): the shared principal-card window (FormStorico As New frmStorico comes with frmStorico.vb).
-    Public FormMandCli As New frmMandCli
-    'p06: the shared order and quote windows, until i3f adds them.
-    Public FormOrdine As New frmOrdine
-    Public FormPreventivo As New frmPreventivo
 End Module

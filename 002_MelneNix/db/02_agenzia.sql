@@ -41,7 +41,31 @@ CREATE TABLE IF NOT EXISTS mand_cli (
   CodAge INT,
   clipercaz DOUBLE DEFAULT 0,
   clipercag DOUBLE DEFAULT 0,
-  clipercag1 DOUBLE DEFAULT 0
+  clipercag1 DOUBLE DEFAULT 0,
+  listin INT DEFAULT 1,
+  pagam INT,
+  Sc_1_01 DOUBLE DEFAULT 0,
+  Sc_1_02 DOUBLE DEFAULT 0,
+  Sc_1_03 DOUBLE DEFAULT 0,
+  Sc_1_04 DOUBLE DEFAULT 0,
+  Sc_1_05 DOUBLE DEFAULT 0,
+  Sc_2_01 DOUBLE DEFAULT 0,
+  Sc_2_02 DOUBLE DEFAULT 0,
+  Sc_2_03 DOUBLE DEFAULT 0,
+  Sc_2_04 DOUBLE DEFAULT 0,
+  Sc_2_05 DOUBLE DEFAULT 0,
+  Sc_3_01 DOUBLE DEFAULT 0,
+  Sc_3_02 DOUBLE DEFAULT 0,
+  Sc_3_03 DOUBLE DEFAULT 0,
+  Sc_3_04 DOUBLE DEFAULT 0,
+  Sc_3_05 DOUBLE DEFAULT 0,
+  Sc_4_01 DOUBLE DEFAULT 0,
+  Sc_4_02 DOUBLE DEFAULT 0,
+  Sc_4_03 DOUBLE DEFAULT 0,
+  Sc_4_04 DOUBLE DEFAULT 0,
+  Sc_4_05 DOUBLE DEFAULT 0,
+  ditcod VARCHAR(50),
+  codban VARCHAR(50)
 );
 CREATE TABLE IF NOT EXISTS agenti (
   codage INT AUTO_INCREMENT PRIMARY KEY,
@@ -85,7 +109,11 @@ CREATE TABLE IF NOT EXISTS listino (
   quantita DOUBLE DEFAULT 0,
   idman INT,
   Famiglia VARCHAR(50),
-  datalistino2 INT DEFAULT 0
+  datalistino2 INT DEFAULT 0,
+  imposta DOUBLE NULL,
+  soglia DOUBLE NULL,
+  idpos DOUBLE NULL,
+  idcat DOUBLE NULL
 );
 CREATE TABLE IF NOT EXISTS categoriaclienti (
   idcat INT AUTO_INCREMENT PRIMARY KEY,
@@ -256,4 +284,100 @@ CREATE TABLE IF NOT EXISTS pezzature (
   sc3 DOUBLE DEFAULT 0,
   sc4 DOUBLE DEFAULT 0,
   sc5 DOUBLE DEFAULT 0
+);
+-- p07 (orders): order headers and lines, promotions, instalments written by order fulfilment, quotes read by frmLista.
+CREATE TABLE IF NOT EXISTS ordini (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numOrd INT,
+  codman INT,
+  codcli INT,
+  codage INT,
+  codpag INT,
+  DataOrd DATE,
+  DataEva DATE,
+  imponibile DOUBLE DEFAULT 0,
+  iva DOUBLE DEFAULT 0,
+  totaleord DOUBLE DEFAULT 0,
+  noteord TEXT,
+  imponibiles DOUBLE DEFAULT 0,
+  scontocassa DOUBLE DEFAULT 0,
+  ivas DOUBLE DEFAULT 0,
+  SpeseTrasporto DOUBLE DEFAULT 0,
+  PercIvaST DOUBLE DEFAULT 0,
+  tiposcontocassa TINYINT DEFAULT 0,
+  iddest INT DEFAULT 0,
+  idvet INT DEFAULT 0,
+  iddvet INT DEFAULT 0,
+  rifcli VARCHAR(100),
+  evaso TINYINT DEFAULT 0,
+  codban VARCHAR(20),
+  web TINYINT DEFAULT 0
+) ENGINE=InnoDB;
+CREATE TABLE IF NOT EXISTS dettordini (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  IDOrdine INT,
+  NumOrd INT,
+  codman INT,
+  codcli INT,
+  codart VARCHAR(50),
+  Descrizione VARCHAR(255),
+  um VARCHAR(10),
+  Conf DOUBLE DEFAULT 1,
+  Qnt DOUBLE DEFAULT 0,
+  Nr DOUBLE DEFAULT 0,
+  moltiplicatore DOUBLE DEFAULT 1,
+  dettaglio VARCHAR(255),
+  PrzListino DOUBLE DEFAULT 0,
+  PercIva DOUBLE DEFAULT 0,
+  PrzNetto DOUBLE DEFAULT 0,
+  scontistica VARCHAR(50),
+  totale DOUBLE DEFAULT 0,
+  PercAz DOUBLE DEFAULT 0,
+  PercAg DOUBLE DEFAULT 0,
+  PercAg1 DOUBLE DEFAULT 0,
+  famiglia VARCHAR(50),
+  imposta DOUBLE DEFAULT 0,
+  fatturato DOUBLE DEFAULT 0,
+  ImpFatturato DOUBLE DEFAULT 0
+) ENGINE=InnoDB;
+CREATE TABLE IF NOT EXISTS promozioni (
+  idpromo INT AUTO_INCREMENT PRIMARY KEY,
+  codman INT,
+  codcli INT,
+  codart VARCHAR(50),
+  Attiva TINYINT DEFAULT 1,
+  datasellin1 DATE,
+  datasellin2 DATE,
+  importo DOUBLE DEFAULT 0,
+  scontistica VARCHAR(50),
+  scontoextra VARCHAR(50) DEFAULT '',
+  titolopromo VARCHAR(100),
+  noteriga VARCHAR(255)
+);
+CREATE TABLE IF NOT EXISTS partite (
+  idriga INT AUTO_INCREMENT PRIMARY KEY,
+  NumFat VARCHAR(20),
+  CodMan INT,
+  codage INT,
+  codcli INT,
+  codpag INT,
+  tipodoc VARCHAR(3),
+  anno INT,
+  datafat DATE,
+  datasca DATE,
+  descrizione VARCHAR(100),
+  importo DOUBLE DEFAULT 0,
+  attivo CHAR(1),
+  pagato CHAR(1)
+);
+CREATE TABLE IF NOT EXISTS preventivi (
+  idordine INT AUTO_INCREMENT PRIMARY KEY,
+  numord INT,
+  codman INT,
+  codcli INT,
+  dataord DATE,
+  dataeva DATE,
+  imponibile DOUBLE DEFAULT 0,
+  noteord TEXT,
+  evaso TINYINT DEFAULT 0
 );

@@ -164,3 +164,9 @@ Public Module Stringhe
         Return ""
     End Function
 End Module
+
+' --- p07 (issue 7): the one purchase-history window that frmOrdine (Button2 "Storico") drives, as frmStorico itself
+' calls it. Needed by the build until the master-data part (p06) defines it; keep one definition at merge.
+Public Module GlobaliP07
+    Public FormStorico As New frmStorico
+End Module

@@ -1,11 +1,11 @@
 Partial Public Class frmEvasionePiu
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdChiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdChiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChiudi.Click
         Close()
     End Sub
 
-    Private Sub frmEvasionePiu_Load(sender As Object, e As EventArgs)
+    Private Sub frmEvasionePiu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AggiungiEventoFocus(Me)
         cbMandante.Focus()
 
@@ -53,7 +53,7 @@ Partial Public Class frmEvasionePiu
 
     End Sub
 
-    Private Sub txtNumOrd1_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub txtNumOrd1_KeyUp(sender As Object, e As KeyEventArgs) Handles txtNumOrd1.KeyUp
         ' KeyValue 120 is Keys.F9, so F9 in this box loads the open orders.
         If e.KeyValue = 120 Then
             ' Only the customer's text is checked; the principal and customer ids are passed as

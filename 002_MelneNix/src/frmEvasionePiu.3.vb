@@ -41,7 +41,7 @@ Partial Public Class frmEvasionePiu
 #End Region
 
 #Region "Pulsante"
-    Private Sub cmdNuovo_Click(sender As Object, e As EventArgs)
+    Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
 
 
         cmdNuovo.Enabled = False
@@ -277,7 +277,7 @@ Partial Public Class frmEvasionePiu
 #End Region
 
 
-    Private Sub Button10_Click(sender As Object, e As EventArgs)
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         If GroupBoxRate.Visible = False Then
             GroupBoxRate.Visible = True
         Else

@@ -3,12 +3,12 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class frmLista
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Me.Close()
         Me.Dispose()
     End Sub
 
-    Private Sub ButtonNuovo_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonNuovo_Click(sender As Object, e As EventArgs) Handles ButtonNuovo.Click
         'verifico se siamo sulle griglie de sommario clienti 
         If GridListaMandCli.Visible Then
             Dim newfrm As New frmMandCli()
@@ -35,7 +35,7 @@ Partial Public Class frmLista
 
 #Region "DEFINE Events on DataGrid and STRIP MENU FUNCTION"
 
-    Private Sub GridListaMandCli_DoubleClick1(sender As Object, e As EventArgs)
+    Private Sub GridListaMandCli_DoubleClick1(sender As Object, e As EventArgs) Handles GridListaMandCli.DoubleClick
         ' This fills the default frmMandCli instance, not a new window as ButtonNuovo does.
         frmMandCli.VisualizzaDati(Me.GridListaMandCli.SelectedCells(0).Value.ToString, Me.GridListaMandCli.SelectedCells(12).Value.ToString)
         frmMandCli.cmdModifica.Enabled = True
@@ -45,7 +45,7 @@ Partial Public Class frmLista
     End Sub
 
 #End Region
-    Private Sub cmdCerca_Click(sender As Object, e As EventArgs)
+    Private Sub cmdCerca_Click(sender As Object, e As EventArgs) Handles cmdCerca.Click
 
         Dim myDataDal As String = txtData1.Text
         Dim myDataAl As String = txtData2.Text

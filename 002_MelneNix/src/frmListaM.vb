@@ -4,7 +4,7 @@ Imports Microsoft.Office.Interop
 Imports MySql.Data.MySqlClient
 Imports System.Net.Mail
 
-Partial Public Class frmListaM
+Partial Public Class frmLista
     Inherits System.Windows.Forms.Form
 
 

@@ -352,9 +352,11 @@ jump:
         If DettOrdine.Rows.Count = 0 Then
             Dim tmpNumOrd As Integer
             strsql1 = "SELECT max(numOrd) FROM ordini WHERE codman=? AND year(dataord) = ? and idordine<>?"
-            rs0.Open(ComandoSql(cn0, strsql1, txtIDMan.Text, Year(txtDataOrd.Text), txtIDRiga.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            tmpNumOrd = rs0.Fields(0).Value
+            rs0.Open(ComandoSql(cn0, strsql1, txtIDMan.Text, Year(txtDataOrd.Text), txtNumOrd.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            If Not IsDBNull(rs0.Fields(0).Value) Then tmpNumOrd = rs0.Fields(0).Value
+            ' Another order already holds this yearly number: this one takes the next.
             If txtNumOrdMand.Text = tmpNumOrd Then
+                txtNumOrdMand.Text = tmpNumOrd + 1
                 strsql1 = "update ordini set numord=? where idordine=?"
                 rsDett.Open(ComandoSql(cn0, strsql1, txtNumOrdMand.Text, txtNumOrd.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 strsql1 = "update dettordini set numord=? where idordine=?"
@@ -442,7 +444,7 @@ jump:
     End Function
 
 
-    Private Sub txtQnt_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtQnt_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtQnt.KeyPress
         ' Enter in the quantity is consumed and moves focus to the insert button.
         If Asc(e.KeyChar) = 13 Then
             e.Handled = True

@@ -12,7 +12,7 @@ Imports SergeUtils
 Partial Public Class frmOrdine
   Inherits System.Windows.Forms.Form
 
-  Private Sub txtPrezzo_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+  Private Sub txtPrezzo_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtPrezzo.KeyPress
     ' A typed dot becomes a comma, so the price is always entered with a comma as the decimal
     ' separator.
     If e.KeyChar = "." Then
@@ -20,7 +20,7 @@ Partial Public Class frmOrdine
     End If
   End Sub
 
-  Private Sub txtQnt_TextChanged(sender As Object, e As EventArgs)
+  Private Sub txtQnt_TextChanged(sender As Object, e As EventArgs) Handles txtQnt.TextChanged
     CalcolaImporto()
   End Sub
 
@@ -128,7 +128,7 @@ Partial Public Class frmOrdine
     txtImporto.Text = Format(PrzImp, "N3")
   End Sub
 
-  Private Sub SalvaOrdine_Click(sender As System.Object, e As System.EventArgs)
+  Private Sub SalvaOrdine_Click(sender As System.Object, e As System.EventArgs) Handles cmdSalvaOrdine.Click
     Salva(False)
   End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class frmOrdine
       End If
 
       'ControlloMinimo
-      If Azionecorrente = "nuovo" And (lblMin.Visible = True Or lblMin.Text <> "MinOrd") Then
+      If Azionecorrente = "nuovo" And (lblMin.Visible = True And lblMin.Text <> "MinOrd") Then
         Dim MinimoImponibile As Double = CDbl(lblMin.Text)
         Dim TotaleImponibile As Double = CDbl(txtTotTotale.Text)
         If TotaleImponibile < MinimoImponibile Then
@@ -279,9 +279,9 @@ Partial Public Class frmOrdine
         ' Choosing Yes opens the destination list and leaves without writing anything. The user
         ' has to save again afterwards.
         If risp = vbYes Then
-          frmLista.MdiParent = frmMain
+          frmDestinazioni.MdiParent = frmMain
           frmDestinazioni.CaricaElencoDestinazioni(CInt(txtIDCli.Text))
-          frmLista.txtID.Text = txtIDCli.Text
+          frmDestinazioni.txtIDCli.Text = txtIDCli.Text
           frmDestinazioni.cmdApplica.Enabled = True
           frmDestinazioni.Show()
           frmDestinazioni.BringToFront()
@@ -353,7 +353,7 @@ Partial Public Class frmOrdine
 
 
 
-  Private Sub cmdEliminaOrdine_Click(sender As System.Object, e As System.EventArgs)
+  Private Sub cmdEliminaOrdine_Click(sender As System.Object, e As System.EventArgs) Handles cmdEliminaOrdine.Click
     Try
       Dim risp As MsgBoxResult
       ' The button caption picks the prompt. "Cancella" deletes the order, and any other caption

@@ -13,7 +13,7 @@ Partial Public Class frmOrdine
     ''' On Enter, a visible list of search matches takes priority, and the code is taken from the
     ''' last entry of SelectedRows. With no matches the typed code is looked up directly.
     ''' </summary>
-    Private Sub TxtCodArticolo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtCodArticolo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodArticolo.KeyPress
         If e.KeyChar = Chr(13) Then
             Dim ric As Integer
             txtCodArticolo.Text = Trim(txtCodArticolo.Text)
@@ -60,12 +60,12 @@ Partial Public Class frmOrdine
             ButtonChiudiGrid.Visible = False
         End If
     End Sub
-    Private Sub ModificaOrdine_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ModificaOrdine_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdModificaOrdine.Click
         cmdSalvaOrdine.Enabled = True
         cmdModificaOrdine.Enabled = False
         ChiusuraOrdine = False
     End Sub
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
         GroupBox1.Visible = True
         FormStorico.ButtonFast.Enabled = True
         FormStorico.MdiParent = frmMain
@@ -100,7 +100,7 @@ Partial Public Class frmOrdine
         FormStorico.CaricaListaArticoliOrdinati(CInt(txtIDCli.Text), CInt(txtIDMan.Text))
         FormStorico.txtCerca1.Focus()
     End Sub
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
         ' The price list is per article, so a code is required.
         If txtCodArticolo.Text = "" Then
             MsgBox("ATTENZIONE ! - Devi specificare il codice dell'articolo, per conoscere i prezzi assegnati.", MsgBoxStyle.Critical)
@@ -111,14 +111,14 @@ Partial Public Class frmOrdine
         f7.Show()
         f7.CaricaListaPrezziArticolo(txtCodArticolo.Text, CInt(txtIDMan.Text))
     End Sub
-    Private Sub txtSconto_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtSconto_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtSconto.TextChanged
         ' Clearing the discount also clears both discount-type options.
         If txtSconto.Text = "" Then
             RadioButton5.Checked = False
             RadioButton6.Checked = False
         End If
     End Sub
-    Private Sub cbPagamento_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cbPagamento_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbPagamento.SelectedValueChanged
         ' While ChiusuraOrdine is set, payment changes do not reach txtIDPag; ModificaOrdine_Click
         ' clears it.
         If ChiusuraOrdine Then
@@ -129,7 +129,7 @@ Partial Public Class frmOrdine
         End If
         txtIDPag.Text = cbPagamento.SelectedValue.ToString
     End Sub
-    Private Sub cbSpedizione_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cbSpedizione_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbSpedizione.SelectedValueChanged
         If cbSpedizione.SelectedIndex < 0 Then
             Exit Sub
         End If
@@ -141,7 +141,7 @@ Partial Public Class frmOrdine
             cmdPortoFranco.Visible = False
         End If
     End Sub
-    Private Sub DettOrdine_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DettOrdine_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles DettOrdine.DoubleClick
         Dim staz As String
         If DettOrdine.SelectedRows.Count = 0 Then
             MsgBox("E' necessario selezionare una riga", MsgBoxStyle.Exclamation)
@@ -255,7 +255,7 @@ Partial Public Class frmOrdine
             cmdIns.Visible = True
         End If
     End Sub
-    Private Sub cmdCan_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdCan_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCan.Click
         CancellaRigaSelezionata()
     End Sub
     ''' <summary>

@@ -195,7 +195,7 @@ Partial Public Class frmOrdine
 
     End Sub
 
-    Private Sub cmdStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStampa.Click
 
         ' A failed save stops printing.
         Dim ok As Boolean = Salva(True)
@@ -218,7 +218,7 @@ Partial Public Class frmOrdine
 
     End Sub
 
-    Private Sub cmdPDF_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdPDF_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPDF.Click
 
         Dim ok As Boolean = Salva(True)
         If ok = False Then

@@ -203,6 +203,7 @@ CREATE TABLE IF NOT EXISTS fattprovpag1 (
   computata CHAR(1) NULL,
   competenza VARCHAR(4) NULL,
   competenza2 VARCHAR(4) NULL
+);
 -- Table forms of the main menu (FrmAgenti ... frmPrezzi).
 CREATE TABLE IF NOT EXISTS famiglie (
   idfam INT AUTO_INCREMENT PRIMARY KEY,

@@ -45,7 +45,7 @@ Partial Public Class frmOrdine
         Cmd.Execute()
 
         ' Grid rows are removed only after the database delete has run.
-        For Each r As DataGridViewRow In DettOrdine.Rows
+        For Each r As DataGridViewRow In DettOrdine.Rows.Cast(Of DataGridViewRow)().ToList()
             If r.Selected Then
                 DettOrdine.Rows.Remove(r)
             End If

@@ -9,16 +9,17 @@ Partial Public Class frmOrdine
     Private Sub frmOrdine_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AggiungiEventoFocus(Me)
         FiltraNumeri = New CKeyFilterPunto
+        ' Copies: MDI children share frmMain's binding context, so combos on the same table would move together.
         ChiusuraOrdine = True
-        Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
+        Lega(cbMandante, TabellaMandanti.Copy, "RagSoc", "codman")
         Lega(cbMan, TabellaMandanti.Copy, "RagSoc", "codman")
-        Lega(EasycbCliente, TabellaClienti, "RagSoc", "Id")
+        Lega(EasycbCliente, TabellaClienti.Copy, "RagSoc", "Id")
         Lega(cbCli, TabellaClienti.Copy, "RagSoc", "Id")
-        Lega(cbAgente, TabellaAgenti, "RagSoc", "codage")
+        Lega(cbAgente, TabellaAgenti.Copy, "RagSoc", "codage")
         Lega(cbAge, TabellaAgenti.Copy, "RagSoc", "codage")
-        Lega(cbPagamento, TabellaPagamenti, "despag", "codpag")
-        Lega(cbSpedizione, TabellaSpedizioni, "dessped", "idsped")
-        Lega(cbStagione, TabellaStagioni, "deslinea", "codlinea")
+        Lega(cbPagamento, TabellaPagamenti.Copy, "despag", "codpag")
+        Lega(cbSpedizione, TabellaSpedizioni.Copy, "dessped", "idsped")
+        Lega(cbStagione, TabellaStagioni.Copy, "deslinea", "codlinea")
         Lega(cbSta, TabellaStagioni.Copy, "deslinea", "codlinea")
         ChiusuraOrdine = False
         DateDal.Value = CDate("01/01/" & Now.Year)
@@ -198,14 +199,14 @@ Partial Public Class frmOrdine
     End Sub
 
     Private Sub cbMandante_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbMandante.SelectedIndexChanged
-        If ChiusuraOrdine Or cbMandante.SelectedIndex < 0 Then Exit Sub
+        If ChiusuraOrdine OrElse IsDisposed OrElse Not Visible OrElse Not Ordine.Visible OrElse cbMandante.SelectedIndex < 0 Then Exit Sub
         txtIDMan.Text = cbMandante.SelectedValue.ToString
         frmtDec = NumeroDecimali(txtIDMan.Text)
         TrovaDatiMandCli()
     End Sub
 
     Private Sub EasycbCliente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles EasycbCliente.SelectedIndexChanged
-        If ChiusuraOrdine Or EasycbCliente.SelectedIndex < 0 Then Exit Sub
+        If ChiusuraOrdine OrElse IsDisposed OrElse Not Visible OrElse Not Ordine.Visible OrElse EasycbCliente.SelectedIndex < 0 Then Exit Sub
         txtIDCli.Text = EasycbCliente.SelectedValue.ToString
         TrovaDatiMandCli()
     End Sub

@@ -1,0 +1,196 @@
+Imports System.Reflection
+
+''' <summary>The orders part: frmOrdine (order entry), frmLista (client summary), frmEvasionePiu (fulfilment), frmInevaso.</summary>
+Public Class OrdiniTests
+    Implements IDisposable
+
+    Private codman, codcli, codage As Integer
+
+    Public Sub New()
+        Sql("delete from dettordini where codart like 'P07-%'")
+        Sql("delete from ordini where noteord like 'p07%' or codcli in (select codcli from clienti where RagSoc='p07 Cliente')")
+        Sql("insert into mandanti (RagSoc) select 'p07 Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p07 Mandante')")
+        Sql("insert into clienti (RagSoc) select 'p07 Cliente' from dual where not exists (select 1 from clienti where RagSoc='p07 Cliente')")
+        Sql("insert into agenti (RagSoc) select 'p07 Agente' from dual where not exists (select 1 from agenti where RagSoc='p07 Agente')")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='p07 Mandante'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='p07 Cliente'"))
+        codage = CInt(Valore("select codage from agenti where RagSoc='p07 Agente'"))
+        Sql("insert into tabpagamenti (codpag, despag) select 707, 'p07 Rimessa' from dual where not exists (select 1 from tabpagamenti where codpag=707)")
+        Sql("delete from mand_cli where codman=@p0", codman)
+        Sql("insert into mand_cli (codman, codcli, CodAge, pagam, listin) values (@p0, @p1, @p2, 707, 1)", codman, codcli, codage)
+        Sql("delete from listino where idman=@p0", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'P07-A1', 'p07 Vite', 10, 'PZ', 1, 6, 22, 0)", codman)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ChiudiTutto()
+    End Sub
+
+    ''' <summary>Opens the order window as frmMain's Ordini menu does.</summary>
+    Private Function ApriOrdini() As MelneNix.frmOrdine
+        Dim main = ApriProgramma("A")
+        Dim f As New MelneNix.frmOrdine
+        Dim m = Messaggi(Sub()
+                             f.MdiParent = main
+                             f.Show()
+                             f.cbMan.Focus()
+                             f.CaricaElencoOrdini()
+                         End Sub)
+        Return f
+    End Function
+
+    Private Shared Sub Invio(c As Control)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(Chr(13))})
+    End Sub
+
+    ''' <summary>New order, principal and client, article found by code, 2 packs of 6 at 10, saved.</summary>
+    Private Function NuovoOrdine(f As MelneNix.frmOrdine) As List(Of String)
+        Return Messaggi(Sub()
+                            f.Button6.PerformClick()
+                            f.cbMandante.SelectedValue = CStr(codman)
+                            f.EasycbCliente.SelectedValue = CStr(codcli)
+                            f.txtCodArticolo.Text = "P07-A1"
+                            Invio(f.txtCodArticolo)
+                            Invio(f.txtCodArticolo)
+                            f.txtQnt.Text = "2"
+                            f.cmdIns.PerformClick()
+                            f.cmdSalvaOrdine.PerformClick()
+                        End Sub)
+    End Function
+
+    <Fact>
+    Public Sub NuovoOrdine_SalvaTestataERighe()
+        Dim f = ApriOrdini()
+        Dim m = NuovoOrdine(f)
+        Assert.Contains("OK - Ordine salvato con successo.", m)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal(120.0, CDbl(Valore("select totale from dettordini where idordine=@p0 and codart='P07-A1'", id)))
+        Assert.Equal(12.0, CDbl(Valore("select Nr from dettordini where idordine=@p0", id)))
+        Assert.Equal(120.0, CDbl(Valore("select imponibile from ordini where idordine=@p0", id)))
+        Assert.Equal(codage, CInt(Valore("select codage from ordini where idordine=@p0", id)))
+        Assert.Equal(707, CInt(Valore("select codpag from ordini where idordine=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub ElencoOrdini_CercaEApre()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim id = f.txtNumOrd.Text
+        f.cmdNuovoOrd.PerformClick()
+        Messaggi(Sub() f.cmdEliminaOrdine.PerformClick(), DialogResult.Yes)
+        f.cbCli.SelectedValue = CStr(codcli)
+        f.Button4.PerformClick()
+        Assert.Equal(1, f.GridListaOrdini.Rows.Count)
+        Assert.Equal(id, f.GridListaOrdini.Rows(0).Cells(9).Value)
+        f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.GridListaOrdini, {EventArgs.Empty})
+        Assert.True(f.Ordine.Visible)
+        Assert.Equal(1, f.DettOrdine.Rows.Count)
+        Assert.Equal("P07-A1", f.DettOrdine.Rows(0).Cells(1).Value)
+        Assert.Equal("120,00", f.txtTotImponibile.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CodiceVuoto_Avvisa()
+        Dim f = ApriOrdini()
+        f.Button6.PerformClick()
+        f.cbMandante.SelectedValue = CStr(codman)
+        f.EasycbCliente.SelectedValue = CStr(codcli)
+        Dim m = Messaggi(Sub() Invio(f.txtCodArticolo))
+        Assert.Contains("ATTENZIONE !!! - Nessun articolo specificato", m)
+    End Sub
+
+    <Fact>
+    Public Sub SalvaSenzaRighe_Avvisa()
+        Dim f = ApriOrdini()
+        f.Button6.PerformClick()
+        Dim m = Messaggi(Sub() f.cmdSalvaOrdine.PerformClick())
+        Assert.Contains("Non sono presenti righe nell'ordine", m)
+    End Sub
+
+    <Fact>
+    Public Sub EliminaRiga_TogliDaDbEGriglia()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim id = CInt(f.txtNumOrd.Text)
+        f.DettOrdine.Rows(0).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+        Assert.Equal("2", f.txtQnt.Text)
+        Messaggi(Sub() f.cmdCan.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0, f.DettOrdine.Rows.Count)
+        Assert.Equal(0L, CLng(Valore("select count(*) from dettordini where idordine=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub PDF_ScriveFileEStato()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Dim rep = IO.Path.Combine(Application.StartupPath, "report")
+        IO.Directory.CreateDirectory(rep)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(OrdiniTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/Ordine.frx"), IO.Path.Combine(rep, "Ordine.frx"), True)
+        Dim m = Messaggi(Sub() f.cmdPDF.PerformClick(), DialogResult.No)
+        Assert.Contains("PDF Generato" & vbCrLf & "Aprire la cartella ?", m)
+        Assert.Equal("pdf", Valore("select codban from ordini where idordine=@p0", id))
+        Dim dir = IO.Path.Combine(Application.StartupPath, "Ordini-" & Date.Today.Year)
+        Dim file = IO.Directory.GetFiles(dir, "Ordine-" & f.txtNumOrdMand.Text & "-p07*.pdf")
+        Assert.Single(file)
+        Assert.Contains("P07-A1", IO.File.ReadAllText(file(0)))
+    End Sub
+
+    <Fact>
+    Public Sub Lista_OrdiniDelCliente()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim l = MelneNix.My.MyProject.Forms.frmLista
+        l.FM = "Clienti"
+        l.TrovaOrdini(CStr(codcli), "01/01/" & Date.Today.Year, "31/12/" & Date.Today.Year, "Clienti")
+        Assert.Equal("Lista ORDINI", l.Label1.Text)
+        Assert.Equal(1, l.GridListaOrdini.Rows.Count)
+        Assert.Equal("p07 Mandante", l.GridListaOrdini.Rows(0).Cells(4).Value)
+        l.RadioButton2.Checked = True
+        Assert.Equal("Su FATTURE", l.Label12.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Evasione_F9ElencaOrdiniAperti_CalcolaRiga()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim ev As New MelneNix.frmEvasionePiu
+        ev.MdiParent = f.MdiParent
+        ev.Show()
+        ev.cbMandante.SelectedValue = CStr(codman)
+        ev.cbCliente.SelectedValue = CStr(codcli)
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ev.txtNumOrd1, {New KeyEventArgs(Keys.F9)})
+        Assert.Equal(1, ev.listaOrdini.Rows.Count)
+        Assert.Equal(f.txtNumOrd.Text, ev.listaOrdini.Rows(0).Cells(0).Value)
+        ev.DettOrdine.Rows.Add("1", "P07-A1", "p07 Vite", "PZ", "1", "6", "2", "12", "0", "10", "22", "0", "10", "0")
+        ev.DettOrdine.CurrentCell = ev.DettOrdine.Rows(0).Cells(1)
+        ev.GroupBox5.Visible = True
+        ev.txtPrezzo.Text = "10" : ev.txtNR.Text = "12" : ev.txtSc1.Text = "10" : ev.txtSc2.Text = "" : ev.txtSc3.Text = "" : ev.txtSc4.Text = "" : ev.txtSc5.Text = ""
+        ev.Button15.PerformClick()
+        Assert.Equal("108,00", ev.DettOrdine.Rows(0).Cells(13).Value)
+        Assert.Equal("108,00", ev.TextBox2.Text)
+        Assert.Equal("131,76", ev.TextBox4.Text)
+        ev.Button17.PerformClick()
+        ev.txtSconto.Text = "10"
+        ev.cmdApplicaSconto.PerformClick()
+        Assert.Equal("10,80", ev.txtTotSconto.Text)
+        Assert.Equal("118,58", ev.TextBox4.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Inevaso_ElencaOrdineAperto()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim i As New MelneNix.frmInevaso
+        i.MdiParent = f.MdiParent
+        i.Show()
+        i.cbCli.SelectedValue = CStr(codcli)
+        i.cmdCerca.PerformClick()
+        Assert.Equal(1, i.GridListaOrdini.Rows.Count)
+        Assert.Contains("120,00", i.lblTot2.Text)
+    End Sub
+
+End Class

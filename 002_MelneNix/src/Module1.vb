@@ -185,11 +185,11 @@ Public Module Module1
     End Function
     ' --- end p10
 
-    'p06 (master data): the shared principal-card window (FormStorico As New frmStorico comes with frmStorico.vb).
-    Public FormMandCli As New frmMandCli
-    'p06: the shared order and quote windows, until i3f adds them.
+    'The single windows that the menu opens and other forms drive: order, quote, order history, principal card.
     Public FormOrdine As New frmOrdine
     Public FormPreventivo As New frmPreventivo
+    Public FormStorico As New frmStorico
+    Public FormMandCli As New frmMandCli
 End Module
 
 ' --- i3e (issue 3): the text layer that frmImport.2.vb (Metel import, ImportaFile) calls. Its texts are hidden

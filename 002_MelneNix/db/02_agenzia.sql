@@ -783,7 +783,9 @@ CREATE TABLE IF NOT EXISTS dettordini (
   famiglia VARCHAR(50),
   imposta DOUBLE DEFAULT 0,
   fatturato DOUBLE DEFAULT 0,
-  ImpFatturato DOUBLE DEFAULT 0
+  ImpFatturato DOUBLE DEFAULT 0,
+  IDTaglia INT NULL,
+  IDColore INT NULL
 ) ENGINE=InnoDB;
 -- Part quotes (p08): quote headers and lines, a principal's transport costs, a client's special prices.
 CREATE TABLE IF NOT EXISTS preventivi (
@@ -835,7 +837,9 @@ CREATE TABLE IF NOT EXISTS dettpreventivi (
   totale DOUBLE NULL,
   PercAz DOUBLE NULL,
   PercAg DOUBLE NULL,
-  PercAg1 DOUBLE NULL
+  PercAg1 DOUBLE NULL,
+  IDTaglia INT NULL,
+  IDColore INT NULL
 );
 CREATE TABLE IF NOT EXISTS tabtrasporti (
   idtras INT AUTO_INCREMENT PRIMARY KEY,
@@ -950,3 +954,9 @@ CREATE TABLE IF NOT EXISTS primanota (
   entrate DOUBLE DEFAULT 0,
   uscite DOUBLE DEFAULT 0
 );
+-- p06b (order history): the fast order grid's view, one row per ordered line with its order date.
+CREATE OR REPLACE VIEW QOrdineFast AS SELECT dettordini.idordine, dettordini.Numord, dettordini.codart, dettordini.descrizione,
+  dettordini.um, dettordini.moltiplicatore, dettordini.conf, dettordini.qnt, dettordini.nr, dettordini.przlistino,
+  dettordini.scontistica, dettordini.prznetto, ordini.dataord, dettordini.perciva, dettordini.PercAZ, dettordini.PercAG,
+  dettordini.PercAG1, dettordini.Famiglia, dettordini.codman, dettordini.codcli
+  FROM dettordini INNER JOIN ordini ON dettordini.idordine = ordini.idordine;

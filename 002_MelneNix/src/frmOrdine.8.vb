@@ -217,6 +217,13 @@ Partial Public Class frmOrdine
         Dim Cn As New ADODB.Connection
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
+        ' A principal with sizes and colours (mandanti.TC = "SI") takes its lines through frmVarianti2: Tag "V".
+        Rs.Open(ComandoSql(Cn, "select TC from mandanti where codman = ?", CInt(txtIDMan.Text)), , 2, 3)
+        txtIDMan.Tag = If(Not Rs.EOF AndAlso Rs.Fields(0).Value & "" = "SI", "V", "")
+        Rs.Close()
+        cmdVarianti.Visible = (txtIDMan.Tag = "V")
+        cmdIns.Visible = Not cmdVarianti.Visible
+        cmdVarianti.Location = New Point(1103, 71)
         Rs.Open(ComandoSql(Cn, "select * from mand_cli where codman = ? and codcli = ?", CInt(txtIDMan.Text), CInt(txtIDCli.Text)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Rs.EOF Then
             MsgBox("ATTENZIONE - Il cliente non è collegato alla mandante selezionata.", MsgBoxStyle.Exclamation)
@@ -378,8 +385,10 @@ Partial Public Class frmOrdine
     Private Sub cmdVarianti_Click(sender As Object, e As EventArgs) Handles cmdVarianti.Click
         FormAttivo = "Ordini"
         Dim f As New frmVarianti2
+        f.FromOrdini = True
         f.MdiParent = frmMain
         f.Show()
+        f.CaricaTaglieColori(CInt(txtIDMan.Text), txtCodArticolo.Text, txtDesArticolo.Text)
         f.BringToFront()
     End Sub
 

@@ -155,6 +155,13 @@ Partial Public Class frmPreventivo
         Dim Cn As New ADODB.Connection
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
+        ' A principal with sizes and colours (mandanti.TC = "SI") takes its lines through frmVarianti2: Tag "V".
+        Rs.Open(ComandoSql(Cn, "select TC from mandanti where codman = ?", CInt(IDMandante)), , 2, 3)
+        txtIDMan.Tag = If(Not Rs.EOF AndAlso Rs.Fields(0).Value & "" = "SI", "V", "")
+        Rs.Close()
+        cmdVarianti.Visible = (txtIDMan.Tag = "V")
+        cmdIns.Visible = Not cmdVarianti.Visible
+        cmdVarianti.Location = New Point(1103, 71)
         Rs.Open(ComandoSql(Cn, "select * from mand_cli where codman = ? AND codcli = ?", IDMandante, IDCliente), , 2, 3)
         If Rs.EOF = False Then
             txtIDAge.Text = Rs.Fields("codage").Value & ""
@@ -227,8 +234,10 @@ Partial Public Class frmPreventivo
     Private Sub cmdVarianti_Click(sender As Object, e As EventArgs) Handles cmdVarianti.Click
         FormAttivo = "Preventivi"
         Dim f As New frmVarianti2
+        f.FromPreventivi = True
         f.MdiParent = frmMain
         f.Show()
+        f.CaricaTaglieColori(CInt(txtIDMan.Text), txtCodArticolo.Text, txtDesArticolo.Text)
         f.BringToFront()
     End Sub
 

@@ -13,6 +13,8 @@ Public Class frmStorico
     ''' qntPro is overwritten only when a promotion is found. Otherwise it keeps the previous value.
     ''' </summary>
     Dim qntPro As Double = 1
+    ''' <summary>The open order (FormOrdine) or quote (FormPreventivo) that InserisciRiga/InserisciRigaF fill.</summary>
+    Dim Destinazione As Object
     ''' <summary>
     ''' Clearing the combo text also clears the ID, so later searches don't keep filtering on the
     ''' old client.
@@ -120,7 +122,7 @@ Public Class frmStorico
         strSql = "Select *,ordini.DataOrd As dataordine FROM dettordini" & strdalogic & " WHERE 1 " & condizione & " ORDER BY FORMAT(ordini.DataOrd,'%d-%m-%Y') DESC"
 
         ' TOP mode drops the text, period and current-order filters. It groups by article, sums
-        ' NR, and keeps the first 100 rows ordered by that sum.
+        ' NR, and keeps the 100 most ordered articles.
         If CheckBox2.Checked = True Then
             condizione = ""
             If txtIDManS.Text <> "" Then
@@ -130,7 +132,7 @@ Public Class frmStorico
             If txtIDCliS.Text <> "" Then
                 condizione = condizione & " and dettordini.codcli = " & IDC
             End If
-            strSql = "SELECT dettordini.CodArt, dettordini.Descrizione, sum(dettordini.NR) as quantita, dettordini.prznetto FROM dettordini Where 1 " & condizione & " group by dettordini.CodArt order by quantita limit 100"
+            strSql = "SELECT dettordini.CodArt, dettordini.Descrizione, sum(dettordini.NR) as quantita, dettordini.prznetto FROM dettordini Where 1 " & condizione & " group by dettordini.CodArt order by quantita desc limit 100"
         End If
 
         rd.Open(strSql, adoConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -143,7 +145,7 @@ Public Class frmStorico
             If CheckBox2.Checked = False Then
 
                 ' Cell 14 gets idriga, which cmdApplica reads back to find the source line. Cells
-                ' 15 and 16 get PercAZ and PercAG, and cell 17 gets Famiglia.
+                ' 15, 16 and 17 get PercAZ, PercAG and PercAG1, as InserisciRiga reads them.
                 DettStorico.Rows.Insert(DettStorico.Rows.Count, New String() {rd.Fields("Numord").Value,
             rd.Fields("Numord").Value.ToString,
             Mid(rd.Fields("dataordine").Value.ToString, 1, 10),
@@ -161,7 +163,7 @@ Public Class frmStorico
             rd.Fields("idriga").Value.ToString,
             rd.Fields("PercAZ").Value.ToString,
             rd.Fields("PercAG").Value.ToString,
-            rd.Fields("Famiglia").Value.ToString})
+            rd.Fields("PercAG1").Value.ToString})
             Else
                 ' The TOP layout fills only cells 3, 4, 9 and 12. Those are the columns
                 ' CheckBox2_CheckedChanged leaves visible.
@@ -241,10 +243,10 @@ Public Class frmStorico
                                                   rd.Fields("descrizione").Value.ToString,
                                                   qntPro,
                                                   rd.Fields("um").Value.ToString,
-                                                  rd.Fields("moltiplicatore").Value.ToString,
-                                                  rd.Fields("conf").Value.ToString,
                                                   rd.Fields("qnt").Value.ToString,
+                                                  rd.Fields("moltiplicatore").Value.ToString,
                                                   rd.Fields("nr").Value.ToString,
+                                                  rd.Fields("conf").Value.ToString,
                                                   Format(impPro, "N" & frmtDec),
                                                   scoPro,
                                                   Format(impPro, "N" & frmtDec),
@@ -275,10 +277,10 @@ Public Class frmStorico
                                                  rd.Fields("descrizione").Value.ToString,
                                                 "",
                                                 rd.Fields("um").Value.ToString,
+                                                 rd.Fields("qnt").Value.ToString,
                                                  rd.Fields("moltiplicatore").Value.ToString,
-                                                   rd.Fields("conf").Value.ToString,
-                                                     rd.Fields("qnt").Value.ToString,
-                                                      rd.Fields("nr").Value.ToString,
+                                                 rd.Fields("nr").Value.ToString,
+                                                 rd.Fields("conf").Value.ToString,
                                                       Format(impPro, "N" & frmtDec),
                                                       scePro,
                                                       Format(impPro, "N" & frmtDec),
@@ -442,7 +444,6 @@ Public Class frmStorico
 
             rs2 = "Select LAST_INSERT_ID()"
             rd.Open(rs2, adoConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            ' numrige ends the loop holding the id of the last row copied.
             numrige = rd.Fields(0).Value
             rd.Close()
             rs1.Close()
@@ -457,7 +458,7 @@ Public Class frmStorico
         rd.Open(rs2, adoConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Do While rd.EOF = False
-            FormOrdine.DettOrdine.Rows.Insert(0, New String() {numrige,
+            FormOrdine.DettOrdine.Rows.Insert(0, New String() {rd.Fields("IDRiga").Value,
                                                        rd.Fields("codart").Value,
                                                        rd.Fields("Descrizione").Value,
                                                        rd.Fields("um").Value,
@@ -536,19 +537,19 @@ Public Class frmStorico
         Dim ic As Integer
         For i = 0 To DettStorico.SelectedRows.Count - 1
 
-            FormOrdine.txtCodArticolo.Tag = DettStorico.SelectedRows.Item(i).Cells.Item(3).Value.ToString
-            FormOrdine.txtCodArticolo.Text = DettStorico.SelectedRows.Item(i).Cells.Item(3).Value.ToString
-            FormOrdine.txtDesArticolo.Text = DettStorico.SelectedRows.Item(i).Cells.Item(4).Value.ToString
-            FormOrdine.cbUM.Text = DettStorico.SelectedRows.Item(i).Cells.Item(5).Value.ToString
-            FormOrdine.txtMolt.Text = DettStorico.SelectedRows.Item(i).Cells.Item(6).Value.ToString
-            FormOrdine.txtCF.Text = DettStorico.SelectedRows.Item(i).Cells.Item(7).Value.ToString
-            FormOrdine.txtQnt.Text = DettStorico.SelectedRows.Item(i).Cells.Item(8).Value.ToString
-            FormOrdine.txtPrezzo.Text = DettStorico.SelectedRows.Item(i).Cells.Item(10).Value.ToString
-            FormOrdine.txtPrzNetto.Text = DettStorico.SelectedRows.Item(i).Cells.Item(12).Value.ToString
-            FormOrdine.txtPercIva.Text = DettStorico.SelectedRows.Item(i).Cells.Item(13).Value.ToString
-            FormOrdine.txtPercAz.Text = DettStorico.SelectedRows.Item(i).Cells.Item(15).Value.ToString
-            FormOrdine.txtPercAg.Text = DettStorico.SelectedRows.Item(i).Cells.Item(16).Value.ToString
-            FormOrdine.txtPercAg1.Text = DettStorico.SelectedRows.Item(i).Cells.Item(17).Value.ToString
+            Destinazione.txtCodArticolo.Tag = DettStorico.SelectedRows.Item(i).Cells.Item(3).Value.ToString
+            Destinazione.txtCodArticolo.Text = DettStorico.SelectedRows.Item(i).Cells.Item(3).Value.ToString
+            Destinazione.txtDesArticolo.Text = DettStorico.SelectedRows.Item(i).Cells.Item(4).Value.ToString
+            Destinazione.cbUM.Text = DettStorico.SelectedRows.Item(i).Cells.Item(5).Value.ToString
+            Destinazione.txtMolt.Text = DettStorico.SelectedRows.Item(i).Cells.Item(6).Value.ToString
+            Destinazione.txtCF.Text = DettStorico.SelectedRows.Item(i).Cells.Item(7).Value.ToString
+            Destinazione.txtQnt.Text = DettStorico.SelectedRows.Item(i).Cells.Item(8).Value.ToString
+            Destinazione.txtPrezzo.Text = DettStorico.SelectedRows.Item(i).Cells.Item(10).Value.ToString
+            Destinazione.txtPrzNetto.Text = DettStorico.SelectedRows.Item(i).Cells.Item(12).Value.ToString
+            Destinazione.txtPercIva.Text = DettStorico.SelectedRows.Item(i).Cells.Item(13).Value.ToString
+            Destinazione.txtPercAz.Text = DettStorico.SelectedRows.Item(i).Cells.Item(15).Value.ToString
+            Destinazione.txtPercAg.Text = DettStorico.SelectedRows.Item(i).Cells.Item(16).Value.ToString
+            Destinazione.txtPercAg1.Text = DettStorico.SelectedRows.Item(i).Cells.Item(17).Value.ToString
             rs2 = DettStorico.SelectedRows.Item(i).Cells.Item(11).Value.ToString
             ' A discount string such as "10+5+2" is split on "+" into txtSc1 to txtSc3 (10, 5, 2).
             ' Up to four "+" are handled, giving five fields. With more than four, no case matches
@@ -562,48 +563,48 @@ Public Class frmStorico
                 Select Case ContaSegniPiu(rs2, "+")
                     Case 0
                         If rs2 <> "P.Netto" Then
-                            FormOrdine.txtSc1.Text = rs2
+                            Destinazione.txtSc1.Text = rs2
                         Else
-                            FormOrdine.txtSc1.Text = 0
+                            Destinazione.txtSc1.Text = 0
                         End If
                     Case 1
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc1.Text = Mid(rs2, 1, ic - 1)
-                        FormOrdine.txtSc2.Text = Mid(rs2, ic + 1, Len(rs2))
+                        Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc2.Text = Mid(rs2, ic + 1, Len(rs2))
                     Case 2
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc2.Text = Mid(rs2, 1, ic - 1)
-                        FormOrdine.txtSc3.Text = Mid(rs2, ic + 1, Len(rs2))
+                        Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc3.Text = Mid(rs2, ic + 1, Len(rs2))
                     Case 3
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc3.Text = Mid(rs2, 1, ic - 1)
-                        FormOrdine.txtSc4.Text = Mid(rs2, ic + 1, Len(rs2))
+                        Destinazione.txtSc3.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc4.Text = Mid(rs2, ic + 1, Len(rs2))
                     Case 4
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc3.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc3.Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        FormOrdine.txtSc4.Text = Mid(rs2, 1, ic - 1)
-                        FormOrdine.txtSc5.Text = Mid(rs2, ic + 1, Len(rs2))
+                        Destinazione.txtSc4.Text = Mid(rs2, 1, ic - 1)
+                        Destinazione.txtSc5.Text = Mid(rs2, ic + 1, Len(rs2))
                 End Select
             Else
                 ' An empty discount or "0" is written to txtSc1 as it is.
-                FormOrdine.txtSc1.Text = rs2
+                Destinazione.txtSc1.Text = rs2
             End If
 
             If DettStorico.SelectedRows.Item(i).Cells.Item(11).Value.ToString <> "" Then
@@ -615,52 +616,52 @@ Public Class frmStorico
                     Select Case ContaSegniPiu(rs2, "+")
                         Case 0
                             If rs2 <> "P.Netto" Then
-                                FormOrdine.txtSc1.Text = rs2
+                                Destinazione.txtSc1.Text = rs2
                             Else
-                                FormOrdine.txtSc1.Text = 0
+                                Destinazione.txtSc1.Text = 0
                             End If
                         Case 1
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc1.Text = Mid(rs2, 1, ic - 1)
-                            FormOrdine.txtSc2.Text = Mid(rs2, ic + 1, Len(rs2))
+                            Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc2.Text = Mid(rs2, ic + 1, Len(rs2))
                         Case 2
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc2.Text = Mid(rs2, 1, ic - 1)
-                            FormOrdine.txtSc3.Text = Mid(rs2, ic + 1, Len(rs2))
+                            Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc3.Text = Mid(rs2, ic + 1, Len(rs2))
                         Case 3
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc3.Text = Mid(rs2, 1, ic - 1)
-                            FormOrdine.txtSc4.Text = Mid(rs2, ic + 1, Len(rs2))
+                            Destinazione.txtSc3.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc4.Text = Mid(rs2, ic + 1, Len(rs2))
                         Case 4
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc3.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc3.Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            FormOrdine.txtSc4.Text = Mid(rs2, 1, ic - 1)
-                            FormOrdine.txtSc5.Text = Mid(rs2, ic + 1, Len(rs2))
+                            Destinazione.txtSc4.Text = Mid(rs2, 1, ic - 1)
+                            Destinazione.txtSc5.Text = Mid(rs2, ic + 1, Len(rs2))
                     End Select
                 Else
-                    FormOrdine.txtSc1.Text = rs2
+                    Destinazione.txtSc1.Text = rs2
                 End If
             End If
-            FormOrdine.InserisciRiga()
+            Destinazione.InserisciRiga()
         Next
-        FormOrdine.BringToFront()
+        Destinazione.BringToFront()
     End Sub
     ''' <summary>
     ''' Sends every fast grid row that has both Qtà and TotQnt2 filled to frmPromozioni, one row at
@@ -762,29 +763,29 @@ Public Class frmStorico
             If DataGridFast.Rows(i).Cells("CellaQtà").Value = "" Then
                 'Il dato è vuoto
             Else
-                FormOrdine.txtCodArticolo.Tag = DataGridFast.Rows(i).Cells("CellaCodArt").Value.ToString
-                FormOrdine.txtCodArticolo.Text = DataGridFast.Rows(i).Cells("CellaCodArt").Value.ToString
-                FormOrdine.txtDesArticolo.Text = DataGridFast.Rows(i).Cells("CellDescrizione").Value.ToString
-                FormOrdine.cbUM.Text = DataGridFast.Rows(i).Cells("CellaUM").Value.ToString
+                Destinazione.txtCodArticolo.Tag = DataGridFast.Rows(i).Cells("CellaCodArt").Value.ToString
+                Destinazione.txtCodArticolo.Text = DataGridFast.Rows(i).Cells("CellaCodArt").Value.ToString
+                Destinazione.txtDesArticolo.Text = DataGridFast.Rows(i).Cells("CellDescrizione").Value.ToString
+                Destinazione.cbUM.Text = DataGridFast.Rows(i).Cells("CellaUM").Value.ToString
                 ' CellaCF (cell 7) holds moltiplicatore and cell 9 holds conf, following the fill
                 ' order in CaricaListaArticoliOrdinatiF.
-                FormOrdine.txtMolt.Text = DataGridFast.Rows(i).Cells("CellaCF").Value.ToString
-                FormOrdine.txtCF.Text = DataGridFast.Rows(i).Cells(9).Value.ToString
-                FormOrdine.txtQnt.Text = DataGridFast.Rows(i).Cells("CellaQtà").Value.ToString
-                FormOrdine.txtPrezzo.Text = DataGridFast.Rows(i).Cells("CellaPListino").Value.ToString
-                FormOrdine.txtPrzNetto.Text = DataGridFast.Rows(i).Cells("CellaPNetto").Value.ToString
-                FormOrdine.txtPercIva.Text = DataGridFast.Rows(i).Cells("CellaPercIva").Value.ToString
+                Destinazione.txtMolt.Text = DataGridFast.Rows(i).Cells("CellaCF").Value.ToString
+                Destinazione.txtCF.Text = DataGridFast.Rows(i).Cells(9).Value.ToString
+                Destinazione.txtQnt.Text = DataGridFast.Rows(i).Cells("CellaQtà").Value.ToString
+                Destinazione.txtPrezzo.Text = DataGridFast.Rows(i).Cells("CellaPListino").Value.ToString
+                Destinazione.txtPrzNetto.Text = DataGridFast.Rows(i).Cells("CellaPNetto").Value.ToString
+                Destinazione.txtPercIva.Text = DataGridFast.Rows(i).Cells("CellaPercIva").Value.ToString
                 ' Empty percentage cells leave whatever FormOrdine's percentage boxes already
                 ' held.
                 If DataGridFast.Rows(i).Cells("CellaPercAZ").Value <> "" Then
-                    FormOrdine.txtPercAz.Text = DataGridFast.Rows(i).Cells("CellaPercAZ").Value.ToString
+                    Destinazione.txtPercAz.Text = DataGridFast.Rows(i).Cells("CellaPercAZ").Value.ToString
                 End If
                 If DataGridFast.Rows(i).Cells("CellaPercAg").Value <> "" Then
-                    FormOrdine.txtPercAg.Text = DataGridFast.Rows(i).Cells("CellaPercAg").Value.ToString
+                    Destinazione.txtPercAg.Text = DataGridFast.Rows(i).Cells("CellaPercAg").Value.ToString
                 End If
 
                 If DataGridFast.Rows(i).Cells("CellaPercAg1").Value <> "" Then
-                    FormOrdine.txtPercAg1.Text = DataGridFast.Rows(i).Cells("CellaPercAg1").Value.ToString
+                    Destinazione.txtPercAg1.Text = DataGridFast.Rows(i).Cells("CellaPercAg1").Value.ToString
                 End If
 
                 rs1 = DataGridFast.Rows(i).Cells(11).Value.ToString
@@ -795,61 +796,61 @@ Public Class frmStorico
                     Select Case ContaSegniPiu(rs1, "+")
                         Case 0
                             If rs1 <> "P.Netto" Then
-                                FormOrdine.txtSc1.Text = rs1
+                                Destinazione.txtSc1.Text = rs1
                             Else
-                                FormOrdine.txtSc1.Text = 0
+                                Destinazione.txtSc1.Text = 0
                             End If
                         Case 1
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc1.Text = Mid(rs1, 1, ic - 1)
-                            FormOrdine.txtSc2.Text = Mid(rs1, ic + 1, Len(rs1))
+                            Destinazione.txtSc1.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc2.Text = Mid(rs1, ic + 1, Len(rs1))
                         Case 2
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc1.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc1.Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc2.Text = Mid(rs1, 1, ic - 1)
-                            FormOrdine.txtSc3.Text = Mid(rs1, ic + 1, Len(rs1))
+                            Destinazione.txtSc2.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc3.Text = Mid(rs1, ic + 1, Len(rs1))
                         Case 3
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc1.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc1.Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc2.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc2.Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc3.Text = Mid(rs1, 1, ic - 1)
-                            FormOrdine.txtSc4.Text = Mid(rs1, ic + 1, Len(rs1))
+                            Destinazione.txtSc3.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc4.Text = Mid(rs1, ic + 1, Len(rs1))
                         Case 4
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc1.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc1.Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc2.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc2.Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc3.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc3.Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            FormOrdine.txtSc4.Text = Mid(rs1, 1, ic - 1)
-                            FormOrdine.txtSc5.Text = Mid(rs1, ic + 1, Len(rs1))
+                            Destinazione.txtSc4.Text = Mid(rs1, 1, ic - 1)
+                            Destinazione.txtSc5.Text = Mid(rs1, ic + 1, Len(rs1))
                     End Select
                 Else
-                    FormOrdine.txtSc1.Text = rs1
+                    Destinazione.txtSc1.Text = rs1
                 End If
                 ' Famiglia is the last cell (26). It is copied only when present, so an empty
                 ' value keeps FormOrdine's current family.
                 If DataGridFast.Rows(i).Cells(26).Value.ToString <> "" Then
-                    FormOrdine.txtFamiglia.Text = DataGridFast.Rows(i).Cells(26).Value.ToString
+                    Destinazione.txtFamiglia.Text = DataGridFast.Rows(i).Cells(26).Value.ToString
                 End If
-                FormOrdine.InserisciRiga()
+                Destinazione.InserisciRiga()
             End If
         Next
-        FormOrdine.BringToFront()
+        Destinazione.BringToFront()
     End Sub
 
     ''' <summary>
-    ''' Applies the chosen lines to FormOrdine. If Button1 reads "Applica a PROMO", the fast grid
+    ''' Applies the chosen lines to Destinazione. If Button1 reads "Applica a PROMO", the fast grid
     ''' goes to frmPromozioni instead and no order header is created.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -862,6 +863,7 @@ Public Class frmStorico
         adoConn.ConnectionString = strConn
         adoConn.Open()
 
+        Destinazione = FormOrdine
         If Button1.Text = "Applica a PROMO" Then
             InserisciRigaFP()
         Else
@@ -991,8 +993,8 @@ Public Class frmStorico
 
             DettStorico.Columns(3).Width = DettStorico.Columns(3).Tag
             DettStorico.Columns(4).Width = DettStorico.Columns(4).Tag
-            DettStorico.Columns(3).Visible = False
-            DettStorico.Columns(4).Visible = False
+            DettStorico.Columns(3).Visible = True
+            DettStorico.Columns(4).Visible = True
             For i = 5 To 13
                 DettStorico.Columns(i).Visible = True
             Next
@@ -1044,16 +1046,16 @@ Public Class frmStorico
             GroupOrdineFast.Top = 117
             GroupOrdineFast.Left = 110
             GroupBox1.Visible = False
-            FormStorico.MdiParent = frmMain
-            FormStorico.Show()
-            FormStorico.cbMandanteS.Focus()
-            FormStorico.BringToFront()
+            Me.MdiParent = frmMain
+            Me.Show()
+            Me.cbMandanteS.Focus()
+            Me.BringToFront()
             If txtIDManS.Text = "" Or txtIDCliS.Text = "" Then
                 MsgBox("ATTENZIONE !!! - Verifica se hai selezionato, Mandante e Cliente.")
             Else
-                FormStorico.CaricaListaArticoliOrdinatiF(txtIDCliS.Text, txtIDManS.Text)
-                FormStorico.DataGridFast.Focus()
-                FormStorico.DataGridFast.CurrentCell = DataGridFast("CellaQtà", 0)
+                Me.CaricaListaArticoliOrdinatiF(txtIDCliS.Text, txtIDManS.Text)
+                Me.DataGridFast.Focus()
+                Me.DataGridFast.CurrentCell = DataGridFast("CellaQtà", 0)
 
 
             End If
@@ -1159,6 +1161,7 @@ Public Class frmStorico
         adoConn.ConnectionString = strConn
         adoConn.Open()
 
+        Destinazione = FormPreventivo
         If Button1.Text = "Applica a PROMO" Then
             InserisciRigaFP()
         Else
@@ -1199,14 +1202,14 @@ Public Class frmStorico
             End If
 
 
-            FormOrdine.DettOrdine.Rows.Clear()
-            rs2 = "select * from dettordini where idordine=" & NumeroSql(FormOrdine.txtNumOrd.Text)
+            FormPreventivo.DettOrdine.Rows.Clear()
+            rs2 = "select * from dettpreventivi where idordine=" & NumeroSql(FormPreventivo.txtNumOrd.Text)
             If rd.State = 1 Then rd.Close()
 
             rd.Open(rs2, adoConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Do While rd.EOF = False
-                FormOrdine.DettOrdine.Rows.Insert(0, New String() {rd.Fields("IDRiga").Value,
+                FormPreventivo.DettOrdine.Rows.Insert(0, New String() {rd.Fields("IDRiga").Value,
                                                            rd.Fields("codart").Value,
                                                            rd.Fields("Descrizione").Value,
                                                            rd.Fields("um").Value,
@@ -1222,10 +1225,10 @@ Public Class frmStorico
                                                            rd.Fields("dettaglio").Value.ToString,
                                                            rd.Fields("PercAz").Value,
                                                            rd.Fields("PercAg").Value,
-                                                           rd.Fields("PercAg1").Value, "", "", rd.Fields("Famiglia").Value})
+                                                           rd.Fields("PercAg1").Value, "", ""})
                 rd.MoveNext()
             Loop
-            FormOrdine.CalcolaTotaliOrdine()
+            FormPreventivo.CalcolaTotaliOrdine()
         End If
         Application.DoEvents()
         lblCaric.Visible = False

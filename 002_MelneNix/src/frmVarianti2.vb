@@ -28,7 +28,7 @@ Public Class frmVarianti2
                 FormOrdine.cmdIns.Visible = True
                 FormOrdine.cmdVarianti.Visible = False
 
-                frmOrdine.txtQnt.Focus()
+                FormOrdine.txtQnt.Focus()
                 Me.Close()
             Else
                 InserisciRighe()
@@ -313,6 +313,7 @@ Public Class frmVarianti2
                     rsTrovaOrd.Fields("imposta").Value = Imposta
                     If FormOrdine.txtTotImposte.Text = "" Then FormOrdine.txtTotImposte.Text = 0
                     If FormOrdine.txtTotNr.Text = "" Then FormOrdine.txtTotNr.Text = 0
+                    Dim NuovaRiga As Integer = FormOrdine.DettOrdine.RowCount
                     FormOrdine.DettOrdine.Rows.Insert(FormOrdine.DettOrdine.RowCount, _
                                                      New String() {FormOrdine.txtIDRiga.Text,
                                                                                                         Des,
@@ -338,6 +339,7 @@ Public Class frmVarianti2
                     FormOrdine.EasycbCliente.Enabled = False
                     FormOrdine.EasycbCliente.Select((Len(FormOrdine.EasycbCliente.Text)), (Len(FormOrdine.EasycbCliente.Text) + 1))
                     rsTrovaOrd.UpdateBatch(AffectEnum.adAffectAll)
+                    FormOrdine.DettOrdine.Rows(NuovaRiga).Cells(0).Value = UltimoID(cnTrovaOrd)
                 End If
                 DesArt = txtDesArt.Text
             Next
@@ -458,8 +460,8 @@ Public Class frmVarianti2
                     FormPreventivo.txtNumOrdMand.Text = rsTrovaOrd.Fields(0).Value + 1
                 End If
                 rsTrovaOrd.Close()
-                sqlMandante = "INSERT INTO preventivi (codman,numOrd) VALUES (" & _
-                                  CLng(FormPreventivo.txtIDMan.Text) & "," & FormPreventivo.txtNumOrdMand.Text & ")"
+                sqlMandante = "INSERT INTO preventivi (codman,numOrd,codcli,DataOrd,DataEva) VALUES (" & _
+                                  CLng(FormPreventivo.txtIDMan.Text) & "," & FormPreventivo.txtNumOrdMand.Text & "," & CLng(FormPreventivo.txtIDCli.Text) & ",'" & DateMySql(FormPreventivo.txtDataOrd.Text) & "','" & DateMySql(FormPreventivo.txtDataEva.Text) & "')"
                 rsTrovaOrd.Open(sqlMandante, cnTrovaOrd, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 sqlMandante = "Select LAST_INSERT_ID()"
                 rsTrovaOrd.Open(sqlMandante, cnTrovaOrd, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -634,6 +636,7 @@ Public Class frmVarianti2
                     Taglia = GridTaglieColori.Rows(0).Cells(Colonna).Value
                     Colore = GridTaglieColori.Rows(Riga).Cells(0).Value
 
+                    Dim NuovaRiga As Integer = FormPreventivo.DettOrdine.RowCount
                     FormPreventivo.DettOrdine.Rows.Insert(FormPreventivo.DettOrdine.RowCount, _
                                                      New String() {FormPreventivo.txtIDRiga.Text,
                                                                                                         Des,
@@ -656,6 +659,7 @@ Public Class frmVarianti2
                                         Colore})
 
                     rsTrovaOrd.UpdateBatch(AffectEnum.adAffectAll)
+                    FormPreventivo.DettOrdine.Rows(NuovaRiga).Cells(0).Value = UltimoID(cnTrovaOrd)
                 End If
 
                 DesArt = txtDesArt.Text
@@ -688,6 +692,68 @@ Public Class frmVarianti2
         FormPreventivo.DettOrdine.Rows(FormPreventivo.DettOrdine.RowCount - 1).Selected = True
         FormPreventivo.CalcolaTotaliOrdine()
         Me.Hide()
+    End Sub
+
+    ''' <summary>The id of the row just added on this connection.</summary>
+    Private Function UltimoID(ByVal Cn As ADODB.Connection) As String
+        Dim Rs As New ADODB.Recordset
+        Rs.Open("Select LAST_INSERT_ID()", Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        UltimoID = Rs.Fields(0).Value.ToString
+        Rs.Close()
+    End Function
+
+    ''' <summary>
+    ''' The article of the principal and its sizes (taglie) and colours (coloriture), laid out as cmdIns reads them:
+    ''' row 0 size ids and row 1 size names from column 2, column 0 colour ids and column 1 colour names from row 2,
+    ''' quantities from row 2 / column 2. An article without colours gets one "-" row.
+    ''' </summary>
+    Public Sub CaricaTaglieColori(ByVal IDMan As Integer, ByVal CodArt As String, ByVal DesArt As String)
+        Dim Cn As New ADODB.Connection
+        Dim Rs As New ADODB.Recordset
+        Dim Cmd As New ADODB.Command
+        Cn.Open(strConn)
+        frmtDec = NumeroDecimali(IDMan)
+        txtCodArt.Text = CodArt
+        txtDesArt.Text = DesArt
+        Label1.Text = CodArt
+        Label2.Text = DesArt
+        Cmd.ActiveConnection = Cn
+        Cmd.CommandText = "select idmag from listino where idman = ? and codicearticolo = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("idman", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 4, IDMan))
+        Cmd.Parameters.Append(Cmd.CreateParameter("codart", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, CodArt))
+        Rs.Open(Cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        txtIDArt.Text = If(Rs.EOF, "0", Rs.Fields(0).Value.ToString)
+        Rs.Close()
+        GridTaglieColori.Rows.Clear()
+        GridTaglieColori.Columns.Clear()
+        GridTaglieColori.Columns.Add("IDColore", "")
+        GridTaglieColori.Columns.Add("Colore", "")
+        GridTaglieColori.Columns(0).Visible = False
+        GridTaglieColori.Columns(1).ReadOnly = True
+        GridTaglieColori.Rows.Add(2)
+        GridTaglieColori.Rows(0).Visible = False
+        GridTaglieColori.Rows(1).ReadOnly = True
+        For Each Tabella As String In {"select idt, destaglia from taglie where idart = ? order by idt", "select idc, descolore from coloriture where idart = ? order by idc"}
+            Cmd = New ADODB.Command
+            Cmd.ActiveConnection = Cn
+            Cmd.CommandText = Tabella
+            Cmd.Parameters.Append(Cmd.CreateParameter("idart", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 4, CInt(txtIDArt.Text)))
+            Rs.Open(Cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            Do While Not Rs.EOF
+                If Tabella.Contains("taglie") Then
+                    Dim c As Integer = GridTaglieColori.Columns.Add("T" & Rs.Fields(0).Value.ToString, Rs.Fields(1).Value.ToString)
+                    GridTaglieColori.Rows(0).Cells(c).Value = Rs.Fields(0).Value.ToString
+                    GridTaglieColori.Rows(1).Cells(c).Value = Rs.Fields(1).Value.ToString
+                Else
+                    GridTaglieColori.Rows.Add(Rs.Fields(0).Value.ToString, Rs.Fields(1).Value.ToString)
+                End If
+                Rs.MoveNext()
+            Loop
+            Rs.Close()
+        Next
+        If GridTaglieColori.RowCount = 2 Then GridTaglieColori.Rows.Add("0", "-")
+        Cn.Close()
+        NumA.Text = "#"
     End Sub
 
     Private Sub GridTaglieColori_CellValidated(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridTaglieColori.CellValidated

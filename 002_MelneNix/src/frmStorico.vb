@@ -14,7 +14,10 @@ Public Class frmStorico
     ''' </summary>
     Dim qntPro As Double = 1
     ''' <summary>The open order (FormOrdine) or quote (FormPreventivo) that InserisciRiga/InserisciRigaF fill.</summary>
-    Dim Destinazione As Object
+    Dim Destinazione As Form
+    Private Function Campo(ByVal Nome As String) As Control
+        Return Destinazione.Controls.Find(Nome, True)(0)
+    End Function
     ''' <summary>
     ''' Clearing the combo text also clears the ID, so later searches don't keep filtering on the
     ''' old client.
@@ -537,19 +540,19 @@ Public Class frmStorico
         Dim ic As Integer
         For i = 0 To DettStorico.SelectedRows.Count - 1
 
-            Destinazione.txtCodArticolo.Tag = DettStorico.SelectedRows.Item(i).Cells.Item(3).Value.ToString
-            Destinazione.txtCodArticolo.Text = DettStorico.SelectedRows.Item(i).Cells.Item(3).Value.ToString
-            Destinazione.txtDesArticolo.Text = DettStorico.SelectedRows.Item(i).Cells.Item(4).Value.ToString
-            Destinazione.cbUM.Text = DettStorico.SelectedRows.Item(i).Cells.Item(5).Value.ToString
-            Destinazione.txtMolt.Text = DettStorico.SelectedRows.Item(i).Cells.Item(6).Value.ToString
-            Destinazione.txtCF.Text = DettStorico.SelectedRows.Item(i).Cells.Item(7).Value.ToString
-            Destinazione.txtQnt.Text = DettStorico.SelectedRows.Item(i).Cells.Item(8).Value.ToString
-            Destinazione.txtPrezzo.Text = DettStorico.SelectedRows.Item(i).Cells.Item(10).Value.ToString
-            Destinazione.txtPrzNetto.Text = DettStorico.SelectedRows.Item(i).Cells.Item(12).Value.ToString
-            Destinazione.txtPercIva.Text = DettStorico.SelectedRows.Item(i).Cells.Item(13).Value.ToString
-            Destinazione.txtPercAz.Text = DettStorico.SelectedRows.Item(i).Cells.Item(15).Value.ToString
-            Destinazione.txtPercAg.Text = DettStorico.SelectedRows.Item(i).Cells.Item(16).Value.ToString
-            Destinazione.txtPercAg1.Text = DettStorico.SelectedRows.Item(i).Cells.Item(17).Value.ToString
+            Campo("txtCodArticolo").Tag = DettStorico.SelectedRows.Item(i).Cells.Item(3).Value.ToString
+            Campo("txtCodArticolo").Text = DettStorico.SelectedRows.Item(i).Cells.Item(3).Value.ToString
+            Campo("txtDesArticolo").Text = DettStorico.SelectedRows.Item(i).Cells.Item(4).Value.ToString
+            Campo("cbUM").Text = DettStorico.SelectedRows.Item(i).Cells.Item(5).Value.ToString
+            Campo("txtMolt").Text = DettStorico.SelectedRows.Item(i).Cells.Item(6).Value.ToString
+            Campo("txtCF").Text = DettStorico.SelectedRows.Item(i).Cells.Item(7).Value.ToString
+            Campo("txtQnt").Text = DettStorico.SelectedRows.Item(i).Cells.Item(8).Value.ToString
+            Campo("txtPrezzo").Text = DettStorico.SelectedRows.Item(i).Cells.Item(10).Value.ToString
+            Campo("txtPrzNetto").Text = DettStorico.SelectedRows.Item(i).Cells.Item(12).Value.ToString
+            Campo("txtPercIva").Text = DettStorico.SelectedRows.Item(i).Cells.Item(13).Value.ToString
+            Campo("txtPercAz").Text = DettStorico.SelectedRows.Item(i).Cells.Item(15).Value.ToString
+            Campo("txtPercAg").Text = DettStorico.SelectedRows.Item(i).Cells.Item(16).Value.ToString
+            Campo("txtPercAg1").Text = DettStorico.SelectedRows.Item(i).Cells.Item(17).Value.ToString
             rs2 = DettStorico.SelectedRows.Item(i).Cells.Item(11).Value.ToString
             ' A discount string such as "10+5+2" is split on "+" into txtSc1 to txtSc3 (10, 5, 2).
             ' Up to four "+" are handled, giving five fields. With more than four, no case matches
@@ -563,48 +566,48 @@ Public Class frmStorico
                 Select Case ContaSegniPiu(rs2, "+")
                     Case 0
                         If rs2 <> "P.Netto" Then
-                            Destinazione.txtSc1.Text = rs2
+                            Campo("txtSc1").Text = rs2
                         Else
-                            Destinazione.txtSc1.Text = 0
+                            Campo("txtSc1").Text = 0
                         End If
                     Case 1
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
-                        Destinazione.txtSc2.Text = Mid(rs2, ic + 1, Len(rs2))
+                        Campo("txtSc1").Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc2").Text = Mid(rs2, ic + 1, Len(rs2))
                     Case 2
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc1").Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
-                        Destinazione.txtSc3.Text = Mid(rs2, ic + 1, Len(rs2))
+                        Campo("txtSc2").Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc3").Text = Mid(rs2, ic + 1, Len(rs2))
                     Case 3
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc1").Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc2").Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc3.Text = Mid(rs2, 1, ic - 1)
-                        Destinazione.txtSc4.Text = Mid(rs2, ic + 1, Len(rs2))
+                        Campo("txtSc3").Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc4").Text = Mid(rs2, ic + 1, Len(rs2))
                     Case 4
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc1").Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc2").Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc3.Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc3").Text = Mid(rs2, 1, ic - 1)
                         rs2 = Mid(rs2, ic + 1, Len(rs2))
                         ic = InStr(rs2, "+")
-                        Destinazione.txtSc4.Text = Mid(rs2, 1, ic - 1)
-                        Destinazione.txtSc5.Text = Mid(rs2, ic + 1, Len(rs2))
+                        Campo("txtSc4").Text = Mid(rs2, 1, ic - 1)
+                        Campo("txtSc5").Text = Mid(rs2, ic + 1, Len(rs2))
                 End Select
             Else
                 ' An empty discount or "0" is written to txtSc1 as it is.
-                Destinazione.txtSc1.Text = rs2
+                Campo("txtSc1").Text = rs2
             End If
 
             If DettStorico.SelectedRows.Item(i).Cells.Item(11).Value.ToString <> "" Then
@@ -616,50 +619,50 @@ Public Class frmStorico
                     Select Case ContaSegniPiu(rs2, "+")
                         Case 0
                             If rs2 <> "P.Netto" Then
-                                Destinazione.txtSc1.Text = rs2
+                                Campo("txtSc1").Text = rs2
                             Else
-                                Destinazione.txtSc1.Text = 0
+                                Campo("txtSc1").Text = 0
                             End If
                         Case 1
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
-                            Destinazione.txtSc2.Text = Mid(rs2, ic + 1, Len(rs2))
+                            Campo("txtSc1").Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc2").Text = Mid(rs2, ic + 1, Len(rs2))
                         Case 2
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc1").Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
-                            Destinazione.txtSc3.Text = Mid(rs2, ic + 1, Len(rs2))
+                            Campo("txtSc2").Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc3").Text = Mid(rs2, ic + 1, Len(rs2))
                         Case 3
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc1").Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc2").Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc3.Text = Mid(rs2, 1, ic - 1)
-                            Destinazione.txtSc4.Text = Mid(rs2, ic + 1, Len(rs2))
+                            Campo("txtSc3").Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc4").Text = Mid(rs2, ic + 1, Len(rs2))
                         Case 4
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc1.Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc1").Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc2.Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc2").Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc3.Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc3").Text = Mid(rs2, 1, ic - 1)
                             rs2 = Mid(rs2, ic + 1, Len(rs2))
                             ic = InStr(rs2, "+")
-                            Destinazione.txtSc4.Text = Mid(rs2, 1, ic - 1)
-                            Destinazione.txtSc5.Text = Mid(rs2, ic + 1, Len(rs2))
+                            Campo("txtSc4").Text = Mid(rs2, 1, ic - 1)
+                            Campo("txtSc5").Text = Mid(rs2, ic + 1, Len(rs2))
                     End Select
                 Else
-                    Destinazione.txtSc1.Text = rs2
+                    Campo("txtSc1").Text = rs2
                 End If
             End If
-            Destinazione.InserisciRiga()
+            CallByName(Destinazione, "InserisciRiga", CallType.Method)
         Next
         Destinazione.BringToFront()
     End Sub
@@ -763,29 +766,29 @@ Public Class frmStorico
             If DataGridFast.Rows(i).Cells("CellaQtà").Value = "" Then
                 'Il dato è vuoto
             Else
-                Destinazione.txtCodArticolo.Tag = DataGridFast.Rows(i).Cells("CellaCodArt").Value.ToString
-                Destinazione.txtCodArticolo.Text = DataGridFast.Rows(i).Cells("CellaCodArt").Value.ToString
-                Destinazione.txtDesArticolo.Text = DataGridFast.Rows(i).Cells("CellDescrizione").Value.ToString
-                Destinazione.cbUM.Text = DataGridFast.Rows(i).Cells("CellaUM").Value.ToString
+                Campo("txtCodArticolo").Tag = DataGridFast.Rows(i).Cells("CellaCodArt").Value.ToString
+                Campo("txtCodArticolo").Text = DataGridFast.Rows(i).Cells("CellaCodArt").Value.ToString
+                Campo("txtDesArticolo").Text = DataGridFast.Rows(i).Cells("CellDescrizione").Value.ToString
+                Campo("cbUM").Text = DataGridFast.Rows(i).Cells("CellaUM").Value.ToString
                 ' CellaCF (cell 7) holds moltiplicatore and cell 9 holds conf, following the fill
                 ' order in CaricaListaArticoliOrdinatiF.
-                Destinazione.txtMolt.Text = DataGridFast.Rows(i).Cells("CellaCF").Value.ToString
-                Destinazione.txtCF.Text = DataGridFast.Rows(i).Cells(9).Value.ToString
-                Destinazione.txtQnt.Text = DataGridFast.Rows(i).Cells("CellaQtà").Value.ToString
-                Destinazione.txtPrezzo.Text = DataGridFast.Rows(i).Cells("CellaPListino").Value.ToString
-                Destinazione.txtPrzNetto.Text = DataGridFast.Rows(i).Cells("CellaPNetto").Value.ToString
-                Destinazione.txtPercIva.Text = DataGridFast.Rows(i).Cells("CellaPercIva").Value.ToString
+                Campo("txtMolt").Text = DataGridFast.Rows(i).Cells("CellaCF").Value.ToString
+                Campo("txtCF").Text = DataGridFast.Rows(i).Cells(9).Value.ToString
+                Campo("txtQnt").Text = DataGridFast.Rows(i).Cells("CellaQtà").Value.ToString
+                Campo("txtPrezzo").Text = DataGridFast.Rows(i).Cells("CellaPListino").Value.ToString
+                Campo("txtPrzNetto").Text = DataGridFast.Rows(i).Cells("CellaPNetto").Value.ToString
+                Campo("txtPercIva").Text = DataGridFast.Rows(i).Cells("CellaPercIva").Value.ToString
                 ' Empty percentage cells leave whatever FormOrdine's percentage boxes already
                 ' held.
                 If DataGridFast.Rows(i).Cells("CellaPercAZ").Value <> "" Then
-                    Destinazione.txtPercAz.Text = DataGridFast.Rows(i).Cells("CellaPercAZ").Value.ToString
+                    Campo("txtPercAz").Text = DataGridFast.Rows(i).Cells("CellaPercAZ").Value.ToString
                 End If
                 If DataGridFast.Rows(i).Cells("CellaPercAg").Value <> "" Then
-                    Destinazione.txtPercAg.Text = DataGridFast.Rows(i).Cells("CellaPercAg").Value.ToString
+                    Campo("txtPercAg").Text = DataGridFast.Rows(i).Cells("CellaPercAg").Value.ToString
                 End If
 
                 If DataGridFast.Rows(i).Cells("CellaPercAg1").Value <> "" Then
-                    Destinazione.txtPercAg1.Text = DataGridFast.Rows(i).Cells("CellaPercAg1").Value.ToString
+                    Campo("txtPercAg1").Text = DataGridFast.Rows(i).Cells("CellaPercAg1").Value.ToString
                 End If
 
                 rs1 = DataGridFast.Rows(i).Cells(11).Value.ToString
@@ -796,54 +799,54 @@ Public Class frmStorico
                     Select Case ContaSegniPiu(rs1, "+")
                         Case 0
                             If rs1 <> "P.Netto" Then
-                                Destinazione.txtSc1.Text = rs1
+                                Campo("txtSc1").Text = rs1
                             Else
-                                Destinazione.txtSc1.Text = 0
+                                Campo("txtSc1").Text = 0
                             End If
                         Case 1
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc1.Text = Mid(rs1, 1, ic - 1)
-                            Destinazione.txtSc2.Text = Mid(rs1, ic + 1, Len(rs1))
+                            Campo("txtSc1").Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc2").Text = Mid(rs1, ic + 1, Len(rs1))
                         Case 2
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc1.Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc1").Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc2.Text = Mid(rs1, 1, ic - 1)
-                            Destinazione.txtSc3.Text = Mid(rs1, ic + 1, Len(rs1))
+                            Campo("txtSc2").Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc3").Text = Mid(rs1, ic + 1, Len(rs1))
                         Case 3
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc1.Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc1").Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc2.Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc2").Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc3.Text = Mid(rs1, 1, ic - 1)
-                            Destinazione.txtSc4.Text = Mid(rs1, ic + 1, Len(rs1))
+                            Campo("txtSc3").Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc4").Text = Mid(rs1, ic + 1, Len(rs1))
                         Case 4
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc1.Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc1").Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc2.Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc2").Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc3.Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc3").Text = Mid(rs1, 1, ic - 1)
                             rs1 = Mid(rs1, ic + 1, Len(rs1))
                             ic = InStr(rs1, "+")
-                            Destinazione.txtSc4.Text = Mid(rs1, 1, ic - 1)
-                            Destinazione.txtSc5.Text = Mid(rs1, ic + 1, Len(rs1))
+                            Campo("txtSc4").Text = Mid(rs1, 1, ic - 1)
+                            Campo("txtSc5").Text = Mid(rs1, ic + 1, Len(rs1))
                     End Select
                 Else
-                    Destinazione.txtSc1.Text = rs1
+                    Campo("txtSc1").Text = rs1
                 End If
                 ' Famiglia is the last cell (26). It is copied only when present, so an empty
                 ' value keeps FormOrdine's current family.
                 If DataGridFast.Rows(i).Cells(26).Value.ToString <> "" Then
-                    Destinazione.txtFamiglia.Text = DataGridFast.Rows(i).Cells(26).Value.ToString
+                    Campo("txtFamiglia").Text = DataGridFast.Rows(i).Cells(26).Value.ToString
                 End If
-                Destinazione.InserisciRiga()
+                CallByName(Destinazione, "InserisciRiga", CallType.Method)
             End If
         Next
         Destinazione.BringToFront()

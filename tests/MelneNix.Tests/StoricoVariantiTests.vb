@@ -1,0 +1,111 @@
+Imports System.Reflection
+
+''' <summary>Order history (frmStorico) and the size/colour grid (frmVarianti2), both filling the open order.</summary>
+Public Class StoricoVariantiTests
+    Implements IDisposable
+
+    Private codman, codcli As Integer
+
+    Public Sub New()
+        Sql("delete from dettordini where codart like 'P06B-%'")
+        Sql("delete from ordini where noteord='p06b'")
+        Sql("insert into mandanti (RagSoc) select 'p06b Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p06b Mandante')")
+        Sql("insert into clienti (RagSoc) select 'p06b Cliente' from dual where not exists (select 1 from clienti where RagSoc='p06b Cliente')")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='p06b Mandante'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='p06b Cliente'"))
+        Sql("update mandanti set TC='NO' where codman=@p0", codman)
+        Sql("delete from mand_cli where codman=@p0", codman)
+        Sql("insert into mand_cli (codman, codcli, listin) values (@p0, @p1, 1)", codman, codcli)
+        Sql("delete from taglie where idart in (select idmag from listino where idman=@p0)", codman)
+        Sql("delete from coloriture where idart in (select idmag from listino where idman=@p0)", codman)
+        Sql("delete from listino where idman=@p0", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'P06B-V1', 'p06b Maglia', 10, 'PZ', 1, 1, 22, 0)", codman)
+        ' Two past orders: A1 twice (5 + 5 pieces), B2 once (3 pieces).
+        For Each riga In {"P06B-A1", "P06B-B2", "P06B-A1"}
+            Sql("insert into ordini (codman, numOrd, codcli, DataOrd, noteord) values (@p0, 1, @p1, '2024-03-01', 'p06b')", codman, codcli)
+            Sql("insert into dettordini (IDOrdine, NumOrd, codman, codcli, codart, Descrizione, um, Conf, Qnt, Nr, moltiplicatore, PrzListino, PercIva, PrzNetto, scontistica, totale, PercAz, PercAg, PercAg1) " &
+                "values (@p4, 1, @p0, @p1, @p2, 'p06b articolo', 'PZ', 1, @p3, @p3, 1, 4, 22, 4, '', 20, 0, 0, 0)", codman, codcli, riga, If(riga = "P06B-A1", 5, 3), Valore("select max(idordine) from ordini"))
+        Next
+        MelneNix.Module1.FormOrdine = New MelneNix.frmOrdine
+        MelneNix.Module1.FormStorico = New MelneNix.frmStorico
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ChiudiTutto()
+    End Sub
+
+    ''' <summary>Commerciale › Ordini, new order on the principal and client.</summary>
+    Private Function NuovoOrdine() As MelneNix.frmOrdine
+        Dim main = ApriProgramma("A")
+        Messaggi(Sub() main.OrdiniToolStripMenuItem1.PerformClick())
+        Dim f = MelneNix.Module1.FormOrdine
+        Messaggi(Sub()
+                     f.Button6.PerformClick()
+                     f.cbMandante.SelectedValue = CStr(codman)
+                     f.EasycbCliente.SelectedValue = CStr(codcli)
+                 End Sub)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Storico_ApplicaRigaAllOrdine()
+        Dim f = NuovoOrdine()
+        Messaggi(Sub() f.Button2.PerformClick())
+        Dim s = MelneNix.Module1.FormStorico
+        Assert.True(s.Visible)
+        Assert.Equal(3, s.DettStorico.Rows.Count)
+        Dim r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "P06B-B2")
+        s.DettStorico.ClearSelection()
+        r.Selected = True
+        Dim m = Messaggi(Sub() s.Button1.PerformClick())
+        Assert.Contains("Ok - Aggiunte righe selezionate", m)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal(1, f.DettOrdine.Rows.Count)
+        Assert.Equal("P06B-B2", CStr(f.DettOrdine.Rows(0).Cells(1).Value))
+        Assert.Equal(3.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='P06B-B2'", id)))
+        Assert.Equal(CStr(Valore("select idriga from dettordini where idordine=@p0", id)), CStr(f.DettOrdine.Rows(0).Cells(0).Value))
+    End Sub
+
+    <Fact>
+    Public Sub Storico_Top100_PiuOrdinatiPrima()
+        Dim f = NuovoOrdine()
+        Messaggi(Sub() f.Button2.PerformClick())
+        Dim s = MelneNix.Module1.FormStorico
+        s.CheckBox2.Checked = True
+        Assert.Equal(2, s.DettStorico.Rows.Count)
+        Assert.Equal("P06B-A1", CStr(s.DettStorico.Rows(0).Cells(3).Value))
+        Assert.Equal("10", CStr(s.DettStorico.Rows(0).Cells(9).Value))
+        s.CheckBox2.Checked = False
+        Assert.True(s.DettStorico.Columns(3).Visible)
+        Assert.Equal(3, s.DettStorico.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Varianti_TaglieColoriNellOrdine()
+        Sql("update mandanti set TC='SI' where codman=@p0", codman)
+        Dim idart = CInt(Valore("select idmag from listino where idman=@p0", codman))
+        Sql("insert into taglie (idart, destaglia) values (@p0, 'S'), (@p0, 'M')", idart)
+        Sql("insert into coloriture (idart, descolore) values (@p0, 'Rosso')", idart)
+        Dim f = NuovoOrdine()
+        Assert.True(f.cmdVarianti.Visible)
+        f.txtCodArticolo.Text = "P06B-V1"
+        f.CaricaArticolo("P06B-V1")
+        Messaggi(Sub() f.cmdVarianti.PerformClick())
+        Dim v = Application.OpenForms.OfType(Of MelneNix.frmVarianti2)().Single()
+        Assert.Equal(4, v.GridTaglieColori.ColumnCount)
+        Assert.Equal(3, v.GridTaglieColori.RowCount)
+        Assert.Equal("Rosso", CStr(v.GridTaglieColori.Rows(2).Cells(1).Value))
+        v.GridTaglieColori.Rows(2).Cells(2).Value = "3"
+        v.GridTaglieColori.Rows(2).Cells(3).Value = "2"
+        GetType(DataGridView).GetMethod("OnCellValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v.GridTaglieColori, {New DataGridViewCellEventArgs(3, 2)})
+        Assert.Equal("5", v.NumA.Text)
+        Messaggi(Sub() v.cmdIns.PerformClick())
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal(2, f.DettOrdine.Rows.Count)
+        Assert.Equal("p06b Maglia - Rosso - S", CStr(f.DettOrdine.Rows(0).Cells(2).Value))
+        Assert.Equal(3.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and Descrizione like '%- S'", id)))
+        Assert.Equal(CLng(Valore("select idt from taglie where idart=@p0 and destaglia='M'", idart)), CLng(Valore("select IDTaglia from dettordini where idordine=@p0 and Descrizione like '%- M'", id)))
+        Assert.NotEqual(CStr(f.DettOrdine.Rows(0).Cells(0).Value), CStr(f.DettOrdine.Rows(1).Cells(0).Value))
+    End Sub
+
+End Class

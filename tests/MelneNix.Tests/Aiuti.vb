@@ -60,12 +60,15 @@ Public Module Aiuti
         Return MelneNix.My.MyProject.Forms.frmMain
     End Function
 
-    ''' <summary>Closes every window, so that the next test starts from the same state.</summary>
+    ''' <summary>Closes every window, so that the next test starts from the same state (new order and quote
+    ''' windows, as after Logout).</summary>
     Public Sub ChiudiTutto()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Close()
             f.Dispose()
         Next
+        If MelneNix.Module1.FormOrdine.IsDisposed Then MelneNix.Module1.FormOrdine = New MelneNix.frmOrdine
+        If MelneNix.Module1.FormPreventivo.IsDisposed Then MelneNix.Module1.FormPreventivo = New MelneNix.frmPreventivo
         Application.DoEvents()
     End Sub
 

@@ -29,12 +29,11 @@ Public Class AnagraficheTests
         Application.DoEvents()
     End Sub
 
-    Private Function Apri(Of T As {Form, New})() As T
-        Dim f As New T
-        f.MdiParent = main
-        f.Show()
+    'From its entry in the main window's menu.
+    Private Function Apri(Of T As Form)(voce As ToolStripMenuItem) As T
+        voce.PerformClick()
         Application.DoEvents()
-        Return f
+        Return main.MdiChildren.OfType(Of T)().Last()
     End Function
 
     ''' <summary>New client through Nuovo and Salva; answers No to the offer of a principal card.</summary>
@@ -54,7 +53,7 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Cliente_nuovo_salvato_e_trovato()
-        Dim f = Apri(Of MelneNix.frmClienti)()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         Dim m = NuovoCliente(f, "P06 Cliente Uno")
         Assert.Contains("OK - Cliente Salvato.", m)
         Dim id = CInt(Valore("select codcli from clienti where RagSoc='P06 Cliente Uno'"))
@@ -71,7 +70,7 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Cliente_senza_ragione_sociale_non_salvato()
-        Dim f = Apri(Of MelneNix.frmClienti)()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         Dim m = NuovoCliente(f, "")
         Assert.Equal({"Inserire almeno la ragione sociale !"}, m.ToArray)
     End Sub
@@ -79,7 +78,7 @@ Public Class AnagraficheTests
     <Fact>
     Public Sub Cliente_aperto_modificato_ed_eliminato()
         Sql("insert into clienti (RagSoc) values ('P06 Cliente Due')")
-        Dim f = Apri(Of MelneNix.frmClienti)()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         Cerca(f, "P06 Cliente Due")
         f.GridOperatori.Rows(0).Cells(0).Selected = True
         Alza(f.GridOperatori, "OnDoubleClick")
@@ -99,7 +98,7 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Cliente_credenziali_web_generate_e_cancellate()
-        Dim f = Apri(Of MelneNix.frmClienti)()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         NuovoCliente(f, "P06 Web")
         Alza(f.PictureBox1, "OnClick")
         Assert.StartsWith("P06W", f.txtUsername.Text)
@@ -110,7 +109,7 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Cliente_nazione_filtro_maiuscola()
-        Dim f = Apri(Of MelneNix.frmClienti)()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         f.txtNazioneR.Text = "it"
         Alza(f.txtNazioneR, "OnValidated")
         Assert.Equal("IT", f.txtNazioneR.Text)
@@ -118,10 +117,11 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Scheda_mandante_cliente_salvata_da_frmMandCli()
-        Dim f = Apri(Of MelneNix.frmClienti)()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         NuovoCliente(f, "P06 Scheda")
         Dim id = CInt(f.txtIDCliente.Text)
-        Dim s = Apri(Of MelneNix.frmMandCli)()
+        Dim s As New MelneNix.frmMandCli With {.MdiParent = main}   'as frmClienti opens it
+        s.Show()
         s.txtIDCli.Text = id.ToString
         s.cmdSalva.Enabled = True
         Assert.Equal({"Inserire almeno cliente e mandante !"}, Messaggi(Sub() s.cmdSalva.PerformClick()).ToArray)
@@ -142,7 +142,7 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Budget_a_step_del_cliente()
-        Dim f = Apri(Of MelneNix.frmClienti)()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         NuovoCliente(f, "P06 Step")
         Dim id = CInt(f.txtIDCliente.Text)
         Sql("insert into targets (codman, codcli, data, periodo, Imp01O, Imp02O, Imp03O, Imp04O) values (@p0, @p1, curdate(), year(curdate()), 1000, 2000, 0, 0)", codman, id)
@@ -158,14 +158,14 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Budget_a_step_assente_messaggio()
-        Dim f = Apri(Of MelneNix.frmClienti)()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         NuovoCliente(f, "P06 Senza Step")
         Assert.Equal({"ATTENZIONE! - Non esistono BUDGET con STEP per il cliente selezionato."}, Messaggi(Sub() f.cmdBudgetStep.PerformClick()).ToArray)
     End Sub
 
     <Fact>
     Public Sub Mandanti_ricerca_per_nome()
-        Dim f = Apri(Of MelneNix.frmMandanti)()
+        Dim f = Apri(Of MelneNix.frmMandanti)(main.GiudiciToolStripMenuItem)
         f.txtCerca.Text = "P06 Mand"
         Application.DoEvents()
         Assert.Equal(1, f.GridOperatori.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
@@ -177,9 +177,7 @@ Public Class AnagraficheTests
     <Fact>
     Public Sub Articoli_elenco_del_mandante_filtrato()
         Sql("insert into listino (codicearticolo, descrizione, listinoass, idman, ScontoArticolo1) values ('P06-A1', 'Vite', 1.5, @p0, 5), ('P06-A2', 'Bullone', 2, @p0, 0)", codman)
-        Dim f = MelneNix.My.MyProject.Forms.frmArticoli
-        f.MdiParent = main
-        f.Show()
+        Dim f = Apri(Of MelneNix.frmArticoli)(main.ListiniToolStripMenuItem)
         f.cbMan.Text = "P06 Mandante"
         f.CaricaElencoArticoli()
         Assert.Equal(2, f.GridArticoli.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))

@@ -23,14 +23,12 @@ Public Class BudgetTests
         ChiudiTutto()
     End Sub
 
-    ''' <summary>Opens a form as frmMain's menu handlers do: New, MdiParent = frmMain, Show.</summary>
-    Private Function Apri(Of T As {Form, New})() As T
+    ''' <summary>Opens a form from its entry in frmMain's menu.</summary>
+    Private Function Apri(Of T As Form)(voce As Func(Of MelneNix.frmMain, ToolStripMenuItem)) As T
         Dim main = ApriProgramma("A")
-        Dim f As New T
-        f.MdiParent = main
-        f.Show()
+        voce(main).PerformClick()
         Application.DoEvents()
-        Return f
+        Return main.MdiChildren.OfType(Of T)().Single()
     End Function
 
     ''' <summary>Raises a protected On... event method of a control (DoubleClick, LostFocus, Validating ...).</summary>
@@ -62,7 +60,7 @@ Public Class BudgetTests
 
     <Fact>
     Public Sub BudgetSalvaApreModificaElimina()
-        Dim f = Apri(Of MelneNix.frmBudget)()
+        Dim f = Apri(Of MelneNix.frmBudget)(Function(m) m.BudgetToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = codman.ToString
         f.cbAgente.SelectedValue = codage
@@ -93,7 +91,7 @@ Public Class BudgetTests
 
     <Fact>
     Public Sub BudgetRifiutaSenzaMandante()
-        Dim f = Apri(Of MelneNix.frmBudget)()
+        Dim f = Apri(Of MelneNix.frmBudget)(Function(m) m.BudgetToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         Assert.Equal({"ATTENZIONE ! - Devi inserire almeno uno dei tre campi Mandante, Cliente o Agente."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
         f.cbAgente.SelectedValue = codage
@@ -102,7 +100,7 @@ Public Class BudgetTests
 
     <Fact>
     Public Sub BudgetTotaliEControlloNumerico()
-        Dim f = Apri(Of MelneNix.frmBudget)()
+        Dim f = Apri(Of MelneNix.frmBudget)(Function(m) m.BudgetToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         f.txtImporto1.Text = "100" : Evento(f.txtImporto1, "LostFocus")
         f.txtImporto4.Text = "50" : Evento(f.txtImporto4, "LostFocus")
@@ -125,7 +123,7 @@ Public Class BudgetTests
 
     <Fact>
     Public Sub BudgetClienteSalvaRiapreEDoppione()
-        Dim f = Apri(Of MelneNix.frmBudgetS)()
+        Dim f = Apri(Of MelneNix.frmBudgetS)(Function(m) m.BudgetClienteToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = codman.ToString
         f.cbCliente.SelectedValue = codcli.ToString
@@ -158,7 +156,7 @@ Public Class BudgetTests
 
     <Fact>
     Public Sub BudgetMensileRipartisceETotali()
-        Dim f = Apri(Of MelneNix.frmBudgetM)()
+        Dim f = Apri(Of MelneNix.frmBudgetM)(Function(m) m.BudgetMensileToolStripMenuItem)
         f.txtTotO.Text = "1200"
         Evento(f.PictureBox5, "Click")
         Assert.Equal("100,00", f.txtImporto12.Text)
@@ -178,7 +176,7 @@ Public Class BudgetTests
 
     <Fact>
     Public Sub TicketCaricaCombosEPeriodo()
-        Dim f = Apri(Of MelneNix.frmTicket)()
+        Dim f = Apri(Of MelneNix.frmTicket)(Function(m) m.TicketToolStripMenuItem)
         Assert.Equal(-1, f.cbMandante.SelectedIndex)
         Assert.Equal("", f.txtIDMan.Text)
         Assert.Contains(f.cbAgente.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "p12 Agente")
@@ -188,11 +186,7 @@ Public Class BudgetTests
     End Sub
 
     Private Function ApriPromozioni() As MelneNix.frmPromozioni
-        Dim main = ApriProgramma("A")
-        Dim f = MelneNix.My.MyProject.Forms.frmPromozioni
-        f.MdiParent = main
-        f.Show()
-        Application.DoEvents()
+        Dim f = Apri(Of MelneNix.frmPromozioni)(Function(m) m.PromozioniToolStripMenuItem)
         f.cmdNuovaP.PerformClick()
         Return f
     End Function

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>Accounting: the ledger (frmPartite), collections (frmIncassi), commissions of a document
-''' (frmProvvigioniFat). Forms are opened as frmMain's menu handlers open them; test rows start with "P10".</summary>
+''' (frmProvvigioniFat). Forms are opened from frmMain's menu; test rows start with "P10".</summary>
 Public Class ContabilitaTests
     Implements IDisposable
 
@@ -40,15 +40,11 @@ Public Class ContabilitaTests
         ChiudiTutto()
     End Sub
 
-    'As the menu handler: New form, MdiParent = frmMain, Show (the Load's messages are answered).
-    Private Function Apri(Of T As {Form, New})() As T
+    'From its entry in the main window's menu (the messages on opening are answered).
+    Private Function Apri(Of T As Form)(voce As Func(Of MelneNix.frmMain, ToolStripMenuItem)) As T
         Dim main = ApriProgramma()
-        Dim f As New T
-        Messaggi(Sub()
-                     f.MdiParent = main
-                     f.Show()
-                 End Sub)
-        Return f
+        Messaggi(Sub() voce(main).PerformClick())
+        Return main.MdiChildren.OfType(Of T)().Single()
     End Function
 
     Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)
@@ -78,7 +74,7 @@ Public Class ContabilitaTests
 
     <Fact>
     Public Sub PartitarioNuovaSalvaCercaApriModificaElimina()
-        Dim f = Apri(Of MelneNix.frmPartite)()
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
         f.cmdNuovaP.PerformClick()
         Assert.Equal({"Specificare la mandante."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
 
@@ -134,7 +130,7 @@ Public Class ContabilitaTests
         Partita("P10-B", 50, "A", "NC")
         Dim chiusa = Partita("P10-C", 70)
         Sql("update partite set pagato='S' where idriga=@p0", chiusa)
-        Dim f = Apri(Of MelneNix.frmPartite)()
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
         f.cbMan.SelectedValue = CStr(CodMan)
         f.cmdCerca.PerformClick()
         'Open items only (the default): 200 in, 50 out.
@@ -157,7 +153,7 @@ Public Class ContabilitaTests
 
     <Fact>
     Public Sub PartitarioPagamentoScelto()
-        Dim f = Apri(Of MelneNix.frmPartite)()
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
         f.cmdNuovaP.PerformClick()
         f.cbPagamento.SelectedValue = CStr(CodPag)
         Assert.Equal(CStr(CodPag), f.txtIDPag.Text)
@@ -169,7 +165,7 @@ Public Class ContabilitaTests
     <Fact>
     Public Sub ProvvigioniDelDocumentoNelPartitario()
         Dim id = Partita("P10-P", 1000)
-        Dim f = Apri(Of MelneNix.frmPartite)()
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
         f.cbMan.SelectedValue = CStr(CodMan)
         f.cmdCerca.PerformClick()
         Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(id)), 3)
@@ -200,7 +196,7 @@ Public Class ContabilitaTests
     '--- Collections
 
     Private Function NuovoIncasso(importo As String) As MelneNix.frmIncassi
-        Dim f = Apri(Of MelneNix.frmIncassi)()
+        Dim f = Apri(Of MelneNix.frmIncassi)(Function(m) m.IncassiToolStripMenuItem)
         Incassi.Add(f)
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = CStr(CodMan)

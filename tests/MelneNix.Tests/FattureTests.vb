@@ -30,21 +30,17 @@ Public Class FattureTests
         ChiudiTutto()
     End Sub
 
-    ' As frmMain.2.vb's FattureProvvigioniVenditaToolStripMenuItem_Click / DocumentiToolStripMenuItem_Click open them.
+    ' From frmMain's menu entries Fatture Provvigioni/Vendita and Documenti.
     Private Function ApriFatture() As MelneNix.frmFatture
         Dim main = ApriProgramma("A")
-        Dim f As New MelneNix.frmFatture
-        f.MdiParent = main
-        f.Show()
-        Return f
+        main.FattureProvvigioniVenditaToolStripMenuItem.PerformClick()
+        Return main.MdiChildren.OfType(Of MelneNix.frmFatture)().Single()
     End Function
 
     Private Function ApriDocumenti() As MelneNix.frmFattureM
         Dim main = ApriProgramma("A")
-        Dim f As New MelneNix.frmFattureM
-        f.MdiParent = main
-        Messaggi(Sub() f.Show())
-        Return f
+        Messaggi(Sub() main.DocumentiToolStripMenuItem.PerformClick())
+        Return main.MdiChildren.OfType(Of MelneNix.frmFattureM)().Single()
     End Function
 
     Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)

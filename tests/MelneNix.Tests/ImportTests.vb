@@ -18,32 +18,16 @@ Public Class ImportTests
         Return ApriProgramma("A")
     End Function
 
-    'As frmMain.2.vb's FattureToolStripMenuItem_Click opens it (that file is not in main's build yet).
+    'From frmMain's menu: Import › Fatture.
     Private Function ApriImport(main As MelneNix.frmMain) As MelneNix.frmImport
-        Dim f As New MelneNix.frmImport
-        f.MdiParent = main
-        f.Show()
-        f.BringToFront()
-        f.cbMandante.Enabled = True
-        f.cbCliente.Enabled = False
-        f.Label47.Enabled = True
-        f.Label4.Enabled = False
-        f.cbMandante.Focus()
-        f.Text = "Import - Fatture"
-        f.GroupBox3.Visible = True
-        f.Button1.Visible = False
-        f.cbMandante.Focus()
-        Return f
+        main.FattureToolStripMenuItem.PerformClick()
+        Return main.MdiChildren.OfType(Of MelneNix.frmImport)().Single()
     End Function
 
-    'As frmMain.2.vb's ImportListinoExcelToolStripMenuItem_Click opens it.
+    'From frmMain's menu: Import listino Excel.
     Private Function ApriExcel(main As MelneNix.frmMain) As MelneNix.frmImportExcel
-        Dim ff As New MelneNix.frmImportExcel
-        ff.MdiParent = main
-        ff.Show()
-        ff.BringToFront()
-        ff.Text = "Import - Listino Excel"
-        Return ff
+        main.ImportListinoExcelToolStripMenuItem.PerformClick()
+        Return main.MdiChildren.OfType(Of MelneNix.frmImportExcel)().Single()
     End Function
 
     ''' <summary>Runs the action; when its file dialog shows, types the path and presses Open (Nothing: Cancel).</summary>

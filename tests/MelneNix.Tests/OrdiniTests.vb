@@ -26,17 +26,18 @@ Public Class OrdiniTests
         ChiudiTutto()
     End Sub
 
-    ''' <summary>Opens the order window as frmMain's Ordini menu does.</summary>
+    ''' <summary>Opens the order window from frmMain's Ordini menu.</summary>
     Private Function ApriOrdini() As MelneNix.frmOrdine
         Dim main = ApriProgramma("A")
-        Dim f As New MelneNix.frmOrdine
-        Dim m = Messaggi(Sub()
-                             f.MdiParent = main
-                             f.Show()
-                             f.cbMan.Focus()
-                             f.CaricaElencoOrdini()
-                         End Sub)
-        Return f
+        Messaggi(Sub() main.OrdiniToolStripMenuItem1.PerformClick())
+        Return MelneNix.Module1.FormOrdine
+    End Function
+
+    ''' <summary>The window the main menu's entry opens.</summary>
+    Private Shared Function DalMenu(Of T As Form)(voce As Func(Of MelneNix.frmMain, ToolStripMenuItem)) As T
+        Dim main = MelneNix.My.MyProject.Forms.frmMain
+        voce(main).PerformClick()
+        Return main.MdiChildren.OfType(Of T)().Last()
     End Function
 
     Private Shared Sub Invio(c As Control)
@@ -157,9 +158,7 @@ Public Class OrdiniTests
     Public Sub Evasione_F9ElencaOrdiniAperti_CalcolaRiga()
         Dim f = ApriOrdini()
         NuovoOrdine(f)
-        Dim ev As New MelneNix.frmEvasionePiu
-        ev.MdiParent = f.MdiParent
-        ev.Show()
+        Dim ev = DalMenu(Of MelneNix.frmEvasionePiu)(Function(m) m.EvasioneOrdiniToolStripMenuItem)
         ev.cbMandante.SelectedValue = CStr(codman)
         ev.cbCliente.SelectedValue = CStr(codcli)
         GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ev.txtNumOrd1, {New KeyEventArgs(Keys.F9)})
@@ -184,9 +183,7 @@ Public Class OrdiniTests
     Public Sub Inevaso_ElencaOrdineAperto()
         Dim f = ApriOrdini()
         NuovoOrdine(f)
-        Dim i As New MelneNix.frmInevaso
-        i.MdiParent = f.MdiParent
-        i.Show()
+        Dim i = DalMenu(Of MelneNix.frmInevaso)(Function(m) m.ArticoliInevasiToolStripMenuItem)
         i.cbCli.SelectedValue = CStr(codcli)
         i.cmdCerca.PerformClick()
         Assert.Equal(1, i.GridListaOrdini.Rows.Count)

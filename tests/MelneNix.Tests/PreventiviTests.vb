@@ -30,16 +30,12 @@ Public Class PreventiviTests
         ChiudiTutto()
     End Sub
 
-    ''' <summary>Opens the quote window as frmMain.2's PreventiviToolStripMenuItem_Click does.</summary>
+    ''' <summary>Opens the quote window from frmMain's Preventivi menu.</summary>
     Private Function Apri() As MelneNix.frmPreventivo
         Dim main = ApriProgramma("A")
-        Dim f As New MelneNix.frmPreventivo
-        f.MdiParent = main
-        f.Show()
-        f.cbMan.Focus()
-        f.CaricaElencoOrdini()
+        main.PreventiviToolStripMenuItem.PerformClick()
         Application.DoEvents()
-        Return f
+        Return MelneNix.Module1.FormPreventivo
     End Function
 
     Private Sub Clic(c As Control)

@@ -43,29 +43,19 @@ Public Class StatisticheTests
         ChiudiTutto()
     End Sub
 
-    ' As frmMain.2.vb's menu handlers open the forms (the menu items are joined on another branch).
-    Private Function ApriStatistiche(Optional tipo As String = "A", Optional idAge As Integer = 0) As MelneNix.frmStatistiche
+    ' From the entry in frmMain's menu, behind the licence check for this operator.
+    Private Function Apri(Of T As Form)(voce As Func(Of MelneNix.frmMain, ToolStripMenuItem), Optional tipo As String = "A", Optional idAge As Integer = 0) As T
         Dim main = ApriProgramma(tipo, idAge)
-        Dim f As New MelneNix.frmStatistiche
-        f.MdiParent = main
-        f.Show()
-        f.cbTipoStat.Items.Clear()
-        For Each t In {"ELENCO AGENTI CON ORDINATO", "ELENCO CLIENTI CON ORDINATO", "ELENCO CLIENTI CON ORDINATO DETTAGLIATO", "ELENCO CLIENTI CON ORDINATO ZERO", "ELENCO CLIENTI CON DATA ULTIMO ORDINE", "ELENCO DITTE CON ORDINATO", "ELENCO ARTICOLI ORDINATI", "ELENCO ARTICOLI ORDINATI CON CLIENTI", "ORDINATO"}
-            f.cbTipoStat.Items.Add(t)
-        Next
-        f.cbTipoStat.Text = "ORDINATO"
-        f.optOrdini.Checked = True
-        f.optFatture.Checked = False
-        Return f
+        voce(main).PerformClick()
+        Return main.MdiChildren.OfType(Of T)().Single()
+    End Function
+
+    Private Function ApriStatistiche(Optional tipo As String = "A", Optional idAge As Integer = 0) As MelneNix.frmStatistiche
+        Return Apri(Of MelneNix.frmStatistiche)(Function(m) m.StatisticheToolStripMenuItem, tipo, idAge)
     End Function
 
     Private Function ApriConfronti() As MelneNix.frmConfronti
-        Dim f As New MelneNix.frmConfronti
-        f.MdiParent = ApriProgramma()
-        f.Show()
-        f.optOrdini.Checked = True
-        f.optFatture.Checked = False
-        Return f
+        Return Apri(Of MelneNix.frmConfronti)(Function(m) m.ConfrontiToolStripMenuItem)
     End Function
 
     Private Sub Periodi(f As MelneNix.frmConfronti)
@@ -74,10 +64,7 @@ Public Class StatisticheTests
     End Sub
 
     Private Function ApriGiornale() As MelneNix.frmGiornaleAgenzia
-        Dim f As New MelneNix.frmGiornaleAgenzia
-        f.MdiParent = ApriProgramma()
-        f.Show()
-        Return f
+        Return Apri(Of MelneNix.frmGiornaleAgenzia)(Function(m) m.GiornaleAgenziaToolStripMenuItem)
     End Function
 
     Private Shared Function UltimoExcel(prima As Date) As Object
@@ -195,9 +182,7 @@ Public Class StatisticheTests
 
     <Fact>
     Public Sub GraficiTortaDellaListaEAvvisoSenzaTorta()
-        Dim f As New MelneNix.frmGrafici
-        f.MdiParent = ApriProgramma()
-        f.Show()
+        Dim f = Apri(Of MelneNix.frmGrafici)(Function(m) m.GraficiToolStripMenuItem1)
         Dim c2 As Object = f.Panel1.Controls("Chart2"), c3 As Object = f.Panel1.Controls("Chart3")
         Assert.Equal({"ATTENZIONE ! - Grafico a torta non disponibile"}, Messaggi(Sub() f.RadioButton1.Checked = True))
         Assert.True(f.RadioButton2.Checked)
@@ -219,14 +204,7 @@ Public Class StatisticheTests
 
     <Fact>
     Public Sub DashboardOrdiniEFatture()
-        Dim f As New MelneNix.frmDashboard
-        f.MdiParent = ApriProgramma()
-        f.Show()
-        f.BringToFront()
-        f.Text = "Dashboard"
-        f.Top = 0
-        f.Left = 0
-        f.Panel19.Visible = True
+        Dim f = Apri(Of MelneNix.frmDashboard)(Function(m) m.DashboardToolStripMenuItem)
         Assert.Equal(Valore("select count(*) from clienti").ToString, f.Label3.Text)
         Assert.Equal({"1", "p13 Cliente", "9.000.000,00"}, f.GridTopCli.Rows(0).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)).ToArray())
         Assert.Equal("p13 Mandante", f.GridTopMan.Rows(0).Cells(1).Value)

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>Tables and utilities: banks, zones, shipping, channels, seasons, properties, municipalities, log,
-''' attachments, client files on FTP, data changes. Forms are opened as frmMain's menu handlers open them.</summary>
+''' attachments, client files on FTP, data changes. Forms are opened from frmMain's menu.</summary>
 Public Class TabelleTests
     Implements IDisposable
 
@@ -9,16 +9,11 @@ Public Class TabelleTests
         ChiudiTutto()
     End Sub
 
-    'As the menu handler: New form, MdiParent = frmMain, Show (the Load's messages are answered).
-    Private Function Apri(Of T As {Form, New})(Optional attivo As String = Nothing) As T
+    'From its entry in the main window's menu (the messages on opening are answered).
+    Private Function Apri(Of T As Form)(voce As Func(Of MelneNix.frmMain, ToolStripMenuItem)) As T
         Dim main = ApriProgramma()
-        Dim f As New T
-        If attivo IsNot Nothing Then MelneNix.Module1.FormAttivo = attivo
-        Messaggi(Sub()
-                     f.MdiParent = main
-                     f.Show()
-                 End Sub)
-        Return f
+        Messaggi(Sub() voce(main).PerformClick())
+        Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
     Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)
@@ -48,7 +43,7 @@ Public Class TabelleTests
     Public Sub ZoneNuovaSalvaApriModificaElimina()
         Sql("delete from tabzone where deszon like 'P05%'")
         Sql("insert into tabzone (deszon) values ('P05 Zona Base')")
-        Dim f = Apri(Of MelneNix.frmZone)()
+        Dim f = Apri(Of MelneNix.frmZone)(Function(m) m.ZoneToolStripMenuItem)
         Assert.Contains("P05 Zona Base", Colonna(f.GridSpedizioni, 2))
 
         f.cmdNuovo.PerformClick()
@@ -83,7 +78,7 @@ Public Class TabelleTests
     <Fact>
     Public Sub ZoneSenzaDescrizioneOSenzaRiga()
         Sql("insert into tabzone (deszon) select 'P05 Zona Base' from dual where not exists (select 1 from tabzone where deszon='P05 Zona Base')")
-        Dim f = Apri(Of MelneNix.frmZone)()
+        Dim f = Apri(Of MelneNix.frmZone)(Function(m) m.ZoneToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         Assert.Equal({"Inserire almeno la descrizione !"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
         f.cmdElimina.Enabled = True
@@ -94,7 +89,7 @@ Public Class TabelleTests
     Public Sub SpedizioniNuovaApriEliminaNonSovrascrive()
         Sql("delete from tabspedi where dessped like 'P05%'")
         Sql("insert into tabspedi (dessped) values ('P05 Corriere')")
-        Dim f = Apri(Of MelneNix.frmSpedizioni)()
+        Dim f = Apri(Of MelneNix.frmSpedizioni)(Function(m) m.SpedizioniToolStripMenuItem)
         DoppioClic(f.GridSpedizioni, 2, "P05 Corriere")
         f.cmdNuovo.PerformClick()
         f.txtDescrizioneSped.Text = "P05 Posta"
@@ -115,7 +110,7 @@ Public Class TabelleTests
     Public Sub StagioniLineeNuovaModificaElimina()
         Sql("delete from tablinea where deslinea like 'P05%'")
         Sql("insert into tablinea (deslinea) values ('P05 Estate')")
-        Dim f = Apri(Of MelneNix.frmStagioniLinee)()
+        Dim f = Apri(Of MelneNix.frmStagioniLinee)(Function(m) m.StagioniLineeOrdiniToolStripMenuItem)
         DoppioClic(f.GridSpedizioni, 2, "P05 Estate")
         f.cmdNuovo.PerformClick()
         f.txtDescrizioneSped.Text = "P05 Inverno"
@@ -135,7 +130,7 @@ Public Class TabelleTests
     <Fact>
     Public Sub CanaliNuovoApriModificaElimina()
         Sql("delete from canalidistributivi where canale like 'P05%'")
-        Dim f = Apri(Of MelneNix.FrmCanaliDistributivi)()
+        Dim f = Apri(Of MelneNix.FrmCanaliDistributivi)(Function(m) m.CanaleDistributivoToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         f.txtNome.Text = "P05 GDO"
         Assert.Equal({"OK - Canale Distributivo Salvato."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
@@ -158,7 +153,7 @@ Public Class TabelleTests
     Public Sub ProprietaSalvaCommitApreElimina(attivo As String, tabella As String)
         Sql("delete from " & tabella & " where descrizione like 'P05%'")
         Sql("insert into " & tabella & " (descrizione) values ('P05 Prima')")
-        Dim f = Apri(Of MelneNix.frmProprieta)(attivo)
+        Dim f = Apri(Of MelneNix.frmProprieta)(Function(m) If(attivo = "Proprieta", m.ProprietàToolStripMenuItem, If(attivo = "Fornitori", m.FornitoriToolStripMenuItem, m.VociBilancioToolStripMenuItem)))
         f.cmdNuovo.PerformClick()
         f.cbProprieta.Text = "P05 Seconda"
         Assert.Equal({"OK - Salvataggio eseguito con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
@@ -188,7 +183,7 @@ Public Class TabelleTests
     Public Sub ComuniCercaMentreScrivi()
         Sql("delete from codici where Comune like 'P05%'")
         Sql("insert into codici (Comune, Provincia, Cap, COD_COMUNE) values ('P05 Alfa','QX','99101','Z901'),('P05 Alfaro','QY','99102','Z902'),('P05 Beta','QX','99201','Z903')")
-        Dim f = Apri(Of MelneNix.frmComuni)()
+        Dim f = Apri(Of MelneNix.frmComuni)(Function(m) m.MotiviRinvioToolStripMenuItem)
         Messaggi(Sub() f.txtCerca.Text = "P05 Alfa")
         Assert.Equal({"P05 Alfa", "P05 Alfaro"}, Colonna(f.GridOperatori, 1))
         Messaggi(Sub() f.txtCerca2.Text = "QY")
@@ -205,7 +200,7 @@ Public Class TabelleTests
         Sql("delete from log where Operazione like 'P05%'")
         Sql("insert into log (IDOpe, Username, Operazione, data) values (1,'p05','P05 prima', now() + interval 1 day), (1,'p05','P05 dopo', now() + interval 2 day)")
         Try
-            Dim f = Apri(Of MelneNix.frmLog)()
+            Dim f = Apri(Of MelneNix.frmLog)(Function(m) m.LOGAccessiToolStripMenuItem)
             Assert.Equal({"P05 dopo", "P05 prima"}, Colonna(f.GridDettagli, 2).Take(2))
             Assert.True(f.GridDettagli.Rows.Count <= 100)
         Finally
@@ -215,7 +210,7 @@ Public Class TabelleTests
 
     <Fact>
     Public Sub InfoSwNoteDiRilascio()
-        Dim f = Apri(Of MelneNix.frmInfoSw)()
+        Dim f = Apri(Of MelneNix.frmInfoSw)(Function(m) m.ControlloAggiornamentiToolStripMenuItem1)
         Assert.StartsWith("1.0.2024.84 (26-02-2024)", f.TextBox1.Text)
         Assert.Contains("1.0.2023.54 (30-06-2023)", f.TextBox1.Text)
         f.Button1.PerformClick()
@@ -259,7 +254,7 @@ Public Class TabelleTests
         Sql("delete from allegati where allegato like 'p05%'")
         Sql("insert into allegati (data, allegato, path, idincasso) values ('2020-01-02','p05_vecchio.pdf','/nessuno/p05_vecchio.pdf',0)")
         Dim main = ApriProgramma()
-        Dim f As New MelneNix.frmAllegati   'the menu opens it with ShowDialog, no MdiParent
+        Dim f As New MelneNix.frmAllegati   'the menu opens it modally (ShowDialog, MenuTests); modeless here so that the test can drive it
         Messaggi(Sub() f.Show())
 
         'Dropped on the text box (which both drop areas also handle): added once.
@@ -362,7 +357,7 @@ Public Class TabelleTests
         Sql("insert into mand_cli (codman, codcli, CodAge, clipercaz) values (@p0, 1, 1, 1), (@p0, 2, 1, 1), (@p1, 1, 1, 1)", m1, m2)
         Sql("insert into listino (codicearticolo, idman, Famiglia, listinoass, listinoriv, listinocli, listinopub, perciva) values " &
             "('P05A', @p0, 'P05F', 12.5, 30, 20, 40, 22), ('P05B', @p0, 'P05G', 10, 10, 10, 10, 22), ('P05DUP', @p0, 'P05G', 1, 1, 1, 1, 22), ('P05DUP', @p1, 'P05G', 1, 1, 1, 1, 22)", m1, m2)
-        Dim f = Apri(Of MelneNix.frmVariazioni)()
+        Dim f = Apri(Of MelneNix.frmVariazioni)(Function(m) m.AzzeraIndiciTabelleToolStripMenuItem)
 
         'Commission % on one principal's cards only.
         Assert.Equal({"Selezionare la mandante"}, Messaggi(Sub() f.cmdApplica.PerformClick()))
@@ -416,7 +411,7 @@ Public Class TabelleTests
     Public Sub BancheNuovaApriElimina()
         Sql("delete from tabbanche where desban like 'P05%'")
         Sql("insert into tabbanche (desban, abiban, cabban) values ('P05 Banca Uno', '01005', '03200')")
-        Dim f = Apri(Of MelneNix.frmBanche)()
+        Dim f = Apri(Of MelneNix.frmBanche)(Function(m) m.BancheToolStripMenuItem)
         DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
         Assert.Equal("01005", f.txtAbi.Text)
         f.cmdNuovo.PerformClick()
@@ -443,7 +438,7 @@ Public Class TabelleTests
     Public Sub PagamentiNuovoCercaApriElimina()
         Sql("delete from tabpagamenti where despag like 'P05%'")
         MelneNix.Module1.FormAttivo = ""
-        Dim f = Apri(Of MelneNix.frmTabellaPagamenti)()
+        Dim f = Apri(Of MelneNix.frmTabellaPagamenti)(Function(m) m.TipiDiPagamentiToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         f.txtDescrizione.Text = "P05 RB 30-60 gg"
         f.txtNumR.Text = "2" : f.txtInt.Text = "30" : f.txtPrima.Text = "30" : f.cbFineMese.Text = "Si"

@@ -34,13 +34,12 @@ Public Class VelinaturaTests
             "values ('FA', @p0, curdate(), @p1, @p2, 7, 3, 1000, 5, 50, 3, 30, 1, 10)", num, codman, codcli)
     End Sub
 
-    Private Function Apri(Of T As {Form, New})() As T
+    'From its entry in the main window's menu.
+    Private Function Apri(Of T As Form)(voce As Func(Of MelneNix.frmMain, ToolStripMenuItem)) As T
         Dim main = ApriProgramma("A")
-        Dim f As New T
-        f.MdiParent = main
-        f.Show()
+        voce(main).PerformClick()
         Application.DoEvents()
-        Return f
+        Return main.MdiChildren.OfType(Of T)().Single()
     End Function
 
     Private Sub Cerca(f As MelneNix.frmVelinatura, Optional numdoc As String = "")
@@ -72,7 +71,7 @@ Public Class VelinaturaTests
     Public Sub AnnualeCercaFattureESpostaTutte()
         Fattura("P11-1")
         Fattura("P11-2")
-        Dim f = Apri(Of MelneNix.frmVelinatura)()
+        Dim f = Apri(Of MelneNix.frmVelinatura)(Function(m) m.VelinaturaSaldoProvvigioniToolStripMenuItem)
         f.DaFatture.Checked = True
         Cerca(f)
         Dim r = RigaDoc(f.GridOrdini, "P11-1")
@@ -87,7 +86,7 @@ Public Class VelinaturaTests
     <Fact>
     Public Sub AnnualeSpostaSelezionataSoloDaFatture()
         Fattura("P11-3")
-        Dim f = Apri(Of MelneNix.frmVelinatura)()
+        Dim f = Apri(Of MelneNix.frmVelinatura)(Function(m) m.VelinaturaSaldoProvvigioniToolStripMenuItem)
         f.DaFatture.Checked = True
         Cerca(f, "P11-3")
         f.GridOrdini.CurrentCell = f.GridOrdini.Rows(0).Cells(1)
@@ -102,7 +101,7 @@ Public Class VelinaturaTests
         Riga("P11-4")
         Sql("update fattprovpag set computata='T' where numfat='P11-4'")
         Riga("P11-5")
-        Dim f = Apri(Of MelneNix.frmVelinatura)()
+        Dim f = Apri(Of MelneNix.frmVelinatura)(Function(m) m.VelinaturaSaldoProvvigioniToolStripMenuItem)
         Assert.Equal({"ATTENZIONE ! - Nessun documento trovato."}, Messaggi(Sub() Cerca(f, "P11-4")))
         f.ComputateT.Checked = True
         Cerca(f, "P11-4")
@@ -127,7 +126,7 @@ Public Class VelinaturaTests
     <Fact>
     Public Sub AnnualeStampaEdExcel()
         Riga("P11-6")
-        Dim f = Apri(Of MelneNix.frmVelinatura)()
+        Dim f = Apri(Of MelneNix.frmVelinatura)(Function(m) m.VelinaturaSaldoProvvigioniToolStripMenuItem)
         Dim dir = IO.Path.Combine(Application.StartupPath, "report")
         IO.Directory.CreateDirectory(dir)
         For Each n In {"velinatura.frx", "velinaturaAg.frx"}
@@ -152,7 +151,7 @@ Public Class VelinaturaTests
     <Fact>
     Public Sub MensileSalvaLaRipartizione()
         Riga("P11-7")
-        Dim f = Apri(Of MelneNix.frmVelinatura1)()
+        Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
         Cerca(f, "P11-7")
         Assert.True(f.GroupBox6.Enabled)
         f.GridOrdini.CurrentCell = f.GridOrdini.Rows(0).Cells(1)
@@ -185,7 +184,7 @@ Public Class VelinaturaTests
         Sql("update fattprovpag set computata='P', impazl=20, impagl=30 where numfat='P11-9'")
         Sql("insert into fattprovpag1 (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimpdoc, provvaz, impaz, maturatoAz, provvag, impag, maturatoAg, `01Az`, `02Az`, computata, competenza) " &
             "values ('FA', 'P11-9', curdate(), @p0, @p1, 7, 3, 1000, 5, 50, 20, 3, 30, 30, 15, 5, 'P', '2024')", codman, codcli)
-        Dim f = Apri(Of MelneNix.frmVelinatura1)()
+        Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
         f.ComputateAll.Checked = True
         Assert.True(f.Button1.Visible)
         Mandante(f.cbMandante)
@@ -204,7 +203,7 @@ Public Class VelinaturaTests
     <Fact>
     Public Sub MensileSpostaTutteEStampa()
         Fattura("P11-10")
-        Dim f = Apri(Of MelneNix.frmVelinatura1)()
+        Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
         f.DaFatture.Checked = True
         Cerca(f, "P11-10")
         Assert.Equal({"Ok ! Operazione eseguita con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))

@@ -37,14 +37,11 @@ Public Class FrmAgenti
             MsgBox("Inserire almeno la ragione sociale !", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDAge.Text = "" Then
-            ComandoSql(ADOcn, "insert into agenti (RagSoc, email) values (?, ?)", txtRagSoc.Text, txtEmail.Text).Execute()
+            EseguiSql("insert into agenti (RagSoc, email) values (?, ?)", txtRagSoc.Text, txtEmail.Text)
         Else
-            ComandoSql(ADOcn, "update agenti set RagSoc = ?, email = ? where codage = ?", txtRagSoc.Text, txtEmail.Text, CInt(txtIDAge.Text)).Execute()
+            EseguiSql("update agenti set RagSoc = ?, email = ? where codage = ?", txtRagSoc.Text, txtEmail.Text, CInt(txtIDAge.Text))
         End If
-        ADOcn.Close()
         MsgBox("OK - Agente salvato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoAgenti()
@@ -72,10 +69,7 @@ Public Class FrmAgenti
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from agenti where codage = ?", CInt(txtIDAge.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from agenti where codage = ?", CInt(txtIDAge.Text))
         MsgBox("OK - Agente cancellato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoAgenti()
@@ -86,22 +80,6 @@ Public Class FrmAgenti
     End Sub
 
     Private Sub SvuotaCampi()
-        For Each c As Control In MandanteCliente.Controls
-            If TypeOf c Is TextBox Or TypeOf c Is ComboBox Then c.Text = ""
-        Next
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
+        SvuotaScheda(MandanteCliente.Controls, cmdNuovo, cmdSalva, cmdElimina)
     End Sub
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

@@ -83,14 +83,8 @@ Public Module Module1
     ''' <summary>The first value of a query on the agency database, its ? bound to the values; "" when no row.</summary>
     Private Function PrimoValore(ByVal sql As String, ByVal ParamArray valori() As Object) As String
         Dim Cn As New ADODB.Connection
-        Dim Cmd As New ADODB.Command
         Cn.Open(strConn)
-        Cmd.ActiveConnection = Cn
-        Cmd.CommandText = sql
-        For Each valore As Object In valori
-            Cmd.Parameters.Append(Cmd.CreateParameter("p", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, valore & ""))
-        Next
-        Dim Rs As ADODB.Recordset = Cmd.Execute()
+        Dim Rs As ADODB.Recordset = ComandoSql(Cn, sql, Array.ConvertAll(valori, Function(v) CObj(v & ""))).Execute()
         PrimoValore = If(Rs.EOF, "", Rs.Fields(0).Value.ToString)
         Rs.Close()
         Cn.Close()
@@ -156,18 +150,7 @@ Public Module Module1
     ' --- p10 (issue 10, accounting): helpers frmPartite calls and no file holds.
     ''' <summary>True when partite already holds this document (principal, number, date, type).</summary>
     Public Function ControllaDocumento(ByVal codman As Integer, ByVal numdoc As String, ByVal data As String, ByVal tipodoc As String) As Boolean
-        Dim Cn As New ADODB.Connection
-        Dim Cmd As New ADODB.Command
-        Cn.Open(strConn)
-        Cmd.ActiveConnection = Cn
-        Cmd.CommandText = "select count(*) from partite where codman = ? and numfat = ? and datafat = ? and tipodoc = ?"
-        For Each v As Object In New Object() {codman, numdoc, DateMySql(data), tipodoc}
-            Cmd.Parameters.Append(Cmd.CreateParameter("p", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, v & ""))
-        Next
-        Dim Rs As ADODB.Recordset = Cmd.Execute()
-        ControllaDocumento = CInt(Rs.Fields(0).Value) > 0
-        Rs.Close()
-        Cn.Close()
+        Return CInt(PrimoValore("select count(*) from partite where codman = ? and numfat = ? and datafat = ? and tipodoc = ?", codman, numdoc, DateMySql(data), tipodoc)) > 0
     End Function
 
     ''' <summary>The principal's street address, and its "cap citta (prov)" line.</summary>
@@ -190,6 +173,50 @@ Public Module Module1
     Public FormPreventivo As New frmPreventivo
     Public FormStorico As New frmStorico
     Public FormMandCli As New frmMandCli
+
+    ' --- dedup: helpers that the table and document forms held as private copies.
+    ''' <summary>A text command whose ? are bound, in order, to the values: Integer and Double as numbers, the rest as text.</summary>
+    Public Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
+        Dim AdoCmd As New ADODB.Command
+        AdoCmd.ActiveConnection = AdoConn
+        AdoCmd.CommandText = sSql
+        For Each Valore As Object In Valori
+            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, ADODB.DataTypeEnum.adInteger, If(TypeOf Valore Is Double, ADODB.DataTypeEnum.adDouble, ADODB.DataTypeEnum.adVarChar)), ADODB.ParameterDirectionEnum.adParamInput, 255, Valore))
+        Next
+        Return AdoCmd
+    End Function
+
+    ''' <summary>Runs a command (ComandoSql) on a connection of its own.</summary>
+    Public Sub EseguiSql(ByVal sSql As String, ByVal ParamArray Valori() As Object)
+        Dim ADOcn As New ADODB.Connection
+        ADOcn.Open(strConn)
+        ComandoSql(ADOcn, sSql, Valori).Execute()
+        ADOcn.Close()
+    End Sub
+
+    ''' <summary>A number typed with the Italian decimal comma; 0 when empty.</summary>
+    Public Function Numero(ByVal Testo As String) As Double
+        Return If(IsNumeric(Testo), CDbl(Testo), 0)
+    End Function
+
+    ''' <summary>Binds a combo box to a reference table, with nothing selected.</summary>
+    Public Sub Lega(ByVal cb As ComboBox, ByVal dt As DataTable, ByVal testo As String, ByVal valore As String)
+        cb.DataSource = dt
+        cb.DisplayMember = testo
+        cb.ValueMember = valore
+        cb.SelectedIndex = -1
+    End Sub
+
+    ''' <summary>Empties the text and combo boxes given, for a new row: New on, Save and Delete off.</summary>
+    Public Sub SvuotaScheda(ByVal campi As IEnumerable, ByVal cmdNuovo As Control, ByVal cmdSalva As Control, ByVal cmdElimina As Control)
+        For Each c As Control In campi
+            If TypeOf c Is TextBox Or TypeOf c Is ComboBox Then c.Text = ""
+        Next
+        cmdNuovo.Enabled = True
+        cmdSalva.Enabled = False
+        cmdElimina.Enabled = False
+    End Sub
+    ' --- end dedup
 End Module
 
 ' --- i3e (issue 3): the text layer that frmImport.2.vb (Metel import, ImportaFile) calls. Its texts are hidden

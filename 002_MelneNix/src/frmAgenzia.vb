@@ -41,15 +41,12 @@ Public Class frmAgenzia
         End If
         Dim Valori() As Object = {txtRagSoc.Text, txtDescrizione.Text, txtPartIva.Text, txtCodFis.Text, txtRea.Text, txtIndirizzo.Text, txtCap.Text,
                                   txtCitta.Text, txtProvincia.Text, txtTelefono.Text, txtFax.Text, txtCellulare.Text}
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDAgenzia.Text = "" Then
-            ComandoSql(ADOcn, "insert into agenzia (ragsoc, descri, partiva, codfis, numrea, indiri, codcap, ccitta, provin, telefo, numfax, cellul) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valori).Execute()
+            EseguiSql("insert into agenzia (ragsoc, descri, partiva, codfis, numrea, indiri, codcap, ccitta, provin, telefo, numfax, cellul) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valori)
         Else
-            ComandoSql(ADOcn, "update agenzia set ragsoc = ?, descri = ?, partiva = ?, codfis = ?, numrea = ?, indiri = ?, codcap = ?, ccitta = ?, provin = ?, telefo = ?, numfax = ?, cellul = ? where idagenzia = ?",
-                       Valori.Concat({CInt(txtIDAgenzia.Text)}).ToArray()).Execute()
+            EseguiSql("update agenzia set ragsoc = ?, descri = ?, partiva = ?, codfis = ?, numrea = ?, indiri = ?, codcap = ?, ccitta = ?, provin = ?, telefo = ?, numfax = ?, cellul = ? where idagenzia = ?",
+                       Valori.Concat({CInt(txtIDAgenzia.Text)}).ToArray())
         End If
-        ADOcn.Close()
         MsgBox("OK - Dati agenzia salvati.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoAgenzia()
@@ -87,10 +84,7 @@ Public Class frmAgenzia
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from agenzia where idagenzia = ?", CInt(txtIDAgenzia.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from agenzia where idagenzia = ?", CInt(txtIDAgenzia.Text))
         MsgBox("OK - Dati agenzia cancellati.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoAgenzia()
@@ -101,22 +95,6 @@ Public Class frmAgenzia
     End Sub
 
     Private Sub SvuotaCampi()
-        For Each c As Control In MandanteCliente.Controls
-            If TypeOf c Is TextBox Or TypeOf c Is ComboBox Then c.Text = ""
-        Next
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
+        SvuotaScheda(MandanteCliente.Controls, cmdNuovo, cmdSalva, cmdElimina)
     End Sub
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

@@ -42,15 +42,12 @@ Public Class frmAssegni
         ' The date goes as yyyy-MM-dd text, or NULL when it is not a date.
         Dim Valori() As Object = {CInt(Val(txtNumIncasso.Text)), txtNumAssegno.Text, txtBanca.Text, If(IsNumeric(txtImporto.Text), CDbl(txtImporto.Text), 0.0),
                                   If(IsDate(txtData.Text), CObj(DateMySql(txtData.Text)), DBNull.Value)}
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDAss.Text = "" Then
-            ComandoSql(ADOcn, "insert into assegni (numincasso, numass, banca, importo, dataassegno) values (?, ?, ?, ?, ?)", Valori).Execute()
+            EseguiSql("insert into assegni (numincasso, numass, banca, importo, dataassegno) values (?, ?, ?, ?, ?)", Valori)
         Else
-            ComandoSql(ADOcn, "update assegni set numincasso = ?, numass = ?, banca = ?, importo = ?, dataassegno = ? where idass = ?",
-                       Valori.Concat({CInt(txtIDAss.Text)}).ToArray()).Execute()
+            EseguiSql("update assegni set numincasso = ?, numass = ?, banca = ?, importo = ?, dataassegno = ? where idass = ?",
+                       Valori.Concat({CInt(txtIDAss.Text)}).ToArray())
         End If
-        ADOcn.Close()
         MsgBox("OK - Assegno salvato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoAssegni()
@@ -81,10 +78,7 @@ Public Class frmAssegni
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from assegni where idass = ?", CInt(txtIDAss.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from assegni where idass = ?", CInt(txtIDAss.Text))
         MsgBox("OK - Assegno cancellato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoAssegni()
@@ -95,27 +89,11 @@ Public Class frmAssegni
     End Sub
 
     Private Sub SvuotaCampi()
-        For Each c As Control In MandanteCliente.Controls
-            If TypeOf c Is TextBox Or TypeOf c Is ComboBox Then c.Text = ""
-        Next
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
+        SvuotaScheda(MandanteCliente.Controls, cmdNuovo, cmdSalva, cmdElimina)
     End Sub
 
     ''' <summary>A date column as dd/MM/yyyy text; "" for NULL.</summary>
     Private Function Data(ByVal Valore As Object) As String
         Return If(IsDBNull(Valore), "", Format(Valore, "dd/MM/yyyy"))
-    End Function
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
     End Function
 End Class

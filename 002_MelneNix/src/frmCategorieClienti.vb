@@ -37,14 +37,11 @@ Public Class frmCategorieClienti
             MsgBox("Inserire almeno la descrizione !", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDCat.Text = "" Then
-            ComandoSql(ADOcn, "insert into categoriaclienti (categoria) values (?)", txtNome.Text).Execute()
+            EseguiSql("insert into categoriaclienti (categoria) values (?)", txtNome.Text)
         Else
-            ComandoSql(ADOcn, "update categoriaclienti set categoria = ? where idcat = ?", txtNome.Text, CInt(txtIDCat.Text)).Execute()
+            EseguiSql("update categoriaclienti set categoria = ? where idcat = ?", txtNome.Text, CInt(txtIDCat.Text))
         End If
-        ADOcn.Close()
         MsgBox("OK - Categoria cliente salvata.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoCategorie()
@@ -71,10 +68,7 @@ Public Class frmCategorieClienti
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from categoriaclienti where idcat = ?", CInt(txtIDCat.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from categoriaclienti where idcat = ?", CInt(txtIDCat.Text))
         MsgBox("OK - Categoria cliente cancellata.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoCategorie()
@@ -85,22 +79,6 @@ Public Class frmCategorieClienti
     End Sub
 
     Private Sub SvuotaCampi()
-        For Each c As Control In MandanteCliente.Controls
-            If TypeOf c Is TextBox Or TypeOf c Is ComboBox Then c.Text = ""
-        Next
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
+        SvuotaScheda(MandanteCliente.Controls, cmdNuovo, cmdSalva, cmdElimina)
     End Sub
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

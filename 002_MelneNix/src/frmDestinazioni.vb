@@ -11,14 +11,8 @@ Public Class frmDestinazioni
 
     Private Sub frmDestinazioni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call AggiungiEventoFocus(Me)
-        cbMandante.DataSource = TabellaMandanti
-        cbMandante.DisplayMember = "RagSoc"
-        cbMandante.ValueMember = "codman"
-        cbMandante.SelectedIndex = -1
-        cbCliente.DataSource = TabellaClienti
-        cbCliente.DisplayMember = "RagSoc"
-        cbCliente.ValueMember = "ID"
-        cbCliente.SelectedIndex = -1
+        Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
+        Lega(cbCliente, TabellaClienti, "RagSoc", "ID")
     End Sub
 
     Private Sub cbMandante_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbMandante.SelectionChangeCommitted
@@ -68,15 +62,12 @@ Public Class frmDestinazioni
         End If
         Dim Valori() As Object = {CInt(txtIDCliente.Text), CInt(Val(txtIDMan.Text)), txtNominativo.Text, txtIndirizzo.Text, txtCap.Text, txtCitta.Text,
                                   txtProvincia.Text, txtTelefono.Text}
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDDest.Text = "" Then
-            ComandoSql(ADOcn, "insert into destinazioni (codcli, codman, nominativo, indiri, codcap, ccitta, provin, telefo) values (?, ?, ?, ?, ?, ?, ?, ?)", Valori).Execute()
+            EseguiSql("insert into destinazioni (codcli, codman, nominativo, indiri, codcap, ccitta, provin, telefo) values (?, ?, ?, ?, ?, ?, ?, ?)", Valori)
         Else
-            ComandoSql(ADOcn, "update destinazioni set codcli = ?, codman = ?, nominativo = ?, indiri = ?, codcap = ?, ccitta = ?, provin = ?, telefo = ? where idriga = ?",
-                       Valori.Concat({CInt(txtIDDest.Text)}).ToArray()).Execute()
+            EseguiSql("update destinazioni set codcli = ?, codman = ?, nominativo = ?, indiri = ?, codcap = ?, ccitta = ?, provin = ?, telefo = ? where idriga = ?",
+                       Valori.Concat({CInt(txtIDDest.Text)}).ToArray())
         End If
-        ADOcn.Close()
         MsgBox("OK - Destinazione salvata.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoDestinazioni(CInt(txtIDCliente.Text))
@@ -120,10 +111,7 @@ Public Class frmDestinazioni
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from destinazioni where idriga = ?", CInt(txtIDDest.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from destinazioni where idriga = ?", CInt(txtIDDest.Text))
         MsgBox("OK - Destinazione cancellata.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoDestinazioni(CInt(Val(txtIDCliente.Text)))
@@ -135,22 +123,6 @@ Public Class frmDestinazioni
 
     ''' <summary>Clears the destination, keeping principal and client.</summary>
     Private Sub SvuotaCampi()
-        For Each c As TextBox In {txtIDDest, txtNominativo, txtIndirizzo, txtCap, txtCitta, txtProvincia, txtTelefono}
-            c.Text = ""
-        Next
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
+        SvuotaScheda({txtIDDest, txtNominativo, txtIndirizzo, txtCap, txtCitta, txtProvincia, txtTelefono}, cmdNuovo, cmdSalva, cmdElimina)
     End Sub
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

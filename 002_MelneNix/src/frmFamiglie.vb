@@ -11,14 +11,8 @@ Public Class frmFamiglie
 
     Private Sub frmFamiglie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call AggiungiEventoFocus(Me)
-        cbMandante.DataSource = TabellaMandanti
-        cbMandante.DisplayMember = "RagSoc"
-        cbMandante.ValueMember = "codman"
-        cbMandante.SelectedIndex = -1
-        cbCliente.DataSource = TabellaClienti
-        cbCliente.DisplayMember = "RagSoc"
-        cbCliente.ValueMember = "ID"
-        cbCliente.SelectedIndex = -1
+        Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
+        Lega(cbCliente, TabellaClienti, "RagSoc", "ID")
         CaricaElencoFamiglie()
     End Sub
 
@@ -61,15 +55,12 @@ Public Class frmFamiglie
         End If
         Dim Valori() As Object = {CInt(txtIDMan.Text), CInt(Val(txtIDCli.Text)), txtDescrizione.Text, Numero(txtSc1.Text), Numero(txtSc2.Text),
                                   Numero(txtSc3.Text), Numero(txtSc4.Text), Numero(txtSc5.Text), Numero(txtProvvAz.Text), Numero(txtProvvAg.Text), Numero(txtProvvAg1.Text)}
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDFam.Text = "" Then
-            ComandoSql(ADOcn, "insert into famiglie (idman, idcli, Descrizione, sconto1, sconto2, sconto3, sconto4, sconto5, provvaz, provvag, provvag1) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valori).Execute()
+            EseguiSql("insert into famiglie (idman, idcli, Descrizione, sconto1, sconto2, sconto3, sconto4, sconto5, provvaz, provvag, provvag1) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valori)
         Else
-            ComandoSql(ADOcn, "update famiglie set idman = ?, idcli = ?, Descrizione = ?, sconto1 = ?, sconto2 = ?, sconto3 = ?, sconto4 = ?, sconto5 = ?, provvaz = ?, provvag = ?, provvag1 = ? where idfam = ?",
-                       Valori.Concat({CInt(txtIDFam.Text)}).ToArray()).Execute()
+            EseguiSql("update famiglie set idman = ?, idcli = ?, Descrizione = ?, sconto1 = ?, sconto2 = ?, sconto3 = ?, sconto4 = ?, sconto5 = ?, provvaz = ?, provvag = ?, provvag1 = ? where idfam = ?",
+                       Valori.Concat({CInt(txtIDFam.Text)}).ToArray())
         End If
-        ADOcn.Close()
         MsgBox("OK - Famiglia salvata.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoFamiglie()
@@ -108,10 +99,7 @@ Public Class frmFamiglie
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from famiglie where idfam = ?", CInt(txtIDFam.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from famiglie where idfam = ?", CInt(txtIDFam.Text))
         MsgBox("OK - Famiglia cancellata.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoFamiglie()
@@ -122,27 +110,6 @@ Public Class frmFamiglie
     End Sub
 
     Private Sub SvuotaCampi()
-        For Each c As Control In MandanteCliente.Controls
-            If TypeOf c Is TextBox Or TypeOf c Is ComboBox Then c.Text = ""
-        Next
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
+        SvuotaScheda(MandanteCliente.Controls, cmdNuovo, cmdSalva, cmdElimina)
     End Sub
-
-    ''' <summary>A number typed with the Italian decimal comma; 0 when empty.</summary>
-    Private Function Numero(ByVal Testo As String) As Double
-        Return If(IsNumeric(Testo), CDbl(Testo), 0)
-    End Function
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

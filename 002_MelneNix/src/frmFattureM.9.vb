@@ -465,14 +465,4 @@ Partial Public Class frmFattureM
         frm.CaricaListaPrezziArticolo(txtCodArticolo.Text, CInt(txtIDMan.Text))
     End Sub
 
-    Private Function ComandoSql(AdoConn As ADODB.Connection, sSql As String, ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
-
 End Class

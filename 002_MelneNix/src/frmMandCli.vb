@@ -114,10 +114,7 @@ Public Class frmMandCli
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la scheda " & cbMandante.Text & " - " & txtRagSocC.Text & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from mand_cli where codman = ? and codcli = ?", CInt(Val(txtIDMan.Text)), CInt(Val(txtIDCli.Text))).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from mand_cli where codman = ? and codcli = ?", CInt(Val(txtIDMan.Text)), CInt(Val(txtIDCli.Text)))
         MsgBox("OK - Scheda cancellata.", MsgBoxStyle.Information)
         Me.Close()
     End Sub
@@ -125,15 +122,4 @@ Public Class frmMandCli
     Private Sub cmdChiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChiudi.Click
         Me.Close()
     End Sub
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

@@ -26,13 +26,6 @@ Partial Public Class frmOrdine
         DateAl.Value = Today
     End Sub
 
-    Private Sub Lega(ByVal cb As ComboBox, ByVal dt As DataTable, ByVal testo As String, ByVal valore As String)
-        cb.DataSource = dt
-        cb.DisplayMember = testo
-        cb.ValueMember = valore
-        cb.SelectedIndex = -1
-    End Sub
-
     ' The one order window lives as long as the program: closing it only hides it.
     Private Sub frmOrdine_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If e.CloseReason = CloseReason.UserClosing Then

@@ -23,29 +23,12 @@ Partial Public Class frmPreventivi
         CaricaElencoOrdini()
     End Sub
 
-    Private Sub Lega(ByVal cb As ComboBox, ByVal dt As DataTable, ByVal testo As String, ByVal valore As String)
-        cb.DataSource = dt
-        cb.DisplayMember = testo
-        cb.ValueMember = valore
-        cb.SelectedIndex = -1
-    End Sub
-
     ' A quote being entered is not lost unnoticed: the user confirms closing while it is unsaved.
     Private Sub frmPreventivi_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If e.CloseReason = CloseReason.UserClosing And cmdSalvaOrdine.Enabled And Ordine.Visible And DettOrdine.Rows.Count > 0 Then
             If MsgBox("Il preventivo non è stato salvato. Vuoi chiudere comunque ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then e.Cancel = True
         End If
     End Sub
-
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, DataTypeEnum.adVarChar), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 
     ''' <summary>Quotes matching the list filters, newest first; the icon shows processed / pending.</summary>
     Public Sub CaricaElencoOrdini()

@@ -6,17 +6,6 @@ Imports EASendMail
 Partial Public Class frmPreventivo
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>A text command whose ? are bound, in order, to the values.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, DataTypeEnum.adVarChar), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
-
     ''' <summary>Quotes matching the list filters, newest first; the icon shows cancelled / processed / pending.</summary>
     Public Sub CaricaElencoOrdini()
         Try

@@ -10,10 +10,7 @@ Public Class frmPrezzi
 
     Private Sub frmPrezzi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call AggiungiEventoFocus(Me)
-        cbMandante.DataSource = TabellaMandanti
-        cbMandante.DisplayMember = "RagSoc"
-        cbMandante.ValueMember = "codman"
-        cbMandante.SelectedIndex = -1
+        Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
     End Sub
 
     Private Sub cbMandante_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbMandante.SelectionChangeCommitted
@@ -62,15 +59,12 @@ Public Class frmPrezzi
         End If
         Dim Valori() As Object = {CInt(txtIDMan.Text), txtCodArt.Text, CInt(Val(txtNumLis.Text)), Numero(txtQnt.Text), Numero(txtPrezzo.Text), Numero(txtSc1.Text),
                                   Numero(txtSc2.Text), Numero(txtSc3.Text), Numero(txtSc4.Text), Numero(txtSc5.Text)}
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDPez.Text = "" Then
-            ComandoSql(ADOcn, "insert into pezzature (idman, codicearticolo, numlis, qnt, prezzo, sc1, sc2, sc3, sc4, sc5) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valori).Execute()
+            EseguiSql("insert into pezzature (idman, codicearticolo, numlis, qnt, prezzo, sc1, sc2, sc3, sc4, sc5) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valori)
         Else
-            ComandoSql(ADOcn, "update pezzature set idman = ?, codicearticolo = ?, numlis = ?, qnt = ?, prezzo = ?, sc1 = ?, sc2 = ?, sc3 = ?, sc4 = ?, sc5 = ? where idpez = ?",
-                       Valori.Concat({CInt(txtIDPez.Text)}).ToArray()).Execute()
+            EseguiSql("update pezzature set idman = ?, codicearticolo = ?, numlis = ?, qnt = ?, prezzo = ?, sc1 = ?, sc2 = ?, sc3 = ?, sc4 = ?, sc5 = ? where idpez = ?",
+                       Valori.Concat({CInt(txtIDPez.Text)}).ToArray())
         End If
-        ADOcn.Close()
         MsgBox("OK - Prezzo per quantità salvato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaListaPrezziArticolo(txtCodArt.Text, CInt(txtIDMan.Text))
@@ -107,10 +101,7 @@ Public Class frmPrezzi
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from pezzature where idpez = ?", CInt(txtIDPez.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from pezzature where idpez = ?", CInt(txtIDPez.Text))
         MsgBox("OK - Prezzo per quantità cancellato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaListaPrezziArticolo(txtCodArt.Text, CInt(Val(txtIDMan.Text)))
@@ -122,27 +113,6 @@ Public Class frmPrezzi
 
     ''' <summary>Clears the price, keeping principal and article.</summary>
     Private Sub SvuotaCampi()
-        For Each c As TextBox In {txtIDPez, txtNumLis, txtQnt, txtPrezzo, txtSc1, txtSc2, txtSc3, txtSc4, txtSc5}
-            c.Text = ""
-        Next
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
+        SvuotaScheda({txtIDPez, txtNumLis, txtQnt, txtPrezzo, txtSc1, txtSc2, txtSc3, txtSc4, txtSc5}, cmdNuovo, cmdSalva, cmdElimina)
     End Sub
-
-    ''' <summary>A number typed with the Italian decimal comma; 0 when empty.</summary>
-    Private Function Numero(ByVal Testo As String) As Double
-        Return If(IsNumeric(Testo), CDbl(Testo), 0)
-    End Function
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

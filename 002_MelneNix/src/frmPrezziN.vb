@@ -12,14 +12,8 @@ Public Class frmPrezziN
 
     Private Sub frmPrezziN_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call AggiungiEventoFocus(Me)
-        cbMandante.DataSource = TabellaMandanti
-        cbMandante.DisplayMember = "RagSoc"
-        cbMandante.ValueMember = "codman"
-        cbMandante.SelectedIndex = -1
-        cbCliente.DataSource = TabellaClienti
-        cbCliente.DisplayMember = "RagSoc"
-        cbCliente.ValueMember = "ID"
-        cbCliente.SelectedIndex = -1
+        Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
+        Lega(cbCliente, TabellaClienti, "RagSoc", "ID")
     End Sub
 
     Private Sub cbMandante_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbMandante.SelectionChangeCommitted
@@ -68,15 +62,12 @@ Public Class frmPrezziN
         Dim Valori() As Object = {CInt(txtIDMan.Text), If(txtIDCli.Text = "", DBNull.Value, CObj(CInt(txtIDCli.Text))), txtCodArt.Text, txtDescrizione.Text,
                                   txtUM.Text, Numero(txtConfezione.Text), Numero(txtQuantita.Text), Numero(txtPrezzo.Text), Numero(txtPercIva.Text),
                                   Numero(txtPercAz.Text), Numero(txtSc1.Text), Numero(txtSc2.Text), Numero(txtSc3.Text), Numero(txtSc4.Text), Numero(txtSc5.Text)}
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDRiga.Text = "" Then
-            ComandoSql(ADOcn, "insert into listinoprezzinetti (idman, idcli, codart, descrizione, unitamisura, confezione, quantita, prezzo, perciva, percaz, sc1, sc2, sc3, sc4, sc5) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valori).Execute()
+            EseguiSql("insert into listinoprezzinetti (idman, idcli, codart, descrizione, unitamisura, confezione, quantita, prezzo, perciva, percaz, sc1, sc2, sc3, sc4, sc5) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valori)
         Else
-            ComandoSql(ADOcn, "update listinoprezzinetti set idman = ?, idcli = ?, codart = ?, descrizione = ?, unitamisura = ?, confezione = ?, quantita = ?, prezzo = ?, perciva = ?, percaz = ?, sc1 = ?, sc2 = ?, sc3 = ?, sc4 = ?, sc5 = ? where idriga = ?",
-                       Valori.Concat({CInt(txtIDRiga.Text)}).ToArray()).Execute()
+            EseguiSql("update listinoprezzinetti set idman = ?, idcli = ?, codart = ?, descrizione = ?, unitamisura = ?, confezione = ?, quantita = ?, prezzo = ?, perciva = ?, percaz = ?, sc1 = ?, sc2 = ?, sc3 = ?, sc4 = ?, sc5 = ? where idriga = ?",
+                       Valori.Concat({CInt(txtIDRiga.Text)}).ToArray())
         End If
-        ADOcn.Close()
         MsgBox("OK - Prezzo netto salvato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaListaPrezziNetti(CInt(txtIDMan.Text), CInt(Val(txtIDCli.Text)))
@@ -119,10 +110,7 @@ Public Class frmPrezziN
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from listinoprezzinetti where idriga = ?", CInt(txtIDRiga.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from listinoprezzinetti where idriga = ?", CInt(txtIDRiga.Text))
         MsgBox("OK - Prezzo netto cancellato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaListaPrezziNetti(CInt(Val(txtIDMan.Text)), CInt(Val(txtIDCli.Text)))
@@ -134,27 +122,6 @@ Public Class frmPrezziN
 
     ''' <summary>Clears the article's price, keeping principal and client.</summary>
     Private Sub SvuotaCampi()
-        For Each c As TextBox In {txtIDRiga, txtCodArt, txtDescrizione, txtUM, txtConfezione, txtQuantita, txtPrezzo, txtPercIva, txtPercAz, txtSc1, txtSc2, txtSc3, txtSc4, txtSc5}
-            c.Text = ""
-        Next
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
+        SvuotaScheda({txtIDRiga, txtCodArt, txtDescrizione, txtUM, txtConfezione, txtQuantita, txtPrezzo, txtPercIva, txtPercAz, txtSc1, txtSc2, txtSc3, txtSc4, txtSc5}, cmdNuovo, cmdSalva, cmdElimina)
     End Sub
-
-    ''' <summary>A number typed with the Italian decimal comma; 0 when empty.</summary>
-    Private Function Numero(ByVal Testo As String) As Double
-        Return If(IsNumeric(Testo), CDbl(Testo), 0)
-    End Function
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

@@ -12,10 +12,7 @@ Public Class frmTrasporti
     Public Provenienza As String = ""
 
     Private Sub frmTrasporti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        cbMandante.DataSource = TabellaMandanti
-        cbMandante.DisplayMember = "RagSoc"
-        cbMandante.ValueMember = "codman"
-        cbMandante.SelectedIndex = -1
+        Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
     End Sub
 
     Private Sub cbMandante_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbMandante.SelectionChangeCommitted
@@ -51,14 +48,11 @@ Public Class frmTrasporti
             Exit Sub
         End If
         Dim Valori() As Object = {CInt(txtIDMandante.Text), txtVettore.Text, cbTipo.Text, CDbl(txtImporto.Text), CDbl(Val(txtPercIva.Text)), CDbl(Val(txtSoglia.Text))}
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDTras.Text = "" Then
-            ComandoSql(ADOcn, "insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (?, ?, ?, ?, ?, ?)", Valori).Execute()
+            EseguiSql("insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (?, ?, ?, ?, ?, ?)", Valori)
         Else
-            ComandoSql(ADOcn, "update tabtrasporti set idman = ?, vettore = ?, tipo = ?, importo = ?, perciva = ?, soglia = ? where idtras = ?", Valori.Concat({CInt(txtIDTras.Text)}).ToArray()).Execute()
+            EseguiSql("update tabtrasporti set idman = ?, vettore = ?, tipo = ?, importo = ?, perciva = ?, soglia = ? where idtras = ?", Valori.Concat({CInt(txtIDTras.Text)}).ToArray())
         End If
-        ADOcn.Close()
         MsgBox("OK - Trasporto salvato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoTrasporti(CInt(txtIDMandante.Text))
@@ -103,10 +97,7 @@ Public Class frmTrasporti
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from tabtrasporti where idtras = ?", CInt(txtIDTras.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from tabtrasporti where idtras = ?", CInt(txtIDTras.Text))
         MsgBox("OK - Trasporto cancellato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoTrasporti(CInt(Val(txtIDMandante.Text)))
@@ -117,23 +108,7 @@ Public Class frmTrasporti
     End Sub
 
     Private Sub SvuotaCampi()
-        For Each c As TextBox In {txtIDTras, txtVettore, txtImporto, txtPercIva, txtSoglia}
-            c.Text = ""
-        Next
+        SvuotaScheda({txtIDTras, txtVettore, txtImporto, txtPercIva, txtSoglia}, cmdNuovo, cmdSalva, cmdElimina)
         cbTipo.SelectedIndex = -1
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
     End Sub
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

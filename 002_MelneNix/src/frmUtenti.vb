@@ -10,10 +10,7 @@ Public Class frmUtenti
 
     Private Sub frmUtenti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call AggiungiEventoFocus(Me)
-        cbAgente.DataSource = TabellaAgenti
-        cbAgente.DisplayMember = "RagSoc"
-        cbAgente.ValueMember = "codage"
-        cbAgente.SelectedIndex = -1
+        Lega(cbAgente, TabellaAgenti, "RagSoc", "codage")
         CaricaElencoOperatori()
     End Sub
 
@@ -52,15 +49,12 @@ Public Class frmUtenti
         ' No agent gives NULL, which Login refuses for an "Ag" user.
         Dim Valori() As Object = {txtUsername.Text, txtPassword.Text, cbTipo.Text, If(txtIDAge.Text = "", DBNull.Value, CObj(CInt(txtIDAge.Text))),
                                   txtNome.Text, txtCognome.Text, txtTitolare.Text}
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
         If txtIDOpe.Text = "" Then
-            ComandoSql(ADOcn, "insert into operatori (username, password, tipo, codage, nome, cognome, Titolare) values (?, ?, ?, ?, ?, ?, ?)", Valori).Execute()
+            EseguiSql("insert into operatori (username, password, tipo, codage, nome, cognome, Titolare) values (?, ?, ?, ?, ?, ?, ?)", Valori)
         Else
-            ComandoSql(ADOcn, "update operatori set username = ?, password = ?, tipo = ?, codage = ?, nome = ?, cognome = ?, Titolare = ? where IDOpe = ?",
-                       Valori.Concat({CInt(txtIDOpe.Text)}).ToArray()).Execute()
+            EseguiSql("update operatori set username = ?, password = ?, tipo = ?, codage = ?, nome = ?, cognome = ?, Titolare = ? where IDOpe = ?",
+                       Valori.Concat({CInt(txtIDOpe.Text)}).ToArray())
         End If
-        ADOcn.Close()
         MsgBox("OK - Utente salvato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoOperatori()
@@ -94,10 +88,7 @@ Public Class frmUtenti
 
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        Dim ADOcn As New ADODB.Connection
-        ADOcn.Open(strConn)
-        ComandoSql(ADOcn, "delete from operatori where IDOpe = ?", CInt(txtIDOpe.Text)).Execute()
-        ADOcn.Close()
+        EseguiSql("delete from operatori where IDOpe = ?", CInt(txtIDOpe.Text))
         MsgBox("OK - Utente cancellato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoOperatori()
@@ -108,22 +99,6 @@ Public Class frmUtenti
     End Sub
 
     Private Sub SvuotaCampi()
-        For Each c As Control In MandanteCliente.Controls
-            If TypeOf c Is TextBox Or TypeOf c Is ComboBox Then c.Text = ""
-        Next
-        cmdNuovo.Enabled = True
-        cmdSalva.Enabled = False
-        cmdElimina.Enabled = False
+        SvuotaScheda(MandanteCliente.Controls, cmdNuovo, cmdSalva, cmdElimina)
     End Sub
-
-    ''' <summary>A text command whose ? are bound, in order, to the values: numbers as numbers, the rest as text.</summary>
-    Private Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
-        Dim AdoCmd As New ADODB.Command
-        AdoCmd.ActiveConnection = AdoConn
-        AdoCmd.CommandText = sSql
-        For Each Valore As Object In Valori
-            AdoCmd.Parameters.Append(AdoCmd.CreateParameter("", If(TypeOf Valore Is Integer, DataTypeEnum.adInteger, If(TypeOf Valore Is Double, DataTypeEnum.adDouble, DataTypeEnum.adVarChar)), ParameterDirectionEnum.adParamInput, 255, Valore))
-        Next
-        Return AdoCmd
-    End Function
 End Class

@@ -230,6 +230,7 @@ Partial Public Class frmMain
     Private Sub OrdiniToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles OrdiniToolStripMenuItem1.Click
         ' No new form is created here. Each click works on the single instance FormOrdine refers
         ' to, and CaricaElencoOrdini reloads its list every time.
+        If FormOrdine.IsDisposed Then FormOrdine = New frmOrdine 'a closed window is made anew
         FormOrdine.MdiParent = Me
         FormOrdine.Show()
         FormOrdine.cbMan.Focus()
@@ -277,6 +278,7 @@ Partial Public Class frmMain
     Private Sub PreventiviToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PreventiviToolStripMenuItem.Click
         ' This shares the FormPreventivo instance with PreventiviToolStripMenuItem1_Click, so both
         ' menu entries show the same window.
+        If FormPreventivo.IsDisposed Then FormPreventivo = New frmPreventivo 'a closed window is made anew
         FormPreventivo.MdiParent = Me
         FormPreventivo.Show()
         FormPreventivo.cbMan.Focus()
@@ -586,6 +588,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub PreventiviToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+        If FormPreventivo.IsDisposed Then FormPreventivo = New frmPreventivo 'a closed window is made anew
         FormPreventivo.MdiParent = Me
         FormPreventivo.Show()
         FormPreventivo.cbMan.Focus()

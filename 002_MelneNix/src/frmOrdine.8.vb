@@ -26,14 +26,6 @@ Partial Public Class frmOrdine
         DateAl.Value = Today
     End Sub
 
-    ' The one order window lives as long as the program: closing it only hides it.
-    Private Sub frmOrdine_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If e.CloseReason = CloseReason.UserClosing Then
-            e.Cancel = True
-            Me.Hide()
-        End If
-    End Sub
-
     ''' <summary>Orders matching the list filters, newest first (model frmInevaso.CaricaElencoOrdini).</summary>
     Public Sub CaricaElencoOrdini()
         Try

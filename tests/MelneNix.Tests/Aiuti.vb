@@ -67,8 +67,7 @@ Public Module Aiuti
             f.Close()
             f.Dispose()
         Next
-        If MelneNix.Module1.FormOrdine.IsDisposed Then MelneNix.Module1.FormOrdine = New MelneNix.frmOrdine
-        If MelneNix.Module1.FormPreventivo.IsDisposed Then MelneNix.Module1.FormPreventivo = New MelneNix.frmPreventivo
+        MelneNix.Module1.FormAttivo = ""
         Application.DoEvents()
     End Sub
 

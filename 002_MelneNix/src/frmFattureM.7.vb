@@ -218,6 +218,11 @@ Partial Public Class frmFattureM
     End Sub
 
     Public Sub CalcolaDateERate(ByVal ImportoFattura As Double, ByVal DataDecorrenza As String, ByVal Numrate As Integer, ByVal PrimaRata As Integer, ByVal IntervalloRate As Integer, ByVal MeseEscluso As Integer, ByVal FineMese As String, ByVal IvaSuPR As String, ByVal AQuantiGG As Integer, ByVal TotaleIva As Double)
+        CalcolaDateERate(Lista, txtPrima, ImportoFattura, DataDecorrenza, Numrate, PrimaRata, IntervalloRate, MeseEscluso, FineMese, IvaSuPR, AQuantiGG, TotaleIva)
+    End Sub
+
+    ''' <summary>The instalments of a payment term into the given grid, the first instalment's days read from the given box (frmFattureM's, and frmEvasionePiu's).</summary>
+    Public Shared Sub CalcolaDateERate(ByVal Lista As DataGridView, ByVal txtPrima As TextBox, ByVal ImportoFattura As Double, ByVal DataDecorrenza As String, ByVal Numrate As Integer, ByVal PrimaRata As Integer, ByVal IntervalloRate As Integer, ByVal MeseEscluso As Integer, ByVal FineMese As String, ByVal IvaSuPR As String, ByVal AQuantiGG As Integer, ByVal TotaleIva As Double)
         Dim mese As String = ""
         Dim giorno As String = ""
         Dim anno As String = ""
@@ -379,7 +384,7 @@ Partial Public Class frmFattureM
     ''' Returns the last instalment so that it absorbs the rounding. Example: 100 over 3 gives
     ''' 33.33, 3 × 33.33 − 100 = −0.01, so the last instalment is 33.34.
     ''' </summary>
-    Public Function UltimaRata(ByVal TotaleRate As Double, ByVal ImportoRata As Double, ByVal Numrate As Integer) As Double
+    Public Shared Function UltimaRata(ByVal TotaleRate As Double, ByVal ImportoRata As Double, ByVal Numrate As Integer) As Double
         Dim importoRataR As Double
         Dim tot As Double
 

@@ -9,8 +9,10 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Public Module Aiuti
 
-    Public Const ConnAgenzia As String = "Driver= {MySQL ODBC 5.1 Driver};server=127.0.0.1;database=melnenix;User=agenzia;password=<DB_PASSWORD>;port=3306;Option=3;"
-    Public Const ConnMySQL As String = "Datasource=127.0.0.1;Database=melnenix;uid=agenzia;pwd=<DB_PASSWORD>"
+    ''' <summary>The agency database: melnenix, or the one MELNENIX_DB names (a run of its own beside another).</summary>
+    Public ReadOnly Db As String = If(Environment.GetEnvironmentVariable("MELNENIX_DB"), "melnenix")
+    Public ReadOnly ConnAgenzia As String = "Driver= {MySQL ODBC 5.1 Driver};server=127.0.0.1;database=" & Db & ";User=agenzia;password=<DB_PASSWORD>;port=3306;Option=3;"
+    Public ReadOnly ConnMySQL As String = "Datasource=127.0.0.1;Database=" & Db & ";uid=agenzia;pwd=<DB_PASSWORD>"
 
     ''' <summary>Runs a statement on the agency database; values go in as @p0, @p1 ...</summary>
     Public Sub Sql(testo As String, ParamArray valori() As Object)

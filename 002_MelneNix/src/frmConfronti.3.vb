@@ -7,6 +7,14 @@ Partial Public Class frmConfronti
     Friend WithEvents cbPeriodo2 As System.Windows.Forms.ComboBox
     Friend WithEvents cbPeriodo1 As System.Windows.Forms.ComboBox
 
+    Private Sub frmConfronti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
+        Lega(cbCliente, TabellaClienti, "RagSoc", "ID")
+        Lega(cbAgente, TabellaAgenti, "RagSoc", "codage")
+        Lega(CbZona, TabellaZone, "deszon", "codzon")
+        Lega(cbCategoria, TabellaCategorie, "categoria", "idcat")
+    End Sub
+
     Private Sub cbPeriodo1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbPeriodo1.SelectedIndexChanged
         ' CDate parses with the current culture, so "31/12/" converts only where the day comes
         ' before the month; otherwise it throws.

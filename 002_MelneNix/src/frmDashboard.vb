@@ -141,7 +141,7 @@ Public Class frmDashboard
             ' restricts the lines through their order's date.
             strsql1 = "SELECT DISTINCTROW dettordini.CodArt, dettordini.Descrizione, sum(dettordini.totale), mandanti.ragsoc FROM dettordini LEFT JOIN ordini ON dettordini.idordine = ordini.idordine "
             strsql1 = strsql1 & "Left Join mandanti On dettordini.codman = mandanti.codman "
-            strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY dettordini.codman  "
+            strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY dettordini.codman, dettordini.CodArt  "
             strsql1 = strsql1 & "ORDER BY sum(dettordini.totale) desc LIMIT 10;"
             rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Unlike the two grids above, this one has no first-row check, and every returned row
@@ -276,7 +276,7 @@ Public Class frmDashboard
             GridTopArtF.Rows.Clear()
             strsql1 = "SELECT DISTINCTROW dettfatture.DF_CodArt, dettfatture.DF_Descrizione, sum(dettfatture.DF_totale), mandanti.ragsoc FROM dettfatture LEFT JOIN fatture ON dettfatture.idfat = fatture.idfat "
             strsql1 = strsql1 & "Left Join mandanti On dettfatture.DF_codman = mandanti.codman "
-            strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY dettfatture.DF_codman  "
+            strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY dettfatture.DF_codman, dettfatture.DF_CodArt  "
             strsql1 = strsql1 & "ORDER BY sum(dettfatture.DF_totale) desc LIMIT 10;"
             rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             While Not rs.EOF

@@ -62,10 +62,11 @@ Partial Public Class frmFattureM
     End Sub
 
     ''' <summary>
-    ''' Closing only hides the form and cancels the close, so this one instance stays alive and
-    ''' keeps its filters, bindings and grid contents between openings.
+    ''' The user closing the window only hides it and cancels the close, so this one instance stays alive and
+    ''' keeps its filters, bindings and grid contents between openings; the main window's close lets it go.
     ''' </summary>
     Private Sub frmFattureM_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.Hide()
         e.Cancel = True
     End Sub

@@ -37,25 +37,23 @@ Partial Public Class frmGiornaleAgenzia
         Dim Col11 As DataColumn
         Dim Col12 As DataColumn
         Dim Col13 As DataColumn
-        Dim Col14 As DataColumn
 
         ' Every field is a string, so the report receives each value exactly as the cell's
         ' ToString renders it and applies no numeric formatting of its own.
-        Col = New DataColumn("Tipo", Type.GetType("System.String"))
-        Col1 = New DataColumn("NumDoc", Type.GetType("System.String"))
-        Col2 = New DataColumn("DataDoc", Type.GetType("System.String"))
-        Col3 = New DataColumn("Mand", Type.GetType("System.String"))
-        Col4 = New DataColumn("Cli", Type.GetType("System.String"))
-        Col5 = New DataColumn("Impo", Type.GetType("System.String"))
-        Col6 = New DataColumn("PercAz", Type.GetType("System.String"))
-        Col7 = New DataColumn("ImpAz", Type.GetType("System.String"))
-        Col8 = New DataColumn("ImpAzI", Type.GetType("System.String"))
-        Col9 = New DataColumn("PercAg", Type.GetType("System.String"))
-        Col10 = New DataColumn("ImpAg", Type.GetType("System.String"))
-        Col11 = New DataColumn("ImpAgI", Type.GetType("System.String"))
-        Col12 = New DataColumn("PercAg1", Type.GetType("System.String"))
-        Col13 = New DataColumn("ImpAg1", Type.GetType("System.String"))
-        Col14 = New DataColumn("ImpAg1I", Type.GetType("System.String"))
+        Col = New DataColumn("Nome", Type.GetType("System.String"))
+        Col1 = New DataColumn("Gennaio", Type.GetType("System.String"))
+        Col2 = New DataColumn("Febbraio", Type.GetType("System.String"))
+        Col3 = New DataColumn("Marzo", Type.GetType("System.String"))
+        Col4 = New DataColumn("Aprile", Type.GetType("System.String"))
+        Col5 = New DataColumn("Maggio", Type.GetType("System.String"))
+        Col6 = New DataColumn("Giugno", Type.GetType("System.String"))
+        Col7 = New DataColumn("Luglio", Type.GetType("System.String"))
+        Col8 = New DataColumn("Agosto", Type.GetType("System.String"))
+        Col9 = New DataColumn("Settembre", Type.GetType("System.String"))
+        Col10 = New DataColumn("Ottobre", Type.GetType("System.String"))
+        Col11 = New DataColumn("Novembre", Type.GetType("System.String"))
+        Col12 = New DataColumn("Dicembre", Type.GetType("System.String"))
+        Col13 = New DataColumn("Totale", Type.GetType("System.String"))
 
 
         MyDataTable.Columns.Add(Col)
@@ -72,26 +70,24 @@ Partial Public Class frmGiornaleAgenzia
         MyDataTable.Columns.Add(Col11)
         MyDataTable.Columns.Add(Col12)
         MyDataTable.Columns.Add(Col13)
-        MyDataTable.Columns.Add(Col14)
         For i As Integer = 0 To GridOrdini.Rows.Count - 1
             Dr = MyDataTable.NewRow
-            ' Grid cell 0 is never printed. Cell 3 goes to NumDoc and cell 2 goes to DataDoc. A
-            ' cell holding Nothing leaves its field null rather than empty.
-            If Not IsNothing(GridOrdini.Rows(i).Cells(1).Value) Then Dr("Tipo") = GridOrdini.Rows(i).Cells(1).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(3).Value) Then Dr("NumDoc") = GridOrdini.Rows(i).Cells(3).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(2).Value) Then Dr("DataDoc") = GridOrdini.Rows(i).Cells(2).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(4).Value) Then Dr("Mand") = GridOrdini.Rows(i).Cells(4).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(5).Value) Then Dr("Cli") = GridOrdini.Rows(i).Cells(5).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(6).Value) Then Dr("Impo") = GridOrdini.Rows(i).Cells(6).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(7).Value) Then Dr("PercAz") = GridOrdini.Rows(i).Cells(7).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(8).Value) Then Dr("ImpAz") = GridOrdini.Rows(i).Cells(8).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(9).Value) Then Dr("ImpAzI") = GridOrdini.Rows(i).Cells(9).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(10).Value) Then Dr("PercAg") = GridOrdini.Rows(i).Cells(10).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(11).Value) Then Dr("ImpAg") = GridOrdini.Rows(i).Cells(11).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(12).Value) Then Dr("ImpAgI") = GridOrdini.Rows(i).Cells(12).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(13).Value) Then Dr("PercAg1") = GridOrdini.Rows(i).Cells(13).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(14).Value) Then Dr("ImpAg1") = GridOrdini.Rows(i).Cells(14).Value.ToString
-            If Not IsNothing(GridOrdini.Rows(i).Cells(15).Value) Then Dr("ImpAg1I") = GridOrdini.Rows(i).Cells(15).Value.ToString
+            ' Grid cell 0 (the code) is never printed; cells 1 to 14 are the name, the twelve months and
+            ' the total. A cell holding Nothing leaves its field null rather than empty.
+            If Not IsNothing(GridOrdini.Rows(i).Cells(1).Value) Then Dr("Nome") = GridOrdini.Rows(i).Cells(1).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(2).Value) Then Dr("Gennaio") = GridOrdini.Rows(i).Cells(2).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(3).Value) Then Dr("Febbraio") = GridOrdini.Rows(i).Cells(3).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(4).Value) Then Dr("Marzo") = GridOrdini.Rows(i).Cells(4).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(5).Value) Then Dr("Aprile") = GridOrdini.Rows(i).Cells(5).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(6).Value) Then Dr("Maggio") = GridOrdini.Rows(i).Cells(6).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(7).Value) Then Dr("Giugno") = GridOrdini.Rows(i).Cells(7).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(8).Value) Then Dr("Luglio") = GridOrdini.Rows(i).Cells(8).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(9).Value) Then Dr("Agosto") = GridOrdini.Rows(i).Cells(9).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(10).Value) Then Dr("Settembre") = GridOrdini.Rows(i).Cells(10).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(11).Value) Then Dr("Ottobre") = GridOrdini.Rows(i).Cells(11).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(12).Value) Then Dr("Novembre") = GridOrdini.Rows(i).Cells(12).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(13).Value) Then Dr("Dicembre") = GridOrdini.Rows(i).Cells(13).Value.ToString
+            If Not IsNothing(GridOrdini.Rows(i).Cells(14).Value) Then Dr("Totale") = GridOrdini.Rows(i).Cells(14).Value.ToString
             MyDataTable.Rows.Add(Dr)
         Next
         MyDataSet.Tables.Add(MyDataTable)

@@ -10,7 +10,7 @@ Public Class frmOttimizza
         Dim cn As New Connection
         Dim rs As New Recordset
         cn.Open(strConn)
-        rs.Open("show tables", cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        rs.Open("show full tables where Table_type = 'BASE TABLE'", cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Do While Not rs.EOF
             ListBox1.Items.Add(rs.Fields(0).Value)
             rs.MoveNext()

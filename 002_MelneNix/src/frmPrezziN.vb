@@ -58,14 +58,14 @@ Public Class frmPrezziN
             MsgBox("Inserire almeno mandante e codice articolo !", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        ' Without a client the price is for all of them (idcli NULL).
+        ' Without a client the price is for all of them (idcli NULL); an empty Conf. or % IVA keeps the column's default.
         Dim Valori() As Object = {CInt(txtIDMan.Text), If(txtIDCli.Text = "", DBNull.Value, CObj(CInt(txtIDCli.Text))), txtCodArt.Text, txtDescrizione.Text,
-                                  txtUM.Text, Numero(txtConfezione.Text), Numero(txtQuantita.Text), Numero(txtPrezzo.Text), Numero(txtPercIva.Text),
+                                  txtUM.Text, If(txtConfezione.Text = "", DBNull.Value, CObj(Numero(txtConfezione.Text))), Numero(txtQuantita.Text), Numero(txtPrezzo.Text), If(txtPercIva.Text = "", DBNull.Value, CObj(Numero(txtPercIva.Text))),
                                   Numero(txtPercAz.Text), Numero(txtSc1.Text), Numero(txtSc2.Text), Numero(txtSc3.Text), Numero(txtSc4.Text), Numero(txtSc5.Text)}
         If txtIDRiga.Text = "" Then
-            EseguiSql("insert into listinoprezzinetti (idman, idcli, codart, descrizione, unitamisura, confezione, quantita, prezzo, perciva, percaz, sc1, sc2, sc3, sc4, sc5) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Valori)
+            EseguiSql("insert into listinoprezzinetti (idman, idcli, codart, descrizione, unitamisura, confezione, quantita, prezzo, perciva, percaz, sc1, sc2, sc3, sc4, sc5) values (?, ?, ?, ?, ?, ifnull(?, default(confezione)), ?, ?, ifnull(?, default(perciva)), ?, ?, ?, ?, ?, ?)", Valori)
         Else
-            EseguiSql("update listinoprezzinetti set idman = ?, idcli = ?, codart = ?, descrizione = ?, unitamisura = ?, confezione = ?, quantita = ?, prezzo = ?, perciva = ?, percaz = ?, sc1 = ?, sc2 = ?, sc3 = ?, sc4 = ?, sc5 = ? where idriga = ?",
+            EseguiSql("update listinoprezzinetti set idman = ?, idcli = ?, codart = ?, descrizione = ?, unitamisura = ?, confezione = ifnull(?, default(confezione)), quantita = ?, prezzo = ?, perciva = ifnull(?, default(perciva)), percaz = ?, sc1 = ?, sc2 = ?, sc3 = ?, sc4 = ?, sc5 = ? where idriga = ?",
                        Valori.Concat({CInt(txtIDRiga.Text)}).ToArray())
         End If
         MsgBox("OK - Prezzo netto salvato.", MsgBoxStyle.Information)

@@ -386,6 +386,14 @@ Partial Public Class frmStatistiche
     Private Sub Button1_Click(sender As Object, e As EventArgs)
 
     End Sub
+
+    Private Sub cmdCerca_Click(sender As Object, e As EventArgs) Handles cmdCerca.Click
+        If Me.cbTipoStat.Text = "ELENCO AGENTI CON FATTURATO" Then CaricaElencoAgentiConFatturato()
+        If Me.cbTipoStat.Text = "ELENCO CLIENTI CON FATTURATO ZERO" Then CaricaElencoClientiConFatturatoZero()
+        If Me.cbTipoStat.Text = "ELENCO ARTICOLI ORDINATI" Then CaricaElencoArticoliOrdinati()
+        Button1.Enabled = GridOrdini.Rows.Count > 0
+        Button10.Enabled = GridOrdini.Rows.Count > 0
+    End Sub
     Private Sub optFatture_CheckedChanged(sender As Object, e As EventArgs) Handles optFatture.CheckedChanged
         cbTipoStat.Items.Clear()
         cbTipoStat.Items.Add("ELENCO AGENTI CON FATTURATO")

@@ -88,6 +88,11 @@ Public Class MenuTests
     <Fact>
     Public Sub LogoutMostraIlLoginEIlProgrammaResta()
         Dim main = ApriProgramma()
+        'Closed by the user, the Documenti window only hides; the logout closes it with the main window.
+        Messaggi(Sub() main.DocumentiToolStripMenuItem.PerformClick())
+        Dim documenti = main.MdiChildren.OfType(Of MelneNix.frmFattureM).Single()
+        documenti.Close()
+        Assert.False(documenti.Visible Or documenti.IsDisposed)
         main.LogoutToolStripMenuItem1.PerformClick()
         Attendi(Function() False, 300)
         Assert.True(main.IsDisposed)
@@ -190,6 +195,7 @@ Public Class MenuTests
     <Fact>
     Public Sub OttimizzaLeTabelleScelte()
         Dim f = Apri(Of MelneNix.frmOttimizza)(Function(m) m.OttimizzazioneTabelleToolStripMenuItem)
+        Assert.DoesNotContain("qordinefast", f.ListBox1.Items.Cast(Of String).Select(Function(t) t.ToLower()))
         f.ListBox1.SelectedItem = "primanota"
         Assert.Equal({"OK - Ottimizzazione tabelle terminata."}, Messaggi(Sub() f.cmdOttimizza.PerformClick()))
         Assert.Equal(1, f.GridEsito.Rows.Count)

@@ -5,30 +5,37 @@ Public Class StatisticheTests
     Private ReadOnly anno As Integer = Now.Year
     Private codman, codcli, codage As Integer
 
-    ''' <summary>A principal, a client and an agent of their own; orders and invoices in March of this year and of last year.</summary>
+    ''' <summary>A principal, a client and an agent of their own (and a client of theirs with nothing invoiced); orders and invoices in March of this year and of last year.</summary>
     Public Sub New()
-        Sql("delete from dettordini where CodArt like 'P13-%'")
+        Sql("delete from dettordini where CodArt like 'STAT-%'")
         Sql("delete from ordini where numOrd between 91300 and 91399")
-        Sql("delete from fatture where F_NumFat like 'P13-%'")
-        Sql("delete from mand_cli where codman in (select codman from mandanti where RagSoc like 'p13 %')")
-        Sql("delete from mandanti where RagSoc like 'p13 %'")
-        Sql("delete from clienti where RagSoc like 'p13 %'")
-        Sql("delete from agenti where RagSoc like 'p13 %'")
-        Sql("insert into mandanti (RagSoc) values ('p13 Mandante')")
+        Sql("delete from dettfatture where DF_CodArt like 'STAT-%'")
+        Sql("delete from fatture where F_NumFat like 'STAT-%'")
+        Sql("delete from mand_cli where codman in (select codman from mandanti where RagSoc like '% Statistiche')")
+        Sql("delete from mandanti where RagSoc like '% Statistiche'")
+        Sql("delete from clienti where RagSoc like '% Statistiche'")
+        Sql("delete from agenti where RagSoc like '% Statistiche'")
+        Sql("insert into mandanti (RagSoc) values ('Mandante Statistiche')")
         codman = CInt(Valore("select max(codman) from mandanti"))
-        Sql("insert into clienti (RagSoc, provin, ccitta) values ('p13 Cliente', 'PD', 'Padova')")
+        Sql("insert into clienti (RagSoc, provin, ccitta) values ('Cliente Statistiche', 'PD', 'Padova')")
         codcli = CInt(Valore("select max(codcli) from clienti"))
-        Sql("insert into agenti (RagSoc) values ('p13 Agente')")
+        Sql("insert into agenti (RagSoc) values ('Agente Statistiche')")
         codage = CInt(Valore("select max(codage) from agenti"))
         Sql("insert into mand_cli (codman, codcli, CodAge) values (@p0, @p1, @p2)", codman, codcli, codage)
+        Sql("insert into clienti (RagSoc) values ('Altro Cliente Statistiche')")
+        Sql("insert into mand_cli (codman, codcli, CodAge) values (@p0, @p1, @p2)", codman, CInt(Valore("select max(codcli) from clienti")), codage)
         Ordine(91301, New Date(anno, 3, 10), 9000000)
         Ordine(91302, New Date(anno - 1, 3, 10), 6000000)
         Dim id = CInt(Valore("select idordine from ordini where numOrd = 91301"))
-        For Each r In {({"P13-A", "2", "100"}), ({"P13-A", "3", "100"}), ({"P13-B", "1", "400"})}
-            Sql("insert into dettordini (IDOrdine, NumOrd, CodArt, Descrizione, um, Qnt, PrzNetto, totale, codman, codcli) values (@p0, 91301, @p1, 'Articolo p13', 'PZ', @p2, @p3, @p2 * @p3, @p4, @p5)", id, r(0), CDbl(r(1)), CDbl(r(2)), codman, codcli)
+        For Each r In {({"STAT-A", "2", "1000000"}), ({"STAT-A", "3", "1000000"}), ({"STAT-B", "1", "4000000"})}
+            Sql("insert into dettordini (IDOrdine, NumOrd, CodArt, Descrizione, um, Qnt, PrzNetto, totale, codman, codcli) values (@p0, 91301, @p1, 'Articolo Statistiche', 'PZ', @p2, @p3, @p2 * @p3, @p4, @p5)", id, r(0), CDbl(r(1)), CDbl(r(2)), codman, codcli)
         Next
-        Fattura("P13-1", New Date(anno, 3, 20), 6000000)
-        Fattura("P13-2", New Date(anno - 1, 4, 20), 4000000)
+        Fattura("STAT-1", New Date(anno, 3, 20), 6000000)
+        Fattura("STAT-2", New Date(anno - 1, 4, 20), 4000000)
+        Dim idfat = CInt(Valore("select idfat from fatture where F_NumFat = 'STAT-1'"))
+        For Each r In {({"STAT-A", "3500000"}), ({"STAT-B", "2500000"})}
+            Sql("insert into dettfatture (idfat, DF_CodArt, DF_Descrizione, DF_Totale, DF_CodMan) values (@p0, @p1, 'Articolo Statistiche', @p2, @p3)", idfat, r(0), CDbl(r(1)), codman)
+        Next
     End Sub
 
     Private Sub Ordine(num As Integer, data As Date, imp As Double)
@@ -74,13 +81,22 @@ Public Class StatisticheTests
         Return xl.Workbooks.Open(file).ActiveSheet
     End Function
 
+    ''' <summary>Clicks the print button and returns the text of the preview of the report file (copied beside the program).</summary>
+    Private Shared Function Anteprima(stampa As Button, report As String) As String
+        Dim dir = IO.Path.Combine(Application.StartupPath, "report")
+        IO.Directory.CreateDirectory(dir)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(StatisticheTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/" & report & ".frx"), IO.Path.Combine(dir, report & ".frx"), True)
+        stampa.PerformClick()
+        Return Application.OpenForms.Cast(Of Form).First(Function(x) x.Text = "Anteprima - " & report).Controls(0).Text
+    End Function
+
     <Fact>
     Public Sub StatisticheLoadDateCombosETipi()
         Dim f = ApriStatistiche()
         Assert.Equal(New Date(anno, 1, 1), f.txtData1.Value.Date)
         Assert.Equal(New Date(anno, 12, 31), f.txtData2.Value.Date)
         Assert.Equal(-1, f.cbMandante.SelectedIndex)
-        f.cbMandante.Text = "p13 Mandante"
+        f.cbMandante.Text = "Mandante Statistiche"
         Assert.Equal(codman.ToString, f.cbMandante.SelectedValue.ToString)
         f.optFatture.Checked = True
         Assert.Equal("FATTURATO", f.cbTipoStat.Text)
@@ -101,48 +117,56 @@ Public Class StatisticheTests
     End Sub
 
     <Fact>
-    Public Sub StatisticheArticoliOrdinatiRaggruppatiExcelEStampa()
+    Public Sub StatisticheCercaArticoliOrdinatiExcelEStampa()
         Dim f = ApriStatistiche()
         f.cbTipoStat.SelectedItem = "ELENCO ARTICOLI ORDINATI"
-        f.cbMandante.Text = "p13 Mandante"
-        f.chkCifre.Checked = True
-        ' No handler of the program shows or enables these buttons (cmdCerca has none): the test does.
-        f.Button9.Visible = True : f.Button9.Enabled = True
-        f.Button9.PerformClick()
-        Assert.Equal(2, f.GridOrdini.Rows.Count)
-        Dim r = f.GridOrdini.Rows(0)
-        Assert.Equal({"P13-A", "Articolo p13", "PZ", "5,00", "100,00", "500,00", "10/03/" & anno, "p13 Mandante"}, Enumerable.Range(1, 8).Select(Function(c) CStr(r.Cells(c).Value)).ToArray())
-        Assert.Equal("P13-B", f.GridOrdini.Rows(1).Cells(1).Value)
-        Assert.Equal("Totale Imponibile: 900,00", f.lblTot1.Text)
-        Assert.False(f.Button9.Visible)
+        f.cbMandante.Text = "Mandante Statistiche"
+        Assert.False(f.Button1.Enabled)
+        f.cmdCerca.PerformClick()
+        Assert.Equal({"STAT-A", "STAT-A", "STAT-B"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(1).Value)).ToArray())
+        Dim r = f.GridOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(4).Value) = "3,00")
+        Assert.Equal({"STAT-A", "Articolo Statistiche", "PZ", "3,00", "1.000.000,00", "3.000.000,00", "10/03/" & anno, "Mandante Statistiche", "Cliente Statistiche"}, Enumerable.Range(1, 9).Select(Function(c) CStr(r.Cells(c).Value)).ToArray())
+        Assert.Equal("Totale Imponibile: 9.000.000,00", f.lblTot1.Text)
+        Assert.True(f.Button1.Enabled)
+        Assert.True(f.Button10.Enabled)
 
         Dim prima = Date.Now.AddSeconds(-1)
-        f.Button1.Enabled = True
         f.Button1.PerformClick()
         Dim foglio = UltimoExcel(prima)
         Assert.Equal("Codice Art.", foglio.Cells(2, 1).Value)
-        Assert.Equal("P13-A", foglio.Cells(4, 1).Value)
-        Assert.Equal("500,00", foglio.Cells(4, 6).Value)
+        Assert.Equal("4.000.000,00", foglio.Cells(6, 6).Value)
 
-        Dim dir = IO.Path.Combine(Application.StartupPath, "report")
-        IO.Directory.CreateDirectory(dir)
-        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(StatisticheTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/statistiche.frx"), IO.Path.Combine(dir, "statistiche.frx"), True)
-        f.Button10.Enabled = True
-        f.Button10.PerformClick()
-        Dim testo = Application.OpenForms.Cast(Of Form).First(Function(x) x.Text = "Anteprima - statistiche").Controls(0).Text
-        Assert.Contains("P13-A | Articolo p13 | 5,00 | PZ | 100,00 | 500,00", testo)
-        Assert.Contains(" - Mandante: p13 Mandante", testo)
+        Dim testo = Anteprima(f.Button10, "statistiche")
+        Assert.Contains("STAT-A | Articolo Statistiche | 3,00 | PZ | 1.000.000,00 | 3.000.000,00", testo)
+        Assert.Contains(" - Mandante: Mandante Statistiche", testo)
     End Sub
 
     <Fact>
-    Public Sub StatisticheArticoliSenzaRigheEStampaVuota()
+    Public Sub StatisticheCercaSenzaRigheLasciaSpentiExcelEStampa()
         Dim f = ApriStatistiche()
-        f.txtCerca1.Text = "P13-NESSUNO"
-        f.Button9.Visible = True : f.Button9.Enabled = True
-        Assert.Equal({"ATTENZIONE - Nessun ordine trovato!"}, Messaggi(Sub() f.Button9.PerformClick()))
+        f.cbTipoStat.SelectedItem = "ELENCO ARTICOLI ORDINATI"
+        f.txtCerca1.Text = "STAT-NESSUNO"
+        Assert.Equal({"ATTENZIONE - Nessun ordine trovato!"}, Messaggi(Sub() f.cmdCerca.PerformClick()))
         Assert.Equal(0, f.GridOrdini.Rows.Count)
-        f.Button10.Enabled = True
-        Assert.Equal({"L'elenco è vuoto"}, Messaggi(Sub() f.Button10.PerformClick()))
+        Assert.False(f.Button1.Enabled)
+        Assert.False(f.Button10.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub StatisticheCercaAgentiConFatturatoEClientiConFatturatoZero()
+        Dim f = ApriStatistiche()
+        f.optFatture.PerformClick()
+        f.cbTipoStat.SelectedItem = "ELENCO AGENTI CON FATTURATO"
+        f.cbAgente.Text = "Agente Statistiche"
+        f.cmdCerca.PerformClick()
+        Assert.Equal({"Agente Statistiche", "6.000.000,00", "1", "Mandante Statistiche"}, Enumerable.Range(1, 4).Select(Function(c) CStr(f.GridOrdini.Rows(0).Cells(c).Value)).ToArray())
+        Assert.Equal(1, f.GridOrdini.Rows.Count)
+        Assert.True(f.Button1.Enabled)
+
+        f.cbTipoStat.SelectedItem = "ELENCO CLIENTI CON FATTURATO ZERO"
+        f.cmdCerca.PerformClick()
+        Assert.Equal({"Altro Cliente Statistiche"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(1).Value)).ToArray())
+        Assert.True(f.Button10.Enabled)
     End Sub
 
     <Fact>
@@ -153,12 +177,15 @@ Public Class StatisticheTests
         Assert.Equal(New Date(2022, 1, 1), f.txtData1.Value.Date)
         Assert.Equal(New Date(2023, 12, 31), f.txtData4.Value.Date)
         Periodi(f)
-        f.Button2.PerformClick()
-        Dim r = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(1).Value) = "p13 Cliente")
+        f.cbMandante.Text = "Mandante Statistiche"
+        f.cbAgente.Text = "Agente Statistiche"
+        Assert.Empty(Messaggi(Sub() f.Button2.PerformClick()))
+        Assert.Equal({"Cliente Statistiche"}, f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(1).Value)).ToArray())
+        Dim r = f.GridListaOrdini.Rows(0)
         Assert.Equal({"6.000.000,00", "1", "9.000.000,00", "1", "50%"}, Enumerable.Range(2, 5).Select(Function(c) CStr(r.Cells(c).Value)).ToArray())
         f.optFatture.Checked = True
         f.Button2.PerformClick()
-        r = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(1).Value) = "p13 Cliente")
+        r = f.GridListaOrdini.Rows(0)
         Assert.Equal({"4.000.000,00", "1", "6.000.000,00", "1", "50%"}, Enumerable.Range(2, 5).Select(Function(c) CStr(r.Cells(c).Value)).ToArray())
 
         Dim prima = Date.Now.AddSeconds(-1)
@@ -174,7 +201,7 @@ Public Class StatisticheTests
         Dim f = ApriConfronti()
         Periodi(f)
         f.Button5.PerformClick()
-        Dim r = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(1).Value) = "p13 Cliente")
+        Dim r = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(1).Value) = "Cliente Statistiche")
         Assert.Equal("6.000.000,00", r.Cells(2).Value)
         Assert.Equal("9.000.000,00", r.Cells(4).Value)
         Assert.Contains("10", CStr(r.Cells("Scontistica").Value))
@@ -206,27 +233,31 @@ Public Class StatisticheTests
     Public Sub DashboardOrdiniEFatture()
         Dim f = Apri(Of MelneNix.frmDashboard)(Function(m) m.DashboardToolStripMenuItem)
         Assert.Equal(Valore("select count(*) from clienti").ToString, f.Label3.Text)
-        Assert.Equal({"1", "p13 Cliente", "9.000.000,00"}, f.GridTopCli.Rows(0).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)).ToArray())
-        Assert.Equal("p13 Mandante", f.GridTopMan.Rows(0).Cells(1).Value)
+        Assert.Equal({"1", "Cliente Statistiche", "9.000.000,00"}, f.GridTopCli.Rows(0).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)).ToArray())
+        Assert.Equal("Mandante Statistiche", f.GridTopMan.Rows(0).Cells(1).Value)
+        ' Each article of the principal on a row of its own.
+        Dim articoli = Function(g As DataGridView) g.Rows.Cast(Of DataGridViewRow).Where(Function(x) CStr(x.Cells(1).Value).StartsWith("STAT-")).Select(Function(x) x.Cells(1).Value & " " & x.Cells(2).Value).ToArray()
+        Assert.Equal({"STAT-A - Articolo Statistiche 5.000.000,00", "STAT-B - Articolo Statistiche 4.000.000,00"}, articoli(f.GridTopArt))
         f.TabControl1.SelectedIndex = 1
         Assert.Equal("FATTURE", f.lblTipo.Text)
-        Assert.Equal({"1", "p13 Cliente", "6.000.000,00"}, f.GridTopCliF.Rows(0).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)).ToArray())
+        Assert.Equal({"1", "Cliente Statistiche", "6.000.000,00"}, f.GridTopCliF.Rows(0).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)).ToArray())
+        Assert.Equal({"STAT-A - Articolo Statistiche 3.500.000,00", "STAT-B - Articolo Statistiche 2.500.000,00"}, articoli(f.GridTopArtF))
     End Sub
 
     <Fact>
-    Public Sub GiornaleAgenziaPerMandanteClienteAgenteEdExcel()
+    Public Sub GiornaleAgenziaPerMandanteClienteAgenteStampaEdExcel()
         Dim f = ApriGiornale()
         f.txtData1.Value = New Date(anno - 1, 1, 1)
-        f.cbMandante.Text = "p13 Mandante"
+        f.cbMandante.Text = "Mandante Statistiche"
         f.cmdCerca.PerformClick()
         Assert.Equal("PER MANDANTE", f.lblTipoStampa.Text)
         Assert.Equal(2, f.GridOrdini.Rows.Count)
         Dim fatt = f.GridOrdini.Rows(0), ord = f.GridOrdini.Rows(1)
-        Assert.Equal("p13 Mandante - FATTURATO", fatt.Cells(1).Value)
+        Assert.Equal("Mandante Statistiche - FATTURATO", fatt.Cells(1).Value)
         Assert.Equal("6.000.000,00", fatt.Cells(4).Value)
         Assert.Equal("4.000.000,00", fatt.Cells(5).Value)
         Assert.Equal("10.000.000,00", fatt.Cells(14).Value)
-        Assert.Equal("p13 Mandante - ORDINATO", ord.Cells(1).Value)
+        Assert.Equal("Mandante Statistiche - ORDINATO", ord.Cells(1).Value)
         Assert.Equal("15.000.000,00", ord.Cells(4).Value)
         Assert.Equal("Imponibile: 15.000.000,00", f.lblTot1.Text)
         Assert.Equal("N° Ordini: 2", f.lblTot2.Text)
@@ -235,15 +266,19 @@ Public Class StatisticheTests
 
         f.Button1.PerformClick()
         Assert.Equal("Cliente", f.GridOrdini.Columns(1).HeaderText)
-        Assert.Equal("p13 Cliente - ORDINATO", f.GridOrdini.Rows(1).Cells(1).Value)
+        Assert.Equal("Cliente Statistiche - ORDINATO", f.GridOrdini.Rows(1).Cells(1).Value)
         f.Button2.PerformClick()
-        Assert.Equal("p13 Agente - FATTURATO", f.GridOrdini.Rows(0).Cells(1).Value)
+        Assert.Equal("Agente Statistiche - FATTURATO", f.GridOrdini.Rows(0).Cells(1).Value)
+        Dim testo = Anteprima(f.cmdStampa, "velinatura")
+        Assert.Contains("Nome | Gennaio | Febbraio | Marzo | Aprile | Maggio", testo)
+        Assert.Contains("Agente Statistiche - FATTURATO |  |  | 6.000.000,00 | 4.000.000,00 | ", testo)
+        Assert.Contains(" | 10.000.000,00" & vbCrLf, testo)
 
         Dim prima = Date.Now.AddSeconds(-1)
         f.Button3.PerformClick()
         Dim foglio = UltimoExcel(prima)
         Assert.Equal("Agente", foglio.Cells(2, 1).Value)
-        Assert.Equal("p13 Agente - FATTURATO", foglio.Cells(4, 1).Value)
+        Assert.Equal("Agente Statistiche - FATTURATO", foglio.Cells(4, 1).Value)
         Assert.Equal("6.000.000,00", foglio.Cells(4, 4).Value)
     End Sub
 

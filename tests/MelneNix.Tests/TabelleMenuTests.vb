@@ -24,6 +24,12 @@ Public Class TabelleMenuTests
         GetType(DataGridView).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Chooses the entry in the combo box, as a click in its list does.</summary>
+    Private Shared Sub Scegli(cb As ComboBox, testo As String)
+        cb.SelectedIndex = cb.FindStringExact(testo)
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cb, {EventArgs.Empty})
+    End Sub
+
     Private Shared Function Colonna(f As Form, griglia As String, i As Integer) As String()
         Return CType(Ctl(f, griglia), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(i).Value)).ToArray()
     End Function
@@ -126,25 +132,46 @@ Public Class TabelleMenuTests
     End Sub
 
     <Fact>
-    Public Sub PrezziNettiDelCliente()
-        Sql("delete from listinoprezzinetti where codart like 'I3G%'")
-        ApriProgramma()
-        Dim man = Nuovo("mandanti", "RagSoc", "codman", "I3G Mandante")
-        Dim cli = Nuovo("clienti", "RagSoc", "codcli", "I3G Cliente")
-        Sql("insert into listinoprezzinetti (idman, codart, prezzo) values (@p0, 'I3G-TUTTI', 1)", man)
-        Dim f As New MelneNix.frmPrezziN
-        f.Show()
-        f.txtIDMan.Text = man
-        f.txtIDCli.Text = cli
+    Public Sub PrezziNettiDelClienteERigaDOrdine()
+        Sql("delete from listinoprezzinetti where codart like 'NETTO-%'")
+        Sql("delete from dettordini where codart like 'NETTO-%'")
+        Dim man = Nuovo("mandanti", "RagSoc", "codman", "Mandante Prezzi Netti")
+        Dim cli = Nuovo("clienti", "RagSoc", "codcli", "Cliente Prezzi Netti")
+        Sql("delete from mand_cli where codman = @p0", man)
+        Sql("insert into mand_cli (codman, codcli) values (@p0, @p1)", man, cli)
+        Sql("insert into listinoprezzinetti (idman, codart, prezzo) values (@p0, 'NETTO-TUTTI', 1)", man)
+        Dim main As MelneNix.frmMain = Nothing
+        Messaggi(Sub() main = ApriProgramma())
+        main.ListiniPrezziNettiToolStripMenuItem.PerformClick()
+        Dim f = main.MdiChildren.OfType(Of MelneNix.frmPrezziN).Single()
+        Scegli(f.cbMandante, "Mandante Prezzi Netti")
+        Scegli(f.cbCliente, "Cliente Prezzi Netti")
         f.cmdNuovo.PerformClick()
-        f.txtCodArt.Text = "I3G-A"
-        f.txtPrezzo.Text = "12,345"
+        f.txtCodArt.Text = "NETTO-A"
+        f.txtDescrizione.Text = "Vite netta"
+        f.txtPrezzo.Text = "12,5"
+        'Conf. and % IVA left empty keep the columns' defaults.
         Assert.StartsWith("OK - ", Clic(f, "cmdSalva").Single())
-        Assert.Equal(12.345, CDbl(Valore("select prezzo from listinoprezzinetti where codart = 'I3G-A' and idman = @p0 and idcli = @p1", man, cli)))
-        'As frmClienti opens the client's net prices: the price for all clients is not among them.
-        f.CaricaListaPrezziNetti(0, cli)
-        Assert.Equal({"I3G-A"}, Colonna(f, "DettStorico", 3))
-        Assert.Equal(16, f.DettStorico.Columns.Count)
+        Assert.Equal("12.5|1|22", Valore("select concat(prezzo, '|', confezione, '|', perciva) from listinoprezzinetti where codart = 'NETTO-A' and idman = @p0 and idcli = @p1", man, cli))
+        'The client's net prices: the price for all clients is not among them.
+        f.cmdCerca.PerformClick()
+        Assert.Equal({"NETTO-A"}, Colonna(f, "DettStorico", 3))
+
+        'An order line from the net price: the article's code and Enter, the quantity, Inserisci.
+        Messaggi(Sub() main.OrdiniToolStripMenuItem1.PerformClick())
+        Dim o = MelneNix.Module1.FormOrdine
+        Messaggi(Sub()
+                     o.Button6.PerformClick()
+                     o.cbMandante.SelectedValue = CStr(man)
+                     o.EasycbCliente.SelectedValue = CStr(cli)
+                     o.txtCodArticolo.Text = "NETTO-A"
+                     GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o.txtCodArticolo, {New KeyPressEventArgs(Chr(13))})
+                     o.txtQnt.Text = "3"
+                     o.cmdIns.PerformClick()
+                 End Sub)
+        Dim r = o.DettOrdine.Rows(0)
+        Assert.Equal({"NETTO-A", "1", "3", "3", "12,50", "37,50"}, {1, 5, 6, 7, 11, 12}.Select(Function(c) CStr(r.Cells(c).Value)).ToArray())
+        Assert.Equal("1|3|3|12.5|22", Valore("select concat(Conf, '|', Qnt, '|', Nr, '|', PrzNetto, '|', PercIva) from dettordini where codart = 'NETTO-A'"))
     End Sub
 
     <Fact>

@@ -323,7 +323,7 @@ Partial Public Class frmFatture
         ' its position is kept.
         Riga = DettFatt.Rows.Count
         If txtIDRiga.Text <> "" Then
-            For Each row As DataGridViewRow In DettFatt.Rows
+            For Each row As DataGridViewRow In DettFatt.Rows.Cast(Of DataGridViewRow).ToList()
                 If row.Selected = True Then
                     Riga = row.Index
                     DettFatt.Rows.Remove(row)

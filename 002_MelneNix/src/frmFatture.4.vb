@@ -193,7 +193,7 @@ Partial Public Class frmFatture
 
         ' When editing, the selected row is replaced at its own position. New rows go at the end.
         If txtIDRigaV.Text <> "" Then
-            For Each r As DataGridViewRow In DettFattV.Rows
+            For Each r As DataGridViewRow In DettFattV.Rows.Cast(Of DataGridViewRow).ToList()
                 If r.Selected = True Then
                     Ind = r.Index
                     DettFattV.Rows.Remove(r)

@@ -378,7 +378,7 @@ Partial Public Class frmFattureM
         cm.Parameters.Append(cm.CreateParameter("df_idriga", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(txtIDRiga.Text) + 1, txtIDRiga.Text))
         cm.Execute()
 
-        For Each row In DettOrdine.Rows
+        For Each row In DettOrdine.Rows.Cast(Of DataGridViewRow).ToList()
             If row.Selected Then
                 DettOrdine.Rows.Remove(row)
             End If

@@ -129,7 +129,7 @@ Public Class frmVarianti
                 MsgBox("OK - Taglia cancellata con successo.", MsgBoxStyle.Information)
 
 
-                For Each drv As DataGridViewRow In GridTaglie.Rows
+                For Each drv As DataGridViewRow In GridTaglie.Rows.Cast(Of DataGridViewRow).ToList()
                     If drv.Selected = True Then
                         GridTaglie.Rows.Remove(drv)
                     End If
@@ -148,7 +148,7 @@ Public Class frmVarianti
                 MsgBox("OK - Colore cancellato con successo.", MsgBoxStyle.Information)
 
 
-                For Each drv As DataGridViewRow In GridColori.Rows
+                For Each drv As DataGridViewRow In GridColori.Rows.Cast(Of DataGridViewRow).ToList()
                     If drv.Selected = True Then
                         GridColori.Rows.Remove(drv)
                     End If

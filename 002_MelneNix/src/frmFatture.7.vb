@@ -107,16 +107,16 @@ Partial Public Class frmFatture
             cbMandante.SelectedValue = rs.Fields("codman").Value.ToString
             txtIDMan.Text = rs.Fields("codman").Value.ToString
             ' Credit notes are stored negated; the boxes show them positive, as Salva negates them again.
-            txtTotImponibile.Text = Format(Math.Abs(Val(rs.Fields("TotImp").Value.ToString)), "##,#0.00")
-            txtTotIva.Text = Format(Math.Abs(Val(rs.Fields("TotIva").Value.ToString)), "##,#0.00")
-            txtTotIvato.Text = Format(Math.Abs(Val(rs.Fields("TotIvato").Value.ToString)), "##,#0.00")
-            txtTotEna.Text = Format(Math.Abs(Val(rs.Fields("TotEna").Value.ToString)), "##,#0.00")
-            txtTotRit.Text = Format(Math.Abs(Val(rs.Fields("TotRit").Value.ToString)), "##,#0.00")
-            txtTotTotale.Text = Format(Math.Abs(Val(rs.Fields("TotFat").Value.ToString)), "##,#0.00")
+            txtTotImponibile.Text = Format(Math.Abs(Numero(rs.Fields("TotImp").Value.ToString)), "##,#0.00")
+            txtTotIva.Text = Format(Math.Abs(Numero(rs.Fields("TotIva").Value.ToString)), "##,#0.00")
+            txtTotIvato.Text = Format(Math.Abs(Numero(rs.Fields("TotIvato").Value.ToString)), "##,#0.00")
+            txtTotEna.Text = Format(Math.Abs(Numero(rs.Fields("TotEna").Value.ToString)), "##,#0.00")
+            txtTotRit.Text = Format(Math.Abs(Numero(rs.Fields("TotRit").Value.ToString)), "##,#0.00")
+            txtTotTotale.Text = Format(Math.Abs(Numero(rs.Fields("TotFat").Value.ToString)), "##,#0.00")
             txtNoteFatt.Text = rs.Fields("Notes").Value.ToString
-            txtPIva.Text = Format(Val(rs.Fields("PercIva").Value.ToString), "##,#0.00")
-            txtPRit.Text = Format(Val(rs.Fields("PercRit").Value.ToString), "##,#0.00")
-            txtPEna.Text = Format(Val(rs.Fields("PercEna").Value.ToString), "##,#0.00")
+            txtPIva.Text = Format(Numero(rs.Fields("PercIva").Value.ToString), "##,#0.00")
+            txtPRit.Text = Format(Numero(rs.Fields("PercRit").Value.ToString), "##,#0.00")
+            txtPEna.Text = Format(Numero(rs.Fields("PercEna").Value.ToString), "##,#0.00")
             txtPRitS.Text = rs.Fields("PercSuRit").Value.ToString
             lblMassimaleRaggiunto.Visible = (Val(rs.Fields("MaxEna").Value.ToString) <> 0)
             rs.Close()
@@ -156,9 +156,9 @@ Partial Public Class frmFatture
                 cbCliente.SelectedValue = rs.Fields("codcli").Value.ToString
                 txtIDClienteV.Text = rs.Fields("codcli").Value.ToString
             End If
-            txtTotImponibileV.Text = Format(Val(rs.Fields("TotImp").Value.ToString), "##,#0.00")
-            txtTotIvaV.Text = Format(Val(rs.Fields("TotIva").Value.ToString), "##,#0.00")
-            txtTotTotaleV.Text = Format(Val(rs.Fields("TotFat").Value.ToString), "##,#0.00")
+            txtTotImponibileV.Text = Format(Numero(rs.Fields("TotImp").Value.ToString), "##,#0.00")
+            txtTotIvaV.Text = Format(Numero(rs.Fields("TotIva").Value.ToString), "##,#0.00")
+            txtTotTotaleV.Text = Format(Numero(rs.Fields("TotFat").Value.ToString), "##,#0.00")
             txtNoteFattV.Text = rs.Fields("Notes").Value.ToString
             rs.Close()
             txtIDFatV.Text = IdFattura
@@ -460,7 +460,7 @@ Partial Public Class frmFatture
         Dim Numero As String = rs.Fields("numfat").Value.ToString
         Dim Data As String = Format(CDate(rs.Fields("datafat").Value), "yyyy-MM-dd")
         Dim Tipo As String = If(rs.Fields("tipodoc").Value.ToString = "NC", "TD04", "TD01")
-        Dim Totale As String = Format(Math.Abs(Val(rs.Fields("TotFat").Value.ToString)), "0.00").Replace(",", ".")
+        Dim Totale As String = Format(Math.Abs(Module1.Numero(rs.Fields("TotFat").Value.ToString)), "0.00").Replace(",", ".")
         rs.Close()
         Dim Committente As String = If(Prov, TrovaNomedaID("mandanti", txtIDMan.Text), TrovaNomedaID("clienti", txtIDClienteV.Text))
         Dim Cedente As String = NomeTitolare
@@ -473,9 +473,9 @@ Partial Public Class frmFatture
         Dim n As Integer = 0
         Do While Not rs.EOF
             n = n + 1
-            Dim Imp As Double = Val(rs.Fields("importo").Value.ToString)
-            Dim Aliq As Double = Val(rs.Fields("PercIva").Value.ToString)
-            Dim Qnt As Double = Val(rs.Fields("qnt").Value.ToString)
+            Dim Imp As Double = Module1.Numero(rs.Fields("importo").Value.ToString)
+            Dim Aliq As Double = Module1.Numero(rs.Fields("PercIva").Value.ToString)
+            Dim Qnt As Double = Module1.Numero(rs.Fields("qnt").Value.ToString)
             If Qnt = 0 Then Qnt = 1
             Linee.Add(<DettaglioLinee>
                           <NumeroLinea><%= n %></NumeroLinea>
@@ -487,7 +487,7 @@ Partial Public Class frmFatture
                       </DettaglioLinee>)
             If Not Riepilogo.ContainsKey(Aliq) Then Riepilogo(Aliq) = {0, 0}
             Riepilogo(Aliq)(0) += Imp
-            Riepilogo(Aliq)(1) += Val(rs.Fields("Iva").Value.ToString)
+            Riepilogo(Aliq)(1) += Module1.Numero(rs.Fields("Iva").Value.ToString)
             rs.MoveNext()
         Loop
         rs.Close()

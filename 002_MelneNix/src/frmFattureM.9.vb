@@ -203,7 +203,7 @@ Partial Public Class frmFattureM
         rs.Fields("df_codart").Value = txtCodArticolo.Text
         rs.Fields("df_Descrizione").Value = txtDesArticolo.Text
         rs.Fields("df_um").Value = cbUM.Text
-        rs.Fields("df_Conf").Value = Val(txtCF.Text)
+        rs.Fields("df_Conf").Value = Numero(txtCF.Text)
         rs.Fields("df_Qnt").Value = If(txtQnt.Text = "", 0, txtQnt.Text)
         rs.Fields("df_Nr").Value = nr
         rs.Fields("df_dettaglio").Value = txtNoteR.Text
@@ -271,19 +271,19 @@ Partial Public Class frmFattureM
         txtIDSped.Text = rs.Fields("F_IDVet").Value.ToString
         txtIDDest.Text = rs.Fields("F_IDDest").Value.ToString
         txtNoteOrd.Text = rs.Fields("F_NoteFat").Value.ToString
-        txtNettoMerce.Text = Format(Val(rs.Fields("F_totalemerce").Value.ToString), "N2")
-        txtTotImponibile.Text = Format(Val(rs.Fields("F_imponibile").Value.ToString), "N2")
-        txtTotIva.Text = Format(Val(rs.Fields("F_iva").Value.ToString), "N2")
-        txtTotTotale.Text = Format(Val(rs.Fields("F_Totalefat").Value.ToString), "N2")
-        txtTotTrasporto.Text = Format(Val(rs.Fields("F_SpeseTrasporto").Value.ToString), "N2")
+        txtNettoMerce.Text = Format(Numero(rs.Fields("F_totalemerce").Value.ToString), "N2")
+        txtTotImponibile.Text = Format(Numero(rs.Fields("F_imponibile").Value.ToString), "N2")
+        txtTotIva.Text = Format(Numero(rs.Fields("F_iva").Value.ToString), "N2")
+        txtTotTotale.Text = Format(Numero(rs.Fields("F_Totalefat").Value.ToString), "N2")
+        txtTotTrasporto.Text = Format(Numero(rs.Fields("F_SpeseTrasporto").Value.ToString), "N2")
         txtIvaTrasp.Text = rs.Fields("F_PercIvaST").Value.ToString
-        txtTotSpese.Text = Format(Val(rs.Fields("F_Spese").Value.ToString), "N2")
+        txtTotSpese.Text = Format(Numero(rs.Fields("F_Spese").Value.ToString), "N2")
         txtIvaSpese.Text = rs.Fields("F_PercIvaSpese").Value.ToString
-        txtTotSconto.Text = Format(Val(rs.Fields("F_ScontoCassa").Value.ToString), "N2")
+        txtTotSconto.Text = Format(Numero(rs.Fields("F_ScontoCassa").Value.ToString), "N2")
         rs.Close()
         rs.Open(ComandoSql(cn, "select * from dettfatture where idfat=? order by df_idriga", IdFattura), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Do While Not rs.EOF
-            DettOrdine.Rows.Add(rs.Fields("df_idriga").Value.ToString, rs.Fields("df_codart").Value.ToString, rs.Fields("df_Descrizione").Value.ToString, rs.Fields("df_um").Value.ToString, rs.Fields("df_Conf").Value.ToString, rs.Fields("df_Nr").Value.ToString, rs.Fields("df_PrzListino").Value.ToString, rs.Fields("df_PercIva").Value.ToString, rs.Fields("df_scontistica").Value.ToString, Format(Val(rs.Fields("DF_PrzNetto").Value.ToString), "N2"), Format(Val(rs.Fields("DF_Totale").Value.ToString), "N2"), rs.Fields("df_PercAz").Value.ToString, rs.Fields("df_PercAg").Value.ToString, rs.Fields("df_PercAg1").Value.ToString)
+            DettOrdine.Rows.Add(rs.Fields("df_idriga").Value.ToString, rs.Fields("df_codart").Value.ToString, rs.Fields("df_Descrizione").Value.ToString, rs.Fields("df_um").Value.ToString, rs.Fields("df_Conf").Value.ToString, rs.Fields("df_Nr").Value.ToString, rs.Fields("df_PrzListino").Value.ToString, rs.Fields("df_PercIva").Value.ToString, rs.Fields("df_scontistica").Value.ToString, Format(Numero(rs.Fields("DF_PrzNetto").Value.ToString), "N2"), Format(Numero(rs.Fields("DF_Totale").Value.ToString), "N2"), rs.Fields("df_PercAz").Value.ToString, rs.Fields("df_PercAg").Value.ToString, rs.Fields("df_PercAg1").Value.ToString)
             rs.MoveNext()
         Loop
         rs.Close()

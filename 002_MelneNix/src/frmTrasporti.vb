@@ -47,7 +47,7 @@ Public Class frmTrasporti
             MsgBox("Inserire mandante, vettore, tipo e importo !", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Dim Valori() As Object = {CInt(txtIDMandante.Text), txtVettore.Text, cbTipo.Text, CDbl(txtImporto.Text), CDbl(Val(txtPercIva.Text)), CDbl(Val(txtSoglia.Text))}
+        Dim Valori() As Object = {CInt(txtIDMandante.Text), txtVettore.Text, cbTipo.Text, CDbl(txtImporto.Text), Numero(txtPercIva.Text), Numero(txtSoglia.Text)}
         If txtIDTras.Text = "" Then
             EseguiSql("insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (?, ?, ?, ?, ?, ?)", Valori)
         Else
@@ -79,7 +79,7 @@ Public Class frmTrasporti
             Exit Sub
         End If
         Dim Importo As Double = CDbl(txtImporto.Text)
-        If Val(txtSoglia.Text) > 0 And ImponibileOrdine >= Val(txtSoglia.Text) Then Importo = 0
+        If Numero(txtSoglia.Text) > 0 And ImponibileOrdine >= Numero(txtSoglia.Text) Then Importo = 0
         For Each f As Form In Application.OpenForms
             Dim Man() As Control = f.Controls.Find("txtIDMan", True)
             Dim Tot() As Control = f.Controls.Find("txtTotTrasporto", True)

@@ -591,7 +591,7 @@ Partial Class frmFatture
         Me.cmdPDF.Text = "  Crea PDF"
         Me.cmdPDF.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.cmdPDF.UseVisualStyleBackColor = False
-        Me.cmdPDF.Visible = False
+        Me.cmdPDF.Visible = True
         '
         'cmdFattEl
         '

@@ -95,26 +95,43 @@ Public Class FattureTests
         Assert.Equal({"Selezionare la mandante"}, Messaggi(Sub() f.cmdIns.PerformClick()))
     End Sub
 
+    ''' <summary>Double-clicks the invoice of the principal in the list.</summary>
+    Private Shared Sub ApriDallElenco(f As MelneNix.frmFatture)
+        f.GridElencoFatture.CurrentCell = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Cells(1)
+        Evento(f.GridElencoFatture, "OnDoubleClick", EventArgs.Empty)
+    End Sub
+
     <Fact>
     Public Sub Fatture_CercaApriPagataEdElimina()
         Dim f = ApriFatture()
         NuovaProvvigione(f, "500")
         Messaggi(Sub() f.cmdCerca.PerformClick())
-        Dim riga = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante")
-        riga.Selected = True
-        Evento(f.GridElencoFatture, "OnDoubleClick", EventArgs.Empty)
+        ApriDallElenco(f)
         Assert.Equal("9001", f.txtNumero.Text)
         Assert.Equal(CodMan, f.txtIDMan.Text)
         Assert.Equal(1, f.DettFatt.Rows.Count)
-        Assert.True(f.cmdModifica.Enabled)
+        ' Withholding 23% on half of 500: the cents come back and are saved again as they were.
+        Assert.Equal("57,50", f.txtTotRit.Text)
+        f.cmdModifica.PerformClick()
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Assert.Equal(57.5D, CDec(Valore("select TotRit from fattprov where codman=@p0", CodMan)))
+        ' The line changed to 1000: the same row, and the header follows (1000 + 220 - 115 - 80).
+        ApriDallElenco(f)
+        f.cmdModifica.PerformClick()
+        f.DettFatt.CurrentCell = f.DettFatt.Rows(0).Cells(1)
+        Evento(f.DettFatt, "OnDoubleClick", EventArgs.Empty)
+        f.txtImporto.Text = "1000"
+        Assert.Empty(Messaggi(Sub() f.cmdIns.PerformClick()))
+        Assert.Equal(1, f.DettFatt.Rows.Count)
+        Assert.Equal("1.000,00", f.DettFatt.Rows(0).Cells(2).Value)
+        Assert.Equal(1025D, CDec(Valore("select TotFat from fattprov where codman=@p0", CodMan)))
         ' Back to the list, mark it paid.
         Messaggi(Sub() f.cmdCerca.PerformClick())
-        f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Selected = True
+        f.GridElencoFatture.CurrentCell = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Cells(1)
         Messaggi(Sub() Evento(f.GridElencoFatture, "OnCellContentClick", New DataGridViewCellEventArgs(16, 0)), DialogResult.Yes)
         Assert.Equal("S", Valore("select banca from fattprov where codman=@p0", CodMan))
         ' Open again and delete.
-        f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Selected = True
-        Evento(f.GridElencoFatture, "OnDoubleClick", EventArgs.Empty)
+        ApriDallElenco(f)
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, CLng(Valore("select count(*) from fattprov where codman=@p0", CodMan)))
     End Sub
@@ -146,10 +163,8 @@ Public Class FattureTests
         Dim f = ApriFatture()
         NuovaProvvigione(f, "1000")
         Messaggi(Sub() f.cmdCerca.PerformClick())
-        f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Selected = True
-        Evento(f.GridElencoFatture, "OnDoubleClick", EventArgs.Empty)
-        ' cmdPDF is hidden in the designer (Visible=False): its click is raised directly.
-        Assert.Equal({"PDF Generato"}, Messaggi(Sub() Evento(f.cmdPDF, "OnClick", EventArgs.Empty)))
+        ApriDallElenco(f)
+        Assert.Equal({"PDF Generato"}, Messaggi(Sub() f.cmdPDF.PerformClick()))
         Dim pdf = IO.Path.Combine(Application.StartupPath, "Fatture-" & Now.Year, "Fattura-9001-p09 Mandan.pdf")
         Assert.True(IO.File.Exists(pdf))
         Messaggi(Sub() f.cmdFattEl.PerformClick())
@@ -217,7 +232,7 @@ Public Class FattureTests
     End Sub
 
     <Fact>
-    Public Sub Documenti_CercaApriEdElimina()
+    Public Sub Documenti_CercaApriCancellaRigaEdElimina()
         Dim f = ApriDocumenti()
         NuovoDocumento(f)
         Scegli(f.cbMan, "p09 Mandante")
@@ -231,6 +246,16 @@ Public Class FattureTests
         Assert.Equal(CodCli, f.txtIDCli.Text)
         Assert.Equal(1, f.DettOrdine.Rows.Count)
         Assert.Equal(1, f.Lista.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        ' The figures come back with their cents.
+        Assert.Equal("33,75", f.DettOrdine.Rows(0).Cells(10).Value)
+        Assert.Equal("41,18", f.txtTotTotale.Text)
+        ' The line deleted: gone from the grid and the database, the totals computed again.
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(2)
+        Evento(f.DettOrdine, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal({"Sei sicuro di cancellare la riga selezionata ?  ", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdCan.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0, f.DettOrdine.Rows.Count)
+        Assert.Equal(0L, CLng(Valore("select count(*) from dettfatture d join fatture f on f.idfat=d.idfat where F_NumFat='P09-1'")))
+        Assert.Equal("0,00", f.txtTotTotale.Text)
         Messaggi(Sub() f.cmdEliminaOrdine.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, CLng(Valore("select count(*) from fatture where F_NumFat='P09-1'")))
         Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='P09-1'")))

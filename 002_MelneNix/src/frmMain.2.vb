@@ -351,7 +351,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub RimesseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RimesseToolStripMenuItem.Click
-        Dim f As New frmRimesse
+        Dim f As New frmIncassi
         f.MdiParent = Me
         f.Show()
     End Sub

@@ -41,7 +41,7 @@ Public Class MenuTests
         "PartitarioToolStripMenuItem=frmPartite", "FattureProvvigioniVenditaToolStripMenuItem=frmFatture", "EvasioneOrdiniToolStripMenuItem=frmEvasionePiu",
         "ArticoliInevasiToolStripMenuItem=frmInevaso", "PrimaNotaToolStripMenuItem=frmPrimaNota", "BilancioToolStripMenuItem=FrmBilancio",
         "OrdiniToolStripMenuItem1=frmOrdine", "PreventiviToolStripMenuItem=frmPreventivo", "PromozioniToolStripMenuItem=frmPromozioni",
-        "TicketToolStripMenuItem=frmTicket", "IncassiToolStripMenuItem=frmIncassi", "RimesseToolStripMenuItem=frmRimesse", "AssegniToolStripMenuItem=frmAssegni",
+        "TicketToolStripMenuItem=frmTicket", "IncassiToolStripMenuItem=frmIncassi", "RimesseToolStripMenuItem=frmIncassi", "AssegniToolStripMenuItem=frmAssegni",
         "StatisticheToolStripMenuItem=frmStatistiche", "ConfrontiToolStripMenuItem=frmConfronti", "GraficiToolStripMenuItem1=frmGrafici",
         "GiornaleAgenziaToolStripMenuItem=frmGiornaleAgenzia", "OperatoriToolStripMenuItem=frmUtenti", "ListinoToolStripMenuItem=frmImport",
         "ListinoPrezziNettiToolStripMenuItem=frmImport", "ListinoPrezziNettiConQuantitàToolStripMenuItem=frmImport", "ClientiToolStripMenuItem1=frmImport",

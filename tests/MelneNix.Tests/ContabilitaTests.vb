@@ -195,8 +195,8 @@ Public Class ContabilitaTests
 
     '--- Collections
 
-    Private Function NuovoIncasso(importo As String) As MelneNix.frmIncassi
-        Dim f = Apri(Of MelneNix.frmIncassi)(Function(m) m.IncassiToolStripMenuItem)
+    Private Function NuovoIncasso(importo As String, Optional voce As Func(Of MelneNix.frmMain, ToolStripMenuItem) = Nothing) As MelneNix.frmIncassi
+        Dim f = Apri(Of MelneNix.frmIncassi)(If(voce, Function(m As MelneNix.frmMain) m.IncassiToolStripMenuItem))
         Incassi.Add(f)
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = CStr(CodMan)
@@ -268,6 +268,47 @@ Public Class ContabilitaTests
         f.cbMandante.SelectedValue = CStr(CodMan)
         Messaggi(Sub() f.cbCliente.SelectedValue = CStr(CodCli))
         Assert.Equal("40,00", Riga(f.GridPartite, 2, "P10-I2").Cells(6).Value)
+    End Sub
+
+    '--- Remittance letter to the principal, from Contabilità › Rimesse (the collections window)
+
+    <Fact>
+    Public Sub RimessaDiUnIncassoInExcel()
+        'The shipped template, where the program looks for it.
+        Dim dir = IO.Path.Combine(Application.StartupPath, "Report")
+        IO.Directory.CreateDirectory(dir)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(ContabilitaTests).Assembly.CodeBase).LocalPath), "Report", "Incasso.xls"), IO.Path.Combine(dir, "Incasso.xls"), True)
+        Partita("P10-R1", 80)
+        Dim f = NuovoIncasso("80,00", Function(m) m.RimesseToolStripMenuItem)
+        Spunta(f, "P10-R1")
+        f.cmdOK.PerformClick()
+        Messaggi(Sub() f.cmdSalvaIncasso.PerformClick())
+        f.cmdCerca.PerformClick()
+        Dim num = Valore("select numinc from incassi where codcli=@p0", CodCli)
+        Seleziona(f.GridIncassi, Riga(f.GridIncassi, 1, CStr(num)), 1)
+        Evento(f.GridIncassi, "DoubleClick", EventArgs.Empty)
+        Dim prima = Now.AddSeconds(-1)
+        f.cmdStampaRimessa2.PerformClick()
+        'The letter, as the Excel stand-in hands it to the user.
+        Dim file = IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetTempPath(), "MelneNix-Excel"), "Incasso-*.xlsx").Single(Function(x) IO.File.GetLastWriteTime(x) >= prima)
+        Dim xl As Object = Activator.CreateInstance(Type.GetType("Microsoft.Office.Interop.Excel.Application, Microsoft.Office.Interop.Excel"))
+        Dim foglio = xl.Workbooks.Open(file).ActiveSheet
+        Assert.Equal("P10 Mandante", foglio.Cells(14, 7).Value)
+        Assert.Equal("Via Roma 1", foglio.Cells(15, 7).Value)
+        Assert.Equal("La presente per rimetterVi il pagamento del Cliente: P10 Cliente - Cod. C77", foglio.Cells(18, 1).Value)
+        Assert.Equal("80,00", foglio.Cells(25, 10).Value)
+
+        'The ledger's letter for an item opens the same template, under the agency's card.
+        Sql("delete from agenzia where ragsoc='Agenzia Rossi'")
+        Sql("insert into agenzia (ragsoc, descri, partiva, codfis, numrea) values ('Agenzia Rossi', 'Rappresentanze', '01234567890', 'RSSMRA70A01H501U', 'MI-1')")
+        Dim id = Partita("P10-R2", 30)
+        Dim p = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
+        p.cbMan.SelectedValue = CStr(CodMan)
+        p.cmdCerca.PerformClick()
+        Seleziona(p.GridPartite, Riga(p.GridPartite, 0, CStr(id)), 3)
+        Messaggi(Sub() Evento(p.GridPartite, "DoubleClick", EventArgs.Empty))
+        Assert.Empty(Messaggi(Sub() p.cmdExcel.PerformClick()))
+        Sql("delete from agenzia where ragsoc='Agenzia Rossi'")
     End Sub
 
 End Class

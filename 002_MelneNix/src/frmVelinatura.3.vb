@@ -65,6 +65,7 @@ Partial Public Class frmVelinatura
             txtIDRiga.Text = ""
             cmdElimina.Enabled = False
             cmdDuplica.Enabled = False
+            CaricaElencoFatture()
         End If
     End Sub
 
@@ -88,7 +89,7 @@ Partial Public Class frmVelinatura
         Return True
     End Function
 
-    ''' <summary>Duplica R.: a copy of the selected fattprovpag row, shown at the end of the list.</summary>
+    ''' <summary>Duplica R.: a copy of the selected fattprovpag row; the list is then searched again.</summary>
     Private Sub cmdDuplica_Click(sender As Object, e As EventArgs) Handles cmdDuplica.Click
         If txtIDRiga.Text = "" Then
             MsgBox("Selezionare la riga", 48)
@@ -112,15 +113,9 @@ Partial Public Class frmVelinatura
         rsN.UpdateBatch()
         rs.Close()
         rsN.Close()
-        Dim nuovo = cn.Execute("SELECT LAST_INSERT_ID()").Fields(0).Value
         cn.Close()
-        Dim r As DataGridViewRow = GridOrdini.CurrentRow.Clone()
-        For i = 0 To r.Cells.Count - 1
-            r.Cells(i).Value = GridOrdini.CurrentRow.Cells(i).Value
-        Next
-        r.Cells(23).Value = nuovo.ToString
-        GridOrdini.Rows.Add(r)
         MsgBox("Ok ! Operazione eseguita con successo.", MsgBoxStyle.Exclamation)
+        CaricaElencoFatture()
     End Sub
 
     ''' <summary>
@@ -134,11 +129,14 @@ Partial Public Class frmVelinatura
     Friend Shared Sub ModificaRiga(ByVal r As DataGridViewRow, ByVal col As Integer, ByVal colID As Integer)
         If col < 6 Or col > 15 Then Exit Sub
         If Not IsNumeric(r.Cells(col).Value) Then
+            ' the cell gets back the figure it showed before (its Tag) and nothing is stored
             MsgBox("Valore non numerico", MsgBoxStyle.Exclamation)
-            r.Cells(col).Value = "0,00"
+            r.Cells(col).Value = r.Cells(col).Tag
+            Exit Sub
         End If
         r.Cells(col).Value = Format(CDbl(r.Cells(col).Value), "###,##0.00")
         If col = 7 Or col = 10 Or col = 13 Then r.Cells(col + 1).Value = Format(CDbl(r.Cells(6).Value) * CDbl(r.Cells(col).Value) / 100, "###,##0.00")
+        r.Cells(col).Tag = r.Cells(col).Value : r.Cells(col + 1).Tag = r.Cells(col + 1).Value
         If r.Cells(colID).Value & "" = "" Then Exit Sub
         Dim campi() As String = {"totimp", "mediaaz", "impaz", "impazl", "mediaag", "impag", "impagl", "mediaag1", "impag1", "impag1l"}
         Dim cn As New ADODB.Connection

@@ -191,6 +191,10 @@ Partial Public Class frmVelinatura
             grid.Rows.Add(New String() {n, c(0), c(1), c(2), rs("nomemandante").Value.ToString, rs("nomecliente").Value.ToString, Format(v(0), "###,##0.00"),
                 Format(v(1), "##,#0.00"), Format(v(2), "###,##0.00"), Format(v(3), "###,##0.00"), Format(v(4), "##,#0.00"), Format(v(5), "###,##0.00"), Format(v(6), "###,##0.00"),
                 Format(v(7), "##,#0.00"), Format(v(8), "###,##0.00"), Format(v(9), "###,##0.00"), c(3), c(4), c(5), c(6), c(7), c(8), c(9), c(10), c(11)})
+            ' each cell keeps its figure in the Tag too: a wrong edit gets it back (ModificaRiga)
+            For Each cella As DataGridViewCell In grid.Rows(grid.RowCount - 1).Cells
+                cella.Tag = cella.Value
+            Next
             For k = 0 To 3
                 mand(k) += v(If(k = 0, 0, k * 3 - 1))
                 tot(k) += v(If(k = 0, 0, k * 3 - 1))

@@ -5,12 +5,13 @@ Partial Public Class frmVelinatura1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Shared by three picture boxes. It saves the monthly amounts from the text boxes into
-    ''' fattprovpag1, then copies the totals and status onto the invoice row in fattprovpag.
+    ''' Shared by the save icons of the three tabs and the one beside the year. It saves the
+    ''' monthly amounts from the text boxes into fattprovpag1, then copies the totals and status
+    ''' onto the invoice row in fattprovpag.
     ''' TextBox1-12 hold the company amounts, 13-24 the agent amounts and 25-36 the sub-agent
     ''' amounts, one per month.
     ''' </summary>
-    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click, PictureBox3.Click, PictureBox5.Click
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click, PictureBox3.Click, PictureBox5.Click, PictureBox8.Click
 
         Dim Riga01Az As Double = 0 'Riga 01
         Dim Riga02Az As Double = 0 'Riga 02

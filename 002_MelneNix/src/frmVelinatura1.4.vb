@@ -6,9 +6,10 @@ Partial Public Class frmVelinatura1
     ''' <summary>
     ''' This runs the search. It builds a parameterised query from the filters, fills GridOrdini
     ''' with one row per document and a subtotal row per principal, and adds a grand total when no
-    ''' principal is chosen. It then updates the count and total labels.
+    ''' principal is chosen. It then updates the count and total labels. Choosing the second year
+    ''' (cbComp2) runs it again on that year.
     ''' </summary>
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles cmdMesi.Click
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles cmdMesi.Click, cbComp2.SelectedIndexChanged
         Dim mycn As New ADODB.Connection
         Dim rs As New ADODB.Recordset
         Dim strSQL As String = ""
@@ -1221,7 +1222,7 @@ Partial Public Class frmVelinatura1
             If cbMandante.Text = "" Then
                 GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {(GridOrdini.RowCount), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""})
                 GridOrdini.Rows(GridOrdini.RowCount - 1).DefaultCellStyle.BackColor = Color.White
-                GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {(GridOrdini.RowCount), "", "", "", "", "TOTALI", Format(mytotimpprovv, "###,##0.00"), "", Format(mytotimpaz, "###,##0.00"), Format(mytotmataz, "###,##0.00"), "", Format(mytotimpag, "###,##0.00"), Format(mytotmatag, "###,##0.00"), "", Format(mytotimpag1, "###,##0.00"), Format(mytotmatag1, "###,##0.00"), ""})
+                GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {(GridOrdini.RowCount), "", "", "", "TOTALI", "", Format(mytotimpprovv, "###,##0.00"), "", "", Format(mytotimpaz, "###,##0.00"), Format(mytotmataz, "###,##0.00"), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Format(mytotimpag, "###,##0.00"), Format(mytotmatag, "###,##0.00"), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Format(mytotimpag1, "###,##0.00"), Format(mytotmatag1, "###,##0.00")})
                 GridOrdini.Rows(GridOrdini.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
                 GridOrdini.Rows(GridOrdini.RowCount - 1).DefaultCellStyle.Font = New Font(GridOrdini.Font, FontStyle.Bold)
             End If

@@ -104,13 +104,18 @@ Partial Public Class frmVelinatura1
         frmVelinatura.SpostaSelezionata(DaFatture.Checked And Not Label64.Visible, GridOrdini.CurrentRow)
     End Sub
 
-    ''' <summary>Elimina: deletes the month split of the open document.</summary>
+    ''' <summary>Elimina: deletes the month split of the open document and puts its fattprovpag row back.</summary>
     Private Sub cmdElimina_Click(sender As Object, e As EventArgs) Handles cmdElimina.Click
         If txtIDRiga.Text = "" Then
             MsgBox("Selezionare la riga", 48)
             Exit Sub
         End If
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", vbQuestion + vbYesNo) = vbNo Then Exit Sub
+        ' the document's fattprovpag row gives back what the save wrote: the matured amounts come off the
+        ' settled ones, and the status and the years are cleared
+        EseguiSql("UPDATE fattprovpag p JOIN fattprovpag1 s ON p.numfat = s.numfat AND p.datafat = s.datafat AND p.codman = s.codman " &
+            "SET p.impazl = p.impazl - s.maturatoAz, p.impagl = p.impagl - s.maturatoAg, p.impag1l = p.impag1l - s.maturatoAg1, " &
+            "p.computata = NULL, p.competenza = NULL, p.competenza2 = NULL WHERE s.idriga = ?", txtIDRiga.Text)
         Dim cn As New ADODB.Connection
         Dim cmd As New ADODB.Command
         cn.ConnectionString = strConn

@@ -1263,12 +1263,12 @@ Partial Public Class frmVelinatura1
                     GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {GridOrdini.RowCount, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""})
                     GridOrdini.Rows(GridOrdini.RowCount - 1).DefaultCellStyle.BackColor = Color.White
 
-                    ' Grand totals use the narrower 17-value row, so only the first columns
-                    ' are filled. The month cells stay empty.
-                    GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {GridOrdini.RowCount, "", "", "", "", "TOTALI", Format(TotImpFatt, "###,##0.00"), "", _
-                                Format(TotImpAz, "###,##0.00"), Format(TotMatAz, "###,##0.00"), "", _
-                                Format(TotImpAg, "###,##0.00"), Format(TotMatAg, "###,##0.00"), "", _
-                                Format(TotImpAg1, "###,##0.00"), Format(TotMatAg1, "###,##0.00"), ""})
+                    ' Grand totals sit under the headers of the calendar, as the subtotal above;
+                    ' the month cells stay empty.
+                    GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {GridOrdini.RowCount, "", "", "", "TOTALI", "", Format(TotImpFatt, "###,##0.00"), "", "", _
+                                Format(TotImpAz, "###,##0.00"), Format(TotMatAz, "###,##0.00"), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
+                                Format(TotImpAg, "###,##0.00"), Format(TotMatAg, "###,##0.00"), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
+                                Format(TotImpAg1, "###,##0.00"), Format(TotMatAg1, "###,##0.00")})
 
                     GridOrdini.Rows(GridOrdini.RowCount - 1).DefaultCellStyle.BackColor = Color.Aquamarine
                     GridOrdini.Rows(GridOrdini.RowCount - 1).DefaultCellStyle.Font = New Font(GridOrdini.Font, FontStyle.Bold)

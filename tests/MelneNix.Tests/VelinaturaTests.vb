@@ -28,10 +28,10 @@ Public Class VelinaturaTests
         Sql("insert into dettfatture (idfat, DF_Totale, df_PercAz, df_PercAg, df_PercAg1) values (@p0, 600, 5, 3, 1), (@p0, 400, 5, 3, 1)", id)
     End Sub
 
-    ''' <summary>A statement row of today, not yet computed.</summary>
+    ''' <summary>A statement row of today, not yet computed (nothing settled, as Sposta writes it).</summary>
     Private Sub Riga(num As String)
-        Sql("insert into fattprovpag (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimp, mediaaz, impaz, mediaag, impag, mediaag1, impag1) " &
-            "values ('FA', @p0, curdate(), @p1, @p2, 7, 3, 1000, 5, 50, 3, 30, 1, 10)", num, codman, codcli)
+        Sql("insert into fattprovpag (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimp, mediaaz, impaz, impazl, mediaag, impag, impagl, mediaag1, impag1, impag1l) " &
+            "values ('FA', @p0, curdate(), @p1, @p2, 7, 3, 1000, 5, 50, 0, 3, 30, 0, 1, 10, 0)", num, codman, codcli)
     End Sub
 
     'From its entry in the main window's menu.
@@ -61,6 +61,14 @@ Public Class VelinaturaTests
     ''' <summary>Raises a control's event as the user's action does (the protected On... method).</summary>
     Private Sub Alza(c As Control, metodo As String, e As EventArgs)
         c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Types a figure into a cell of the grid as the user does: edit, text, end of the edit.</summary>
+    Private Sub Scrivi(grid As DataGridView, riga As Integer, col As Integer, testo As String)
+        grid.CurrentCell = grid.Rows(riga).Cells(col)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = testo
+        grid.EndEdit()
     End Sub
 
     Private Function RigaDoc(grid As DataGridView, num As String) As DataGridViewRow
@@ -113,14 +121,20 @@ Public Class VelinaturaTests
         Assert.True(f.cmdDuplica.Enabled)
         Messaggi(Sub() f.cmdDuplica.PerformClick())
         Assert.Equal(2L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5' and impaz=50")))
-        'A new agent % gives the agent's amount on the imponibile and is stored.
-        f.GridOrdini.Rows(0).Cells(10).Value = "4"
-        Alza(f.GridOrdini, "OnCellEndEdit", New DataGridViewCellEventArgs(10, 0))
+        'The list is searched again, and its totals count the copy.
+        Assert.Equal({"Numero documenti: 2", "Totale Imponibile: 2.000,00"}, {f.NB.Text, f.lblTot1.Text})
+        'A new agent % gives the agent's amount on the imponibile and is stored; a figure that is no number is
+        'refused and the cell and the database keep the amount.
+        Scrivi(f.GridOrdini, 0, 10, "4")
+        Assert.Equal("40,00", f.GridOrdini.Rows(0).Cells(11).Value)
+        Assert.Equal({"Valore non numerico"}, Messaggi(Sub() Scrivi(f.GridOrdini, 0, 11, "x")))
         Assert.Equal("40,00", f.GridOrdini.Rows(0).Cells(11).Value)
         Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5' and mediaag=4 and impag=40")))
+        Alza(f.GridOrdini, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
         Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5' and mediaag=4")))
         Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5'")))
+        Assert.Equal({"Numero documenti: 1", "Totale Imponibile: 1.000,00"}, {f.NB.Text, f.lblTot1.Text})
     End Sub
 
     <Fact>
@@ -164,7 +178,8 @@ Public Class VelinaturaTests
         f.TextBox2.Text = "30"
         f.TextBox13.Text = "30"
         f.TextBox25.Text = "4"
-        Assert.Equal({"Salvataggio avvenuto con successo."}, Messaggi(Sub() Alza(f.PictureBox2, "OnClick", EventArgs.Empty)))
+        'the icon beside the year saves as well
+        Assert.Equal({"Salvataggio avvenuto con successo."}, Messaggi(Sub() Alza(f.PictureBox8, "OnClick", EventArgs.Empty)))
         Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag1 where numfat='P11-7' and `01Az`=20 and `02Az`=30 and maturatoAz=50 and maturatoAg1=4 and provvag1=1 and impag1=10 and computata='T' and competenza='2024'")))
         Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-7' and impazl=50 and impagl=30 and impag1l=4 and computata='T'")))
         'Opened again, the split shows what was saved.
@@ -174,6 +189,8 @@ Public Class VelinaturaTests
         Assert.Equal("-6,00", f.txtResiduoAg1.Text)
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
         Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag1 where numfat='P11-7'")))
+        'and the document's statement row is back as before the save
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-7' and impazl=0 and impagl=0 and impag1l=0 and computata is null and competenza is null")))
     End Sub
 
     <Fact>
@@ -182,22 +199,34 @@ Public Class VelinaturaTests
         Riga("P11-9")
         Sql("update fattprovpag set computata='T', impazl=50, impagl=30 where numfat='P11-8'")
         Sql("update fattprovpag set computata='P', impazl=20, impagl=30 where numfat='P11-9'")
-        Sql("insert into fattprovpag1 (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimpdoc, provvaz, impaz, maturatoAz, provvag, impag, maturatoAg, `01Az`, `02Az`, computata, competenza) " &
-            "values ('FA', 'P11-9', curdate(), @p0, @p1, 7, 3, 1000, 5, 50, 20, 3, 30, 30, 15, 5, 'P', '2024')", codman, codcli)
+        Sql("insert into fattprovpag1 (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimpdoc, provvaz, impaz, maturatoAz, provvag, impag, maturatoAg, `01Az`, `02Az`, computata, competenza, competenza2) " &
+            "values ('FA', 'P11-9', curdate(), @p0, @p1, 7, 3, 1000, 5, 50, 20, 3, 30, 30, 15, 5, 'P', '2024', '2023')", codman, codcli)
         Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
         f.ComputateAll.Checked = True
         Assert.True(f.Button1.Visible)
-        Mandante(f.cbMandante)
+        'by client, with no principal chosen: the calendar ends with the TOTALI row
+        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='p11 Cliente'")(0)("ID")
         f.Button1.PerformClick()
         Assert.Equal({"P11-9"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(1).Value & "" <> "").Select(Function(r) r.Cells(3).Value.ToString))
         f.cmdMesi.PerformClick()
         Dim r9 = RigaDoc(f.GridOrdini, "P11-9")
         Assert.True(f.Label64.Visible)
         Assert.Equal({"Gennaio", "15,00", "5,00"}, {f.GridOrdini.Columns(12).HeaderText, r9.Cells(12).Value.ToString, r9.Cells(13).Value.ToString})
+        'the TOTALI row has its amounts under the same headers as the document's row
+        Dim tot = f.GridOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(4).Value & "" = "TOTALI")
+        Dim colonne = {6, 9, 10, 26, 27}
+        Assert.Equal(colonne.Select(Function(i) r9.Cells(i).Value), colonne.Select(Function(i) tot.Cells(i).Value))
+        Assert.Equal("", tot.Cells(8).Value)
         Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "MelneNix-Excel")
         Dim prima = Date.Now.AddSeconds(-1)
         f.Button3.PerformClick()
-        Assert.Single(IO.Directory.GetFiles(cartella, "*.xlsx").Where(Function(x) IO.File.GetLastWriteTime(x) >= prima))
+        Dim file = IO.Directory.GetFiles(cartella, "*.xlsx").Where(Function(x) IO.File.GetLastWriteTime(x) >= prima).Single()
+        Dim xl As Object = Activator.CreateInstance(Type.GetType("Microsoft.Office.Interop.Excel.Application, Microsoft.Office.Interop.Excel"))
+        Assert.Equal(r9.Cells(9).Value, xl.Workbooks.Open(file).ActiveSheet.Cells(3 + tot.Index, 9).Value)
+        'choosing the second year shows the calendar of that year
+        Assert.Equal({"ATTENZIONE ! - Nessun documento trovato."}, Messaggi(Sub() f.cbComp2.SelectedItem = "2022"))
+        f.cbComp2.SelectedItem = "2023"
+        Assert.Equal("5,00", RigaDoc(f.GridOrdini, "P11-9").Cells(13).Value)
     End Sub
 
     <Fact>

@@ -128,8 +128,9 @@ Public Module Module1
         Dim t As TextBox = sender
         If t.Text = "" Then Exit Sub
         If Not IsNumeric(t.Text) Then
-            MsgBox("Valore non numerico", MsgBoxStyle.Exclamation)
+            ' emptied before the message: the message window takes the focus, and the box's LostFocus reads it
             t.Text = ""
+            MsgBox("Valore non numerico", MsgBoxStyle.Exclamation)
         ElseIf formatta Then
             t.Text = Format(CDbl(t.Text), "N" & decimali)
         End If

@@ -70,21 +70,21 @@ Partial Public Class frmBudget
         cbAgente.SelectedIndex = -1
         txtIDAge.Text = Nothing
 
-        ' The R lists are filled from the same shared tables as the main lists, with the same
-        ' display and value columns.
-        cbMandanteR.DataSource = TabellaMandanti
+        ' The R lists are copies of the same tables, so the search keeps a choice of its own
+        ' apart from the card's.
+        cbMandanteR.DataSource = TabellaMandanti.Copy
         cbMandanteR.DisplayMember = "RagSoc"
         cbMandanteR.ValueMember = "codman"
         cbMandanteR.SelectedIndex = -1
         txtIDManR.Text = Nothing
 
-        cbClienteR.DataSource = TabellaClienti
+        cbClienteR.DataSource = TabellaClienti.Copy
         cbClienteR.DisplayMember = "RagSoc"
         cbClienteR.ValueMember = "id"
         cbClienteR.SelectedIndex = -1
         txtIDCliR.Text = Nothing
 
-        cbAgenteR.DataSource = TabellaAgenti
+        cbAgenteR.DataSource = TabellaAgenti.Copy
         cbAgenteR.DisplayMember = "RagSoc"
         cbAgenteR.ValueMember = "codage"
         cbAgenteR.SelectedIndex = -1

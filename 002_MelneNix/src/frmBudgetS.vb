@@ -75,13 +75,13 @@ Public Class frmBudgetS
         cbCliente.SelectedIndex = -1
         txtIDCli.Text = Nothing
         'MandanteR
-        cbMandanteR.DataSource = TabellaMandanti
+        cbMandanteR.DataSource = TabellaMandanti.Copy
         cbMandanteR.DisplayMember = "RagSoc"
         cbMandanteR.ValueMember = "codman"
         cbMandanteR.SelectedIndex = -1
         txtIDManR.Text = Nothing
         'clienteR
-        cbClienteR.DataSource = TabellaClienti
+        cbClienteR.DataSource = TabellaClienti.Copy
         cbClienteR.DisplayMember = "RagSoc"
         cbClienteR.ValueMember = "id"
         cbClienteR.SelectedIndex = -1

@@ -7,6 +7,20 @@ Partial Public Class frmPromozioni
     Public WithEvents cbCliente As ComboBox
     Protected WithEvents cbMandante As ComboBox
 
+    ''' <summary>
+    ''' The principal and client combos list copies of the tables loaded at start (each combo keeps its own
+    ''' choice); the code of the principal and client chosen on the promotion shows in txtIDMan / txtIDCli.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        Lega(cbMandante, TabellaMandanti.Copy, "RagSoc", "codman")
+        Lega(cbCliente, TabellaClienti.Copy, "RagSoc", "Id")
+        Lega(cbMan, TabellaMandanti.Copy, "RagSoc", "codman")
+        Lega(cbCli, TabellaClienti.Copy, "RagSoc", "Id")
+        txtIDMan.DataBindings.Add("Text", cbMandante, "SelectedValue", True, DataSourceUpdateMode.Never)
+        txtIDCli.DataBindings.Add("Text", cbCliente, "SelectedValue", True, DataSourceUpdateMode.Never)
+    End Sub
+
     '*** SALVA ORDINE , RITORNA VERO SE SALVATAGGIO ANDATO A BUON FINE ALTRIMENTI FALSO
     Private Function Salva(SoloSalva As Boolean) As Boolean
         ' Stays False on every early exit and when the Catch runs, so callers only see True after

@@ -4,17 +4,19 @@ Imports System.Reflection
 Public Class BudgetTests
     Implements IDisposable
 
-    Private Shared codman, codcli, codage As Integer
+    Private Shared codman, codcli, codage, codmanProva As Integer
 
     Public Sub New()
-        Sql("delete from target where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
-        Sql("delete from targets where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
+        Sql("delete from target where codman in (select codman from mandanti where RagSoc in ('p12 Mandante', 'Mandante Prova'))")
+        Sql("delete from targets where codman in (select codman from mandanti where RagSoc in ('p12 Mandante', 'Mandante Prova'))")
         Sql("delete from targetm where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
         Sql("delete from promozioni where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
         Sql("insert into mandanti (RagSoc) select 'p12 Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p12 Mandante')")
         Sql("insert into clienti (RagSoc) select 'p12 Cliente' from dual where not exists (select 1 from clienti where RagSoc='p12 Cliente')")
         Sql("insert into agenti (RagSoc) select 'p12 Agente' from dual where not exists (select 1 from agenti where RagSoc='p12 Agente')")
+        Sql("insert into mandanti (RagSoc) select 'Mandante Prova' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Prova')")
         codman = CInt(Valore("select codman from mandanti where RagSoc='p12 Mandante'"))
+        codmanProva = CInt(Valore("select codman from mandanti where RagSoc='Mandante Prova'"))
         codcli = CInt(Valore("select codcli from clienti where RagSoc='p12 Cliente'"))
         codage = CInt(Valore("select codage from agenti where RagSoc='p12 Agente'"))
     End Sub
@@ -43,14 +45,17 @@ Public Class BudgetTests
         Evento(grid, "DoubleClick")
     End Sub
 
-    ''' <summary>Searches by this test's principal and agent. The search combos share their lists with the entry
-    ''' combos (one position per table on the form), and under Mono an unselected combo still shows a name: set all three.</summary>
+    ''' <summary>Searches by this test's principal and agent, chosen in the search combos.</summary>
     Private Sub Cerca(f As MelneNix.frmBudget)
         f.cbMandanteR.SelectedValue = codman.ToString
-        f.cbClienteR.Text = ""
         f.cbAgenteR.SelectedValue = codage
         f.cmdCerca.PerformClick()
     End Sub
+
+    ''' <summary>The names of the principals in the list of budgets.</summary>
+    Private Function Mandanti(grid As DataGridView) As IEnumerable(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(3).Value))
+    End Function
 
     Private Sub CercaS(f As MelneNix.frmBudgetS)
         f.cbMandanteR.SelectedValue = codman.ToString
@@ -60,6 +65,7 @@ Public Class BudgetTests
 
     <Fact>
     Public Sub BudgetSalvaApreModificaElimina()
+        Sql("insert into target (codman, competenza) values (@p0, year(curdate()))", codmanProva)
         Dim f = Apri(Of MelneNix.frmBudget)(Function(m) m.BudgetToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = codman.ToString
@@ -72,8 +78,7 @@ Public Class BudgetTests
         Assert.Equal(10D, CDec(Valore("select Perctar1 from target where idriga=@p0", id)))
         Assert.Equal(CInt(Year(Today)), CInt(Valore("select competenza from target where idriga=@p0", id)))
 
-        Cerca(f)
-        Assert.Equal(1, f.GridTarget.Rows.Count)
+        f.cmdCerca.PerformClick()
         ApriRiga(f.GridTarget, id)
         Assert.Equal("p12 Mandante", f.cbMandante.Text)
         Assert.Equal("1.500,50", f.txtImporto1.Text)
@@ -82,8 +87,12 @@ Public Class BudgetTests
         Messaggi(Sub() f.cmdSalva.PerformClick())
         Assert.Equal(200D, CDec(Valore("select tar2 from target where idriga=@p0", id)))
         Assert.Equal(1L, CLng(Valore("select count(*) from target where codman=@p0", codman)))
+        'the search combos keep their own choice: with none made, the list holds every principal
+        f.cmdCerca.PerformClick()
+        Assert.Contains("Mandante Prova", Mandanti(f.GridTarget))
 
         Cerca(f)
+        Assert.Equal(1, f.GridTarget.Rows.Count)
         ApriRiga(f.GridTarget, id)
         Assert.Equal({"Sei Sicuro di cancellare il target selezionato ?", "OK - Target cancellato con successo."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
         Assert.Equal(0L, CLng(Valore("select count(*) from target where idriga=@p0", id)))
@@ -123,6 +132,7 @@ Public Class BudgetTests
 
     <Fact>
     Public Sub BudgetClienteSalvaRiapreEDoppione()
+        Sql("insert into targets (codman, codcli, periodo) values (@p0, @p1, year(curdate()))", codmanProva, codcli)
         Dim f = Apri(Of MelneNix.frmBudgetS)(Function(m) m.BudgetClienteToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = codman.ToString
@@ -132,6 +142,8 @@ Public Class BudgetTests
         Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
         Dim id = CInt(Valore("select idriga from targets where codman=@p0 and codcli=@p1", codman, codcli))
         Assert.Equal(400D, CDec(Valore("select Imp01O from targets where idriga=@p0", id)))
+        'the list shown after the save is not filtered on the card's principal
+        Assert.Contains("Mandante Prova", Mandanti(f.GridTarget))
 
         'an existing budget can be saved again after a change
         CercaS(f)
@@ -165,8 +177,13 @@ Public Class BudgetTests
         Assert.Equal("1.260,00", f.txtTotO.Text)
         f.txtPerc7.Text = "5" : Evento(f.txtPerc7, "LostFocus")
         Assert.Equal("5", f.txtPercF7.Text)
+        'a letter typed in a month: leaving the box gives the message, empties it and the program goes on
+        f.Activate()
+        f.txtImporto9.Focus()
         f.txtImporto9.Text = "x"
-        Assert.Equal({"Valore non numerico"}, Messaggi(Sub() Evento(f.txtImporto9, "Validating", New System.ComponentModel.CancelEventArgs())))
+        Assert.Equal({"Valore non numerico"}, Messaggi(Sub() f.txtImporto10.Focus()))
+        Assert.Equal("", f.txtImporto9.Text)
+        Assert.True(f.txtImporto10.Focused)
         'cancel empties the form, close goes back to the list and then closes
         Evento(f.cmdAnnulla, "Click")
         Assert.Equal("", f.txtImporto1.Text)
@@ -191,6 +208,12 @@ Public Class BudgetTests
         Return f
     End Function
 
+    ''' <summary>Chooses this test's principal and client in the promotion's combos.</summary>
+    Private Sub Scegli(f As MelneNix.frmPromozioni)
+        CType(f.Controls.Find("cbMandante", True)(0), ComboBox).SelectedValue = codman.ToString
+        f.cbCliente.SelectedValue = codcli.ToString
+    End Sub
+
     Private Sub Riga(f As MelneNix.frmPromozioni, cod As String, qnt As String, prezzo As String)
         f.txtCodArticolo.Text = cod
         f.txtDesArticolo.Text = "Articolo " & cod
@@ -202,9 +225,8 @@ Public Class BudgetTests
     <Fact>
     Public Sub PromozioneRigheESalva()
         Dim f = ApriPromozioni()
-        'no handler of the form fills the principal and client codes from the combos
-        f.txtIDMan.Text = codman.ToString
-        f.txtIDCli.Text = codcli.ToString
+        Assert.Contains(f.cbMan.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "p12 Mandante")
+        Scegli(f)
         f.txtTitoloPromo.Text = "p12 Promo estate"
         Riga(f, "P12A", "3", "2,50")
         f.txtSc1.Text = "10" : f.txtSc2.Text = "5"
@@ -230,9 +252,7 @@ Public Class BudgetTests
         Riga(f, "P12C", "1", "")
         Assert.Equal({"Inserire il prezzo"}, Messaggi(Sub() f.cmdIns.PerformClick()))
         Assert.Equal({"Non sono presenti righe nella Promo."}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
-        'no handler of the form fills the principal and client codes from the combos
-        f.txtIDMan.Text = codman.ToString
-        f.txtIDCli.Text = codcli.ToString
+        Scegli(f)
         Riga(f, "P12C", "1", "3")
         f.cmdIns.PerformClick()
         Assert.Equal({"Devi scrivere il tipo di promozione"}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))

@@ -383,7 +383,7 @@ Partial Public Class frmPromozioni
         db.Execute(sqlString)
         ' Only rows marked selected are removed from the grid, independent of which ID was
         ' deleted.
-        For Each row As DataGridViewRow In DettOrdine.Rows
+        For Each row As DataGridViewRow In DettOrdine.Rows.Cast(Of DataGridViewRow).ToList()
             If row.Selected = True Then
                 DettOrdine.Rows.Remove(row)
             End If

@@ -9,7 +9,7 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Public Module Aiuti
 
-    ''' <summary>The agency database: melnenix, or the one MELNENIX_DB names (a run of its own beside another).</summary>
+    ''' <summary>The agency database of the tests: the one MELNENIX_DB names (.ci/test makes melnenix_test anew), else melnenix.</summary>
     Public ReadOnly Db As String = If(Environment.GetEnvironmentVariable("MELNENIX_DB"), "melnenix")
     Public ReadOnly ConnAgenzia As String = "Driver= {MySQL ODBC 5.1 Driver};server=127.0.0.1;database=" & Db & ";User=agenzia;password=<DB_PASSWORD>;port=3306;Option=3;"
     Public ReadOnly ConnMySQL As String = "Datasource=127.0.0.1;Database=" & Db & ";uid=agenzia;pwd=<DB_PASSWORD>"

@@ -115,8 +115,8 @@ Partial Public Class frmEvasionePiu
             txtTotSconto.Text = ""
             txtIvaSconto.Text = ""
         ElseIf RadioButton5.Checked = True Then
-            Dim PercSconto As Double = CDbl(txtSconto.Text)
-            Dim totimponibile As Double = CDbl(TextBox2.Text), totIVA As Double = CDbl(TextBox3.Text)
+            Dim PercSconto As Double = Numero(txtSconto.Text)
+            Dim totimponibile As Double = Numero(TextBox2.Text), totIVA As Double = Numero(TextBox3.Text)
             Dim TotSconto As Double = totimponibile * PercSconto / 100
             Dim TotScontoIVA As Double = totIVA * PercSconto / 100
             txtTotSconto.Text = Format(TotSconto, "N2")
@@ -124,12 +124,144 @@ Partial Public Class frmEvasionePiu
             TextBox2.Text = Format(totimponibile - TotSconto, "###,##0.00")
             TextBox3.Text = Format(totIVA - TotScontoIVA, "###,##0.00")
         End If
-        TextBox4.Text = Format(CDbl(TextBox2.Text) + CDbl(TextBox3.Text), "###,##0.00")
+        TextBox4.Text = Format(Numero(TextBox2.Text) + Numero(TextBox3.Text), "###,##0.00")
     End Sub
 
     Private Sub txtPrezzo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtPrezzo.Validating
         ' The decimals allowed for the price are the principal's.
         VerNumeric2(sender, True, NumeroDecimali(cbMandante.SelectedValue))
+    End Sub
+
+    ''' <summary>Choosing the client brings the agent and payment of its card with the principal.</summary>
+    Private Sub cbCliente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbCliente.SelectedIndexChanged
+        TrovaDatiDaMandCli(cbMandante.SelectedValue & "", cbCliente.SelectedValue & "")
+    End Sub
+
+    ''' <summary>The order double-clicked in the list goes into the first free box of the orders to fulfil.</summary>
+    Private Sub listaOrdini_DoubleClick(sender As Object, e As EventArgs) Handles listaOrdini.DoubleClick
+        If listaOrdini.CurrentRow Is Nothing Then Exit Sub
+        Dim Numeri() As TextBox = {txtNumOrd1, txtNumOrd2, txtNumOrd3, txtNumOrd4, txtNumOrd5, txtNumOrd6, txtNumOrd7, txtNumOrd8}
+        Dim IDs() As TextBox = {txtIDOrd1, txtIDOrd2, txtIDOrd3, txtIDOrd4, txtIDOrd5, txtIDOrd6, txtIDOrd7, txtIDOrd8}
+        For i As Integer = 0 To 7
+            If IDs(i).Text = "" Then
+                Numeri(i).Text = listaOrdini.CurrentRow.Cells(1).Value
+                IDs(i).Text = listaOrdini.CurrentRow.Cells(0).Value
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Inserisci: the lines of the chosen orders into DettOrdine, each with what is still to invoice
+    ''' (Nr less the quantity already invoiced), then the totals.</summary>
+    Private Sub cmdIns_Click(sender As Object, e As EventArgs) Handles cmdIns.Click
+        Dim Cn As New ADODB.Connection
+        Dim Rs As New ADODB.Recordset
+        Cn.Open(strConn)
+        DettOrdine.Rows.Clear()
+        For Each t As TextBox In {txtIDOrd1, txtIDOrd2, txtIDOrd3, txtIDOrd4, txtIDOrd5, txtIDOrd6, txtIDOrd7, txtIDOrd8}
+            If t.Text = "" Then Continue For
+            Rs.Open(ComandoSql(Cn, "select * from dettordini where idordine = ? order by idriga", CInt(t.Text)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            While Not Rs.EOF
+                Dim fatturato As Double = If(IsDBNull(Rs.Fields("fatturato").Value), 0, Rs.Fields("fatturato").Value)
+                Dim nr As Double = Rs.Fields("Nr").Value - fatturato
+                DettOrdine.Rows.Add(Rs.Fields("idriga").Value.ToString, Rs.Fields("codart").Value & "", Rs.Fields("Descrizione").Value & "", Rs.Fields("um").Value & "", Rs.Fields("moltiplicatore").Value & "",
+                                    Rs.Fields("Conf").Value & "", Rs.Fields("Qnt").Value & "", Rs.Fields("Nr").Value & "", nr, Format(Rs.Fields("PrzListino").Value, "N2"), Rs.Fields("PercIva").Value & "",
+                                    Rs.Fields("scontistica").Value & "", Format(Rs.Fields("PrzNetto").Value, "N2"), Format(Rs.Fields("PrzNetto").Value * nr, "N2"), Rs.Fields("dettaglio").Value & "",
+                                    Rs.Fields("PercAz").Value & "", Rs.Fields("PercAg").Value & "", Rs.Fields("PercAg1").Value & "", t.Text, fatturato)
+                Rs.MoveNext()
+            End While
+            Rs.Close()
+        Next
+        Cn.Close()
+        RicalcolaTotali()
+        Button14.Enabled = DettOrdine.Rows.Count > 0
+    End Sub
+
+    ''' <summary>Writes the invoice and its lines as frmFattureM does, its ledger rows (partite) from the instalments,
+    ''' the quantity invoiced on each order line, and marks each order fulfilled (evaso 1) or partly (evaso 2).</summary>
+    Private Sub cmdSalva_Click(sender As Object, e As EventArgs) Handles cmdSalva.Click
+        If TextBox1.Text = "" Then
+            MsgBox("Inserire il numero del documento", vbOKOnly + MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        If txtIDPag.Text = "" Then
+            MsgBox("Selezionare il pagamento", vbOKOnly + MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Dim mycn As New ADODB.Connection
+        Dim miorec As New ADODB.Recordset
+        mycn.ConnectionString = strConn
+        mycn.Open()
+        miorec.Open("select * from fatture where idfat=0", mycn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        miorec.AddNew()
+        miorec.Fields("F_TipoDoc").Value = "FA"
+        miorec.Fields("F_NumFat").Value = TextBox1.Text
+        miorec.Fields("F_DataFat").Value = DateTimeF.Value.Date
+        miorec.Fields("F_CodMan").Value = cbMandante.SelectedValue
+        miorec.Fields("F_CodCli").Value = cbCliente.SelectedValue
+        miorec.Fields("F_CodAge").Value = Val(txtIDAge.Text)
+        miorec.Fields("F_CodPag").Value = Val(txtIDPag.Text)
+        miorec.Fields("F_iddvet").Value = If(cbStagione.SelectedIndex >= 0, cbStagione.SelectedValue, 0)
+        miorec.Fields("F_totalemerce").Value = Numero(txtNettoMerce.Text)
+        miorec.Fields("F_imponibile").Value = Numero(TextBox2.Text)
+        miorec.Fields("F_iva").Value = Numero(TextBox3.Text)
+        miorec.Fields("F_Totalefat").Value = Numero(TextBox4.Text)
+        miorec.Fields("F_SpeseTrasporto").Value = Numero(txtTotTrasporto.Text)
+        miorec.Fields("F_PercIvaST").Value = Numero(txtIvaTrasp.Text)
+        miorec.Fields("F_Spese").Value = Numero(txtTotSpese.Text)
+        miorec.Fields("F_PercIvaSpese").Value = Numero(txtIvaSpese.Text)
+        miorec.Fields("F_ScontoCassa").Value = Numero(txtTotSconto.Text)
+        miorec.UpdateBatch(AffectEnum.adAffectAll)
+        miorec.Close()
+        miorec.Open("Select LAST_INSERT_ID()", mycn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        txtNumOrd.Text = miorec.Fields(0).Value.ToString
+        miorec.Close()
+
+        For Each r As DataGridViewRow In DettOrdine.Rows
+            If Numero(r.Cells(8).Value & "") = 0 Then Continue For
+            miorec.Open("select * from dettfatture where df_idriga=0", mycn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            miorec.AddNew()
+            miorec.Fields("idfat").Value = txtNumOrd.Text
+            miorec.Fields("df_codart").Value = r.Cells(1).Value
+            miorec.Fields("df_Descrizione").Value = r.Cells(2).Value
+            miorec.Fields("df_um").Value = r.Cells(3).Value
+            miorec.Fields("df_Conf").Value = Numero(r.Cells(5).Value & "")
+            miorec.Fields("df_Qnt").Value = Numero(r.Cells(6).Value & "")
+            miorec.Fields("df_Nr").Value = Numero(r.Cells(8).Value & "")
+            miorec.Fields("df_dettaglio").Value = r.Cells(14).Value
+            miorec.Fields("df_PercIva").Value = Numero(r.Cells(10).Value & "")
+            miorec.Fields("df_PrzListino").Value = Numero(r.Cells(9).Value & "")
+            miorec.Fields("df_scontistica").Value = r.Cells(11).Value
+            miorec.Fields("DF_PrzNetto").Value = Numero(r.Cells(12).Value & "")
+            miorec.Fields("DF_Totale").Value = Numero(r.Cells(13).Value & "")
+            miorec.Fields("df_PercAz").Value = Numero(r.Cells(15).Value & "")
+            miorec.Fields("df_PercAg").Value = Numero(r.Cells(16).Value & "")
+            miorec.Fields("df_PercAg1").Value = Numero(r.Cells(17).Value & "")
+            miorec.Fields("DF_CodMan").Value = cbMandante.SelectedValue
+            miorec.UpdateBatch(AffectEnum.adAffectAll)
+            miorec.Close()
+            ComandoSql(mycn, "UPDATE dettordini SET fatturato = IFNULL(fatturato, 0) + ?, ImpFatturato = IFNULL(ImpFatturato, 0) + ? WHERE idriga = ?",
+                       Numero(r.Cells(8).Value & ""), Numero(r.Cells(13).Value & ""), CInt(r.Cells(0).Value)).Execute()
+        Next
+        For Each t As TextBox In {txtIDOrd1, txtIDOrd2, txtIDOrd3, txtIDOrd4, txtIDOrd5, txtIDOrd6, txtIDOrd7, txtIDOrd8}
+            If t.Text <> "" Then ComandoSql(mycn, "UPDATE ordini SET evaso = IF(EXISTS(SELECT 1 FROM dettordini WHERE idordine = ? AND IFNULL(fatturato, 0) < Nr), 2, 1) WHERE idordine = ?", CInt(t.Text), CInt(t.Text)).Execute()
+        Next
+        mycn.Close()
+
+        ' The ledger rows of the invoice, from the instalments of its payment, as frmFattureM writes them.
+        CalcolaScadenze()
+        Dim NumRate As Integer = Lista.Rows.Count - If(Lista.AllowUserToAddRows, 1, 0)
+        If NumRate > 0 Then
+            If chkPareggiato.Checked = True Then
+                AggPart_PrimaRiga(TextBox1.Text, cbMandante.SelectedValue, "FA", Year(DateTimeF.Value), DateTimeF.Value.Date, Numero(TextBox4.Text), txtIDAge.Text, cbCliente.SelectedValue, txtIDPag.Text, cbPagamento.Text)
+                AggPart_SuccRiga(TextBox1.Text, cbMandante.SelectedValue, "FA", NumRate, Year(DateTimeF.Value), DateTimeF.Value.Date, Numero(TextBox4.Text), txtIDAge.Text, cbCliente.SelectedValue, txtIDPag.Text, cbPagamento.Text)
+            Else
+                AggPart_ConPareggiatoNo(TextBox1.Text, cbMandante.SelectedValue, "FA", Year(DateTimeF.Value), NumRate, Numero(TextBox4.Text), DateTimeF.Value.Date, txtIDAge.Text, cbCliente.SelectedValue, txtIDPag.Text, cbPagamento.Text)
+            End If
+        End If
+        MsgBox("OK ! Documento salvato con successo", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+        cmdSalva.Enabled = False
+        cmdNuovo.Enabled = True
     End Sub
 
 End Class

@@ -10,8 +10,8 @@ Partial Public Class frmOrdine
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' On Enter, a visible list of search matches takes priority, and the code is taken from the
-    ''' last entry of SelectedRows. With no matches the typed code is looked up directly.
+    ''' On Enter, the typed code is looked up anew: a single match is loaded at once, several stay in
+    ''' the search grid for a double-click. With no matches the typed code is looked up directly.
     ''' </summary>
     Private Sub TxtCodArticolo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodArticolo.KeyPress
         If e.KeyChar = Chr(13) Then
@@ -22,7 +22,9 @@ Partial Public Class frmOrdine
             DataGridView1.Visible = False
             ButtonChiudiGrid.Visible = False
             GroupBoxPezzature.Visible = False
-            If DataGridView1.Rows.Count >= 1 Then
+            txtDesArticolo.Text = ""
+            TrovaArticolo(False)
+            If DataGridView1.Rows.Count = 1 Then
                 DataGridView1.SelectAll()
                 ric = DataGridView1.SelectedRows.Count - 1
                 txtCodArticolo.Text = DataGridView1.SelectedRows(ric).Cells(1).Value.ToString
@@ -56,8 +58,6 @@ Partial Public Class frmOrdine
                 If Salta Then Exit Sub
                 TrovaArticolo(True)
             End If
-            DataGridView1.Visible = False
-            ButtonChiudiGrid.Visible = False
         End If
     End Sub
     Private Sub ModificaOrdine_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdModificaOrdine.Click

@@ -243,6 +243,7 @@ Partial Public Class frmPreventivo
             cmdEvadi.Enabled = True
             cmdNuovoOrd.Enabled = True
             cmdDuplicaOrd.Enabled = True
+            cmdTrasforma.Enabled = True
             Salva = True
             IDAssegnati = True
             Azionecorrente = ""

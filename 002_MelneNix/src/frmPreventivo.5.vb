@@ -505,6 +505,7 @@ Partial Public Class frmPreventivo
     Private Sub cbCliente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles EasycbCliente.SelectedIndexChanged
         ' Nothing reloads while ChiusuraOrdine is set.
         If ChiusuraOrdine = True Then Exit Sub
+        If EasycbCliente.SelectedIndex >= 0 Then txtIDCli.Text = EasycbCliente.SelectedValue.ToString
 
         ' Both ids must be numeric, otherwise the handler does nothing. This covers a customer
         ' picked before a principal.

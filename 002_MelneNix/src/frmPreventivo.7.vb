@@ -191,6 +191,8 @@ Partial Public Class frmPreventivo
             ' The fields are filled after Show, so these values replace anything the form's Load
             ' handler set.
             Ordine.Show()
+            ' Nuovo opens the order's entry panel and enables its Salva.
+            Ordine.Button6.PerformClick()
             Ordine.Top = 250
             Ordine.txtNumOrdMand.Text = txtNum.Text
             Ordine.txtIDMan.Text = txtIDMan.Text
@@ -217,6 +219,12 @@ Partial Public Class frmPreventivo
             Ordine.txtRifCli.Text = "Rif. Preventivo n. " & txtNumOrdMand.Text & " del " & txtDataOrd.Text
             Ordine.txtNoteOrd.Text = txtNoteOrd.Text
             ' frmOrdine, the order form, has no box for the quote id: the reference above names the quote.
+            ' The order header and its lines are written now, as frmOrdine.InserisciRiga writes them for a new order.
+            Dim Cn As New ADODB.Connection
+            Cn.Open(strConn)
+            ComandoSql(Cn, "INSERT INTO ordini (codman,numOrd,codcli,imponibile,iva,totaleord,DataOrd,DataEva) VALUES (?,?,?,0,0,0,?,?)",
+                       txtIDMan.Text, txtNum.Text, txtIDCli.Text, DateMySql(Today), DateMySql(Ordine.txtDataEva.Text)).Execute()
+            Ordine.txtNumOrd.Text = Cn.Execute("Select LAST_INSERT_ID()").Fields(0).Value
 
             For Each row As DataGridViewRow In DettOrdine.Rows
 
@@ -230,8 +238,13 @@ Partial Public Class frmPreventivo
 
                 ' The order grid must have at least as many columns as this one, in the same
                 ' order, since cells are matched by index.
+                ComandoSql(Cn, "INSERT INTO dettordini (IDOrdine,NumOrd,codman,codcli,codart,Descrizione,um,Conf,Qnt,Nr,moltiplicatore,dettaglio,PrzListino,PercIva,PrzNetto,scontistica,totale,PercAz,PercAg,PercAg1,IDTaglia,IDColore) " &
+                           "SELECT ?,?,codman,codcli,codart,Descrizione,um,Conf,Qnt,Nr,moltiplicatore,dettaglio,PrzListino,PercIva,PrzNetto,scontistica,totale,PercAz,PercAg,PercAg1,IDTaglia,IDColore FROM dettpreventivi WHERE idriga = ?",
+                           Ordine.txtNumOrd.Text, txtNum.Text, row.Cells(0).Value & "").Execute()
+                clone.Cells(0).Value = Cn.Execute("Select LAST_INSERT_ID()").Fields(0).Value.ToString
                 Ordine.DettOrdine.Rows.Add(clone)
             Next
+            Cn.Close()
         End If
     End Sub
 

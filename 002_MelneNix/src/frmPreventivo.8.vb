@@ -320,4 +320,168 @@ Partial Public Class frmPreventivo
         If sent = total Then sbStatus.Text = "Disconnessione ..."
     End Sub
 
+    Private Sub frmPreventivo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        AggiungiEventoFocus(Me)
+        FiltraNumeri = New CKeyFilterPunto
+        ' Copies: MDI children share frmMain's binding context, so combos on the same table would move together.
+        ChiusuraOrdine = True
+        Lega(cbMandante, TabellaMandanti.Copy, "RagSoc", "codman")
+        Lega(cbMan, TabellaMandanti.Copy, "RagSoc", "codman")
+        Lega(EasycbCliente, TabellaClienti.Copy, "RagSoc", "Id")
+        Lega(cbCli, TabellaClienti.Copy, "RagSoc", "Id")
+        Lega(cbAgente, TabellaAgenti.Copy, "RagSoc", "codage")
+        Lega(cbAge, TabellaAgenti.Copy, "RagSoc", "codage")
+        Lega(cbPagamento, TabellaPagamenti.Copy, "despag", "codpag")
+        Lega(cbSpedizione, TabellaSpedizioni.Copy, "dessped", "idsped")
+        Lega(cbStagione, TabellaStagioni.Copy, "deslinea", "codlinea")
+        Lega(cbSta, TabellaStagioni.Copy, "deslinea", "codlinea")
+        ChiusuraOrdine = False
+        DateDal.Value = CDate("01/01/" & Now.Year)
+        DateAl.Value = Today
+    End Sub
+
+    ''' <summary>New quote: empty header and lines, today's date, principal and client to choose.</summary>
+    Private Sub cmdNuovoOrd_Click(sender As Object, e As EventArgs) Handles cmdNuovoOrd.Click, Button6.Click
+        ChiusuraOrdine = True
+        svuotacampitestata()
+        svuotacampidettaglio()
+        ChiusuraOrdine = False
+        Azionecorrente = "nuovo"
+        IDAssegnati = False
+        cbMandante.Enabled = True
+        EasycbCliente.Enabled = True
+        txtDataOrd.Enabled = True
+        cmdSalvaOrdine.Enabled = True
+        cmdModificaOrdine.Enabled = False
+        cmdTrasforma.Enabled = False
+        cmdEliminaOrdine.Enabled = True
+        cmdEliminaOrdine.Text = "Annulla"
+        cmdNuovoOrd.Enabled = False
+        MostraPreventivo(True)
+        cbMandante.Focus()
+    End Sub
+
+    Private Sub MostraPreventivo(ByVal visibile As Boolean)
+        Ordine.Visible = visibile
+        GroupBox1.Visible = visibile
+        GroupBox2.Visible = Not visibile
+        GroupBox3.Visible = Not visibile
+    End Sub
+
+    ''' <summary>Opens the quote double-clicked in the list: header, then its lines (model frmPreventivi.GridListaOrdini_DoubleClick).</summary>
+    Private Sub GridListaOrdini_DoubleClick(sender As Object, e As EventArgs) Handles GridListaOrdini.DoubleClick
+        If GridListaOrdini.CurrentRow Is Nothing OrElse GridListaOrdini.CurrentRow.Cells(9).Value & "" = "" Then
+            MsgBox("Selezionare un preventivo", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        Dim Cn As New ADODB.Connection
+        Dim Rs As New ADODB.Recordset
+        Dim id As Integer = CInt(GridListaOrdini.CurrentRow.Cells(9).Value)
+        ChiusuraOrdine = True
+        svuotacampitestata()
+        svuotacampidettaglio()
+        Cn.Open(strConn)
+        Rs.Open(ComandoSql(Cn, "select * from preventivi where idordine = ?", id), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        txtNumOrd.Text = Rs.Fields("idordine").Value
+        txtNumOrdMand.Text = Rs.Fields("numord").Value
+        txtDataOrd.Value = Rs.Fields("DataOrd").Value
+        If Not IsDBNull(Rs.Fields("DataEva").Value) Then txtDataEva.Value = Rs.Fields("DataEva").Value
+        txtIDMan.Text = Rs.Fields("codman").Value
+        cbMandante.SelectedValue = txtIDMan.Text
+        txtIDCli.Text = Rs.Fields("codcli").Value
+        EasycbCliente.SelectedValue = txtIDCli.Text
+        txtIDAge.Text = Rs.Fields("codage").Value & ""
+        cbAgente.Text = TrovaNomedaID("agenti", txtIDAge.Text)
+        txtIDPag.Text = Rs.Fields("codpag").Value & ""
+        cbPagamento.Text = TrovaNomedaID("tabpagamenti", txtIDPag.Text)
+        txtIDSped.Text = Rs.Fields("idvet").Value & ""
+        If txtIDSped.Text <> "" And txtIDSped.Text <> "0" Then cbSpedizione.Text = TrovaNomedaID("tabspedi", txtIDSped.Text)
+        If Not IsDBNull(Rs.Fields("iddvet").Value) Then cbStagione.SelectedValue = Rs.Fields("iddvet").Value
+        txtIDDest.Text = Rs.Fields("iddest").Value & ""
+        txtNoteOrd.Text = Rs.Fields("noteord").Value & ""
+        txtRifCli.Text = Rs.Fields("rifcli").Value & ""
+        If Not IsDBNull(Rs.Fields("SpeseTrasporto").Value) Then txtTotTrasporto.Text = Format(Rs.Fields("SpeseTrasporto").Value, "N2")
+        If Not IsDBNull(Rs.Fields("PercIvaST").Value) Then txtIvaTrasp.Text = Format(Rs.Fields("PercIvaST").Value, "N0")
+        If Not IsDBNull(Rs.Fields("scontocassa").Value) AndAlso Rs.Fields("scontocassa").Value <> 0 Then txtTotSconto.Text = Format(Rs.Fields("scontocassa").Value, "N2")
+        Rs.Close()
+        frmtDec = NumeroDecimali(txtIDMan.Text)
+
+        Rs.Open(ComandoSql(Cn, "select * from dettpreventivi where idordine = ? order by idriga", id), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        While Not Rs.EOF
+            DettOrdine.Rows.Add(Rs.Fields("idriga").Value.ToString, Rs.Fields("codart").Value & "", Rs.Fields("Descrizione").Value & "", Rs.Fields("um").Value & "", Rs.Fields("moltiplicatore").Value & "",
+                                Rs.Fields("Conf").Value & "", Rs.Fields("Qnt").Value & "", Rs.Fields("Nr").Value & "", Format(Rs.Fields("PrzListino").Value, "N" & frmtDec), Rs.Fields("PercIva").Value & "", Rs.Fields("scontistica").Value & "",
+                                Format(Rs.Fields("PrzNetto").Value, "N" & frmtDec), Format(Rs.Fields("totale").Value, "N2"), Rs.Fields("dettaglio").Value & "", Rs.Fields("PercAz").Value & "", Rs.Fields("PercAg").Value & "",
+                                Rs.Fields("PercAg1").Value & "", Rs.Fields("IDTaglia").Value & "", Rs.Fields("IDColore").Value & "", "")
+            Rs.MoveNext()
+        End While
+        Rs.Close()
+        Cn.Close()
+        ChiusuraOrdine = False
+        CalcolaTotaliOrdine()
+        lblNumRigheOrdine.Text = "# Righe: " & DettOrdine.Rows.Count
+        Azionecorrente = ""
+        IDAssegnati = True
+        cbMandante.Enabled = False
+        EasycbCliente.Enabled = False
+        txtDataOrd.Enabled = False
+        cmdSalvaOrdine.Enabled = False
+        cmdModificaOrdine.Enabled = True
+        cmdTrasforma.Enabled = True
+        cmdEliminaOrdine.Enabled = True
+        cmdEliminaOrdine.Text = "Cancella"
+        cmdNuovoOrd.Enabled = True
+        cmdEvadi.Enabled = True
+        MostraPreventivo(True)
+    End Sub
+
+    Private Sub ModificaOrdine_Click(sender As Object, e As EventArgs) Handles cmdModificaOrdine.Click
+        cmdSalvaOrdine.Enabled = True
+        cmdModificaOrdine.Enabled = False
+    End Sub
+
+    Private Sub cbMandante_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbMandante.SelectedIndexChanged
+        If ChiusuraOrdine OrElse cbMandante.SelectedIndex < 0 Then Exit Sub
+        txtIDMan.Text = cbMandante.SelectedValue.ToString
+        frmtDec = NumeroDecimali(txtIDMan.Text)
+    End Sub
+
+    ''' <summary>Enter on the article code or description: a single match is loaded at once, several stay in the search grid for a double-click.</summary>
+    Private Sub txtCodArticolo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCodArticolo.KeyPress, txtDesArticolo.KeyPress
+        If e.KeyChar <> Chr(13) Then Exit Sub
+        e.Handled = True
+        If sender Is txtCodArticolo Then txtDesArticolo.Text = "" Else txtCodArticolo.Text = ""
+        TrovaArticolo()
+        If DataGridView1.Rows.Count = 1 Then
+            DataGridView1.Rows(0).Selected = True
+            DataGridView1_DoubleClick(Me, EventArgs.Empty)
+        End If
+    End Sub
+
+    ''' <summary>Articles of the principal whose code starts with, or whose description holds, the text typed, into the
+    ''' search grid; none offers to enter it as a new article (model frmPreventivi.TrovaArticolo).</summary>
+    Private Sub TrovaArticolo()
+        If Not IsNumeric(txtIDMan.Text) Then Exit Sub
+        Dim Cn As New ADODB.Connection
+        Dim Rs As New ADODB.Recordset
+        Cn.Open(strConn)
+        Rs.Open(ComandoSql(Cn, "select idmag, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva from listino where idman = ? and codicearticolo like ? and descrizione like ? order by codicearticolo limit 100",
+                           CInt(txtIDMan.Text), txtCodArticolo.Text & "%", "%" & txtDesArticolo.Text & "%"), , 2, 3)
+        DataGridView1.Rows.Clear()
+        While Not Rs.EOF
+            DataGridView1.Rows.Add(Rs.Fields(0).Value.ToString, Rs.Fields(1).Value & "", Rs.Fields(2).Value & "", Rs.Fields(3).Value & "", Rs.Fields(4).Value & "", Rs.Fields(5).Value & "", Format(Rs.Fields(6).Value, "N" & frmtDec), Rs.Fields(7).Value & "")
+            Rs.MoveNext()
+        End While
+        Rs.Close()
+        Cn.Close()
+        If DataGridView1.Rows.Count > 0 Then
+            DataGridView1.Visible = True
+            ButtonChiudiGrid.Visible = True
+            DataGridView1.BringToFront()
+            ButtonChiudiGrid.BringToFront()
+        ElseIf MsgBox("Articolo non presente in listino. Vuoi inserirlo come nuovo articolo ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+            InserisciArticolo = True
+            txtDesArticolo.Focus()
+        End If
+    End Sub
+
 End Class

@@ -153,9 +153,8 @@ Partial Public Class frmEvasionePiu
         ' amount of each instalment.
         For i As Integer = 0 To Numrate - 1
             objrspar.AddNew()
-            ' The check reads the field of the record just added, not the tipodoc argument, so the
-            ' conversion below is driven by the tipodoc argument alone.
-            If objrspar.Fields("tipodoc").Value = "NC" Then
+            ' A credit note (NC) is filed under tipodoc FA, as in AggPart_PrimaRiga.
+            If Trim(tipodoc) = "NC" Then
                 objrspar.Fields("tipodoc").Value = "FA"
                 objrspar.Fields("numfat").Value = NumFat
             Else
@@ -209,7 +208,7 @@ Partial Public Class frmEvasionePiu
 
         For i As Integer = 0 To Numrate - 1
             objrspar.AddNew()
-            If objrspar.Fields("tipodoc").Value = "NC" Then
+            If Trim(tipodoc) = "NC" Then
                 objrspar.Fields("tipodoc").Value = "FA"
                 objrspar.Fields("numfat").Value = NumFat
             Else
@@ -372,24 +371,24 @@ Partial Public Class frmEvasionePiu
         strSql = "select * from tabpagamenti where codpag =" & IDPag
         ObjRs.Open(strSql, ObjCn, 2, 3)
         If ObjRs.EOF = False Then
-            If IsDBNull(ObjRs!despag) = False Then
+            If IsDBNull(ObjRs!despag.Value) = False Then
                 txtDescrizione.Text = ObjRs!despag
             End If
-            If IsDBNull(ObjRs!codpag) = False Then
+            If IsDBNull(ObjRs!codpag.Value) = False Then
                 txtCod.Text = ObjRs!codpag
             End If
 
-            If IsDBNull(ObjRs!numrat) = False Then
+            If IsDBNull(ObjRs!numrat.Value) = False Then
                 txtNumR.Text = ObjRs!numrat
             End If
 
-            If IsDBNull(ObjRs!int_rata) = False Then
+            If IsDBNull(ObjRs!int_rata.Value) = False Then
                 txtInt.Text = ObjRs!int_rata
             End If
-            If IsDBNull(ObjRs!rata_1) = False Then
+            If IsDBNull(ObjRs!rata_1.Value) = False Then
                 txtPrima.Text = ObjRs!rata_1
             End If
-            If IsDBNull(ObjRs!paregg) = False Then
+            If IsDBNull(ObjRs!paregg.Value) = False Then
                 If ObjRs!paregg = False Then
                     chkPareggiato.Checked = False
                 Else
@@ -398,10 +397,10 @@ Partial Public Class frmEvasionePiu
 
             End If
 
-            If IsDBNull(ObjRs!mes_es) = False Then
+            If IsDBNull(ObjRs!mes_es.Value) = False Then
                 txtMeseEscluso.Text = ObjRs!mes_es
             End If
-            If IsDBNull(ObjRs!fine_m) = False Then
+            If IsDBNull(ObjRs!fine_m.Value) = False Then
                 ' Only "S" maps to "Si". Any other non-null value shows "No".
                 If ObjRs!fine_m = "S" Then
                     cbFineMese.Text = "Si"
@@ -409,18 +408,18 @@ Partial Public Class frmEvasionePiu
                     cbFineMese.Text = "No"
                 End If
             End If
-            If IsDBNull(ObjRs!ivapri) = False Then
+            If IsDBNull(ObjRs!ivapri.Value) = False Then
                 If ObjRs!ivapri = "S" Then
                     cbIvaPrimaR.Text = "Si"
                 Else
                     cbIvaPrimaR.Text = "No"
                 End If
             End If
-            If IsDBNull(ObjRs!ggiva) = False Then
+            If IsDBNull(ObjRs!ggiva.Value) = False Then
                 txtAQuantiG.Text = ObjRs!ggiva
             End If
             ' Any non-null scontocassa, including 0, ticks the cash-discount box.
-            If IsDBNull(ObjRs!scontocassa) = False Then
+            If IsDBNull(ObjRs!scontocassa.Value) = False Then
                 chkScontoCassa.Checked = True
                 txtPercScontoC.Text = ObjRs!scontocassa
             Else

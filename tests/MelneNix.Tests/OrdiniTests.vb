@@ -20,6 +20,10 @@ Public Class OrdiniTests
         Sql("insert into mand_cli (codman, codcli, CodAge, pagam, listin) values (@p0, @p1, @p2, 707, 1)", codman, codcli, codage)
         Sql("delete from listino where idman=@p0", codman)
         Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'P07-A1', 'p07 Vite', 10, 'PZ', 1, 6, 22, 0)", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'P07-B1', 'Dado', 5, 'PZ', 1, 1, 22, 0)", codman)
+        Sql("delete from partite where codman=@p0", codman)
+        Sql("delete from dettfatture where idfat in (select idfat from fatture where F_CodMan=@p0)", codman)
+        Sql("delete from fatture where F_CodMan=@p0", codman)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -51,7 +55,6 @@ Public Class OrdiniTests
                             f.cbMandante.SelectedValue = CStr(codman)
                             f.EasycbCliente.SelectedValue = CStr(codcli)
                             f.txtCodArticolo.Text = "P07-A1"
-                            Invio(f.txtCodArticolo)
                             Invio(f.txtCodArticolo)
                             f.txtQnt.Text = "2"
                             f.cmdIns.PerformClick()
@@ -155,28 +158,68 @@ Public Class OrdiniTests
     End Sub
 
     <Fact>
-    Public Sub Evasione_F9ElencaOrdiniAperti_CalcolaRiga()
+    Public Sub CodiciDiversi_CaricanoArticoliDiversi()
+        Dim f = ApriOrdini()
+        f.Button6.PerformClick()
+        f.cbMandante.SelectedValue = CStr(codman)
+        f.EasycbCliente.SelectedValue = CStr(codcli)
+        f.txtCodArticolo.Text = "P07-A1"
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        Assert.Equal("p07 Vite", f.txtDesArticolo.Text)
+        f.txtCodArticolo.Text = "P07-B1"
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        Assert.Equal("Dado", f.txtDesArticolo.Text)
+        f.txtCodArticolo.Text = "P07"
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        Assert.True(f.DataGridView1.Visible)
+        Assert.Equal(2, f.DataGridView1.Rows.Count)
+    End Sub
+
+    ''' <summary>Fulfilment as the user does it: Nuovo, principal and client, F9, the order double-clicked, Inserisci, number, Salva.</summary>
+    <Fact>
+    Public Sub Evasione_OrdineScelto_FatturaPartiteEvaso()
         Dim f = ApriOrdini()
         NuovoOrdine(f)
+        Dim idord = f.txtNumOrd.Text
         Dim ev = DalMenu(Of MelneNix.frmEvasionePiu)(Function(m) m.EvasioneOrdiniToolStripMenuItem)
-        ev.cbMandante.SelectedValue = CStr(codman)
-        ev.cbCliente.SelectedValue = CStr(codcli)
+        ev.cmdNuovo.PerformClick()
+        ev.cbMandante.SelectedIndex = ev.cbMandante.FindStringExact("p07 Mandante")
+        ev.cbCliente.SelectedIndex = ev.cbCliente.FindStringExact("p07 Cliente")
+        Assert.Equal("p07 Agente", ev.cbAgente.Text)
+        Assert.Equal("p07 Rimessa", ev.cbPagamento.Text)
         GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ev.txtNumOrd1, {New KeyEventArgs(Keys.F9)})
         Assert.Equal(1, ev.listaOrdini.Rows.Count)
-        Assert.Equal(f.txtNumOrd.Text, ev.listaOrdini.Rows(0).Cells(0).Value)
-        ev.DettOrdine.Rows.Add("1", "P07-A1", "p07 Vite", "PZ", "1", "6", "2", "12", "0", "10", "22", "0", "10", "0")
-        ev.DettOrdine.CurrentCell = ev.DettOrdine.Rows(0).Cells(1)
-        ev.GroupBox5.Visible = True
-        ev.txtPrezzo.Text = "10" : ev.txtNR.Text = "12" : ev.txtSc1.Text = "10" : ev.txtSc2.Text = "" : ev.txtSc3.Text = "" : ev.txtSc4.Text = "" : ev.txtSc5.Text = ""
-        ev.Button15.PerformClick()
-        Assert.Equal("108,00", ev.DettOrdine.Rows(0).Cells(13).Value)
-        Assert.Equal("108,00", ev.TextBox2.Text)
-        Assert.Equal("131,76", ev.TextBox4.Text)
+        ev.listaOrdini.CurrentCell = ev.listaOrdini.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ev.listaOrdini, {EventArgs.Empty})
+        Assert.Equal(f.txtNumOrdMand.Text, ev.txtNumOrd1.Text)
+        ev.cmdIns.PerformClick()
+        Assert.Equal("P07-A1", ev.DettOrdine.Rows(0).Cells(1).Value)
+        Assert.Equal("120,00", ev.TextBox2.Text)
+        Assert.Equal("146,40", ev.TextBox4.Text)
+        Assert.True(ev.Button14.Enabled)
         ev.Button17.PerformClick()
         ev.txtSconto.Text = "10"
         ev.cmdApplicaSconto.PerformClick()
-        Assert.Equal("10,80", ev.txtTotSconto.Text)
-        Assert.Equal("118,58", ev.TextBox4.Text)
+        Assert.Equal("12,00", ev.txtTotSconto.Text)
+        Assert.Equal("131,76", ev.TextBox4.Text)
+        ev.TextBox1.Text = "77"
+        Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() ev.cmdSalva.PerformClick()))
+        Dim idfat = CInt(ev.txtNumOrd.Text)
+        Assert.Equal(131.76, CDbl(Valore("select F_Totalefat from fatture where idfat=@p0 and F_NumFat='77'", idfat)))
+        Assert.Equal(12.0, CDbl(Valore("select df_Nr from dettfatture where idfat=@p0 and DF_CodArt='P07-A1'", idfat)))
+        Assert.Equal(12.0, CDbl(Valore("select fatturato from dettordini where idordine=@p0", idord)))
+        Assert.Equal(1, CInt(Valore("select evaso from ordini where idordine=@p0", idord)))
+        Assert.Equal(131.76, CDbl(Valore("select sum(importo) from partite where codman=@p0 and numfat='77'", codman)))
+    End Sub
+
+    <Fact>
+    Public Sub Evasione_ScontoSenzaTotali()
+        ApriProgramma("A")
+        Dim ev = DalMenu(Of MelneNix.frmEvasionePiu)(Function(m) m.EvasioneOrdiniToolStripMenuItem)
+        ev.Button17.PerformClick()
+        ev.txtSconto.Text = "10"
+        Assert.Empty(Messaggi(Sub() ev.cmdApplicaSconto.PerformClick()))
+        Assert.Equal("0,00", ev.TextBox4.Text)
     End Sub
 
     <Fact>

@@ -46,25 +46,22 @@ Public Class PreventiviTests
         GetType(Control).GetMethod("On" & nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(args, EventArgs.Empty)})
     End Sub
 
-    ''' <summary>Header as the user fills it: principal, client (its card brings agent and payment), date.</summary>
-    Private Sub Testata(f As MelneNix.frmPreventivo)
-        f.Ordine.Visible = True
-        f.cbMandante.Text = "p08 Mandante"
-        f.txtIDMan.Text = codman
-        f.txtIDCli.Text = codcli
-        f.EasycbCliente.Items.Add("p08 Cliente")
-        f.EasycbCliente.SelectedIndex = f.EasycbCliente.Items.Count - 1
-        f.txtDataOrd.Value = Today
+    Private Sub Invio(c As Control)
+        Evento(c, "KeyPress", New KeyPressEventArgs(Chr(13)))
     End Sub
 
-    ''' <summary>Picks P08ART from the search grid and inserts it with the given quantity.</summary>
+    ''' <summary>A new quote as the user starts it: Nuovo, then principal and client chosen in their combos (the
+    ''' client's card brings agent and payment).</summary>
+    Private Sub Testata(f As MelneNix.frmPreventivo)
+        f.Button6.PerformClick()
+        f.cbMandante.SelectedIndex = f.cbMandante.FindStringExact("p08 Mandante")
+        f.EasycbCliente.SelectedIndex = f.EasycbCliente.FindStringExact("p08 Cliente")
+    End Sub
+
+    ''' <summary>Types the article code, Enter, then the quantity, and inserts the line.</summary>
     Private Sub Riga(f As MelneNix.frmPreventivo, qnt As Integer)
-        f.DataGridView1.Rows.Clear()
-        f.DataGridView1.Rows.Add()
-        f.DataGridView1.Rows(0).Cells(0).Value = "1"
-        f.DataGridView1.Rows(0).Cells(1).Value = "P08ART"
-        f.DataGridView1.Rows(0).Selected = True
-        Messaggi(Sub() Evento(f.DataGridView1, "DoubleClick"), DialogResult.No)
+        f.txtCodArticolo.Text = "P08ART"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         f.txtQnt.Text = qnt
         Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
     End Sub
@@ -100,12 +97,8 @@ Public Class PreventiviTests
     Public Sub StessoArticoloSommaLaQuantita()
         Dim f = Apri()
         Dim id = NuovoPreventivo(f)
-        f.DataGridView1.Rows.Clear()
-        f.DataGridView1.Rows.Add()
-        f.DataGridView1.Rows(0).Cells(0).Value = "1"
-        f.DataGridView1.Rows(0).Cells(1).Value = "P08ART"
-        f.DataGridView1.Rows(0).Selected = True
-        Messaggi(Sub() Evento(f.DataGridView1, "DoubleClick"), DialogResult.No)
+        f.txtCodArticolo.Text = "P08ART"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         f.txtQnt.Text = 3
         Dim msg = Messaggi(Sub() Clic(f.cmdIns), DialogResult.Yes)
         Assert.Contains("già presente", String.Join("|", msg))
@@ -148,7 +141,6 @@ Public Class PreventiviTests
         Evento(f.DettOrdine, "DoubleClick")
         Messaggi(Sub() Clic(f.cmdCan), DialogResult.Yes)
         Assert.Equal(0L, CLng(Valore("select count(*) from dettpreventivi where idordine=@p0", id)))
-        f.cmdEliminaOrdine.Text = "Cancella"
         Assert.Contains("OK - Preventivo cancellato.", Messaggi(Sub() Clic(f.cmdEliminaOrdine), DialogResult.Yes))
         Assert.Equal(0L, CLng(Valore("select count(*) from preventivi where idordine=@p0", id)))
     End Sub
@@ -204,15 +196,60 @@ Public Class PreventiviTests
 
     <Fact>
     Public Sub TrasformaInOrdine()
+        Sql("delete from dettordini where codman=@p0", codman)
+        Sql("delete from ordini where codman=@p0", codman)
         Dim f = Apri()
         NuovoPreventivo(f)
-        Messaggi(Sub() Clic(f.cmdTrasforma), DialogResult.Yes)
+        Assert.True(f.cmdTrasforma.Enabled)
+        Messaggi(Sub() f.cmdTrasforma.PerformClick(), DialogResult.Yes)
         Dim o = Application.OpenForms.OfType(Of MelneNix.frmOrdine).First()
-        Assert.Equal(codman.ToString, o.txtIDMan.Text)
-        Assert.Equal(codcli.ToString, o.txtIDCli.Text)
+        Assert.True(o.Ordine.Visible)
         Assert.StartsWith("Rif. Preventivo n. " & f.txtNumOrdMand.Text, o.txtRifCli.Text)
-        Assert.Equal(1, o.DettOrdine.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Assert.Equal("P08ART", o.DettOrdine.Rows(0).Cells(1).Value)
+        Assert.Contains("OK - Ordine salvato con successo.", Messaggi(Sub() o.cmdSalvaOrdine.PerformClick(), DialogResult.Yes))
+        Dim id = CInt(o.txtNumOrd.Text)
+        Assert.Equal(codcli, CInt(Valore("select codcli from ordini where idordine=@p0", id)))
+        Assert.Equal(codage, CInt(Valore("select codage from ordini where idordine=@p0", id)))
+        Assert.Equal(120.0, CDbl(Valore("select imponibile from ordini where idordine=@p0", id)))
+        Assert.Equal(12.0, CDbl(Valore("select Nr from dettordini where idordine=@p0 and codart='P08ART'", id)))
+        Assert.Equal(CInt(o.DettOrdine.Rows(0).Cells(0).Value), CInt(Valore("select idriga from dettordini where idordine=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub RiapreDallElenco()
+        Dim f = Apri()
+        Dim id = NuovoPreventivo(f)
+        f.cmdNuovoOrd.PerformClick()
+        Messaggi(Sub() f.cmdEliminaOrdine.PerformClick(), DialogResult.Yes)
+        Assert.False(f.Ordine.Visible)
+        f.chkDate.Checked = True
+        f.Button4.PerformClick()
+        Dim riga = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id)
+        f.GridListaOrdini.CurrentCell = riga.Cells(1)
+        Evento(f.GridListaOrdini, "DoubleClick")
+        Assert.True(f.Ordine.Visible)
+        Assert.Equal("p08 Cliente", f.EasycbCliente.Text)
+        Assert.Equal(codage.ToString, f.txtIDAge.Text)
+        Assert.Equal("P08ART", f.DettOrdine.Rows(0).Cells(1).Value)
+        Assert.Equal("120,00", f.txtTotImponibile.Text)
+        Assert.True(f.cmdTrasforma.Enabled)
+        f.cmdModificaOrdine.PerformClick()
+        Assert.Contains("OK - Preventivo salvato con successo.", Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub CodiceCheNeTrovaPiuLasciaLaGriglia()
+        Sql("insert into listino (idman, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva, datalistino2) values (@p0, 'P08ART2', 'Dado', 'PZ', 1, 1, 5, 22, 0)", codman)
+        Dim f = Apri()
+        Testata(f)
+        f.txtCodArticolo.Text = "P08"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        Assert.True(f.DataGridView1.Visible)
+        Assert.Equal(2, f.DataGridView1.Rows.Count)
+        f.txtCodArticolo.Text = "P08ART2"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        Assert.False(f.DataGridView1.Visible)
+        Assert.Equal("Dado", f.txtDesArticolo.Text)
     End Sub
 
     <Fact>

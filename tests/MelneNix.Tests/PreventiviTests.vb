@@ -161,23 +161,16 @@ Public Class PreventiviTests
 
     <Fact>
     Public Sub TrasportoApplicatoAlPreventivo()
+        Sql("insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (@p0, 'Corriere Prova', 'I', 10, 22, 0)", codman)
         Dim f = Apri()
         NuovoPreventivo(f)
         Dim msg = Messaggi(Sub() Clic(f.Trasporti))
         Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti).First()
-        ' a new carrier typed in the transport form, saved, then opened and applied
-        t.GroupBox3.Visible = True
-        Clic(t.cmdNuovo)
-        t.txtVettore.Text = "p08 Corriere"
-        t.cbTipo.Text = "I"
-        t.txtImporto.Text = "10"
-        t.txtPercIva.Text = "22"
-        Assert.Contains("OK - Trasporto salvato.", Messaggi(Sub() Clic(t.cmdSalva)))
+        ' the principal's carrier opened by double-click and applied
         Assert.Equal(1, t.GridTrasporti.Rows.Count)
         t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
         Evento(t.GridTrasporti, "DoubleClick")
-        t.cmdApplica.Enabled = True
-        Clic(t.cmdApplica)
+        t.cmdApplica.PerformClick()
         Assert.Equal("130,00", f.txtTotImponibile.Text)
         Assert.Equal("10,00", f.txtTotTrasporto.Text)
         Assert.Equal("28,60", f.txtTotIva.Text)

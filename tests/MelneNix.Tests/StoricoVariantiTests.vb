@@ -89,8 +89,7 @@ Public Class StoricoVariantiTests
         Dim f = NuovoOrdine()
         Assert.True(f.cmdVarianti.Visible)
         f.txtCodArticolo.Text = "P06B-V1"
-        f.CaricaArticolo("P06B-V1")
-        Messaggi(Sub() f.cmdVarianti.PerformClick())
+        Messaggi(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtCodArticolo, {New KeyPressEventArgs(Chr(13))}))
         Dim v = Application.OpenForms.OfType(Of MelneNix.frmVarianti2)().Single()
         Assert.Equal(4, v.GridTaglieColori.ColumnCount)
         Assert.Equal(3, v.GridTaglieColori.RowCount)

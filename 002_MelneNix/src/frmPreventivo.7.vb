@@ -236,12 +236,12 @@ Partial Public Class frmPreventivo
                     clone.Cells(n).Value = row.Cells(n).Value
                 Next
 
-                ' The order grid must have at least as many columns as this one, in the same
-                ' order, since cells are matched by index.
                 ComandoSql(Cn, "INSERT INTO dettordini (IDOrdine,NumOrd,codman,codcli,codart,Descrizione,um,Conf,Qnt,Nr,moltiplicatore,dettaglio,PrzListino,PercIva,PrzNetto,scontistica,totale,PercAz,PercAg,PercAg1,IDTaglia,IDColore) " &
                            "SELECT ?,?,codman,codcli,codart,Descrizione,um,Conf,Qnt,Nr,moltiplicatore,dettaglio,PrzListino,PercIva,PrzNetto,scontistica,totale,PercAz,PercAg,PercAg1,IDTaglia,IDColore FROM dettpreventivi WHERE idriga = ?",
                            Ordine.txtNumOrd.Text, txtNum.Text, row.Cells(0).Value & "").Execute()
                 clone.Cells(0).Value = Cn.Execute("Select LAST_INSERT_ID()").Fields(0).Value.ToString
+                ' The order grid must have at least as many columns as this one, in the same
+                ' order, since cells are matched by index.
                 Ordine.DettOrdine.Rows.Add(clone)
             Next
             Cn.Close()

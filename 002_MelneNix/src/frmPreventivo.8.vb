@@ -484,4 +484,21 @@ Partial Public Class frmPreventivo
         End If
     End Sub
 
+    Private Sub cbPagamento_SelectedValueChanged(sender As System.Object, e As System.EventArgs) Handles cbPagamento.SelectedValueChanged
+        If ChiusuraOrdine = True Then Exit Sub
+        If cbPagamento.SelectedIndex >= 0 Then txtIDPag.Text = cbPagamento.SelectedValue.ToString
+    End Sub
+
+    Private Sub cbSpedizione_SelectedValueChanged(sender As System.Object, e As System.EventArgs) Handles cbSpedizione.SelectedValueChanged
+        If cbSpedizione.SelectedIndex >= 0 Then
+            txtIDSped.Text = cbSpedizione.SelectedValue.ToString
+            cmdPortoFranco.Visible = (cbSpedizione.Text = "PORTO FRANCO")
+        End If
+    End Sub
+
+    Private Sub ButtonChiudiGrid_Click(sender As Object, e As EventArgs) Handles ButtonChiudiGrid.Click
+        ButtonChiudiGrid.Visible = False
+        DataGridView1.Visible = False
+    End Sub
+
 End Class

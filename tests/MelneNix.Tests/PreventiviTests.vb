@@ -94,6 +94,17 @@ Public Class PreventiviTests
     End Sub
 
     <Fact>
+    Public Sub PagamentoSceltoNelCombo()
+        Sql("insert into tabpagamenti (codpag, despag) select 809, 'Bonifico Prova' from dual where not exists (select 1 from tabpagamenti where codpag=809)")
+        Dim f = Apri()
+        Testata(f)
+        f.cbPagamento.SelectedIndex = f.cbPagamento.FindStringExact("Bonifico Prova")
+        Riga(f, 1)
+        Assert.Contains("OK - Preventivo salvato con successo.", Messaggi(Sub() Clic(f.cmdSalvaOrdine)))
+        Assert.Equal(809, CInt(Valore("select codpag from preventivi where idordine=@p0", CInt(f.txtNumOrd.Text))))
+    End Sub
+
+    <Fact>
     Public Sub StessoArticoloSommaLaQuantita()
         Dim f = Apri()
         Dim id = NuovoPreventivo(f)
@@ -239,6 +250,8 @@ Public Class PreventiviTests
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         Assert.True(f.DataGridView1.Visible)
         Assert.Equal(2, f.DataGridView1.Rows.Count)
+        f.ButtonChiudiGrid.PerformClick()
+        Assert.False(f.DataGridView1.Visible)
         f.txtCodArticolo.Text = "P08ART2"
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         Assert.False(f.DataGridView1.Visible)

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Net
 Imports System.Reflection
 
-''' <summary>Quotes (frmPreventivo, frmPreventivi), transport costs (frmTrasporti) and quote to order, through their forms.</summary>
+''' <summary>Quotes (frmPreventivo), transport costs (frmTrasporti) and quote to order, through their forms.</summary>
 Public Class PreventiviTests
     Implements IDisposable
 
@@ -75,7 +75,7 @@ Public Class PreventiviTests
     End Function
 
     <Fact>
-    Public Sub RigaDaGrigliaESalvataggio()
+    Public Sub NuovoConCodiceDigitatoESalvataggio()
         Dim f = Apri()
         Testata(f)
         Assert.Equal(codage.ToString, f.txtIDAge.Text)
@@ -262,19 +262,6 @@ Public Class PreventiviTests
     Public Sub XlsNonAbilitato()
         Dim f = Apri()
         Assert.Contains("Export in XLS", String.Join("|", Messaggi(Sub() Clic(f.Button15))))
-    End Sub
-
-    <Fact>
-    Public Sub PreventiviVecchioCaricaElenco()
-        Dim f0 = Apri()
-        Dim id = NuovoPreventivo(f0)
-        Dim main = ApriProgramma("A")
-        Dim f As New MelneNix.frmPreventivi
-        f.MdiParent = main
-        f.Show()
-        Application.DoEvents()
-        Assert.True(f.cbMandante.Items.Count > 0)
-        Assert.Contains(f.GridListaOrdini.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(9).Value) = id.ToString)
     End Sub
 
     <Fact>

@@ -181,7 +181,7 @@ Partial Public Class frmIncassi
         ' already held.
         If Not r.EOF Then
 
-            txtIDAge.Text = r.Fields("codage").Value
+            txtIDAge.Text = r.Fields("codage").Value & ""
             cbAgente.Text = TrovaNomedaID("agenti", r.Fields("codage").Value)
         Else
         End If

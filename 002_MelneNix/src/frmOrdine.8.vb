@@ -160,7 +160,7 @@ Partial Public Class frmOrdine
             DettOrdine.Rows.Add(Rs.Fields("idriga").Value.ToString, Rs.Fields("codart").Value & "", Rs.Fields("Descrizione").Value & "", Rs.Fields("um").Value & "", Rs.Fields("moltiplicatore").Value & "",
                                 Rs.Fields("Conf").Value & "", Rs.Fields("Qnt").Value & "", Rs.Fields("Nr").Value & "", Format(Rs.Fields("PrzListino").Value, "N" & frmtDec), Rs.Fields("PercIva").Value & "", sc,
                                 Format(Rs.Fields("PrzNetto").Value, "N" & frmtDec), Format(Rs.Fields("totale").Value, "N2"), Rs.Fields("dettaglio").Value & "", Rs.Fields("PercAz").Value & "", Rs.Fields("PercAg").Value & "",
-                                Rs.Fields("PercAg1").Value & "", "", "", Rs.Fields("famiglia").Value & "", Format(imposta, "N2"), Format(imposta * Val(Rs.Fields("Nr").Value & ""), "N2"))
+                                Rs.Fields("PercAg1").Value & "", "", "", Rs.Fields("famiglia").Value & "", Format(imposta, "N2"), Format(imposta * Numero(Rs.Fields("Nr").Value & ""), "N2"))
             Rs.MoveNext()
         End While
         Rs.Close()

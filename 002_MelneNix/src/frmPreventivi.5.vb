@@ -465,7 +465,7 @@ Partial Public Class frmPreventivi
             txtSql = "DELETE FROM dettPreventivi WHERE idriga = " & CLng(Val(txtIDRiga.Text))
             conn.Execute(txtSql)
             Dim rr As DataGridViewRow
-            For Each rr In Me.DettOrdine.Rows
+            For Each rr In Me.DettOrdine.Rows.Cast(Of DataGridViewRow).ToList()
                 If rr.Selected = True Then
                     DettOrdine.Rows.Remove(rr)
                 End If

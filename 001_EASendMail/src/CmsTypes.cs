@@ -1,5 +1,5 @@
-// The four types that AlgorithmOids.cs, Inter_SignMessage.cs and NativeCrypto.cs use and no file
-// of the C# part holds; written for MelneNix from those callers (core.md §E).
+// The four types that AlgorithmOids.cs, Inter_SignMessage.cs and NativeCrypto.cs use, written for
+// MelneNix from those callers.
 using System;
 
 namespace EASendMail

@@ -256,10 +256,10 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
 );
--- Part commission statements (velinatura): invoices and their commission lines as far as the statements read them,
+-- Commission statements (velinatura): invoices and their commission lines as far as the statements read them,
 -- the statement per invoice (fattprovpag) and its month-by-month split (fattprovpag1).
--- Documents and invoices (p09): commission/sales invoices (fattprov) and delivery notes (ddt) of frmFatture with
--- their lines; the documents of frmFattureM (fatture, dettfatture). partite and fattprovpag as the accounting part defines them.
+-- Documents and invoices: commission/sales invoices (fattprov) and delivery notes (ddt) of frmFatture with
+-- their lines; the documents of frmFattureM (fatture, dettfatture). partite is defined with the accounting tables, fattprovpag with the commission statements.
 CREATE TABLE IF NOT EXISTS fattprov (
   IDFat INT AUTO_INCREMENT PRIMARY KEY,
   numfat INT,
@@ -341,7 +341,7 @@ CREATE TABLE IF NOT EXISTS dettddt (
   Iva DECIMAL(12,2) DEFAULT 0,
   PercIva DOUBLE DEFAULT 0
 );
--- Part commission statements (velinatura): invoices and their commission lines as far as the statements read them,
+-- Commission statements (velinatura): invoices and their commission lines as far as the statements read them,
 -- the statement per invoice (fattprovpag) and its month-by-month split (fattprovpag1).
 CREATE TABLE IF NOT EXISTS fatture (
   idfat INT AUTO_INCREMENT PRIMARY KEY,
@@ -565,7 +565,7 @@ CREATE TABLE IF NOT EXISTS pezzature (
   sc4 DOUBLE DEFAULT 0,
   sc5 DOUBLE DEFAULT 0
 );
--- Part budget (p12): budgets by agent/customer/principal, client budgets, monthly budgets, promotions.
+-- Budgets: budgets by agent/customer/principal, client budgets, monthly budgets, promotions.
 CREATE TABLE IF NOT EXISTS target (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   codman INT NULL,
@@ -703,7 +703,7 @@ CREATE TABLE IF NOT EXISTS promozioni (
   noteriga VARCHAR(255) NULL,
   qnt DOUBLE NULL
 );
--- p07 (orders): order headers and lines, promotions, instalments written by order fulfilment, quotes read by frmLista.
+-- Orders: order headers and lines, promotions, instalments written by order fulfilment, quotes read by frmLista.
 CREATE TABLE IF NOT EXISTS ordini (
   idordine INT AUTO_INCREMENT PRIMARY KEY,
   numOrd INT,
@@ -731,7 +731,7 @@ CREATE TABLE IF NOT EXISTS ordini (
   codban VARCHAR(20),
   web TINYINT DEFAULT 0
 ) ENGINE=InnoDB;
--- Tables and utilities (p05): properties, balance items, suppliers, municipalities, attachments.
+-- Tables and utilities: properties, balance items, suppliers, municipalities, attachments.
 CREATE TABLE IF NOT EXISTS tabproprieta (
   idpro INT AUTO_INCREMENT PRIMARY KEY,
   descrizione VARCHAR(100)
@@ -787,7 +787,7 @@ CREATE TABLE IF NOT EXISTS dettordini (
   IDTaglia INT NULL,
   IDColore INT NULL
 ) ENGINE=InnoDB;
--- Part quotes (p08): quote headers and lines, a principal's transport costs, a client's special prices.
+-- Quotes: quote headers and lines, a principal's transport costs, a client's special prices.
 CREATE TABLE IF NOT EXISTS preventivi (
   idordine INT AUTO_INCREMENT PRIMARY KEY,
   codman INT,
@@ -857,7 +857,7 @@ CREATE TABLE IF NOT EXISTS listinoparticolare (
   codart VARCHAR(50) NULL,
   prezzo DOUBLE DEFAULT 0
 );
--- Part master data (anagrafiche): tables the client card only probes for existence; taglie and coloriture of the
+-- Master data (anagrafiche): tables the client card only probes for existence; taglie and coloriture of the
 -- sizes and colours window.
 CREATE TABLE IF NOT EXISTS girovisite (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
@@ -880,8 +880,8 @@ CREATE TABLE IF NOT EXISTS tabellacolori (
   codicecolore VARCHAR(20),
   descrizionecolore VARCHAR(50)
 );
--- Accounting (p10): ledger (partite), collections with their payment lines and allocated items, cheques,
--- attachments, and the commission split of a document (fattprovpag). assegni and allegati as i3g and p05 define them.
+-- Accounting: ledger (partite), collections with their payment lines and allocated items, cheques,
+-- attachments, and the commission split of a document (fattprovpag). assegni and allegati are defined with the tables above.
 CREATE TABLE IF NOT EXISTS partite (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   numfat VARCHAR(15) DEFAULT '',
@@ -943,7 +943,7 @@ CREATE TABLE IF NOT EXISTS dettincassip (
   saldo DECIMAL(12,2) DEFAULT 0,
   idrigapartita INT
 );
--- i3f: prima nota (frmPrimaNota, FrmBilancio); its look-up lists are tabvocibilancio, tabfornitori, tabproprieta.
+-- Prima nota (frmPrimaNota, FrmBilancio); its look-up lists are tabvocibilancio, tabfornitori, tabproprieta.
 CREATE TABLE IF NOT EXISTS primanota (
   idriga INT AUTO_INCREMENT PRIMARY KEY,
   data DATE,
@@ -954,7 +954,7 @@ CREATE TABLE IF NOT EXISTS primanota (
   entrate DOUBLE DEFAULT 0,
   uscite DOUBLE DEFAULT 0
 );
--- p06b (order history): the fast order grid's view, one row per ordered line with its order date.
+-- Order history: the fast order grid's view, one row per ordered line with its order date.
 CREATE OR REPLACE VIEW QOrdineFast AS SELECT dettordini.idordine, dettordini.Numord, dettordini.codart, dettordini.descrizione,
   dettordini.um, dettordini.moltiplicatore, dettordini.conf, dettordini.qnt, dettordini.nr, dettordini.przlistino,
   dettordini.scontistica, dettordini.prznetto, ordini.dataord, dettordini.perciva, dettordini.PercAZ, dettordini.PercAG,

@@ -148,7 +148,7 @@ Public Module Module1
         End If
     End Sub
 
-    ' --- p10 (issue 10, accounting): helpers frmPartite calls and no file holds.
+    ' Ledger helpers that frmPartite calls.
     ''' <summary>True when partite already holds this document (principal, number, date, type).</summary>
     Public Function ControllaDocumento(ByVal codman As Integer, ByVal numdoc As String, ByVal data As String, ByVal tipodoc As String) As Boolean
         Return CInt(PrimoValore("select count(*) from partite where codman = ? and numfat = ? and datafat = ? and tipodoc = ?", codman, numdoc, DateMySql(data), tipodoc)) > 0
@@ -167,7 +167,6 @@ Public Module Module1
     Public Function TrovaDITCODinMandCli(ByVal codman As Object, ByVal codcli As Object) As String
         Return PrimoValore("select ditcod from mand_cli where codman = ? and codcli = ?", codman, Val(codcli))
     End Function
-    ' --- end p10
 
     'The single windows that the menu opens and other forms drive: order, quote, order history, principal card.
     Public FormOrdine As New frmOrdine
@@ -175,7 +174,7 @@ Public Module Module1
     Public FormStorico As New frmStorico
     Public FormMandCli As New frmMandCli
 
-    ' --- dedup: helpers that the table and document forms held as private copies.
+    ' Helpers shared by the table and document forms.
     ''' <summary>A text command whose ? are bound, in order, to the values: Integer and Double as numbers, the rest as text.</summary>
     Public Function ComandoSql(ByVal AdoConn As ADODB.Connection, ByVal sSql As String, ByVal ParamArray Valori() As Object) As ADODB.Command
         Dim AdoCmd As New ADODB.Command
@@ -217,10 +216,9 @@ Public Module Module1
         cmdSalva.Enabled = False
         cmdElimina.Enabled = False
     End Sub
-    ' --- end dedup
 End Module
 
-' --- i3e (issue 3): the text layer that frmImport.2.vb (Metel import, ImportaFile) calls. Its texts are hidden
+' The text layer that frmImport.2.vb (Metel import, ImportaFile) calls. Its texts are hidden
 ' behind numeric ids and none is decoded here: Testo gives "" and Attivo False, so the import stays off.
 Public Module Stringhe
     Public Function Attivo(ByVal id As Integer) As Boolean

@@ -7,18 +7,18 @@ Public Class BudgetTests
     Private Shared codman, codcli, codage, codmanProva As Integer
 
     Public Sub New()
-        Sql("delete from target where codman in (select codman from mandanti where RagSoc in ('p12 Mandante', 'Mandante Prova'))")
-        Sql("delete from targets where codman in (select codman from mandanti where RagSoc in ('p12 Mandante', 'Mandante Prova'))")
-        Sql("delete from targetm where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
-        Sql("delete from promozioni where codman in (select codman from mandanti where RagSoc='p12 Mandante')")
-        Sql("insert into mandanti (RagSoc) select 'p12 Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p12 Mandante')")
-        Sql("insert into clienti (RagSoc) select 'p12 Cliente' from dual where not exists (select 1 from clienti where RagSoc='p12 Cliente')")
-        Sql("insert into agenti (RagSoc) select 'p12 Agente' from dual where not exists (select 1 from agenti where RagSoc='p12 Agente')")
+        Sql("delete from target where codman in (select codman from mandanti where RagSoc in ('Mandante Budget', 'Mandante Prova'))")
+        Sql("delete from targets where codman in (select codman from mandanti where RagSoc in ('Mandante Budget', 'Mandante Prova'))")
+        Sql("delete from targetm where codman in (select codman from mandanti where RagSoc='Mandante Budget')")
+        Sql("delete from promozioni where codman in (select codman from mandanti where RagSoc='Mandante Budget')")
+        Sql("insert into mandanti (RagSoc) select 'Mandante Budget' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Budget')")
+        Sql("insert into clienti (RagSoc) select 'Cliente Budget' from dual where not exists (select 1 from clienti where RagSoc='Cliente Budget')")
+        Sql("insert into agenti (RagSoc) select 'Agente Budget' from dual where not exists (select 1 from agenti where RagSoc='Agente Budget')")
         Sql("insert into mandanti (RagSoc) select 'Mandante Prova' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Prova')")
-        codman = CInt(Valore("select codman from mandanti where RagSoc='p12 Mandante'"))
+        codman = CInt(Valore("select codman from mandanti where RagSoc='Mandante Budget'"))
         codmanProva = CInt(Valore("select codman from mandanti where RagSoc='Mandante Prova'"))
-        codcli = CInt(Valore("select codcli from clienti where RagSoc='p12 Cliente'"))
-        codage = CInt(Valore("select codage from agenti where RagSoc='p12 Agente'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='Cliente Budget'"))
+        codage = CInt(Valore("select codage from agenti where RagSoc='Agente Budget'"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -80,7 +80,7 @@ Public Class BudgetTests
 
         f.cmdCerca.PerformClick()
         ApriRiga(f.GridTarget, id)
-        Assert.Equal("p12 Mandante", f.cbMandante.Text)
+        Assert.Equal("Mandante Budget", f.cbMandante.Text)
         Assert.Equal("1.500,50", f.txtImporto1.Text)
         f.cmdModifica.PerformClick()
         f.txtImporto2.Text = "200"
@@ -196,8 +196,8 @@ Public Class BudgetTests
         Dim f = Apri(Of MelneNix.frmTicket)(Function(m) m.TicketToolStripMenuItem)
         Assert.Equal(-1, f.cbMandante.SelectedIndex)
         Assert.Equal("", f.txtIDMan.Text)
-        Assert.Contains(f.cbAgente.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "p12 Agente")
-        Assert.Contains(f.EasycbCliente.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "p12 Cliente")
+        Assert.Contains(f.cbAgente.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "Agente Budget")
+        Assert.Contains(f.EasycbCliente.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "Cliente Budget")
         Assert.Equal(New Date(Today.Year, 1, 1), f.DateDal.Value.Date)
         Assert.Equal(Today, f.DateAl.Value.Date)
     End Sub
@@ -225,39 +225,39 @@ Public Class BudgetTests
     <Fact>
     Public Sub PromozioneRigheESalva()
         Dim f = ApriPromozioni()
-        Assert.Contains(f.cbMan.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "p12 Mandante")
+        Assert.Contains(f.cbMan.Items.Cast(Of DataRowView), Function(r) r("RagSoc") = "Mandante Budget")
         Scegli(f)
-        f.txtTitoloPromo.Text = "p12 Promo estate"
-        Riga(f, "P12A", "3", "2,50")
+        f.txtTitoloPromo.Text = "Promo estate"
+        Riga(f, "ART-A", "3", "2,50")
         f.txtSc1.Text = "10" : f.txtSc2.Text = "5"
         f.cmdIns.PerformClick()
-        Riga(f, "P12B", "1", "4")
+        Riga(f, "ART-B", "1", "4")
         f.cmdIns.PerformClick()
         'the same article again, answering Yes: the quantity is summed on its row
-        Riga(f, "P12A", "2", "2,50")
+        Riga(f, "ART-A", "2", "2,50")
         Messaggi(Sub() f.cmdIns.PerformClick(), DialogResult.Yes)
         Assert.Equal(2, f.DettOrdine.RowCount)
-        Assert.Equal(5.0, CDbl(f.DettOrdine.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "P12A").Cells(6).Value))
+        Assert.Equal(5.0, CDbl(f.DettOrdine.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "ART-A").Cells(6).Value))
         Assert.Equal({"OK - PROMOZIONE salvata con successo."}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
-        Assert.Equal(2L, CLng(Valore("select count(*) from promozioni where codman=@p0 and codcli=@p1 and titolopromo='p12 Promo estate'", codman, codcli)))
-        Assert.Equal(5.0, CDbl(Valore("select qnt from promozioni where codman=@p0 and codart='P12A'", codman)))
-        Assert.Equal(2.5, CDbl(Valore("select importo from promozioni where codman=@p0 and codart='P12A'", codman)))
-        Assert.Equal("10+5", Valore("select scontistica from promozioni where codman=@p0 and codart='P12A'", codman))
+        Assert.Equal(2L, CLng(Valore("select count(*) from promozioni where codman=@p0 and codcli=@p1 and titolopromo='Promo estate'", codman, codcli)))
+        Assert.Equal(5.0, CDbl(Valore("select qnt from promozioni where codman=@p0 and codart='ART-A'", codman)))
+        Assert.Equal(2.5, CDbl(Valore("select importo from promozioni where codman=@p0 and codart='ART-A'", codman)))
+        Assert.Equal("10+5", Valore("select scontistica from promozioni where codman=@p0 and codart='ART-A'", codman))
         Assert.False(f.cmdSalvaOrdine.Enabled)
     End Sub
 
     <Fact>
     Public Sub PromozioneControlliRigaESalvataggio()
         Dim f = ApriPromozioni()
-        Riga(f, "P12C", "1", "")
+        Riga(f, "ART-C", "1", "")
         Assert.Equal({"Inserire il prezzo"}, Messaggi(Sub() f.cmdIns.PerformClick()))
         Assert.Equal({"Non sono presenti righe nella Promo."}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
         Scegli(f)
-        Riga(f, "P12C", "1", "3")
+        Riga(f, "ART-C", "1", "3")
         f.cmdIns.PerformClick()
         Assert.Equal({"Devi scrivere il tipo di promozione"}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
         'the clear button empties the line fields
-        Riga(f, "P12D", "4", "1")
+        Riga(f, "ART-D", "4", "1")
         f.cmdAzzera.PerformClick()
         Assert.Equal("", f.txtCodArticolo.Text & f.txtQnt.Text & f.txtPrezzo.Text)
         Assert.Equal(0L, CLng(Valore("select count(*) from promozioni where codman=@p0", codman)))

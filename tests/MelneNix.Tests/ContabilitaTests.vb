@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>Accounting: the ledger (frmPartite), collections (frmIncassi), commissions of a document
-''' (frmProvvigioniFat). Forms are opened from frmMain's menu; test rows start with "P10".</summary>
+''' (frmProvvigioniFat). Forms are opened from frmMain's menu; test rows are named "... Contabilità", documents "CON-...".</summary>
 Public Class ContabilitaTests
     Implements IDisposable
 
@@ -9,22 +9,22 @@ Public Class ContabilitaTests
     Private Const CodPag As Integer = 9910
 
     Public Sub New()
-        Sql("delete from partite where numfat like 'P10%'")
+        Sql("delete from partite where numfat like 'CON-%'")
         For Each t In {"dettincassia where numinc", "dettincassip where numinc", "assegni where numincasso", "incassi where numinc"}
-            Sql("delete from " & t & " in (select numinc from (select numinc from incassi where codcli in (select codcli from clienti where RagSoc like 'P10%')) x)")
+            Sql("delete from " & t & " in (select numinc from (select numinc from incassi where codcli in (select codcli from clienti where RagSoc like '% Contabilità')) x)")
         Next
         If CodMan = 0 Then
-            Sql("delete from mandanti where RagSoc like 'P10%'")
-            Sql("delete from clienti where RagSoc like 'P10%'")
-            Sql("delete from agenti where RagSoc like 'P10%'")
+            Sql("delete from mandanti where RagSoc like '% Contabilità'")
+            Sql("delete from clienti where RagSoc like '% Contabilità'")
+            Sql("delete from agenti where RagSoc like '% Contabilità'")
             Sql("delete from tabpagamenti where codpag = @p0", CodPag)
-            Sql("insert into mandanti (RagSoc, indiri, codcap, ccitta, provin) values ('P10 Mandante', 'Via Roma 1', '20100', 'Milano', 'MI')")
-            Sql("insert into clienti (RagSoc) values ('P10 Cliente')")
-            Sql("insert into agenti (RagSoc) values ('P10 Agente')")
-            Sql("insert into tabpagamenti (codpag, despag) values (@p0, 'P10 Rimessa diretta')", CodPag)
-            CodMan = CInt(Valore("select codman from mandanti where RagSoc='P10 Mandante'"))
-            CodCli = CInt(Valore("select codcli from clienti where RagSoc='P10 Cliente'"))
-            CodAge = CInt(Valore("select codage from agenti where RagSoc='P10 Agente'"))
+            Sql("insert into mandanti (RagSoc, indiri, codcap, ccitta, provin) values ('Mandante Contabilità', 'Via Roma 1', '20100', 'Milano', 'MI')")
+            Sql("insert into clienti (RagSoc) values ('Cliente Contabilità')")
+            Sql("insert into agenti (RagSoc) values ('Agente Contabilità')")
+            Sql("insert into tabpagamenti (codpag, despag) values (@p0, 'Rimessa diretta Contabilità')", CodPag)
+            CodMan = CInt(Valore("select codman from mandanti where RagSoc='Mandante Contabilità'"))
+            CodCli = CInt(Valore("select codcli from clienti where RagSoc='Cliente Contabilità'"))
+            CodAge = CInt(Valore("select codage from agenti where RagSoc='Agente Contabilità'"))
             Sql("delete from mand_cli where codman=@p0", CodMan)
             Sql("insert into mand_cli (codman, codcli, CodAge, pagam, ditcod) values (@p0, @p1, @p2, @p3, 'C77')", CodMan, CodCli, CodAge, CodPag)
         End If
@@ -85,15 +85,15 @@ Public Class ContabilitaTests
         Assert.Equal(CStr(CodPag), f.txtIDPag.Text)
         f.cbTipoDoc.SelectedIndex = 0
         Assert.Equal("P - PASSIVO", f.cbTipoMov.Text)
-        f.txtNumDoc.Text = "P10-1"
+        f.txtNumDoc.Text = "CON-1"
         f.txtDataDoc.Value = New Date(2025, 3, 15)
         f.txtDataRata.Value = New Date(2025, 4, 30)
         'Leaving the date writes the description and the year.
         Assert.Empty(Messaggi(Sub() Evento(f.txtDataDoc, "LostFocus", EventArgs.Empty)))
-        Assert.Equal("FA. n. P10-1 del 15/03/2025", f.txtDescMov.Text)
+        Assert.Equal("FA. n. CON-1 del 15/03/2025", f.txtDescMov.Text)
         f.txtImpMov.Text = "100,00"
         Assert.Equal({"OK - Partita salvata con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Dim id = CInt(Valore("select idriga from partite where numfat='P10-1'"))
+        Dim id = CInt(Valore("select idriga from partite where numfat='CON-1'"))
         Assert.Equal("P", Valore("select attivo from partite where idriga=@p0", id))
         Assert.Equal(CodPag, CInt(Valore("select codpag from partite where idriga=@p0", id)))
         Assert.Equal(100.0, CDbl(Valore("select importo from partite where idriga=@p0", id)))
@@ -103,7 +103,7 @@ Public Class ContabilitaTests
         f.cbMan.SelectedValue = CStr(CodMan)
         f.cmdCerca.PerformClick()
         Dim celle = f.GridPartite.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value) & "|" & CStr(r.Cells(3).Value) & "|" & CStr(r.Cells(6).Value)).ToList()
-        Assert.Equal({"Cliente:|P10 Cliente|", "30/04/2025|FA. n. P10-1 del 15/03/2025|100,00", "|TOTALE CLIENTE|100,00", "|TOTALE GENERALE |100,00"}, celle)
+        Assert.Equal({"Cliente:|Cliente Contabilità|", "30/04/2025|FA. n. CON-1 del 15/03/2025|100,00", "|TOTALE CLIENTE|100,00", "|TOTALE GENERALE |100,00"}, celle)
         Assert.Equal("ENTRATE 100,00", f.Label24.Text)
         Assert.Equal("1", f.NB.Text)
 
@@ -111,24 +111,24 @@ Public Class ContabilitaTests
         Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(id)), 3)
         Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
         Assert.Equal(CStr(id), f.txtIDP.Text)
-        Assert.Equal("P10-1", f.txtNumDoc.Text)
+        Assert.Equal("CON-1", f.txtNumDoc.Text)
         f.cmdModifica.PerformClick()
         Assert.True(f.cmdSalva.Enabled)
         f.txtImpMov.Text = "120,00"
         Messaggi(Sub() f.cmdSalva.PerformClick())
         Assert.Equal(120.0, CDbl(Valore("select importo from partite where idriga=@p0", id)))
-        Assert.Equal(1L, CLng(Valore("select count(*) from partite where numfat='P10-1'")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from partite where numfat='CON-1'")))
 
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga del partitario cancellata."},
                      Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
-        Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='P10-1'")))
+        Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='CON-1'")))
     End Sub
 
     <Fact>
     Public Sub PartitarioFiltriApertiChiusiEPerDitta()
-        Partita("P10-A", 200)
-        Partita("P10-B", 50, "A", "NC")
-        Dim chiusa = Partita("P10-C", 70)
+        Partita("CON-A", 200)
+        Partita("CON-B", 50, "A", "NC")
+        Dim chiusa = Partita("CON-C", 70)
         Sql("update partite set pagato='S' where idriga=@p0", chiusa)
         Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
         f.cbMan.SelectedValue = CStr(CodMan)
@@ -143,10 +143,10 @@ Public Class ContabilitaTests
         'By principal, with a document number.
         f.chkAperte.Checked = True
         f.RadioPerDitta.Checked = True
-        f.txtNumDocRic.Text = "P10-B"
+        f.txtNumDocRic.Text = "CON-B"
         f.cmdCerca.PerformClick()
         Assert.Equal("Mandante:", f.GridPartite.Rows(0).Cells(2).Value)
-        Assert.Equal("P10 Mandante", f.GridPartite.Rows(0).Cells(3).Value)
+        Assert.Equal("Mandante Contabilità", f.GridPartite.Rows(0).Cells(3).Value)
         Assert.Equal("50,00", f.GridPartite.Rows(1).Cells(5).Value)
         Assert.Equal("USCITE 50,00", f.Label25.Text)
     End Sub
@@ -157,14 +157,14 @@ Public Class ContabilitaTests
         f.cmdNuovaP.PerformClick()
         f.cbPagamento.SelectedValue = CStr(CodPag)
         Assert.Equal(CStr(CodPag), f.txtIDPag.Text)
-        Assert.Equal("P10 Rimessa diretta", f.txtPagamento.Text)
+        Assert.Equal("Rimessa diretta Contabilità", f.txtPagamento.Text)
     End Sub
 
     '--- Commissions of a document, from the ledger
 
     <Fact>
     Public Sub ProvvigioniDelDocumentoNelPartitario()
-        Dim id = Partita("P10-P", 1000)
+        Dim id = Partita("CON-P", 1000)
         Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
         f.cbMan.SelectedValue = CStr(CodMan)
         f.cmdCerca.PerformClick()
@@ -175,7 +175,7 @@ Public Class ContabilitaTests
         Assert.Equal("1", f.txtNumR.Text)
         Assert.Empty(Messaggi(Sub() f.cmdPrrovvigioni.PerformClick()))
         Dim p = Application.OpenForms.OfType(Of MelneNix.frmProvvigioniFat)().Single()
-        Assert.Equal("P10-P", p.NumFat.Text)
+        Assert.Equal("CON-P", p.NumFat.Text)
         Assert.False(p.cmdApplicaP.Enabled)
         p.txtPercAz.Text = "10"
         p.txtPercAg.Text = "5"
@@ -217,12 +217,12 @@ Public Class ContabilitaTests
 
     <Fact>
     Public Sub IncassoNuovoSalvaApriElimina()
-        Dim doc = Partita("P10-I1", 100)
+        Dim doc = Partita("CON-I1", 100)
         Dim f = NuovoIncasso("100,00")
         Assert.Equal("100,00", f.lblTotaleIncasso.Text)
-        Assert.Equal("100,00", Riga(f.GridPartite, 2, "P10-I1").Cells(6).Value)
-        Spunta(f, "P10-I1")
-        Assert.Equal("S", Riga(f.GridPartite, 2, "P10-I1").Cells(7).Value)
+        Assert.Equal("100,00", Riga(f.GridPartite, 2, "CON-I1").Cells(6).Value)
+        Spunta(f, "CON-I1")
+        Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I1").Cells(7).Value)
         Assert.Equal("0,00", f.lblImportoAggiornato.Text)
         f.cmdOK.PerformClick()
         Assert.Contains("OK - Incasso salvato.", Messaggi(Sub() f.cmdSalvaIncasso.PerformClick()))
@@ -230,7 +230,7 @@ Public Class ContabilitaTests
         Dim num = Valore("select numinc from incassi where codcli=@p0", CodCli)
         Assert.Equal(100.0, CDbl(Valore("select totinc from incassi where numinc=@p0", num)))
         Assert.Equal(100.0, CDbl(Valore("select valor from dettincassia where numinc=@p0 and tipomo='C'", num)))
-        Assert.Equal("S", Valore("select sa from dettincassip where numinc=@p0 and numfa='P10-I1'", num))
+        Assert.Equal("S", Valore("select sa from dettincassip where numinc=@p0 and numfa='CON-I1'", num))
         Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", doc))
         Dim pag = CInt(Valore("select idrigapartita from dettincassip where numinc=@p0", num))
         Assert.Equal("A", Valore("select attivo from partite where idriga=@p0", pag))
@@ -255,19 +255,19 @@ Public Class ContabilitaTests
 
     <Fact>
     Public Sub IncassoParzialeLasciaApertoIlResiduo()
-        Dim doc = Partita("P10-I2", 100)
+        Dim doc = Partita("CON-I2", 100)
         Dim f = NuovoIncasso("60,00")
-        Spunta(f, "P10-I2")
-        Assert.Equal("A", Riga(f.GridPartite, 2, "P10-I2").Cells(7).Value)
+        Spunta(f, "CON-I2")
+        Assert.Equal("A", Riga(f.GridPartite, 2, "CON-I2").Cells(7).Value)
         f.cmdOK.PerformClick()
         Messaggi(Sub() f.cmdSalvaIncasso.PerformClick())
         Assert.Equal("N", Valore("select pagato from partite where idriga=@p0", doc))
-        Assert.Equal(60.0, CDbl(Valore("select importo from partite where numfat='P10-I2' and attivo='A'")))
+        Assert.Equal(60.0, CDbl(Valore("select importo from partite where numfat='CON-I2' and attivo='A'")))
         'A new collection finds the 40 still open.
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = CStr(CodMan)
         Messaggi(Sub() f.cbCliente.SelectedValue = CStr(CodCli))
-        Assert.Equal("40,00", Riga(f.GridPartite, 2, "P10-I2").Cells(6).Value)
+        Assert.Equal("40,00", Riga(f.GridPartite, 2, "CON-I2").Cells(6).Value)
     End Sub
 
     '--- Remittance letter to the principal, from Contabilità › Rimesse (the collections window)
@@ -278,9 +278,9 @@ Public Class ContabilitaTests
         Dim dir = IO.Path.Combine(Application.StartupPath, "Report")
         IO.Directory.CreateDirectory(dir)
         IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(ContabilitaTests).Assembly.CodeBase).LocalPath), "Report", "Incasso.xls"), IO.Path.Combine(dir, "Incasso.xls"), True)
-        Partita("P10-R1", 80)
+        Partita("CON-R1", 80)
         Dim f = NuovoIncasso("80,00", Function(m) m.RimesseToolStripMenuItem)
-        Spunta(f, "P10-R1")
+        Spunta(f, "CON-R1")
         f.cmdOK.PerformClick()
         Messaggi(Sub() f.cmdSalvaIncasso.PerformClick())
         f.cmdCerca.PerformClick()
@@ -293,15 +293,15 @@ Public Class ContabilitaTests
         Dim file = IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetTempPath(), "MelneNix-Excel"), "Incasso-*.xlsx").Single(Function(x) IO.File.GetLastWriteTime(x) >= prima)
         Dim xl As Object = Activator.CreateInstance(Type.GetType("Microsoft.Office.Interop.Excel.Application, Microsoft.Office.Interop.Excel"))
         Dim foglio = xl.Workbooks.Open(file).ActiveSheet
-        Assert.Equal("P10 Mandante", foglio.Cells(14, 7).Value)
+        Assert.Equal("Mandante Contabilità", foglio.Cells(14, 7).Value)
         Assert.Equal("Via Roma 1", foglio.Cells(15, 7).Value)
-        Assert.Equal("La presente per rimetterVi il pagamento del Cliente: P10 Cliente - Cod. C77", foglio.Cells(18, 1).Value)
+        Assert.Equal("La presente per rimetterVi il pagamento del Cliente: Cliente Contabilità - Cod. C77", foglio.Cells(18, 1).Value)
         Assert.Equal("80,00", foglio.Cells(25, 10).Value)
 
         'The ledger's letter for an item opens the same template, under the agency's card.
         Sql("delete from agenzia where ragsoc='Agenzia Rossi'")
         Sql("insert into agenzia (ragsoc, descri, partiva, codfis, numrea) values ('Agenzia Rossi', 'Rappresentanze', '01234567890', 'RSSMRA70A01H501U', 'MI-1')")
-        Dim id = Partita("P10-R2", 30)
+        Dim id = Partita("CON-R2", 30)
         Dim p = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
         p.cbMan.SelectedValue = CStr(CodMan)
         p.cmdCerca.PerformClick()

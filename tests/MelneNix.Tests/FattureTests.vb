@@ -8,22 +8,22 @@ Public Class FattureTests
     Private CodMan As String, CodCli As String
 
     Public Sub New()
-        Sql("delete from dettfattprov where idfat in (select idfat from fattprov where codman in (select codman from mandanti where RagSoc like 'p09 %') or codcli in (select codcli from clienti where RagSoc like 'p09 %'))")
-        Sql("delete from fattprov where codman in (select codman from mandanti where RagSoc like 'p09 %') or codcli in (select codcli from clienti where RagSoc like 'p09 %') or numfat >= 9000")
-        Sql("delete from dettfatture where idfat in (select idfat from fatture where F_NumFat like 'P09-%')")
-        Sql("delete from fatture where F_NumFat like 'P09-%'")
-        Sql("delete from partite where numfat like 'P09-%'")
-        Sql("delete from listino where codicearticolo like 'P09%'")
-        Sql("delete from mandanti where RagSoc like 'p09 %'")
-        Sql("delete from clienti where RagSoc like 'p09 %'")
+        Sql("delete from dettfattprov where idfat in (select idfat from fattprov where codman in (select codman from mandanti where RagSoc like '% Fatture') or codcli in (select codcli from clienti where RagSoc like '% Fatture'))")
+        Sql("delete from fattprov where codman in (select codman from mandanti where RagSoc like '% Fatture') or codcli in (select codcli from clienti where RagSoc like '% Fatture') or numfat >= 9000")
+        Sql("delete from dettfatture where idfat in (select idfat from fatture where F_NumFat like 'FAT-%')")
+        Sql("delete from fatture where F_NumFat like 'FAT-%'")
+        Sql("delete from partite where numfat like 'FAT-%'")
+        Sql("delete from listino where codicearticolo like 'FAT-%'")
+        Sql("delete from mandanti where RagSoc like '% Fatture'")
+        Sql("delete from clienti where RagSoc like '% Fatture'")
         Sql("delete from tabpagamenti where codpag = 9091")
-        Sql("insert into mandanti (RagSoc, email) values ('p09 Mandante', 'mandante.p09@example.it')")
-        Sql("insert into clienti (RagSoc) values ('p09 Cliente')")
-        Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9091, 'p09 Rimessa 30', 1, 30, 30, 0, 0, 'N', 'N', 0)")
+        Sql("insert into mandanti (RagSoc, email) values ('Mandante Fatture', 'mandante.fatture@example.it')")
+        Sql("insert into clienti (RagSoc) values ('Cliente Fatture')")
+        Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9091, 'Rimessa 30 Fatture', 1, 30, 30, 0, 0, 'N', 'N', 0)")
         Sql("insert into configurazione (AnnoRif, PercIva, PercRit, PercSuRit, PercEna, MaxEnasarco) select @p0, 22, 23, 50, 8, 5000 from dual where not exists (select 1 from configurazione where AnnoRif = @p0)", CStr(Now.Year))
-        CodMan = CStr(Valore("select codman from mandanti where RagSoc = 'p09 Mandante'"))
-        CodCli = CStr(Valore("select codcli from clienti where RagSoc = 'p09 Cliente'"))
-        Sql("insert into listino (codicearticolo, descrizione, listinoass, unitadimisura, perciva, quantita, idman) values ('P09ART', 'p09 Articolo', 12.5, 'PZ', 22, 1, @p0)", CodMan)
+        CodMan = CStr(Valore("select codman from mandanti where RagSoc = 'Mandante Fatture'"))
+        CodCli = CStr(Valore("select codcli from clienti where RagSoc = 'Cliente Fatture'"))
+        Sql("insert into listino (codicearticolo, descrizione, listinoass, unitadimisura, perciva, quantita, idman) values ('FAT-ART', 'Articolo Fatture', 12.5, 'PZ', 22, 1, @p0)", CodMan)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -56,8 +56,8 @@ Public Class FattureTests
         f.optProvvigioni.Checked = True
         f.cmdNuovo.PerformClick()
         f.txtNumero.Text = "9001"
-        Scegli(f.cbMandante, "p09 Mandante")
-        f.txtDesArticolo.Text = "Provvigioni p09"
+        Scegli(f.cbMandante, "Mandante Fatture")
+        f.txtDesArticolo.Text = "Provvigioni Fatture"
         f.txtImporto.Text = importo
         Dim m = Messaggi(Sub() f.cmdIns.PerformClick())
         m.AddRange(Messaggi(Sub() f.cmdSalva.PerformClick()))
@@ -97,7 +97,7 @@ Public Class FattureTests
 
     ''' <summary>Double-clicks the invoice of the principal in the list.</summary>
     Private Shared Sub ApriDallElenco(f As MelneNix.frmFatture)
-        f.GridElencoFatture.CurrentCell = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Cells(1)
+        f.GridElencoFatture.CurrentCell = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "Mandante Fatture").Cells(1)
         Evento(f.GridElencoFatture, "OnDoubleClick", EventArgs.Empty)
     End Sub
 
@@ -127,7 +127,7 @@ Public Class FattureTests
         Assert.Equal(1025D, CDec(Valore("select TotFat from fattprov where codman=@p0", CodMan)))
         ' Back to the list, mark it paid.
         Messaggi(Sub() f.cmdCerca.PerformClick())
-        f.GridElencoFatture.CurrentCell = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "p09 Mandante").Cells(1)
+        f.GridElencoFatture.CurrentCell = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "Mandante Fatture").Cells(1)
         Messaggi(Sub() Evento(f.GridElencoFatture, "OnCellContentClick", New DataGridViewCellEventArgs(16, 0)), DialogResult.Yes)
         Assert.Equal("S", Valore("select banca from fattprov where codman=@p0", CodMan))
         ' Open again and delete.
@@ -142,9 +142,9 @@ Public Class FattureTests
         f.optVendite.Checked = True
         f.cmdNuovo.PerformClick()
         f.txtNumeroV.Text = "9003"
-        Scegli(f.cbCliente, "p09 Cliente")
+        Scegli(f.cbCliente, "Cliente Fatture")
         f.RadioButton2.Checked = True
-        f.txtDesArtV.Text = "p09 Merce"
+        f.txtDesArtV.Text = "Merce Fatture"
         f.txtPrz.Text = "10"
         f.txtQntV.Text = "3"
         f.txtImportoV.Text = "30"
@@ -165,13 +165,13 @@ Public Class FattureTests
         Messaggi(Sub() f.cmdCerca.PerformClick())
         ApriDallElenco(f)
         Assert.Equal({"PDF Generato"}, Messaggi(Sub() f.cmdPDF.PerformClick()))
-        Dim pdf = IO.Path.Combine(Application.StartupPath, "Fatture-" & Now.Year, "Fattura-9001-p09 Mandan.pdf")
+        Dim pdf = IO.Path.Combine(Application.StartupPath, "Fatture-" & Now.Year, "Fattura-9001-Mandante F.pdf")
         Assert.True(IO.File.Exists(pdf))
         Messaggi(Sub() f.cmdFattEl.PerformClick())
         Dim xml = IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "FattureElettroniche", "Fattura-9001-" & Now.Year & ".xml"))
         Assert.Contains("<Numero>9001</Numero>", xml)
         Assert.Contains("<ImportoTotaleDocumento>1025.00</ImportoTotaleDocumento>", xml)
-        Assert.Contains("<Denominazione>p09 Mandante</Denominazione>", xml)
+        Assert.Contains("<Denominazione>Mandante Fatture</Denominazione>", xml)
         ' Mail to the principal through the SMTP sink.
         Dim porta = 2590
         Using sink As New Process
@@ -184,13 +184,13 @@ Public Class FattureTests
                 Threading.Thread.Sleep(1500)
                 ' Application.ProductName as the program's code sees it (its own assembly's product).
                 Dim prodotto = CType(Attribute.GetCustomAttribute(GetType(MelneNix.frmFatture).Assembly, GetType(AssemblyProductAttribute)), AssemblyProductAttribute).Product
-                SaveSetting(prodotto, "PEC", "User", "agenzia.p09@example.it")
+                SaveSetting(prodotto, "PEC", "User", "agenzia.fatture@example.it")
                 SaveSetting(prodotto, "PEC", "Password", "x")
                 SaveSetting(prodotto, "PEC", "Server", "127.0.0.1")
                 SaveSetting(prodotto, "PEC", "Porta", CStr(porta))
                 Assert.Equal({"OK !!! - Il messaggio è stato inviato correttamente"}, Messaggi(Sub() f.cmdInvia.PerformClick()))
                 Attendi(Function() testo.ToString().Contains("=== END"), 5000)
-                Assert.Contains("RCPT TO:<mandante.p09@example.it>", testo.ToString())
+                Assert.Contains("RCPT TO:<mandante.fatture@example.it>", testo.ToString())
             Finally
                 sink.Kill()
             End Try
@@ -202,16 +202,16 @@ Public Class FattureTests
     ''' <summary>A new document: header, one line of 3 x 12.50 less 10%, payment, save.</summary>
     Private Function NuovoDocumento(f As MelneNix.frmFattureM) As List(Of String)
         f.Button6.PerformClick()
-        f.txtNumOrdMan.Text = "P09-1"
-        Scegli(f.cbMandante, "p09 Mandante")
-        Scegli(f.cbCliente, "p09 Cliente")
-        f.txtCodArticolo.Text = "P09ART"
+        f.txtNumOrdMan.Text = "FAT-1"
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Scegli(f.cbCliente, "Cliente Fatture")
+        f.txtCodArticolo.Text = "FAT-ART"
         Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
         f.txtQnt.Text = "3"
         f.txtSc1.Text = "10"
         Evento(f.txtSc1, "OnLostFocus", EventArgs.Empty)
         Dim m = Messaggi(Sub() f.cmdIns.PerformClick())
-        Scegli(f.cbPagamento, "p09 Rimessa 30")
+        Scegli(f.cbPagamento, "Rimessa 30 Fatture")
         f.Button14.PerformClick()
         m.AddRange(Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
         Return m
@@ -222,12 +222,12 @@ Public Class FattureTests
         Dim f = ApriDocumenti()
         Dim m = NuovoDocumento(f)
         Assert.Equal("OK ! Documento salvato con successo", m(0))
-        Dim idfat = Valore("select idfat from fatture where F_NumFat='P09-1'")
-        Assert.Equal("p09 Articolo", Valore("select df_Descrizione from dettfatture where idfat=@p0", idfat))
+        Dim idfat = Valore("select idfat from fatture where F_NumFat='FAT-1'")
+        Assert.Equal("Articolo Fatture", Valore("select df_Descrizione from dettfatture where idfat=@p0", idfat))
         ' 3 x 12.50 = 37.50 less 10% = 33.75, VAT 22% 7.43 (the discount applied once).
         Assert.Equal(33.75, CDbl(Valore("select DF_Totale from dettfatture where idfat=@p0", idfat)))
         Assert.Equal(41.18D, CDec(Valore("select F_Totalefat from fatture where idfat=@p0", idfat)))
-        Assert.Equal(41.18D, CDec(Valore("select sum(importo) from partite where numfat='P09-1'")))
+        Assert.Equal(41.18D, CDec(Valore("select sum(importo) from partite where numfat='FAT-1'")))
         Assert.True(f.GroupBox2.Visible)
     End Sub
 
@@ -235,14 +235,14 @@ Public Class FattureTests
     Public Sub Documenti_CercaApriCancellaRigaEdElimina()
         Dim f = ApriDocumenti()
         NuovoDocumento(f)
-        Scegli(f.cbMan, "p09 Mandante")
+        Scegli(f.cbMan, "Mandante Fatture")
         Assert.Equal(CodMan, f.txtIDMan1.Text)
         f.chkDate.Checked = True
         Messaggi(Sub() f.Button4.PerformClick())
         Assert.Equal(1, f.GridListaOrdini.Rows.Count)
         f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows(0).Cells(1)
         Evento(f.GridListaOrdini, "OnDoubleClick", EventArgs.Empty)
-        Assert.Equal("P09-1", f.txtNumOrdMan.Text)
+        Assert.Equal("FAT-1", f.txtNumOrdMan.Text)
         Assert.Equal(CodCli, f.txtIDCli.Text)
         Assert.Equal(1, f.DettOrdine.Rows.Count)
         Assert.Equal(1, f.Lista.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
@@ -254,19 +254,19 @@ Public Class FattureTests
         Evento(f.DettOrdine, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal({"Sei sicuro di cancellare la riga selezionata ?  ", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdCan.PerformClick(), DialogResult.Yes))
         Assert.Equal(0, f.DettOrdine.Rows.Count)
-        Assert.Equal(0L, CLng(Valore("select count(*) from dettfatture d join fatture f on f.idfat=d.idfat where F_NumFat='P09-1'")))
+        Assert.Equal(0L, CLng(Valore("select count(*) from dettfatture d join fatture f on f.idfat=d.idfat where F_NumFat='FAT-1'")))
         Assert.Equal("0,00", f.txtTotTotale.Text)
         Messaggi(Sub() f.cmdEliminaOrdine.PerformClick(), DialogResult.Yes)
-        Assert.Equal(0L, CLng(Valore("select count(*) from fatture where F_NumFat='P09-1'")))
-        Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='P09-1'")))
+        Assert.Equal(0L, CLng(Valore("select count(*) from fatture where F_NumFat='FAT-1'")))
+        Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='FAT-1'")))
     End Sub
 
     <Fact>
     Public Sub Documenti_SalvaSenzaCliente()
         Dim f = ApriDocumenti()
         f.Button6.PerformClick()
-        f.txtNumOrdMan.Text = "P09-2"
-        Scegli(f.cbMandante, "p09 Mandante")
+        f.txtNumOrdMan.Text = "FAT-2"
+        Scegli(f.cbMandante, "Mandante Fatture")
         Assert.Equal({"Selezionare il cliente"}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()).Take(1))
     End Sub
 

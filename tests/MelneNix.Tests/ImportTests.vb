@@ -4,17 +4,17 @@ Imports System.Reflection
 Public Class ImportTests
     Implements IDisposable
 
-    Private ReadOnly Csv As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "ImportP14.csv"))
+    Private ReadOnly Csv As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "ImportDocumento.csv"))
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ChiudiTutto()
     End Sub
 
     Private Function Apri() As MelneNix.frmMain
-        Sql("delete from clienti where RagSoc like 'p14 %'")
-        Sql("delete from mandanti where RagSoc like 'p14 %'")
-        Sql("insert into clienti (RagSoc) values ('p14 Cliente')")
-        Sql("insert into mandanti (RagSoc) values ('p14 Mandante')")
+        Sql("delete from clienti where RagSoc like '% Import'")
+        Sql("delete from mandanti where RagSoc like '% Import'")
+        Sql("insert into clienti (RagSoc) values ('Cliente Import')")
+        Sql("insert into mandanti (RagSoc) values ('Mandante Import')")
         Return ApriProgramma("A")
     End Function
 
@@ -95,10 +95,10 @@ Public Class ImportTests
         Dim ff = ApriExcel(Apri())
         Assert.Equal(-1, ff.cbMandante.SelectedIndex)
         Assert.Equal("", ff.txtIDMan.Text)
-        ff.cbMandante.SelectedIndex = ff.cbMandante.FindStringExact("p14 Mandante")
-        Assert.Equal(CStr(Valore("select codman from mandanti where RagSoc='p14 Mandante'")), ff.txtIDMan.Text)
-        ff.cbCliente.SelectedIndex = ff.cbCliente.FindStringExact("p14 Cliente")
-        Assert.Equal(CStr(Valore("select codcli from clienti where RagSoc='p14 Cliente'")), ff.txtIDCli.Text)
+        ff.cbMandante.SelectedIndex = ff.cbMandante.FindStringExact("Mandante Import")
+        Assert.Equal(CStr(Valore("select codman from mandanti where RagSoc='Mandante Import'")), ff.txtIDMan.Text)
+        ff.cbCliente.SelectedIndex = ff.cbCliente.FindStringExact("Cliente Import")
+        Assert.Equal(CStr(Valore("select codcli from clienti where RagSoc='Cliente Import'")), ff.txtIDCli.Text)
         ff.BtnChiudi.PerformClick()
         Assert.True(ff.IsDisposed)
     End Sub
@@ -109,9 +109,9 @@ Public Class ImportTests
         Assert.Equal({"Selezionare il file da importare"}, Messaggi(Sub() ff.BtnOK.PerformClick()))
         ff.txtFile.Text = Csv
         Assert.Equal({"Selezionare la mandante"}, Messaggi(Sub() ff.BtnOK.PerformClick()))
-        ff.cbMandante.SelectedIndex = ff.cbMandante.FindStringExact("p14 Mandante")
+        ff.cbMandante.SelectedIndex = ff.cbMandante.FindStringExact("Mandante Import")
         Assert.Equal({"E' necessario associare codice, descrizione e prezzo"}, Messaggi(Sub() ff.BtnOK.PerformClick()))
-        Assert.Equal(0L, CLng(Valore("select count(*) from listino where idman=(select codman from mandanti where RagSoc='p14 Mandante')")))
+        Assert.Equal(0L, CLng(Valore("select count(*) from listino where idman=(select codman from mandanti where RagSoc='Mandante Import')")))
     End Sub
 
 End Class

@@ -41,43 +41,43 @@ Public Class TabelleTests
 
     <Fact>
     Public Sub ZoneNuovaSalvaApriModificaElimina()
-        Sql("delete from tabzone where deszon like 'P05%'")
-        Sql("insert into tabzone (deszon) values ('P05 Zona Base')")
+        Sql("delete from tabzone where deszon like 'Prova%'")
+        Sql("insert into tabzone (deszon) values ('Prova Zona Base')")
         Dim f = Apri(Of MelneNix.frmZone)(Function(m) m.ZoneToolStripMenuItem)
-        Assert.Contains("P05 Zona Base", Colonna(f.GridSpedizioni, 2))
+        Assert.Contains("Prova Zona Base", Colonna(f.GridSpedizioni, 2))
 
         f.cmdNuovo.PerformClick()
-        f.txtDescrizioneSped.Text = "P05 Zona Nord"
+        f.txtDescrizioneSped.Text = "Prova Zona Nord"
         Assert.Equal({"OK - Zona Salvata."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Assert.Equal(1L, Conta("select count(*) from tabzone where deszon='P05 Zona Nord'"))
-        Assert.Contains("P05 Zona Nord", Colonna(f.GridSpedizioni, 2))
+        Assert.Equal(1L, Conta("select count(*) from tabzone where deszon='Prova Zona Nord'"))
+        Assert.Contains("Prova Zona Nord", Colonna(f.GridSpedizioni, 2))
 
         'Open a row, change it: the same row is updated.
-        DoppioClic(f.GridSpedizioni, 2, "P05 Zona Nord")
-        Dim id = Valore("select codzon from tabzone where deszon='P05 Zona Nord'")
+        DoppioClic(f.GridSpedizioni, 2, "Prova Zona Nord")
+        Dim id = Valore("select codzon from tabzone where deszon='Prova Zona Nord'")
         Assert.Equal(CStr(id), f.txtIDSped.Text)
         f.cmdModifica.PerformClick()
-        f.txtDescrizioneSped.Text = "P05 Zona Nord Est"
+        f.txtDescrizioneSped.Text = "Prova Zona Nord Est"
         Messaggi(Sub() f.cmdSalva.PerformClick())
-        Assert.Equal("P05 Zona Nord Est", Valore("select deszon from tabzone where codzon=@p0", id))
+        Assert.Equal("Prova Zona Nord Est", Valore("select deszon from tabzone where codzon=@p0", id))
 
         'A new row after opening one does not overwrite it.
-        DoppioClic(f.GridSpedizioni, 2, "P05 Zona Nord Est")
+        DoppioClic(f.GridSpedizioni, 2, "Prova Zona Nord Est")
         f.cmdNuovo.PerformClick()
-        f.txtDescrizioneSped.Text = "P05 Zona Sud"
+        f.txtDescrizioneSped.Text = "Prova Zona Sud"
         Messaggi(Sub() f.cmdSalva.PerformClick())
-        Assert.Equal("P05 Zona Nord Est", Valore("select deszon from tabzone where codzon=@p0", id))
-        Assert.Equal(1L, Conta("select count(*) from tabzone where deszon='P05 Zona Sud'"))
+        Assert.Equal("Prova Zona Nord Est", Valore("select deszon from tabzone where codzon=@p0", id))
+        Assert.Equal(1L, Conta("select count(*) from tabzone where deszon='Prova Zona Sud'"))
 
-        DoppioClic(f.GridSpedizioni, 2, "P05 Zona Sud")
+        DoppioClic(f.GridSpedizioni, 2, "Prova Zona Sud")
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Zona Cancellata."},
                      Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
-        Assert.Equal(0L, Conta("select count(*) from tabzone where deszon='P05 Zona Sud'"))
+        Assert.Equal(0L, Conta("select count(*) from tabzone where deszon='Prova Zona Sud'"))
     End Sub
 
     <Fact>
     Public Sub ZoneSenzaDescrizioneOSenzaRiga()
-        Sql("insert into tabzone (deszon) select 'P05 Zona Base' from dual where not exists (select 1 from tabzone where deszon='P05 Zona Base')")
+        Sql("insert into tabzone (deszon) select 'Prova Zona Base' from dual where not exists (select 1 from tabzone where deszon='Prova Zona Base')")
         Dim f = Apri(Of MelneNix.frmZone)(Function(m) m.ZoneToolStripMenuItem)
         f.cmdNuovo.PerformClick()
         Assert.Equal({"Inserire almeno la descrizione !"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
@@ -87,63 +87,63 @@ Public Class TabelleTests
 
     <Fact>
     Public Sub SpedizioniNuovaApriEliminaNonSovrascrive()
-        Sql("delete from tabspedi where dessped like 'P05%'")
-        Sql("insert into tabspedi (dessped) values ('P05 Corriere')")
+        Sql("delete from tabspedi where dessped like 'Prova%'")
+        Sql("insert into tabspedi (dessped) values ('Prova Corriere')")
         Dim f = Apri(Of MelneNix.frmSpedizioni)(Function(m) m.SpedizioniToolStripMenuItem)
-        DoppioClic(f.GridSpedizioni, 2, "P05 Corriere")
+        DoppioClic(f.GridSpedizioni, 2, "Prova Corriere")
         f.cmdNuovo.PerformClick()
-        f.txtDescrizioneSped.Text = "P05 Posta"
+        f.txtDescrizioneSped.Text = "Prova Posta"
         Assert.Equal({"OK - Spedizione Salvata."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Assert.Equal(2L, Conta("select count(*) from tabspedi where dessped in ('P05 Corriere','P05 Posta')"))
-        Assert.Contains(MelneNix.Module1.TabellaSpedizioni.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "P05 Posta")
+        Assert.Equal(2L, Conta("select count(*) from tabspedi where dessped in ('Prova Corriere','Prova Posta')"))
+        Assert.Contains(MelneNix.Module1.TabellaSpedizioni.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "Prova Posta")
 
-        DoppioClic(f.GridSpedizioni, 2, "P05 Posta")
-        f.txtDescrizioneSped.Text = "P05 Posta Prioritaria"
+        DoppioClic(f.GridSpedizioni, 2, "Prova Posta")
+        f.txtDescrizioneSped.Text = "Prova Posta Prioritaria"
         Messaggi(Sub() f.cmdSalva.PerformClick())
-        DoppioClic(f.GridSpedizioni, 2, "P05 Posta Prioritaria")
+        DoppioClic(f.GridSpedizioni, 2, "Prova Posta Prioritaria")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
-        Assert.Equal(0L, Conta("select count(*) from tabspedi where dessped like 'P05 Posta%'"))
-        Assert.DoesNotContain("P05 Posta Prioritaria", Colonna(f.GridSpedizioni, 2))
+        Assert.Equal(0L, Conta("select count(*) from tabspedi where dessped like 'Prova Posta%'"))
+        Assert.DoesNotContain("Prova Posta Prioritaria", Colonna(f.GridSpedizioni, 2))
     End Sub
 
     <Fact>
     Public Sub StagioniLineeNuovaModificaElimina()
-        Sql("delete from tablinea where deslinea like 'P05%'")
-        Sql("insert into tablinea (deslinea) values ('P05 Estate')")
+        Sql("delete from tablinea where deslinea like 'Prova%'")
+        Sql("insert into tablinea (deslinea) values ('Prova Estate')")
         Dim f = Apri(Of MelneNix.frmStagioniLinee)(Function(m) m.StagioniLineeOrdiniToolStripMenuItem)
-        DoppioClic(f.GridSpedizioni, 2, "P05 Estate")
+        DoppioClic(f.GridSpedizioni, 2, "Prova Estate")
         f.cmdNuovo.PerformClick()
-        f.txtDescrizioneSped.Text = "P05 Inverno"
+        f.txtDescrizioneSped.Text = "Prova Inverno"
         Assert.Equal({"OK - Stagione/Linea Salvata."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Assert.Equal(1L, Conta("select count(*) from tablinea where deslinea='P05 Estate'"))
-        DoppioClic(f.GridSpedizioni, 2, "P05 Inverno")
+        Assert.Equal(1L, Conta("select count(*) from tablinea where deslinea='Prova Estate'"))
+        DoppioClic(f.GridSpedizioni, 2, "Prova Inverno")
         f.cmdModifica.PerformClick()
-        f.txtDescrizioneSped.Text = "P05 Inverno 2027"
+        f.txtDescrizioneSped.Text = "Prova Inverno 2027"
         Messaggi(Sub() f.cmdSalva.PerformClick())
-        Assert.Equal(1L, Conta("select count(*) from tablinea where deslinea='P05 Inverno 2027'"))
-        DoppioClic(f.GridSpedizioni, 2, "P05 Inverno 2027")
+        Assert.Equal(1L, Conta("select count(*) from tablinea where deslinea='Prova Inverno 2027'"))
+        DoppioClic(f.GridSpedizioni, 2, "Prova Inverno 2027")
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Stagione Cancellata."},
                      Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
-        Assert.Equal(0L, Conta("select count(*) from tablinea where deslinea like 'P05 Inverno%'"))
+        Assert.Equal(0L, Conta("select count(*) from tablinea where deslinea like 'Prova Inverno%'"))
     End Sub
 
     <Fact>
     Public Sub CanaliNuovoApriModificaElimina()
-        Sql("delete from canalidistributivi where canale like 'P05%'")
+        Sql("delete from canalidistributivi where canale like 'Prova%'")
         Dim f = Apri(Of MelneNix.FrmCanaliDistributivi)(Function(m) m.CanaleDistributivoToolStripMenuItem)
         f.cmdNuovo.PerformClick()
-        f.txtNome.Text = "P05 GDO"
+        f.txtNome.Text = "Prova GDO"
         Assert.Equal({"OK - Canale Distributivo Salvato."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Assert.Contains("P05 GDO", Colonna(f.GridOperatori, 1))
-        DoppioClic(f.GridOperatori, 1, "P05 GDO")
+        Assert.Contains("Prova GDO", Colonna(f.GridOperatori, 1))
+        DoppioClic(f.GridOperatori, 1, "Prova GDO")
         f.cmdModifica.PerformClick()
-        f.txtNome.Text = "P05 Grande Distribuzione"
+        f.txtNome.Text = "Prova Grande Distribuzione"
         Messaggi(Sub() f.cmdSalva.PerformClick())
-        Assert.Equal(1L, Conta("select count(*) from canalidistributivi where canale='P05 Grande Distribuzione'"))
-        Assert.Equal(0L, Conta("select count(*) from canalidistributivi where canale='P05 GDO'"))
-        DoppioClic(f.GridOperatori, 1, "P05 Grande Distribuzione")
+        Assert.Equal(1L, Conta("select count(*) from canalidistributivi where canale='Prova Grande Distribuzione'"))
+        Assert.Equal(0L, Conta("select count(*) from canalidistributivi where canale='Prova GDO'"))
+        DoppioClic(f.GridOperatori, 1, "Prova Grande Distribuzione")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
-        Assert.Equal(0L, Conta("select count(*) from canalidistributivi where canale like 'P05%'"))
+        Assert.Equal(0L, Conta("select count(*) from canalidistributivi where canale like 'Prova%'"))
     End Sub
 
     <Theory>
@@ -151,29 +151,29 @@ Public Class TabelleTests
     <InlineData("VociBilancio", "tabvocibilancio")>
     <InlineData("Fornitori", "tabfornitori")>
     Public Sub ProprietaSalvaCommitApreElimina(attivo As String, tabella As String)
-        Sql("delete from " & tabella & " where descrizione like 'P05%'")
-        Sql("insert into " & tabella & " (descrizione) values ('P05 Prima')")
+        Sql("delete from " & tabella & " where descrizione like 'Prova%'")
+        Sql("insert into " & tabella & " (descrizione) values ('Prova Prima')")
         Dim f = Apri(Of MelneNix.frmProprieta)(Function(m) If(attivo = "Proprieta", m.ProprietàToolStripMenuItem, If(attivo = "Fornitori", m.FornitoriToolStripMenuItem, m.VociBilancioToolStripMenuItem)))
         f.cmdNuovo.PerformClick()
-        f.cbProprieta.Text = "P05 Seconda"
+        f.cbProprieta.Text = "Prova Seconda"
         Assert.Equal({"OK - Salvataggio eseguito con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
         'Committed: another connection sees it.
-        Assert.Equal(1L, Conta("select count(*) from " & tabella & " where descrizione='P05 Seconda'"))
+        Assert.Equal(1L, Conta("select count(*) from " & tabella & " where descrizione='Prova Seconda'"))
 
         'Open a row, change it; then Nuovo + Salva adds a row instead of overwriting the opened one.
-        DoppioClic(f.GridOperatori, 1, "P05 Prima")
+        DoppioClic(f.GridOperatori, 1, "Prova Prima")
         f.cmdModifica.PerformClick()
-        f.cbProprieta.Text = "P05 Prima bis"
+        f.cbProprieta.Text = "Prova Prima bis"
         Messaggi(Sub() f.cmdSalva.PerformClick())
         f.cmdNuovo.PerformClick()
-        f.cbProprieta.Text = "P05 Terza"
+        f.cbProprieta.Text = "Prova Terza"
         Messaggi(Sub() f.cmdSalva.PerformClick())
-        Assert.Equal(3L, Conta("select count(*) from " & tabella & " where descrizione in ('P05 Prima bis','P05 Seconda','P05 Terza')"))
+        Assert.Equal(3L, Conta("select count(*) from " & tabella & " where descrizione in ('Prova Prima bis','Prova Seconda','Prova Terza')"))
 
-        DoppioClic(f.GridOperatori, 1, "P05 Terza")
+        DoppioClic(f.GridOperatori, 1, "Prova Terza")
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Operazione eseguita."},
                      Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
-        Assert.Equal(0L, Conta("select count(*) from " & tabella & " where descrizione='P05 Terza'"))
+        Assert.Equal(0L, Conta("select count(*) from " & tabella & " where descrizione='Prova Terza'"))
         f.cmdNuovo.PerformClick()
         f.cbProprieta.Text = ""
         Assert.Equal({"Inserire almeno la descrizione !"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
@@ -181,30 +181,30 @@ Public Class TabelleTests
 
     <Fact>
     Public Sub ComuniCercaMentreScrivi()
-        Sql("delete from codici where Comune like 'P05%'")
-        Sql("insert into codici (Comune, Provincia, Cap, COD_COMUNE) values ('P05 Alfa','QX','99101','Z901'),('P05 Alfaro','QY','99102','Z902'),('P05 Beta','QX','99201','Z903')")
+        Sql("delete from codici where Comune like 'Prova%'")
+        Sql("insert into codici (Comune, Provincia, Cap, COD_COMUNE) values ('Prova Alfa','QX','99101','Z901'),('Prova Alfaro','QY','99102','Z902'),('Prova Beta','QX','99201','Z903')")
         Dim f = Apri(Of MelneNix.frmComuni)(Function(m) m.MotiviRinvioToolStripMenuItem)
-        Messaggi(Sub() f.txtCerca.Text = "P05 Alfa")
-        Assert.Equal({"P05 Alfa", "P05 Alfaro"}, Colonna(f.GridOperatori, 1))
+        Messaggi(Sub() f.txtCerca.Text = "Prova Alfa")
+        Assert.Equal({"Prova Alfa", "Prova Alfaro"}, Colonna(f.GridOperatori, 1))
         Messaggi(Sub() f.txtCerca2.Text = "QY")
-        Assert.Equal({"P05 Alfaro"}, Colonna(f.GridOperatori, 1))
+        Assert.Equal({"Prova Alfaro"}, Colonna(f.GridOperatori, 1))
         Messaggi(Sub() f.txtCerca.Text = "")
         Messaggi(Sub() f.txtCerca2.Text = "")
         Messaggi(Sub() f.txtCerca3.Text = "992")
-        Assert.Equal({"P05 Beta"}, Colonna(f.GridOperatori, 1))
+        Assert.Equal({"Prova Beta"}, Colonna(f.GridOperatori, 1))
         Assert.Equal({"Nessuna corrispondenza trovata"}, Messaggi(Sub() f.txtCerca3.Text = "9929"))
     End Sub
 
     <Fact>
     Public Sub LogUltimiAccessiPrimaIPiuRecenti()
-        Sql("delete from log where Operazione like 'P05%'")
-        Sql("insert into log (IDOpe, Username, Operazione, data) values (1,'p05','P05 prima', now() + interval 1 day), (1,'p05','P05 dopo', now() + interval 2 day)")
+        Sql("delete from log where Operazione like 'Prova%'")
+        Sql("insert into log (IDOpe, Username, Operazione, data) values (1,'prova','Prova prima', now() + interval 1 day), (1,'prova','Prova dopo', now() + interval 2 day)")
         Try
             Dim f = Apri(Of MelneNix.frmLog)(Function(m) m.LOGAccessiToolStripMenuItem)
-            Assert.Equal({"P05 dopo", "P05 prima"}, Colonna(f.GridDettagli, 2).Take(2))
+            Assert.Equal({"Prova dopo", "Prova prima"}, Colonna(f.GridDettagli, 2).Take(2))
             Assert.True(f.GridDettagli.Rows.Count <= 100)
         Finally
-            Sql("delete from log where Operazione like 'P05%'")
+            Sql("delete from log where Operazione like 'Prova%'")
         End Try
     End Sub
 
@@ -242,7 +242,7 @@ Public Class TabelleTests
     End Function
 
     Private Shared Function FileProva(nome As String, Optional byte_ As Integer = 100) As String
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "p05file")
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "provafile")
         IO.Directory.CreateDirectory(dir)
         Dim p = IO.Path.Combine(dir, nome)
         IO.File.WriteAllBytes(p, New Byte(byte_ - 1) {})
@@ -251,44 +251,44 @@ Public Class TabelleTests
 
     <Fact>
     Public Sub AllegatiAggiungeTrascinaElencaApreElimina()
-        Sql("delete from allegati where allegato like 'p05%'")
-        Sql("insert into allegati (data, allegato, path, idincasso) values ('2020-01-02','p05_vecchio.pdf','/nessuno/p05_vecchio.pdf',0)")
+        Sql("delete from allegati where allegato like 'prova%'")
+        Sql("insert into allegati (data, allegato, path, idincasso) values ('2020-01-02','prova_vecchio.pdf','/nessuno/prova_vecchio.pdf',0)")
         Dim main = ApriProgramma()
         Dim f As New MelneNix.frmAllegati   'the menu opens it modally (ShowDialog, MenuTests); modeless here so that the test can drive it
         Messaggi(Sub() f.Show())
 
         'Dropped on the text box (which both drop areas also handle): added once.
-        Dim pdf = FileProva("p05_trascinato.pdf")
+        Dim pdf = FileProva("prova_trascinato.pdf")
         Assert.Empty(Trascina(f.txtFile, pdf))
-        Assert.Equal(1L, Conta("select count(*) from allegati where allegato='p05_trascinato.pdf' and path=@p0 and data=curdate()", pdf))
-        Assert.Equal("p05_trascinato.pdf", CStr(f.DataGridView1.Rows(0).Cells(1).Value))
-        Assert.Equal({"File non valido (solo pdf, jpg, png)"}, Trascina(f.GroupBox1, FileProva("p05_testo.txt")))
+        Assert.Equal(1L, Conta("select count(*) from allegati where allegato='prova_trascinato.pdf' and path=@p0 and data=curdate()", pdf))
+        Assert.Equal("prova_trascinato.pdf", CStr(f.DataGridView1.Rows(0).Cells(1).Value))
+        Assert.Equal({"File non valido (solo pdf, jpg, png)"}, Trascina(f.GroupBox1, FileProva("prova_testo.txt")))
 
-        Dim jpg = FileProva("p05_dialogo.jpg")
+        Dim jpg = FileProva("prova_dialogo.jpg")
         ConDialogo(f.OpenFileDialog1, jpg, Sub() f.cmdAllega.PerformClick())
-        Assert.Equal(1L, Conta("select count(*) from allegati where allegato='p05_dialogo.jpg' and path=@p0", jpg))
+        Assert.Equal(1L, Conta("select count(*) from allegati where allegato='prova_dialogo.jpg' and path=@p0", jpg))
 
         'List: newest first.
         Messaggi(Sub() f.cmdCerca.PerformClick())
-        Dim nomi = Colonna(f.DataGridView2, 2).Where(Function(n) n IsNot Nothing AndAlso n.StartsWith("p05")).ToList()
-        Assert.Equal("p05_vecchio.pdf", nomi.Last())
+        Dim nomi = Colonna(f.DataGridView2, 2).Where(Function(n) n IsNot Nothing AndAlso n.StartsWith("prova")).ToList()
+        Assert.Equal("prova_vecchio.pdf", nomi.Last())
 
         'Open: the link column opens the path of the row.
-        Dim r = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(2).Value) = "p05_vecchio.pdf")
+        Dim r = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(2).Value) = "prova_vecchio.pdf")
         Assert.Equal({"Impossibile trovare il file"}, Messaggi(Sub() Evento(f.DataGridView2, "CellContentClick", New DataGridViewCellEventArgs(3, r.Index))))
 
-        DoppioClic(f.DataGridView2, 2, "p05_vecchio.pdf")
+        DoppioClic(f.DataGridView2, 2, "prova_vecchio.pdf")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
-        Assert.Equal(0L, Conta("select count(*) from allegati where allegato='p05_vecchio.pdf'"))
+        Assert.Equal(0L, Conta("select count(*) from allegati where allegato='prova_vecchio.pdf'"))
     End Sub
 
     <Fact>
     Public Sub AllegatiClientiSuServerFtp()
-        Dim radice = IO.Path.Combine(IO.Path.GetTempPath(), "p05ftp")
+        Dim radice = IO.Path.Combine(IO.Path.GetTempPath(), "provaftp")
         If IO.Directory.Exists(radice) Then IO.Directory.Delete(radice, True)
         IO.Directory.CreateDirectory(IO.Path.Combine(radice, "allegati", "4242"))
-        IO.File.WriteAllText(IO.Path.Combine(radice, "allegati", "4242", "p05_presente.pdf"), "x")
-        Dim script = IO.Path.Combine(IO.Path.GetTempPath(), "p05ftp.py")
+        IO.File.WriteAllText(IO.Path.Combine(radice, "allegati", "4242", "prova_presente.pdf"), "x")
+        Dim script = IO.Path.Combine(IO.Path.GetTempPath(), "provaftp.py")
         IO.File.WriteAllText(script, String.Join(vbLf,
             "import sys",
             "from pyftpdlib.authorizers import DummyAuthorizer",
@@ -319,25 +319,25 @@ Public Class TabelleTests
             f.Show()
             f.IDCliente = 4242
             f.CaricaFile(MelneNix.Module1.CodiceAgenzia, 4242)
-            Assert.Equal({"p05_presente.pdf"}, Colonna(f.DataGridView1, 0).Where(Function(n) n <> "").ToArray())
+            Assert.Equal({"prova_presente.pdf"}, Colonna(f.DataGridView1, 0).Where(Function(n) n <> "").ToArray())
 
-            Dim pdf = FileProva("p05_caricato.pdf", 200000)
+            Dim pdf = FileProva("prova_caricato.pdf", 200000)
             Assert.Equal({"file inserito correttamente"}, Trascina(f.GroupBox1, pdf))
-            Assert.True(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "p05_caricato.pdf")))
-            Assert.Equal({"Il file supera la dimensione massima consentita"}, Trascina(f.GroupBox1, FileProva("p05_grande.pdf", 200001)))
-            Assert.Equal({"Sono ammessi solo file PDF"}, Trascina(f.txtFile, FileProva("p05_testo.txt")))
+            Assert.True(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "prova_caricato.pdf")))
+            Assert.Equal({"Il file supera la dimensione massima consentita"}, Trascina(f.GroupBox1, FileProva("prova_grande.pdf", 200001)))
+            Assert.Equal({"Sono ammessi solo file PDF"}, Trascina(f.txtFile, FileProva("prova_testo.txt")))
 
-            Dim doc = FileProva("p05_sfogliato.doc")
+            Dim doc = FileProva("prova_sfogliato.doc")
             ConDialogo(f.OpenFileDialog1, doc, Sub() f.Button5.PerformClick())
-            Assert.True(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "p05_sfogliato.doc")))
+            Assert.True(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "prova_sfogliato.doc")))
 
             'Cancella deletes the chosen file on the server.
-            Dim r = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(0).Value) = "p05_presente.pdf")
+            Dim r = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(0).Value) = "prova_presente.pdf")
             f.DataGridView1.ClearSelection()
             r.Selected = True
             Messaggi(Sub() f.Button4.PerformClick(), DialogResult.Yes)
-            Assert.False(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "p05_presente.pdf")))
-            Assert.DoesNotContain("p05_presente.pdf", Colonna(f.DataGridView1, 0))
+            Assert.False(IO.File.Exists(IO.Path.Combine(radice, "allegati", "4242", "prova_presente.pdf")))
+            Assert.DoesNotContain("prova_presente.pdf", Colonna(f.DataGridView1, 0))
 
             f.Button1.PerformClick()
             Assert.False(f.Visible)
@@ -348,15 +348,15 @@ Public Class TabelleTests
 
     <Fact>
     Public Sub VariazioniProvvigioniIvaAumentiDuplicatiPulizia()
-        Sql("delete from mand_cli where codman in (select codman from mandanti where RagSoc like 'P05%')")
-        Sql("delete from listino where codicearticolo like 'P05%'")
-        Sql("delete from mandanti where RagSoc like 'P05%'")
-        Sql("insert into mandanti (RagSoc) values ('P05 Mandante'), ('P05 Altra')")
-        Dim m1 = CStr(Valore("select codman from mandanti where RagSoc='P05 Mandante'"))
-        Dim m2 = CStr(Valore("select codman from mandanti where RagSoc='P05 Altra'"))
+        Sql("delete from mand_cli where codman in (select codman from mandanti where RagSoc like 'Prova%')")
+        Sql("delete from listino where codicearticolo like 'TAB-%'")
+        Sql("delete from mandanti where RagSoc like 'Prova%'")
+        Sql("insert into mandanti (RagSoc) values ('Prova Mandante'), ('Prova Altra')")
+        Dim m1 = CStr(Valore("select codman from mandanti where RagSoc='Prova Mandante'"))
+        Dim m2 = CStr(Valore("select codman from mandanti where RagSoc='Prova Altra'"))
         Sql("insert into mand_cli (codman, codcli, CodAge, clipercaz) values (@p0, 1, 1, 1), (@p0, 2, 1, 1), (@p1, 1, 1, 1)", m1, m2)
         Sql("insert into listino (codicearticolo, idman, Famiglia, listinoass, listinoriv, listinocli, listinopub, perciva) values " &
-            "('P05A', @p0, 'P05F', 12.5, 30, 20, 40, 22), ('P05B', @p0, 'P05G', 10, 10, 10, 10, 22), ('P05DUP', @p0, 'P05G', 1, 1, 1, 1, 22), ('P05DUP', @p1, 'P05G', 1, 1, 1, 1, 22)", m1, m2)
+            "('TAB-A', @p0, 'TAB-F', 12.5, 30, 20, 40, 22), ('TAB-B', @p0, 'TAB-G', 10, 10, 10, 10, 22), ('TAB-DUP', @p0, 'TAB-G', 1, 1, 1, 1, 22), ('TAB-DUP', @p1, 'TAB-G', 1, 1, 1, 1, 22)", m1, m2)
         Dim f = Apri(Of MelneNix.frmVariazioni)(Function(m) m.AzzeraIndiciTabelleToolStripMenuItem)
 
         'Commission % on one principal's cards only.
@@ -379,17 +379,17 @@ Public Class TabelleTests
         'Raise listino 1 and 3 by 10% for one family.
         Assert.Equal({"ATTENZIONE - Devi specificare un valore percentuale."}, Messaggi(Sub() f.cmdOKAumento.PerformClick()))
         f.cbMandante2.SelectedValue = m1
-        Assert.Contains("P05F", f.cbFamiglia.Items.Cast(Of Object).Select(Function(x) CStr(x)))
-        f.cbFamiglia.Text = "P05F"
+        Assert.Contains("TAB-F", f.cbFamiglia.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+        f.cbFamiglia.Text = "TAB-F"
         f.TextBox3.Text = "10"
         f.CheckBox1.Checked = True : f.CheckBox2.Checked = False : f.CheckBox3.Checked = True : f.CheckBox4.Checked = False
         Assert.Equal({"Operazione completata"}, Messaggi(Sub() f.cmdOKAumento.PerformClick()))
-        Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='P05A' and listinoass=13.75 and listinoriv=30 and listinocli=22 and listinopub=40"))
-        Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='P05B' and listinoass=10"))
+        Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='TAB-A' and listinoass=13.75 and listinoriv=30 and listinocli=22 and listinopub=40"))
+        Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='TAB-B' and listinoass=10"))
 
         'Duplicate article codes.
         f.Button6.PerformClick()
-        Assert.Contains(f.lista.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "P05DUP" AndAlso CStr(r.Cells(3).Value) = "2")
+        Assert.Contains(f.lista.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "TAB-DUP" AndAlso CStr(r.Cells(3).Value) = "2")
 
         'Purge orders and quotes numbered 0.
         Sql("insert into ordini (numOrd) values (0), (9905)")
@@ -401,7 +401,7 @@ Public Class TabelleTests
 
         'Empty the chosen tables.
         Assert.Equal({"E' necessario selezionare al meno una tabella"}, Messaggi(Sub() f.Button2.PerformClick()))
-        Sql("insert into tabvocibilancio (descrizione) values ('P05 Voce')")
+        Sql("insert into tabvocibilancio (descrizione) values ('Prova Voce')")
         f.ListBox1.SelectedItem = "tabvocibilancio"
         Messaggi(Sub() f.Button2.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from tabvocibilancio"))
@@ -409,64 +409,64 @@ Public Class TabelleTests
 
     <Fact>
     Public Sub BancheNuovaApriElimina()
-        Sql("delete from tabbanche where desban like 'P05%'")
-        Sql("insert into tabbanche (desban, abiban, cabban) values ('P05 Banca Uno', '01005', '03200')")
+        Sql("delete from tabbanche where desban like 'Prova%'")
+        Sql("insert into tabbanche (desban, abiban, cabban) values ('Prova Banca Uno', '01005', '03200')")
         Dim f = Apri(Of MelneNix.frmBanche)(Function(m) m.BancheToolStripMenuItem)
-        DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
+        DoppioClic(f.GridBanche, 2, "Prova Banca Uno")
         Assert.Equal("01005", f.txtAbi.Text)
         f.cmdNuovo.PerformClick()
         Assert.Equal({"Inserire almeno il nome della banca !"}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        f.txtNome.Text = "P05 Banca Due" : f.txtAbi.Text = "03069"
+        f.txtNome.Text = "Prova Banca Due" : f.txtAbi.Text = "03069"
         Assert.Equal({"OK - Banca Salvata."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Assert.Equal(1L, Conta("select count(*) from tabbanche where desban='P05 Banca Uno' and abiban='01005'"))
-        Assert.Equal(1L, Conta("select count(*) from tabbanche where desban='P05 Banca Due' and abiban='03069'"))
-        DoppioClic(f.GridBanche, 2, "P05 Banca Due")
+        Assert.Equal(1L, Conta("select count(*) from tabbanche where desban='Prova Banca Uno' and abiban='01005'"))
+        Assert.Equal(1L, Conta("select count(*) from tabbanche where desban='Prova Banca Due' and abiban='03069'"))
+        DoppioClic(f.GridBanche, 2, "Prova Banca Due")
         f.txtCitta.Text = "Milano"
         Messaggi(Sub() f.cmdSalva.PerformClick())
-        Assert.Equal("Milano", Valore("select locban from tabbanche where desban='P05 Banca Due'"))
+        Assert.Equal("Milano", Valore("select locban from tabbanche where desban='Prova Banca Due'"))
         'The chosen bank goes to the client's principal card.
-        DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
+        DoppioClic(f.GridBanche, 2, "Prova Banca Uno")
         f.cmdApplica.PerformClick()
         Assert.Equal("01005", MelneNix.My.MyProject.Forms.frmMandCli.txtAbi.Text)
-        Assert.Equal("P05 Banca Uno", MelneNix.My.MyProject.Forms.frmMandCli.txtNomeBanca.Text)
-        DoppioClic(f.GridBanche, 2, "P05 Banca Due")
+        Assert.Equal("Prova Banca Uno", MelneNix.My.MyProject.Forms.frmMandCli.txtNomeBanca.Text)
+        DoppioClic(f.GridBanche, 2, "Prova Banca Due")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
-        Assert.Equal(0L, Conta("select count(*) from tabbanche where desban='P05 Banca Due'"))
+        Assert.Equal(0L, Conta("select count(*) from tabbanche where desban='Prova Banca Due'"))
     End Sub
 
     <Fact>
     Public Sub PagamentiNuovoCercaApriElimina()
-        Sql("delete from tabpagamenti where despag like 'P05%'")
+        Sql("delete from tabpagamenti where despag like 'Prova%'")
         MelneNix.Module1.FormAttivo = ""
         Dim f = Apri(Of MelneNix.frmTabellaPagamenti)(Function(m) m.TipiDiPagamentiToolStripMenuItem)
         f.cmdNuovo.PerformClick()
-        f.txtDescrizione.Text = "P05 RB 30-60 gg"
+        f.txtDescrizione.Text = "Prova RB 30-60 gg"
         f.txtNumR.Text = "2" : f.txtInt.Text = "30" : f.txtPrima.Text = "30" : f.cbFineMese.Text = "Si"
         Assert.Equal({"OK - Tipo di pagamento Salvato."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Dim id = Valore("select idriga from tabpagamenti where despag='P05 RB 30-60 gg'")
+        Dim id = Valore("select idriga from tabpagamenti where despag='Prova RB 30-60 gg'")
         Assert.Equal(1L, Conta("select count(*) from tabpagamenti where idriga=@p0 and codpag=@p0 and numrat=2 and fine_m='S'", id))
-        Assert.Contains(MelneNix.Module1.TabellaPagamenti.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "P05 RB 30-60 gg")
+        Assert.Contains(MelneNix.Module1.TabellaPagamenti.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "Prova RB 30-60 gg")
 
         'Search by description.
-        f.txtDescrizione.Text = "P05 RB"
+        f.txtDescrizione.Text = "Prova RB"
         f.cmdCerca.PerformClick()
-        Assert.Equal({"P05 RB 30-60 gg"}, Colonna(f.GridTrasporti, 2))
+        Assert.Equal({"Prova RB 30-60 gg"}, Colonna(f.GridTrasporti, 2))
 
         'Open, change; Nuovo then adds a row.
-        DoppioClic(f.GridTrasporti, 2, "P05 RB 30-60 gg")
+        DoppioClic(f.GridTrasporti, 2, "Prova RB 30-60 gg")
         Assert.Equal("30", f.txtInt.Text)
-        f.txtDescrizione.Text = "P05 RB 30-60 gg FM"
+        f.txtDescrizione.Text = "Prova RB 30-60 gg FM"
         Messaggi(Sub() f.cmdSalva.PerformClick())
-        Assert.Equal("P05 RB 30-60 gg FM", Valore("select despag from tabpagamenti where idriga=@p0", id))
+        Assert.Equal("Prova RB 30-60 gg FM", Valore("select despag from tabpagamenti where idriga=@p0", id))
         f.cmdNuovo.PerformClick()
-        f.txtDescrizione.Text = "P05 Rimessa diretta"
+        f.txtDescrizione.Text = "Prova Rimessa diretta"
         Messaggi(Sub() f.cmdSalva.PerformClick())
-        Assert.Equal(2L, Conta("select count(*) from tabpagamenti where despag like 'P05%'"))
+        Assert.Equal(2L, Conta("select count(*) from tabpagamenti where despag like 'Prova%'"))
 
-        f.txtDescrizione.Text = "P05"
+        f.txtDescrizione.Text = "Prova"
         f.cmdCerca.PerformClick()
-        DoppioClic(f.GridTrasporti, 2, "P05 Rimessa diretta")
+        DoppioClic(f.GridTrasporti, 2, "Prova Rimessa diretta")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
-        Assert.Equal(0L, Conta("select count(*) from tabpagamenti where despag='P05 Rimessa diretta'"))
+        Assert.Equal(0L, Conta("select count(*) from tabpagamenti where despag='Prova Rimessa diretta'"))
     End Sub
 End Class

@@ -7,14 +7,14 @@ Public Class VelinaturaTests
 
     Public Sub New()
         For Each t In {"fattprovpag", "fattprovpag1"}
-            Sql("delete from " & t & " where numfat like 'P11-%'")
+            Sql("delete from " & t & " where numfat like 'VEL-%'")
         Next
-        Sql("delete from dettfatture where idfat in (select idfat from fatture where F_NumFat like 'P11-%')")
-        Sql("delete from fatture where F_NumFat like 'P11-%'")
-        Sql("insert into mandanti (RagSoc) select 'p11 Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p11 Mandante')")
-        Sql("insert into clienti (RagSoc) select 'p11 Cliente' from dual where not exists (select 1 from clienti where RagSoc='p11 Cliente')")
-        codman = CInt(Valore("select codman from mandanti where RagSoc='p11 Mandante'"))
-        codcli = CInt(Valore("select codcli from clienti where RagSoc='p11 Cliente'"))
+        Sql("delete from dettfatture where idfat in (select idfat from fatture where F_NumFat like 'VEL-%')")
+        Sql("delete from fatture where F_NumFat like 'VEL-%'")
+        Sql("insert into mandanti (RagSoc) select 'Mandante Velinatura' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Velinatura')")
+        Sql("insert into clienti (RagSoc) select 'Cliente Velinatura' from dual where not exists (select 1 from clienti where RagSoc='Cliente Velinatura')")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='Mandante Velinatura'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='Cliente Velinatura'"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -55,7 +55,7 @@ Public Class VelinaturaTests
     End Sub
 
     Private Sub Mandante(cb As ComboBox)
-        cb.SelectedValue = MelneNix.Module1.TabellaMandanti.Select("RagSoc='p11 Mandante'")(0)("codman")
+        cb.SelectedValue = MelneNix.Module1.TabellaMandanti.Select("RagSoc='Mandante Velinatura'")(0)("codman")
     End Sub
 
     ''' <summary>Raises a control's event as the user's action does (the protected On... method).</summary>
@@ -77,50 +77,50 @@ Public Class VelinaturaTests
 
     <Fact>
     Public Sub AnnualeCercaFattureESpostaTutte()
-        Fattura("P11-1")
-        Fattura("P11-2")
+        Fattura("VEL-1")
+        Fattura("VEL-2")
         Dim f = Apri(Of MelneNix.frmVelinatura)(Function(m) m.VelinaturaSaldoProvvigioniToolStripMenuItem)
         f.DaFatture.Checked = True
         Cerca(f)
-        Dim r = RigaDoc(f.GridOrdini, "P11-1")
+        Dim r = RigaDoc(f.GridOrdini, "VEL-1")
         Assert.Equal({"FA", oggi, "1.000,00", "5,00", "50,00", "3,00", "30,00", "1,00", "10,00"}, {1, 2, 6, 7, 8, 10, 11, 13, 14}.Select(Function(i) r.Cells(i).Value.ToString))
         Assert.Equal("Numero documenti: 2", f.NB.Text)
         Assert.Equal("Totale Importo Az: 100,00", f.lblTot2.Text)
         Assert.Contains(f.GridOrdini.Rows.Cast(Of DataGridViewRow), Function(x) x.Cells(4).Value & "" = "TOTALE Mandante" And x.Cells(8).Value = "100,00")
         Assert.Equal({"Ok ! Operazione eseguita con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Assert.Equal(2L, CLng(Valore("select count(*) from fattprovpag where numfat like 'P11-%' and impaz=50 and impag1=10 and totimp=1000 and datafat=curdate()")))
+        Assert.Equal(2L, CLng(Valore("select count(*) from fattprovpag where numfat like 'VEL-%' and impaz=50 and impag1=10 and totimp=1000 and datafat=curdate()")))
     End Sub
 
     <Fact>
     Public Sub AnnualeSpostaSelezionataSoloDaFatture()
-        Fattura("P11-3")
+        Fattura("VEL-3")
         Dim f = Apri(Of MelneNix.frmVelinatura)(Function(m) m.VelinaturaSaldoProvvigioniToolStripMenuItem)
         f.DaFatture.Checked = True
-        Cerca(f, "P11-3")
+        Cerca(f, "VEL-3")
         f.GridOrdini.CurrentCell = f.GridOrdini.Rows(0).Cells(1)
         Assert.Equal({"Ok ! Operazione eseguita con successo."}, Messaggi(Sub() f.Button14.PerformClick()))
-        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-3' and mediaag=3")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-3' and mediaag=3")))
         f.NonComputate.Checked = True
         Assert.Contains("Non puoi spostare", Messaggi(Sub() f.Button14.PerformClick())(0))
     End Sub
 
     <Fact>
     Public Sub AnnualeStatoElimaDuplicaEModifica()
-        Riga("P11-4")
-        Sql("update fattprovpag set computata='T' where numfat='P11-4'")
-        Riga("P11-5")
+        Riga("VEL-4")
+        Sql("update fattprovpag set computata='T' where numfat='VEL-4'")
+        Riga("VEL-5")
         Dim f = Apri(Of MelneNix.frmVelinatura)(Function(m) m.VelinaturaSaldoProvvigioniToolStripMenuItem)
-        Assert.Equal({"ATTENZIONE ! - Nessun documento trovato."}, Messaggi(Sub() Cerca(f, "P11-4")))
+        Assert.Equal({"ATTENZIONE ! - Nessun documento trovato."}, Messaggi(Sub() Cerca(f, "VEL-4")))
         f.ComputateT.Checked = True
-        Cerca(f, "P11-4")
-        Assert.Equal("T", RigaDoc(f.GridOrdini, "P11-4").Cells(22).Value)
+        Cerca(f, "VEL-4")
+        Assert.Equal("T", RigaDoc(f.GridOrdini, "VEL-4").Cells(22).Value)
         f.NonComputate.Checked = True
-        Cerca(f, "P11-5")
+        Cerca(f, "VEL-5")
         f.GridOrdini.CurrentCell = f.GridOrdini.Rows(0).Cells(1)
         Alza(f.GridOrdini, "OnDoubleClick", EventArgs.Empty)
         Assert.True(f.cmdDuplica.Enabled)
         Messaggi(Sub() f.cmdDuplica.PerformClick())
-        Assert.Equal(2L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5' and impaz=50")))
+        Assert.Equal(2L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-5' and impaz=50")))
         'The list is searched again, and its totals count the copy.
         Assert.Equal({"Numero documenti: 2", "Totale Imponibile: 2.000,00"}, {f.NB.Text, f.lblTot1.Text})
         'A new agent % gives the agent's amount on the imponibile and is stored; a figure that is no number is
@@ -129,28 +129,28 @@ Public Class VelinaturaTests
         Assert.Equal("40,00", f.GridOrdini.Rows(0).Cells(11).Value)
         Assert.Equal({"Valore non numerico"}, Messaggi(Sub() Scrivi(f.GridOrdini, 0, 11, "x")))
         Assert.Equal("40,00", f.GridOrdini.Rows(0).Cells(11).Value)
-        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5' and mediaag=4 and impag=40")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-5' and mediaag=4 and impag=40")))
         Alza(f.GridOrdini, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
-        Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5' and mediaag=4")))
-        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-5'")))
+        Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-5' and mediaag=4")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-5'")))
         Assert.Equal({"Numero documenti: 1", "Totale Imponibile: 1.000,00"}, {f.NB.Text, f.lblTot1.Text})
     End Sub
 
     <Fact>
     Public Sub AnnualeStampaEdExcel()
-        Riga("P11-6")
+        Riga("VEL-6")
         Dim f = Apri(Of MelneNix.frmVelinatura)(Function(m) m.VelinaturaSaldoProvvigioniToolStripMenuItem)
         Dim dir = IO.Path.Combine(Application.StartupPath, "report")
         IO.Directory.CreateDirectory(dir)
         For Each n In {"velinatura.frx", "velinaturaAg.frx"}
             IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(VelinaturaTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report", n), IO.Path.Combine(dir, n), True)
         Next
-        Cerca(f, "P11-6")
+        Cerca(f, "VEL-6")
         f.cmdStampa.PerformClick()
         Dim anteprima = Application.OpenForms.Cast(Of Form).First(Function(x) x.Text = "Anteprima - velinatura")
         Dim testo = anteprima.Controls(0).Text
-        Assert.Contains("FA | P11-6 | " & oggi & " | p11 Mandante | p11 Cliente | 1.000,00 | 5,00 | 50,00", testo)
+        Assert.Contains("FA | VEL-6 | " & oggi & " | Mandante Velinatura | Cliente Velinatura | 1.000,00 | 5,00 | 50,00", testo)
         Assert.Contains("Totale Importo Az: 50,00", testo)
         Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "MelneNix-Excel")
         Dim prima = Date.Now.AddSeconds(-1)
@@ -159,14 +159,14 @@ Public Class VelinaturaTests
         Dim xl As Object = Activator.CreateInstance(Type.GetType("Microsoft.Office.Interop.Excel.Application, Microsoft.Office.Interop.Excel"))
         Dim foglio = xl.Workbooks.Open(file).ActiveSheet
         Assert.Equal("Num", foglio.Cells(1, 3).Value)
-        Assert.Equal("P11-6", foglio.Cells(2, 3).Value)
+        Assert.Equal("VEL-6", foglio.Cells(2, 3).Value)
     End Sub
 
     <Fact>
     Public Sub MensileSalvaLaRipartizione()
-        Riga("P11-7")
+        Riga("VEL-7")
         Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
-        Cerca(f, "P11-7")
+        Cerca(f, "VEL-7")
         Assert.True(f.GroupBox6.Enabled)
         f.GridOrdini.CurrentCell = f.GridOrdini.Rows(0).Cells(1)
         Alza(f.GridOrdini, "OnDoubleClick", EventArgs.Empty)
@@ -180,36 +180,36 @@ Public Class VelinaturaTests
         f.TextBox25.Text = "4"
         'the icon beside the year saves as well
         Assert.Equal({"Salvataggio avvenuto con successo."}, Messaggi(Sub() Alza(f.PictureBox8, "OnClick", EventArgs.Empty)))
-        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag1 where numfat='P11-7' and `01Az`=20 and `02Az`=30 and maturatoAz=50 and maturatoAg1=4 and provvag1=1 and impag1=10 and computata='T' and competenza='2024'")))
-        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-7' and impazl=50 and impagl=30 and impag1l=4 and computata='T'")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag1 where numfat='VEL-7' and `01Az`=20 and `02Az`=30 and maturatoAz=50 and maturatoAg1=4 and provvag1=1 and impag1=10 and computata='T' and competenza='2024'")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-7' and impazl=50 and impagl=30 and impag1l=4 and computata='T'")))
         'Opened again, the split shows what was saved.
         Alza(f.GridOrdini, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal("30,00", f.TextBox2.Text)
         Assert.Equal("0,00", f.txtResiduo.Text)
         Assert.Equal("-6,00", f.txtResiduoAg1.Text)
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
-        Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag1 where numfat='P11-7'")))
+        Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag1 where numfat='VEL-7'")))
         'and the document's statement row is back as before the save
-        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-7' and impazl=0 and impagl=0 and impag1l=0 and computata is null and competenza is null")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-7' and impazl=0 and impagl=0 and impag1l=0 and computata is null and competenza is null")))
     End Sub
 
     <Fact>
     Public Sub MensileCalendarioEscludiChiuseEdExcel()
-        Riga("P11-8")
-        Riga("P11-9")
-        Sql("update fattprovpag set computata='T', impazl=50, impagl=30 where numfat='P11-8'")
-        Sql("update fattprovpag set computata='P', impazl=20, impagl=30 where numfat='P11-9'")
+        Riga("VEL-8")
+        Riga("VEL-9")
+        Sql("update fattprovpag set computata='T', impazl=50, impagl=30 where numfat='VEL-8'")
+        Sql("update fattprovpag set computata='P', impazl=20, impagl=30 where numfat='VEL-9'")
         Sql("insert into fattprovpag1 (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimpdoc, provvaz, impaz, maturatoAz, provvag, impag, maturatoAg, `01Az`, `02Az`, computata, competenza, competenza2) " &
-            "values ('FA', 'P11-9', curdate(), @p0, @p1, 7, 3, 1000, 5, 50, 20, 3, 30, 30, 15, 5, 'P', '2024', '2023')", codman, codcli)
+            "values ('FA', 'VEL-9', curdate(), @p0, @p1, 7, 3, 1000, 5, 50, 20, 3, 30, 30, 15, 5, 'P', '2024', '2023')", codman, codcli)
         Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
         f.ComputateAll.Checked = True
         Assert.True(f.Button1.Visible)
         'by client, with no principal chosen: the calendar ends with the TOTALI row
-        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='p11 Cliente'")(0)("ID")
+        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='Cliente Velinatura'")(0)("ID")
         f.Button1.PerformClick()
-        Assert.Equal({"P11-9"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(1).Value & "" <> "").Select(Function(r) r.Cells(3).Value.ToString))
+        Assert.Equal({"VEL-9"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(1).Value & "" <> "").Select(Function(r) r.Cells(3).Value.ToString))
         f.cmdMesi.PerformClick()
-        Dim r9 = RigaDoc(f.GridOrdini, "P11-9")
+        Dim r9 = RigaDoc(f.GridOrdini, "VEL-9")
         Assert.True(f.Label64.Visible)
         Assert.Equal({"Gennaio", "15,00", "5,00"}, {f.GridOrdini.Columns(12).HeaderText, r9.Cells(12).Value.ToString, r9.Cells(13).Value.ToString})
         'the TOTALI row has its amounts under the same headers as the document's row
@@ -226,23 +226,23 @@ Public Class VelinaturaTests
         'choosing the second year shows the calendar of that year
         Assert.Equal({"ATTENZIONE ! - Nessun documento trovato."}, Messaggi(Sub() f.cbComp2.SelectedItem = "2022"))
         f.cbComp2.SelectedItem = "2023"
-        Assert.Equal("5,00", RigaDoc(f.GridOrdini, "P11-9").Cells(13).Value)
+        Assert.Equal("5,00", RigaDoc(f.GridOrdini, "VEL-9").Cells(13).Value)
     End Sub
 
     <Fact>
     Public Sub MensileSpostaTutteEStampa()
-        Fattura("P11-10")
+        Fattura("VEL-10")
         Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
         f.DaFatture.Checked = True
-        Cerca(f, "P11-10")
+        Cerca(f, "VEL-10")
         Assert.Equal({"Ok ! Operazione eseguita con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
-        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='P11-10' and impag=30")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-10' and impag=30")))
         Dim dir = IO.Path.Combine(Application.StartupPath, "report")
         IO.Directory.CreateDirectory(dir)
         IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(VelinaturaTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/velinatura.frx"), IO.Path.Combine(dir, "velinatura.frx"), True)
         f.cmdStampa.PerformClick()
         Dim testo = Application.OpenForms.Cast(Of Form).First(Function(x) x.Text = "Anteprima - velinatura").Controls(0).Text
-        Assert.Contains("FA | " & oggi & " | P11-10 | p11 Mandante | p11 Cliente | 1.000,00 | 5,00 | 50,00", testo)
+        Assert.Contains("FA | " & oggi & " | VEL-10 | Mandante Velinatura | Cliente Velinatura | 1.000,00 | 5,00 | 50,00", testo)
     End Sub
 
 End Class

@@ -256,8 +256,6 @@ CREATE TABLE IF NOT EXISTS tabbanche (
   cabban VARCHAR(10),
   agenzia VARCHAR(50)
 );
--- Commission statements (velinatura): invoices and their commission lines as far as the statements read them,
--- the statement per invoice (fattprovpag) and its month-by-month split (fattprovpag1).
 -- Documents and invoices: commission/sales invoices (fattprov) and delivery notes (ddt) of frmFatture with
 -- their lines; the documents of frmFattureM (fatture, dettfatture). partite is defined with the accounting tables, fattprovpag with the commission statements.
 CREATE TABLE IF NOT EXISTS fattprov (

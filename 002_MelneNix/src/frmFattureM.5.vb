@@ -103,8 +103,8 @@ Partial Public Class frmFattureM
         txtImporto.Text = Format(ImpNetto, "N" & frmtDec)
     End Sub
 
-    ' txtSc1..5_LostFocus stay unjoined: txtQnt_TextChanged already recomputes the whole discount chain on
-    ' these LostFocus events, and applying the discount of the field left a second time doubled it.
+    ' txtSc1..5_LostFocus handle no event: txtQnt_TextChanged already recomputes the whole discount chain on
+    ' these LostFocus events, so applying the discount of the field left again would count it twice.
     Private Sub txtSc1_LostFocus(ByVal sender As Object, ByVal e As EventArgs)
         Dim Sc1 As Double = 0
         Dim Imp1 As Double = 0

@@ -65,7 +65,7 @@ Partial Public Class frmPromozioni
             ' dates, type, title, notes) are repeated on every line of the promotion.
             For r = 0 To DettOrdine.Rows.Count - 1
                 If Azionecorrente = "nuovo" Then
-                    ' IDpromo is the auto-increment key of each line (txtNumOrd held a stale LAST_INSERT_ID)
+                    ' IDpromo is the auto-increment key of each line
                     rsOrd.AddNew()
                     rsOrd("Numpromo").Value = txtNumOrdMand.Text
                     rsOrd("datapromo").Value = DateMySql(txtDataOrd.Text)

@@ -45,6 +45,7 @@ Public Class FrmAgenti
         MsgBox("OK - Agente salvato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoAgenti()
+        frmAvvio.CaricaTabellaAgenti()
     End Sub
 
     Private Sub GridAgenti_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridAgenti.DoubleClick
@@ -73,6 +74,7 @@ Public Class FrmAgenti
         MsgBox("OK - Agente cancellato.", MsgBoxStyle.Information)
         SvuotaCampi()
         CaricaElencoAgenti()
+        frmAvvio.CaricaTabellaAgenti()
     End Sub
 
     Private Sub cmdChiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChiudi.Click

@@ -2,6 +2,32 @@ Imports ADODB
 
 Partial Public Class frmArticoli
 
+    Private Sub frmArticoli_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Lega(cbMan, TabellaMandanti, "RagSoc", "codman")
+    End Sub
+
+    Private Sub cmdCerca_Click(sender As Object, e As EventArgs) Handles cmdCerca.Click
+        CaricaElencoArticoli()
+    End Sub
+
+    ''' <summary>
+    ''' Opened by F9 from a document (FromOrdini...), the chosen article's code goes into the code box of that
+    ''' document: the window just behind this list.
+    ''' </summary>
+    Private Sub GridArticoli_DoubleClick(sender As Object, e As EventArgs) Handles GridArticoli.DoubleClick
+        If GridArticoli.CurrentRow Is Nothing Then Exit Sub
+        If Not (FromOrdini Or FromFattureM Or FromPreventivi) Then Exit Sub
+        For Each f As Control In Parent.Controls
+            Dim Cod() As Control = f.Controls.Find("txtCodArticolo", True)
+            If f IsNot Me And Cod.Length > 0 Then
+                Cod(0).Text = GridArticoli.CurrentRow.Cells(1).Value
+                CType(f, Form).Activate()
+                Cod(0).Focus()
+                Exit For
+            End If
+        Next
+    End Sub
+
     ''' <summary>
     ''' Fills GridArticoli from listino: the principal chosen in cbMan (or txtIDMan), parts of the code (txtCerca1), of
     ''' the description (txtCerca2), of either (txtDesc), and the family (cbFamiglia). Prices 1-4 are listinoass,

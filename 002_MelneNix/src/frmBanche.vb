@@ -191,10 +191,10 @@ Public Class frmBanche
     Private Sub cmdApplica_Click(sender As Object, e As EventArgs) Handles cmdApplica.Click
         ' This stays disabled until another bank is loaded by double-click.
         cmdApplica.Enabled = False
-        frmMandCli.txtCodBanca.Text = txtCod.Text
-        frmMandCli.txtNomeBanca.Text = txtNome.Text
-        frmMandCli.txtAbi.Text = txtAbi.Text
-        frmMandCli.txtCab.Text = txtCab.Text
+        FormMandCli.txtCodBanca.Text = txtCod.Text
+        FormMandCli.txtNomeBanca.Text = txtNome.Text
+        FormMandCli.txtAbi.Text = txtAbi.Text
+        FormMandCli.txtCab.Text = txtCab.Text
     End Sub
 
     Private Sub GridBanche_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridBanche.CellContentClick

@@ -26,6 +26,45 @@ Partial Public Class frmClienti
             MsgBox("ATTENZIONE! - Non esistono PREVENTIVI del cliente selezionato.", MsgBoxStyle.Critical)
         End If
     End Sub
+
+    Private Sub ButtonOrdini_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOrdini.Click
+        Dim DInizio As String = "01/01/" & Now.Year
+        Dim DFine As String = "31/12/" & Now.Year
+        If txtIDCliente.Text = "" Then Return
+
+        If EsistonoOrdini(CInt(txtIDCliente.Text)) Then
+            My.Forms.frmLista.FM = "Clienti"
+            My.Forms.frmLista.TrovaOrdini(txtIDCliente.Text, DInizio, DFine, "Clienti")
+            My.Forms.frmLista.Show()
+        Else
+            MsgBox("ATTENZIONE! - Non esistono ORDINI del cliente selezionato.", MsgBoxStyle.Critical)
+        End If
+    End Sub
+
+    Private Sub ButtonFatture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFatture.Click
+        Dim DInizio As String = "01/01/" & Now.Year
+        Dim DFine As String = "31/12/" & Now.Year
+        If txtIDCliente.Text = "" Then Return
+
+        If EsistonoFatture(CInt(txtIDCliente.Text)) Then
+            My.Forms.frmLista.FM = "Clienti"
+            My.Forms.frmLista.TrovaFatture(txtIDCliente.Text, DInizio, DFine, "Clienti")
+            My.Forms.frmLista.Show()
+        Else
+            MsgBox("ATTENZIONE! - Non esistono FATTURE del cliente selezionato.", MsgBoxStyle.Critical)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The client's principal cards (mand_cli); the list's Nuovo adds one for this client.
+    ''' </summary>
+    Private Sub SchedeMandCli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SchedeMandCli.Click
+        If txtIDCliente.Text = "" Then Return
+
+        My.Forms.frmLista.txtIDCli.Text = txtIDCliente.Text
+        My.Forms.frmLista.TrovaMandCli(CInt(txtIDCliente.Text))
+        My.Forms.frmLista.Show()
+    End Sub
     ' TOTALE ORDINI
     Private Sub TotaleOrdini(ByVal idcliente As Integer, ByVal idmandante As Integer)
         Dim Conn As Connection = New Connection

@@ -120,6 +120,7 @@ Partial Public Class frmClienti
             GroupBox2.Visible = False
             GroupBox3.Visible = False
             Button4.Enabled = True
+            Button4.Text = "Elimina"
             Button8.Enabled = True
             Button10.Enabled = False
 

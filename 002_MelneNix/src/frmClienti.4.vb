@@ -215,6 +215,7 @@ Partial Public Class frmClienti
         End If
 
         MsgBox("OK - Cliente Salvato.", MsgBoxStyle.Information)
+        Button4.Text = "Elimina"
 
         If FormAttivo = "Ordini" Then 'se provengo dal form ordini, automaticamente nel riferimento dell'ordine associo il cliente appena creato
             FormOrdine.txtIDCli.Text = txtIDCliente.Text
@@ -295,7 +296,7 @@ Partial Public Class frmClienti
             If resp = vbNo Then
                 Exit Sub
             Else
-                Dim FormMandCli As New frmMandCli
+                FormMandCli = New frmMandCli
                 FormMandCli.MdiParent = frmMain
                 FormMandCli.Show()
                 FormMandCli.txtIDCli.Text = txtIDCliente.Text

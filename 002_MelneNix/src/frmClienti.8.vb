@@ -2,6 +2,13 @@ Imports ADODB
 
 Partial Public Class frmClienti
 
+    ''' <summary>The card's look-up combos show the names of the tables loaded at start; their value is the id.</summary>
+    Private Sub frmClienti_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Lega(cbCategoria, TabellaCategorie, "categoria", "idcat")
+        Lega(cbCanale, TabellaCanali, "canale", "idcan")
+        Lega(cbZona, TabellaZone, "deszon", "codzon")
+    End Sub
+
     ''' <summary>
     ''' Fills GridOperatori with the clients that match the search boxes (parts of name, VAT number, code, postal
     ''' code, town, province; exact country) and the zone, category, channel, agent and principal chosen by name; an

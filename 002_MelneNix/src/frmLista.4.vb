@@ -12,6 +12,7 @@ Partial Public Class frmLista
         'verifico se siamo sulle griglie de sommario clienti 
         If GridListaMandCli.Visible Then
             Dim newfrm As New frmMandCli()
+            FormMandCli = newfrm
             newfrm.MdiParent = frmMain
             newfrm.Show()
             ' These header values are the defaults and stay in place when the grid is empty.
@@ -36,12 +37,13 @@ Partial Public Class frmLista
 #Region "DEFINE Events on DataGrid and STRIP MENU FUNCTION"
 
     Private Sub GridListaMandCli_DoubleClick1(sender As Object, e As EventArgs) Handles GridListaMandCli.DoubleClick
-        ' This fills the default frmMandCli instance, not a new window as ButtonNuovo does.
-        frmMandCli.VisualizzaDati(Me.GridListaMandCli.SelectedCells(0).Value.ToString, Me.GridListaMandCli.SelectedCells(12).Value.ToString)
-        frmMandCli.cmdModifica.Enabled = True
-        frmMandCli.cmdElimina.Enabled = True
-        frmMandCli.cmdSalva.Enabled = True
-        frmMandCli.txtIDCliente.Text = Me.GridListaMandCli.SelectedCells(13).Value.ToString
+        ' This fills the open card (FormMandCli), made anew when it was closed, not a new window as ButtonNuovo does.
+        If FormMandCli.IsDisposed Then FormMandCli = New frmMandCli
+        FormMandCli.VisualizzaDati(Me.GridListaMandCli.SelectedCells(0).Value.ToString, Me.GridListaMandCli.SelectedCells(12).Value.ToString)
+        FormMandCli.cmdModifica.Enabled = True
+        FormMandCli.cmdElimina.Enabled = True
+        FormMandCli.cmdSalva.Enabled = True
+        FormMandCli.txtIDCliente.Text = Me.GridListaMandCli.SelectedCells(13).Value.ToString
     End Sub
 
 #End Region

@@ -742,6 +742,7 @@ Partial Public Class frmMain
         f.MdiParent = Me
         f.Show()
         f.BringToFront()
+        f.CaricaElencoArticoli()
     End Sub
 
     Private Sub ListiniPrezziNettiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ListiniPrezziNettiToolStripMenuItem.Click

@@ -386,6 +386,7 @@ Partial Public Class frmMandanti
         GroupBox3.Visible = False
 
         Button7.Enabled = True
+        Button7.Text = "Elimina"
         Button13.Enabled = True
 
     End Sub
@@ -639,6 +640,116 @@ Partial Public Class frmMandanti
 
     Private Sub txtNazioneR_Validated(sender As Object, e As EventArgs) Handles txtNazioneR.Validated
         txtNazioneR.Text = UCase(txtNazioneR.Text)
+    End Sub
+
+    Private Sub GridOperatori_DoubleClick(sender As Object, e As EventArgs) Handles GridOperatori.DoubleClick
+        If GridOperatori.CurrentRow Is Nothing Then Exit Sub
+        ApriScheda(CInt(GridOperatori.CurrentRow.Cells(0).Value))
+    End Sub
+
+    Private Sub cmdCerca_Click(sender As Object, e As EventArgs) Handles cmdCerca.Click
+        If Mandante.Visible = True Then
+            Mandante.Visible = False
+        End If
+        CaricaMandanti()
+    End Sub
+
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
+        Mandante.Visible = True
+        Mandante.BringToFront()
+        GroupBox2.Visible = False
+        txtRagSoc.Focus()
+        Button7.Enabled = True
+        Button13.Enabled = False
+        Button2.Enabled = True
+        Azionecorrente = "Modifica"
+    End Sub
+
+    ''' <summary>
+    ''' Saves the card: a new principal when no id is shown, else the opened one; then back to the list.
+    ''' </summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        If txtRagSoc.Text = "" Then
+            MsgBox("Inserire almeno la ragione sociale !", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
+        Dim cn As New ADODB.Connection
+        Dim rs As New ADODB.Recordset
+        cn.Open(strConn)
+        rs.Open(ComandoSql(cn, "select * from mandanti where codman = ?", CInt(Val(txtIDMandante.Text))), , 2, 3)
+        If rs.EOF Then
+            rs.AddNew()
+        End If
+        rs!RagSoc = Mid(txtRagSoc.Text, 1, 100)
+        rs!Indiri = txtIndirizzo.Text
+        rs!nazione = txtNaz.Text
+        rs!provin = txtProv.Text
+        rs!codcap = txtCap.Text
+        rs!ccitta = txtCitta.Text
+        rs!telef1 = txtTelefono1.Text
+        rs!telef2 = txtTelefono2.Text
+        rs!numfax = txtNumFat.Text
+        rs!email = txtEmail.Text
+        rs!CodFis = txtCodFis.Text
+        rs!ParIva = txtParIva.Text
+        rs!emailpec = txtEmailPec.Text
+        rs!sedeoperativa = txtSedeOperativa.Text
+        rs!iban = txtIban.Text
+        rs!Interl = txtInterlocutore.Text
+        rs!Interlocutore2 = txtInterlocutore2.Text
+        rs!sito = txtSitoInternet.Text
+        rs!impminord = txtMinOrd.Text
+        rs!decimali = txtNumDec.Text
+        rs!ggconsegna = txtGGConsegna.Text
+        rs!CU = txtCU.Text
+        rs!note = txtNote.Text
+        rs!DataInizRap = txtDataInizio.Text
+        rs!DataFineRap = txtDataFine.Text
+        rs!TC = txtTaglieEColori.Text
+        rs!ultord = cbModOrd.Text
+        rs.UpdateBatch()
+        rs.Close()
+        cn.Close()
+
+        MsgBox("OK - Mandante Salvata.", MsgBoxStyle.Information)
+
+        Mandante.Visible = False
+        GroupBox2.Visible = True
+        GroupBox3.Visible = True
+        SvuotaCampiFormMandanti()
+        Button2.Enabled = False
+        Button6.Enabled = True
+        Button7.Text = "Elimina"
+    End Sub
+
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+        If Button7.Text = "Annulla" Then
+            If MsgBox("Annullare l'inserimento della mandante ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                Exit Sub
+            End If
+            Button7.Text = "Elimina"
+        Else
+            ' With no card open, the principal chosen in the list is deleted.
+            Dim IDMandante As String = txtIDMandante.Text
+            Dim RagSoc As String = txtRagSoc.Text
+            If IDMandante = "" Then
+                IDMandante = GridOperatori.CurrentRow.Cells(0).Value
+                RagSoc = GridOperatori.CurrentRow.Cells(1).Value
+            End If
+            If MsgBox("Sei Sicuro di cancellare la mandante " & RagSoc & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                Exit Sub
+            End If
+            EseguiSql("DELETE FROM mandanti WHERE codman = ?", CInt(IDMandante))
+            MsgBox("OK - Mandante Cancellata.", MsgBoxStyle.Information)
+        End If
+        SvuotaCampiFormMandanti()
+        Mandante.Visible = False
+        GroupBox2.Visible = True
+        GroupBox3.Visible = True
+        Button2.Enabled = False
+        Button6.Enabled = True
+        CaricaMandanti()
     End Sub
 
 End Class

@@ -191,8 +191,8 @@ Public Class frmTabellaPagamenti
 
 
         If (VerificaFormAperto("frmMandCli")) Then
-            frmMandCli.cbTipoPagamento.Text = txtDescrizione.Text
-            frmMandCli.txtIDPag.Text = txtCod.Text
+            FormMandCli.cbTipoPagamento.Text = txtDescrizione.Text
+            FormMandCli.txtIDPag.Text = txtCod.Text
         End If
 
     End Sub

@@ -14,6 +14,15 @@ Public Class AnagraficheTests
         Sql("delete from ordini where codcli in (select codcli from clienti where RagSoc like 'P06 %')")
         Sql("delete from clienti where RagSoc like 'P06 %'")
         Sql("delete from listino where codicearticolo like 'P06-%'")
+        Sql("delete from mand_cli where codcli in (select codcli from clienti where RagSoc like 'Cliente %')")
+        Sql("delete from ordini where codcli in (select codcli from clienti where RagSoc like 'Cliente %')")
+        Sql("delete from fatture where F_NumFat = 'FT-1'")
+        Sql("delete from clienti where RagSoc like 'Cliente %'")
+        Sql("delete from mandanti where RagSoc like 'Mandante Nuova%'")
+        Sql("delete from agenti where RagSoc = 'Agente Nuovo'")
+        Sql("insert into categoriaclienti (categoria) select 'Dettaglio' from dual where not exists (select 1 from categoriaclienti where categoria='Dettaglio')")
+        Sql("insert into tabbanche (desban, abiban, cabban) select 'Banca Prova', '01005', '03200' from dual where not exists (select 1 from tabbanche where desban='Banca Prova')")
+        Sql("insert into tabpagamenti (codpag, despag) select 9061, 'Rimessa Prova' from dual where not exists (select 1 from tabpagamenti where codpag=9061)")
         Sql("insert into mandanti (RagSoc, nazione) select 'P06 Mandante', 'IT' from dual where not exists (select 1 from mandanti where RagSoc='P06 Mandante')")
         codman = CInt(Valore("select codman from mandanti where RagSoc='P06 Mandante'"))
         main = ApriProgramma("A")
@@ -36,15 +45,30 @@ Public Class AnagraficheTests
         Return main.MdiChildren.OfType(Of T)().Last()
     End Function
 
-    ''' <summary>New client through Nuovo and Salva; answers No to the offer of a principal card.</summary>
-    Private Function NuovoCliente(f As MelneNix.frmClienti, nome As String) As List(Of String)
+    ''' <summary>New client through Nuovo and Salva; answers the offer of a principal card (No unless told).</summary>
+    Private Function NuovoCliente(f As MelneNix.frmClienti, nome As String, Optional scheda As DialogResult = DialogResult.No) As List(Of String)
         f.Button11.PerformClick()
         f.txtRagSoc.Text = nome
-        f.cbCategoria.Text = "Dettaglio"
+        Scegli(f.cbCategoria, "Dettaglio")
         f.txtCitta.Text = "Roma"
         f.CheckBox2.Checked = True
-        Return Messaggi(Sub() f.Button10.PerformClick(), DialogResult.No)
+        Return Messaggi(Sub() f.Button10.PerformClick(), scheda)
     End Function
+
+    ''' <summary>Picks an item of a combo box as the user does (the list's choice, then the commit).</summary>
+    Private Shared Sub Scegli(cb As ComboBox, testo As String)
+        cb.SelectedIndex = cb.FindStringExact(testo)
+        cb.GetType().GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cb, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A double-click on the grid row whose cell in column col holds the text.</summary>
+    Private Shared Sub DoppioClic(g As DataGridView, col As Integer, testo As String)
+        Dim r = g.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(col).Value) = testo)
+        g.CurrentCell = r.Cells(col)
+        g.ClearSelection()
+        r.Selected = True
+        Alza(g, "OnDoubleClick")
+    End Sub
 
     Private Sub Cerca(f As MelneNix.frmClienti, testo As String)
         f.txtCerca.Text = testo
@@ -77,23 +101,45 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Cliente_aperto_modificato_ed_eliminato()
-        Sql("insert into clienti (RagSoc) values ('P06 Cliente Due')")
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
-        Cerca(f, "P06 Cliente Due")
-        f.GridOperatori.Rows(0).Cells(0).Selected = True
-        Alza(f.GridOperatori, "OnDoubleClick")
+        NuovoCliente(f, "Cliente Uno")
+        Dim idcat = Valore("select idcat from categoriaclienti where categoria='Dettaglio'")
+        Assert.Equal(idcat.ToString, Valore("select CatCli from clienti where RagSoc='Cliente Uno'").ToString)
+        f.Button14.PerformClick()
+        Cerca(f, "Cliente Uno")
+        DoppioClic(f.GridOperatori, 1, "Cliente Uno")
         Assert.True(f.Cliente.Visible)
-        Assert.Equal("P06 Cliente Due", f.txtRagSoc.Text)
+        Assert.Equal("Dettaglio", f.cbCategoria.Text)
+        ' The reopened client keeps his category: Salva needs no retyping.
         f.Button8.PerformClick()
         f.txtTelefono1.Text = "06123456"
-        ' Nothing binds the category combo (the form has no Load), so a reopened client shows none and it is typed again.
-        Assert.Equal({"ATTENZIONE ! - La categoria ciente non può essere vuota."}, Messaggi(Sub() f.Button10.PerformClick()).ToArray)
-        f.cbCategoria.Text = "Dettaglio"
-        Messaggi(Sub() f.Button10.PerformClick(), DialogResult.No)
-        Assert.Equal("06123456", Valore("select telef1 from clienti where RagSoc='P06 Cliente Due'"))
+        Assert.Contains("OK - Cliente Salvato.", Messaggi(Sub() f.Button10.PerformClick(), DialogResult.No))
+        Assert.Equal("06123456", Valore("select telef1 from clienti where RagSoc='Cliente Uno'"))
+        Assert.Equal(idcat.ToString, Valore("select CatCli from clienti where RagSoc='Cliente Uno'").ToString)
+        ' After the new client, the opened one's delete button deletes.
+        Assert.Equal("Elimina", f.Button4.Text)
         Dim m = Messaggi(Sub() f.Button4.PerformClick(), DialogResult.Yes)
         Assert.Contains("OK - Cliente Cancellato.", m)
-        Assert.Equal(0L, Valore("select count(*) from clienti where RagSoc='P06 Cliente Due'"))
+        Assert.Equal(0L, Valore("select count(*) from clienti where RagSoc='Cliente Uno'"))
+    End Sub
+
+    <Fact>
+    Public Sub Cliente_ordini_e_fatture_dalla_scheda()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
+        NuovoCliente(f, "Cliente Ordini")
+        Dim id = CInt(f.txtIDCliente.Text)
+        Assert.Equal({"ATTENZIONE! - Non esistono ORDINI del cliente selezionato."}, Messaggi(Sub() f.ButtonOrdini.PerformClick()).ToArray)
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, Imponibile) values (7, curdate(), @p0, @p1, 150)", codman, id)
+        Sql("insert into fatture (F_TipoDoc, F_NumFat, F_DataFat, F_CodMan, F_CodCli, F_Imponibile) values ('FT', 'FT-1', curdate(), @p0, @p1, 90)", codman, id)
+        f.ButtonOrdini.PerformClick()
+        Dim l = MelneNix.My.MyProject.Forms.frmLista
+        Assert.True(l.Visible)
+        Assert.Equal("Lista ORDINI", l.Label1.Text)
+        Assert.Equal("7", l.GridListaOrdini.Rows(0).Cells(1).Value)
+        f.ButtonFatture.PerformClick()
+        Assert.Equal("Lista DOCUMENTI", l.Label1.Text)
+        Assert.Equal("FT-1", l.GridListaOrdini.Rows(0).Cells(1).Value)
+        Assert.Equal(1, l.GridListaOrdini.Rows.Count)
     End Sub
 
     <Fact>
@@ -116,17 +162,16 @@ Public Class AnagraficheTests
     End Sub
 
     <Fact>
-    Public Sub Scheda_mandante_cliente_salvata_da_frmMandCli()
+    Public Sub Scheda_mandante_cliente_salvata_dalla_scheda_cliente()
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
-        NuovoCliente(f, "P06 Scheda")
+        ' Saving a client without principal cards offers one: Yes opens it for this client.
+        Assert.Contains("Nessuna scheda MandCli associata al cliente selezionato. Vuoi Caricarla ora ?", NuovoCliente(f, "Cliente Scheda", DialogResult.Yes))
         Dim id = CInt(f.txtIDCliente.Text)
-        Dim s As New MelneNix.frmMandCli With {.MdiParent = main}   'as frmClienti opens it
-        s.Show()
-        s.txtIDCli.Text = id.ToString
-        s.cmdSalva.Enabled = True
+        Dim s = MelneNix.Module1.FormMandCli
+        Assert.True(s.Visible)
+        Assert.Equal("Cliente Scheda", s.txtRagSocC.Text)
         Assert.Equal({"Inserire almeno cliente e mandante !"}, Messaggi(Sub() s.cmdSalva.PerformClick()).ToArray)
-        s.cbMandante.SelectedValue = codman.ToString
-        s.txtIDMan.Text = codman.ToString
+        Scegli(s.cbMandante, "P06 Mandante")
         s.txtSc1.Text = "10"
         s.txtListino.Text = "2"
         Assert.Contains("OK - Scheda Mandante-Cliente salvata.", Messaggi(Sub() s.cmdSalva.PerformClick()))
@@ -134,10 +179,33 @@ Public Class AnagraficheTests
         s.txtSc1.Text = "12"
         Messaggi(Sub() s.cmdSalva.PerformClick())
         Assert.Equal(1L, Valore("select count(*) from mand_cli where codcli=@p0", id))
-        Dim v As New MelneNix.frmMandCli
-        v.VisualizzaDati(codman.ToString, id.ToString)
-        Assert.Equal("12", v.txtSc1.Text)
-        Assert.Equal("P06 Scheda", v.txtRagSocC.Text)
+        s.Close()
+        ' The client's Schede Mand_Cli lists the card; a double-click opens it.
+        f.SchedeMandCli.PerformClick()
+        Dim l = MelneNix.My.MyProject.Forms.frmLista
+        Assert.Equal(1, l.GridListaMandCli.Rows.Count)
+        DoppioClic(l.GridListaMandCli, 1, "P06 Mandante")
+        Assert.True(MelneNix.Module1.FormMandCli.Visible)
+        Assert.Equal("12", MelneNix.Module1.FormMandCli.txtSc1.Text)
+        Assert.Equal("Cliente Scheda", MelneNix.Module1.FormMandCli.txtRagSocC.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Banca_e_pagamento_scelti_vanno_alla_scheda_aperta()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
+        NuovoCliente(f, "Cliente Banca", DialogResult.Yes)
+        Dim s = MelneNix.Module1.FormMandCli
+        Scegli(s.cbMandante, "P06 Mandante")
+        Dim b = Apri(Of MelneNix.frmBanche)(main.BancheToolStripMenuItem)
+        DoppioClic(b.GridBanche, 2, "Banca Prova")
+        b.cmdApplica.PerformClick()
+        Assert.Equal("Banca Prova", s.txtNomeBanca.Text)
+        Assert.Equal("01005", s.txtAbi.Text)
+        Dim p = Apri(Of MelneNix.frmTabellaPagamenti)(main.TipiDiPagamentiToolStripMenuItem)
+        DoppioClic(p.GridTrasporti, 2, "Rimessa Prova")
+        Assert.Equal("Rimessa Prova", s.cbTipoPagamento.Text)
+        Messaggi(Sub() s.cmdSalva.PerformClick())
+        Assert.Equal("9061 01005", Valore("select concat(pagam, ' ', abiban) from mand_cli where codcli=@p0", CInt(f.txtIDCliente.Text)))
     End Sub
 
     <Fact>
@@ -178,14 +246,111 @@ Public Class AnagraficheTests
     Public Sub Articoli_elenco_del_mandante_filtrato()
         Sql("insert into listino (codicearticolo, descrizione, listinoass, idman, ScontoArticolo1) values ('P06-A1', 'Vite', 1.5, @p0, 5), ('P06-A2', 'Bullone', 2, @p0, 0)", codman)
         Dim f = Apri(Of MelneNix.frmArticoli)(main.ListiniToolStripMenuItem)
-        f.cbMan.Text = "P06 Mandante"
-        f.CaricaElencoArticoli()
-        Assert.Equal(2, f.GridArticoli.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Contains(f.GridArticoli.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "P06-A2")
+        Scegli(f.cbMan, "P06 Mandante")
+        f.cmdCerca.PerformClick()
+        Assert.Equal(2, f.GridArticoli.Rows.Count)
         f.txtCerca2.Text = "vite"
-        f.CaricaElencoArticoli()
+        f.cmdCerca.PerformClick()
         Assert.Equal("P06-A1", f.GridArticoli.Rows(0).Cells(1).Value)
         Assert.Equal("5", f.GridArticoli.Rows(0).Cells(11).Value)
         Assert.Equal("Numero Articoli: 1", f.NB.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Articolo_scelto_con_F9_torna_al_documento()
+        Sql("insert into listino (codicearticolo, descrizione, listinoass, unitadimisura, perciva, idman) values ('P06-A3', 'Rondella', 0.5, 'PZ', 22, @p0)", codman)
+        Dim d As MelneNix.frmFattureM = Nothing
+        Messaggi(Sub() d = Apri(Of MelneNix.frmFattureM)(main.DocumentiToolStripMenuItem))   'an empty list says so
+        d.Button6.PerformClick()
+        Scegli(d.cbMandante, "P06 Mandante")
+        d.txtCodArticolo.Focus()
+        d.txtCodArticolo.GetType().GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.txtCodArticolo, {New KeyEventArgs(Keys.F9)})
+        Dim a = MelneNix.My.MyProject.Forms.frmArticoli
+        Assert.True(a.Visible)
+        DoppioClic(a.GridArticoli, 1, "P06-A3")
+        Assert.Equal("P06-A3", d.txtCodArticolo.Text)
+        ' Enter in the document's code box takes the article.
+        d.txtCodArticolo.GetType().GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.txtCodArticolo, {New KeyPressEventArgs(Chr(13))})
+        Assert.Equal("Rondella", d.txtDesArticolo.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Mandante_nuova_salvata_aperta_modificata_eliminata()
+        Dim f = Apri(Of MelneNix.frmMandanti)(main.GiudiciToolStripMenuItem)
+        ' Nuovo, then Annulla (the delete button of a new card) drops it.
+        f.Button6.PerformClick()
+        Assert.Equal({"Annullare l'inserimento della mandante ?"}, Messaggi(Sub() f.Button7.PerformClick(), DialogResult.Yes).ToArray)
+        Assert.False(f.Mandante.Visible)
+        f.Button6.PerformClick()
+        f.txtRagSoc.Text = "Mandante Nuova"
+        f.txtCitta.Text = "Torino"
+        f.txtMinOrd.Text = "1.250,50"
+        Assert.Equal({"OK - Mandante Salvata."}, Messaggi(Sub() f.Button2.PerformClick()).ToArray)
+        Dim id = CInt(Valore("select codman from mandanti where RagSoc='Mandante Nuova'"))
+        Assert.Equal(1250.5, CDbl(Valore("select impminord from mandanti where codman=@p0", id)))
+        f.txtCerca.Text = "Mandante Nuova"
+        DoppioClic(f.GridOperatori, 1, "Mandante Nuova")
+        Assert.True(f.Mandante.Visible)
+        Assert.Equal(id.ToString, f.txtIDMandante.Text)
+        Assert.Equal("Torino", f.txtCitta.Text)
+        f.Button13.PerformClick()
+        f.txtTelefono1.Text = "011223344"
+        Messaggi(Sub() f.Button2.PerformClick())
+        Assert.Equal("011223344 Torino", Valore("select concat(telef1, ' ', ccitta) from mandanti where codman=@p0", id))
+        Assert.Equal(1L, Valore("select count(*) from mandanti where RagSoc='Mandante Nuova'"))
+        f.cmdCerca.PerformClick()
+        DoppioClic(f.GridOperatori, 1, "Mandante Nuova")
+        Assert.Contains("OK - Mandante Cancellata.", Messaggi(Sub() f.Button7.PerformClick(), DialogResult.Yes))
+        Assert.Equal(0L, Valore("select count(*) from mandanti where codman=@p0", id))
+    End Sub
+
+    <Fact>
+    Public Sub Mandante_allegati_sul_server_ftp()
+        Dim radice = IO.Path.Combine(IO.Path.GetTempPath(), "ftpmandanti")
+        If IO.Directory.Exists(radice) Then IO.Directory.Delete(radice, True)
+        IO.Directory.CreateDirectory(IO.Path.Combine(radice, "allegati", codman.ToString))
+        IO.File.WriteAllText(IO.Path.Combine(radice, "allegati", codman.ToString, "contratto.pdf"), "x")
+        Dim srv = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p 2121 -w -d " & radice & " -u <FTP_USER> -P <FTP_PASSWORD>") With {.UseShellExecute = False})
+        Try
+            Attendi(Function()
+                        Try
+                            Using c As New Net.Sockets.TcpClient("127.0.0.1", 2121)
+                                Return True
+                            End Using
+                        Catch
+                            Return False
+                        End Try
+                    End Function, 10000)
+            MelneNix.My.MySettings.Default("PathFtpAllegati") = "127.0.0.1:2121/allegati"   'as MelneNix.exe.config holds it
+            MelneNix.Module1.PathFtpAllegati = ""
+            Dim f = Apri(Of MelneNix.frmMandanti)(main.GiudiciToolStripMenuItem)
+            f.txtCerca.Text = "P06 Mandante"
+            DoppioClic(f.GridOperatori, 1, "P06 Mandante")
+            f.Button4.PerformClick()
+            Dim a = MelneNix.My.MyProject.Forms.frmAllegatiClienti
+            Assert.True(a.Visible)
+            Assert.Equal("P06 Mandante", a.txtCliente.Text)
+            Assert.Contains(a.DataGridView1.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(0).Value) = "contratto.pdf")
+        Finally
+            srv.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Agente_salvato_offerto_dalle_schede()
+        Dim f = Apri(Of MelneNix.FrmAgenti)(main.AgentiToolStripMenuItem1)
+        f.cmdNuovo.PerformClick()
+        f.txtRagSoc.Text = "Agente Nuovo"
+        Messaggi(Sub() f.cmdSalva.PerformClick())
+        Dim c = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
+        NuovoCliente(c, "Cliente Agente", DialogResult.Yes)
+        Dim s = MelneNix.Module1.FormMandCli
+        Scegli(s.cbAgente, "Agente Nuovo")
+        Assert.Equal(Valore("select codage from agenti where RagSoc='Agente Nuovo'").ToString, s.txtIDAge.Text)
+        DoppioClic(f.GridAgenti, 1, "Agente Nuovo")
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.DoesNotContain(MelneNix.Module1.TabellaAgenti.Rows.Cast(Of DataRow), Function(r) CStr(r(1)) = "Agente Nuovo")
     End Sub
 
 End Class

@@ -424,11 +424,11 @@ Public Class TabelleTests
         f.txtCitta.Text = "Milano"
         Messaggi(Sub() f.cmdSalva.PerformClick())
         Assert.Equal("Milano", Valore("select locban from tabbanche where desban='P05 Banca Due'"))
-        'The chosen bank goes to the client's principal card.
+        'The chosen bank goes to the open principal-client card.
         DoppioClic(f.GridBanche, 2, "P05 Banca Uno")
         f.cmdApplica.PerformClick()
-        Assert.Equal("01005", MelneNix.My.MyProject.Forms.frmMandCli.txtAbi.Text)
-        Assert.Equal("P05 Banca Uno", MelneNix.My.MyProject.Forms.frmMandCli.txtNomeBanca.Text)
+        Assert.Equal("01005", MelneNix.Module1.FormMandCli.txtAbi.Text)
+        Assert.Equal("P05 Banca Uno", MelneNix.Module1.FormMandCli.txtNomeBanca.Text)
         DoppioClic(f.GridBanche, 2, "P05 Banca Due")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from tabbanche where desban='P05 Banca Due'"))

@@ -3,7 +3,9 @@ Imports ADODB
 Partial Public Class frmArticoli
 
     Private Sub frmArticoli_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Lega(cbMan, TabellaMandanti, "RagSoc", "codman")
+        ' A copy, as frmFatture's search combos: bound to the same DataTable it would share the position of the
+        ' document's principal combo.
+        Lega(cbMan, TabellaMandanti.Copy, "RagSoc", "codman")
     End Sub
 
     Private Sub cmdCerca_Click(sender As Object, e As EventArgs) Handles cmdCerca.Click

@@ -2,11 +2,12 @@ Imports ADODB
 
 Partial Public Class frmClienti
 
-    ''' <summary>The card's look-up combos show the names of the tables loaded at start; their value is the id.</summary>
+    ''' <summary>The card's look-up combos show the names of the tables loaded at start (copies, so that another open
+    ''' window bound to them does not move their choice); their value is the id.</summary>
     Private Sub frmClienti_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Lega(cbCategoria, TabellaCategorie, "categoria", "idcat")
-        Lega(cbCanale, TabellaCanali, "canale", "idcan")
-        Lega(cbZona, TabellaZone, "deszon", "codzon")
+        Lega(cbCategoria, TabellaCategorie.Copy, "categoria", "idcat")
+        Lega(cbCanale, TabellaCanali.Copy, "canale", "idcan")
+        Lega(cbZona, TabellaZone.Copy, "deszon", "codzon")
     End Sub
 
     ''' <summary>

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Master data: clients (frmClienti), principals (frmMandanti), principal-client cards (frmMandCli),
+''' <summary>Master data: clients (frmClienti), principals (frmMandanti), principal-client cards (frmMandCli), agents (FrmAgenti),
 ''' stepped budget (frmListaS), article list (frmArticoli).</summary>
 Public Class AnagraficheTests
     Implements IDisposable
@@ -13,7 +13,7 @@ Public Class AnagraficheTests
         Sql("delete from targets where codcli in (select codcli from clienti where RagSoc like 'P06 %')")
         Sql("delete from ordini where codcli in (select codcli from clienti where RagSoc like 'P06 %')")
         Sql("delete from clienti where RagSoc like 'P06 %'")
-        Sql("delete from listino where codicearticolo like 'P06-%'")
+        Sql("delete from listino where codicearticolo like 'P06-%' or codicearticolo = 'RON-1'")
         Sql("delete from mand_cli where codcli in (select codcli from clienti where RagSoc like 'Cliente %')")
         Sql("delete from ordini where codcli in (select codcli from clienti where RagSoc like 'Cliente %')")
         Sql("delete from fatture where F_NumFat = 'FT-1'")
@@ -259,7 +259,7 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Articolo_scelto_con_F9_torna_al_documento()
-        Sql("insert into listino (codicearticolo, descrizione, listinoass, unitadimisura, perciva, idman) values ('P06-A3', 'Rondella', 0.5, 'PZ', 22, @p0)", codman)
+        Sql("insert into listino (codicearticolo, descrizione, listinoass, unitadimisura, perciva, idman) values ('RON-1', 'Rondella', 0.5, 'PZ', 22, @p0)", codman)
         Dim d As MelneNix.frmFattureM = Nothing
         Messaggi(Sub() d = Apri(Of MelneNix.frmFattureM)(main.DocumentiToolStripMenuItem))   'an empty list says so
         d.Button6.PerformClick()
@@ -268,8 +268,8 @@ Public Class AnagraficheTests
         d.txtCodArticolo.GetType().GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.txtCodArticolo, {New KeyEventArgs(Keys.F9)})
         Dim a = MelneNix.My.MyProject.Forms.frmArticoli
         Assert.True(a.Visible)
-        DoppioClic(a.GridArticoli, 1, "P06-A3")
-        Assert.Equal("P06-A3", d.txtCodArticolo.Text)
+        DoppioClic(a.GridArticoli, 1, "RON-1")
+        Assert.Equal("RON-1", d.txtCodArticolo.Text)
         ' Enter in the document's code box takes the article.
         d.txtCodArticolo.GetType().GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.txtCodArticolo, {New KeyPressEventArgs(Chr(13))})
         Assert.Equal("Rondella", d.txtDesArticolo.Text)

@@ -1,7 +1,7 @@
 Imports ADODB
 
-' p07: the client's (or, with FM "Mandanti", the principal's) orders, documents and quotes in GridListaOrdini,
-' and the listed Button5/Button6 (print the chart) and Button8 (budget of the year in cbCompetenza).
+' The client's (or, with FM "Mandanti", the principal's) orders, documents and quotes in GridListaOrdini,
+' and Button5/Button6 (print the chart) and Button8 (budget of the year in cbCompetenza).
 Partial Public Class frmLista
     Inherits System.Windows.Forms.Form
 

@@ -9,11 +9,11 @@ Public Class AnagraficheTests
     Private main As MelneNix.frmMain
 
     Public Sub New()
-        Sql("delete from mand_cli where codcli in (select codcli from clienti where RagSoc like 'P06 %')")
-        Sql("delete from targets where codcli in (select codcli from clienti where RagSoc like 'P06 %')")
-        Sql("delete from ordini where codcli in (select codcli from clienti where RagSoc like 'P06 %')")
-        Sql("delete from clienti where RagSoc like 'P06 %'")
-        Sql("delete from listino where codicearticolo like 'P06-%' or codicearticolo = 'RON-1'")
+        Sql("delete from mand_cli where codcli in (select codcli from clienti where RagSoc like '% Anagrafiche')")
+        Sql("delete from targets where codcli in (select codcli from clienti where RagSoc like '% Anagrafiche')")
+        Sql("delete from ordini where codcli in (select codcli from clienti where RagSoc like '% Anagrafiche')")
+        Sql("delete from clienti where RagSoc like '% Anagrafiche'")
+        Sql("delete from listino where codicearticolo like 'ANA-%' or codicearticolo = 'RON-1'")
         Sql("delete from mand_cli where codcli in (select codcli from clienti where RagSoc like 'Cliente %')")
         Sql("delete from ordini where codcli in (select codcli from clienti where RagSoc like 'Cliente %')")
         Sql("delete from fatture where F_NumFat = 'FT-1'")
@@ -23,8 +23,8 @@ Public Class AnagraficheTests
         Sql("insert into categoriaclienti (categoria) select 'Dettaglio' from dual where not exists (select 1 from categoriaclienti where categoria='Dettaglio')")
         Sql("insert into tabbanche (desban, abiban, cabban) select 'Banca Prova', '01005', '03200' from dual where not exists (select 1 from tabbanche where desban='Banca Prova')")
         Sql("insert into tabpagamenti (codpag, despag) select 9061, 'Rimessa Prova' from dual where not exists (select 1 from tabpagamenti where codpag=9061)")
-        Sql("insert into mandanti (RagSoc, nazione) select 'P06 Mandante', 'IT' from dual where not exists (select 1 from mandanti where RagSoc='P06 Mandante')")
-        codman = CInt(Valore("select codman from mandanti where RagSoc='P06 Mandante'"))
+        Sql("insert into mandanti (RagSoc, nazione) select 'Mandante Anagrafiche', 'IT' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Anagrafiche')")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='Mandante Anagrafiche'"))
         main = ApriProgramma("A")
     End Sub
 
@@ -78,14 +78,14 @@ Public Class AnagraficheTests
     <Fact>
     Public Sub Cliente_nuovo_salvato_e_trovato()
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
-        Dim m = NuovoCliente(f, "P06 Cliente Uno")
+        Dim m = NuovoCliente(f, "Cliente Anagrafiche")
         Assert.Contains("OK - Cliente Salvato.", m)
-        Dim id = CInt(Valore("select codcli from clienti where RagSoc='P06 Cliente Uno'"))
+        Dim id = CInt(Valore("select codcli from clienti where RagSoc='Cliente Anagrafiche'"))
         Assert.Equal(id.ToString, f.txtIDCliente.Text)
         ' Consenso comes from its own box (CheckBox2), Informativa from CheckBox1.
         Assert.Equal("S", Valore("select Consenso from clienti where codcli=@p0", id))
         Assert.Equal("N", Valore("select Informativa from clienti where codcli=@p0", id))
-        Cerca(f, "P06 Cliente Uno")
+        Cerca(f, "Cliente Anagrafiche")
         Assert.Equal(1, f.GridOperatori.Rows.Count)
         Assert.Equal(id.ToString, f.GridOperatori.Rows(0).Cells(0).Value)
         Assert.Equal("Roma", f.GridOperatori.Rows(0).Cells(4).Value)
@@ -145,9 +145,9 @@ Public Class AnagraficheTests
     <Fact>
     Public Sub Cliente_credenziali_web_generate_e_cancellate()
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
-        NuovoCliente(f, "P06 Web")
+        NuovoCliente(f, "Web Anagrafiche")
         Alza(f.PictureBox1, "OnClick")
-        Assert.StartsWith("P06W", f.txtUsername.Text)
+        Assert.StartsWith("WebA", f.txtUsername.Text)
         Assert.Equal(6, f.txtPassword.Text.Length)
         Alza(f.PictureBox2, "OnClick")
         Assert.Equal("", f.txtUsername.Text & f.txtPassword.Text)
@@ -171,7 +171,7 @@ Public Class AnagraficheTests
         Assert.True(s.Visible)
         Assert.Equal("Cliente Scheda", s.txtRagSocC.Text)
         Assert.Equal({"Inserire almeno cliente e mandante !"}, Messaggi(Sub() s.cmdSalva.PerformClick()).ToArray)
-        Scegli(s.cbMandante, "P06 Mandante")
+        Scegli(s.cbMandante, "Mandante Anagrafiche")
         s.txtSc1.Text = "10"
         s.txtListino.Text = "2"
         Assert.Contains("OK - Scheda Mandante-Cliente salvata.", Messaggi(Sub() s.cmdSalva.PerformClick()))
@@ -184,7 +184,7 @@ Public Class AnagraficheTests
         f.SchedeMandCli.PerformClick()
         Dim l = MelneNix.My.MyProject.Forms.frmLista
         Assert.Equal(1, l.GridListaMandCli.Rows.Count)
-        DoppioClic(l.GridListaMandCli, 1, "P06 Mandante")
+        DoppioClic(l.GridListaMandCli, 1, "Mandante Anagrafiche")
         Assert.True(MelneNix.Module1.FormMandCli.Visible)
         Assert.Equal("12", MelneNix.Module1.FormMandCli.txtSc1.Text)
         Assert.Equal("Cliente Scheda", MelneNix.Module1.FormMandCli.txtRagSocC.Text)
@@ -195,7 +195,7 @@ Public Class AnagraficheTests
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         NuovoCliente(f, "Cliente Banca", DialogResult.Yes)
         Dim s = MelneNix.Module1.FormMandCli
-        Scegli(s.cbMandante, "P06 Mandante")
+        Scegli(s.cbMandante, "Mandante Anagrafiche")
         Dim b = Apri(Of MelneNix.frmBanche)(main.BancheToolStripMenuItem)
         DoppioClic(b.GridBanche, 2, "Banca Prova")
         b.cmdApplica.PerformClick()
@@ -211,7 +211,7 @@ Public Class AnagraficheTests
     <Fact>
     Public Sub Budget_a_step_del_cliente()
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
-        NuovoCliente(f, "P06 Step")
+        NuovoCliente(f, "Step Anagrafiche")
         Dim id = CInt(f.txtIDCliente.Text)
         Sql("insert into targets (codman, codcli, data, periodo, Imp01O, Imp02O, Imp03O, Imp04O) values (@p0, @p1, curdate(), year(curdate()), 1000, 2000, 0, 0)", codman, id)
         Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, Imponibile) values (1, curdate(), @p0, @p1, 1500)", codman, id)
@@ -227,14 +227,14 @@ Public Class AnagraficheTests
     <Fact>
     Public Sub Budget_a_step_assente_messaggio()
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
-        NuovoCliente(f, "P06 Senza Step")
+        NuovoCliente(f, "Senza Step Anagrafiche")
         Assert.Equal({"ATTENZIONE! - Non esistono BUDGET con STEP per il cliente selezionato."}, Messaggi(Sub() f.cmdBudgetStep.PerformClick()).ToArray)
     End Sub
 
     <Fact>
     Public Sub Mandanti_ricerca_per_nome()
         Dim f = Apri(Of MelneNix.frmMandanti)(main.GiudiciToolStripMenuItem)
-        f.txtCerca.Text = "P06 Mand"
+        f.txtCerca.Text = "Mandante Anagraf"
         Application.DoEvents()
         Assert.Equal(1, f.GridOperatori.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         f.txtNazioneR.Text = "it"
@@ -244,15 +244,15 @@ Public Class AnagraficheTests
 
     <Fact>
     Public Sub Articoli_elenco_del_mandante_filtrato()
-        Sql("insert into listino (codicearticolo, descrizione, listinoass, idman, ScontoArticolo1) values ('P06-A1', 'Vite', 1.5, @p0, 5), ('P06-A2', 'Bullone', 2, @p0, 0)", codman)
+        Sql("insert into listino (codicearticolo, descrizione, listinoass, idman, ScontoArticolo1) values ('ANA-A1', 'Vite', 1.5, @p0, 5), ('ANA-A2', 'Bullone', 2, @p0, 0)", codman)
         Dim f = Apri(Of MelneNix.frmArticoli)(main.ListiniToolStripMenuItem)
-        Assert.Contains(f.GridArticoli.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "P06-A2")
-        Scegli(f.cbMan, "P06 Mandante")
+        Assert.Contains(f.GridArticoli.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "ANA-A2")
+        Scegli(f.cbMan, "Mandante Anagrafiche")
         f.cmdCerca.PerformClick()
         Assert.Equal(2, f.GridArticoli.Rows.Count)
         f.txtCerca2.Text = "vite"
         f.cmdCerca.PerformClick()
-        Assert.Equal("P06-A1", f.GridArticoli.Rows(0).Cells(1).Value)
+        Assert.Equal("ANA-A1", f.GridArticoli.Rows(0).Cells(1).Value)
         Assert.Equal("5", f.GridArticoli.Rows(0).Cells(11).Value)
         Assert.Equal("Numero Articoli: 1", f.NB.Text)
     End Sub
@@ -263,7 +263,7 @@ Public Class AnagraficheTests
         Dim d As MelneNix.frmFattureM = Nothing
         Messaggi(Sub() d = Apri(Of MelneNix.frmFattureM)(main.DocumentiToolStripMenuItem))   'an empty list says so
         d.Button6.PerformClick()
-        Scegli(d.cbMandante, "P06 Mandante")
+        Scegli(d.cbMandante, "Mandante Anagrafiche")
         d.txtCodArticolo.Focus()
         d.txtCodArticolo.GetType().GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.txtCodArticolo, {New KeyEventArgs(Keys.F9)})
         Dim a = MelneNix.My.MyProject.Forms.frmArticoli
@@ -325,12 +325,12 @@ Public Class AnagraficheTests
             MelneNix.My.MySettings.Default("PathFtpAllegati") = "127.0.0.1:2121/allegati"   'as MelneNix.exe.config holds it
             MelneNix.Module1.PathFtpAllegati = ""
             Dim f = Apri(Of MelneNix.frmMandanti)(main.GiudiciToolStripMenuItem)
-            f.txtCerca.Text = "P06 Mandante"
-            DoppioClic(f.GridOperatori, 1, "P06 Mandante")
+            f.txtCerca.Text = "Mandante Anagrafiche"
+            DoppioClic(f.GridOperatori, 1, "Mandante Anagrafiche")
             f.Button4.PerformClick()
             Dim a = MelneNix.My.MyProject.Forms.frmAllegatiClienti
             Assert.True(a.Visible)
-            Assert.Equal("P06 Mandante", a.txtCliente.Text)
+            Assert.Equal("Mandante Anagrafiche", a.txtCliente.Text)
             Assert.Contains(a.DataGridView1.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(0).Value) = "contratto.pdf")
         Finally
             srv.Kill()

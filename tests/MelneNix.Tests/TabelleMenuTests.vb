@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>The table forms of the main menu that no file held (FrmAgenti ... frmPrezzi), on rows typed here.</summary>
+''' <summary>The table forms of the main menu (FrmAgenti ... frmPrezzi), on rows typed here.</summary>
 Public Class TabelleMenuTests
     Implements IDisposable
 
@@ -68,50 +68,50 @@ Public Class TabelleMenuTests
 
     <Fact>
     Public Sub TabelleNuovoModificaElimina()
-        Sql("delete from famiglie where Descrizione like 'I3G%'")
-        Sql("delete from assegni where numass like 'I3G%'")
+        Sql("delete from famiglie where Descrizione like '% Tabelle%'")
+        Sql("delete from assegni where numass like 'TAB2-%'")
         ApriProgramma()
-        Dim man = Nuovo("mandanti", "RagSoc", "codman", "I3G Mandante")
-        Percorso(New MelneNix.FrmAgenti, "GridAgenti", "agenti", "RagSoc", {"txtRagSoc", "I3G Agente", "txtEmail", "i3g@agenti.it"})
-        Percorso(New MelneNix.frmCategorieClienti, "GridCategorie", "categoriaclienti", "categoria", {"txtNome", "I3G Categoria"})
-        Percorso(New MelneNix.frmAgenzia, "GridAgenzia", "agenzia", "ragsoc", {"txtRagSoc", "I3G Agenzia", "txtCitta", "Asti", "txtTelefono", "0141 1"})
-        Percorso(New MelneNix.frmFamiglie, "GridFamiglie", "famiglie", "Descrizione", {"txtDescrizione", "I3G Famiglia", "txtIDMan", man, "txtSc1", "12,5", "txtProvvAg1", "3"},
-                 Sub() Assert.Equal("12.5|0|3|" & man & "|0", Valore("select concat(sconto1, '|', sconto2, '|', provvag1, '|', idman, '|', idcli) from famiglie where Descrizione = 'I3G Famiglia'")))
+        Dim man = Nuovo("mandanti", "RagSoc", "codman", "Mandante Tabelle")
+        Percorso(New MelneNix.FrmAgenti, "GridAgenti", "agenti", "RagSoc", {"txtRagSoc", "Agente Tabelle", "txtEmail", "tabelle@agenti.it"})
+        Percorso(New MelneNix.frmCategorieClienti, "GridCategorie", "categoriaclienti", "categoria", {"txtNome", "Categoria Tabelle"})
+        Percorso(New MelneNix.frmAgenzia, "GridAgenzia", "agenzia", "ragsoc", {"txtRagSoc", "Agenzia Tabelle", "txtCitta", "Asti", "txtTelefono", "0141 1"})
+        Percorso(New MelneNix.frmFamiglie, "GridFamiglie", "famiglie", "Descrizione", {"txtDescrizione", "Famiglia Tabelle", "txtIDMan", man, "txtSc1", "12,5", "txtProvvAg1", "3"},
+                 Sub() Assert.Equal("12.5|0|3|" & man & "|0", Valore("select concat(sconto1, '|', sconto2, '|', provvag1, '|', idman, '|', idcli) from famiglie where Descrizione = 'Famiglia Tabelle'")))
         'Italian amount and date text.
-        Percorso(New MelneNix.frmAssegni, "GridAssegni", "assegni", "numass", {"txtNumAssegno", "I3G-0001", "txtNumIncasso", "7", "txtImporto", "1.234,56", "txtData", "15/01/2026"},
-                 Sub() Assert.Equal("7|1234.56|2026-01-15", Valore("select concat(numincasso, '|', importo, '|', dataassegno) from assegni where numass = 'I3G-0001'")))
+        Percorso(New MelneNix.frmAssegni, "GridAssegni", "assegni", "numass", {"txtNumAssegno", "TAB2-0001", "txtNumIncasso", "7", "txtImporto", "1.234,56", "txtData", "15/01/2026"},
+                 Sub() Assert.Equal("7|1234.56|2026-01-15", Valore("select concat(numincasso, '|', importo, '|', dataassegno) from assegni where numass = 'TAB2-0001'")))
     End Sub
 
     <Fact>
     Public Sub UtentiNonScrivonoLaScadenza()
-        Sql("delete from operatori where username like 'i3g%'")
-        Sql("insert into operatori (username, password, tipo, nome, cognome, Titolare, Scadenza) values ('i3g_vecchio', 'x', 'O', 'I3G', 'Prima', 'T', '2001-02-03')")
+        Sql("delete from operatori where username like 'tabelle%'")
+        Sql("insert into operatori (username, password, tipo, nome, cognome, Titolare, Scadenza) values ('tabelle_vecchio', 'x', 'O', 'Anna', 'Prima', 'T', '2001-02-03')")
         ApriProgramma()
         Dim f As New MelneNix.frmUtenti
         f.Show()
-        ApriRiga(f, "GridOperatori", "i3g_vecchio")
+        ApriRiga(f, "GridOperatori", "tabelle_vecchio")
         f.txtCognome.Text = "Seconda"
         Clic(f, "cmdSalva")
-        Assert.Equal("Seconda|2001-02-03", Valore("select concat(cognome, '|', Scadenza) from operatori where username = 'i3g_vecchio'"))
+        Assert.Equal("Seconda|2001-02-03", Valore("select concat(cognome, '|', Scadenza) from operatori where username = 'tabelle_vecchio'"))
 
         'A new user gets no expiry that would let it past the login.
         f.cmdNuovo.PerformClick()
-        f.txtUsername.Text = "i3g_nuovo"
+        f.txtUsername.Text = "tabelle_nuovo"
         f.txtPassword.Text = "y"
         f.cbTipo.Text = "O"
-        f.txtNome.Text = "I3G"
+        f.txtNome.Text = "Anna"
         Assert.StartsWith("OK - ", Clic(f, "cmdSalva").Single())
-        Assert.Equal("O|I3G|0", Valore("select concat(tipo, '|', nome, '|', Scadenza > curdate()) from operatori where username = 'i3g_nuovo'"))
-        Assert.Contains("i3g_nuovo", Colonna(f, "GridOperatori", 1))
+        Assert.Equal("O|Anna|0", Valore("select concat(tipo, '|', nome, '|', Scadenza > curdate()) from operatori where username = 'tabelle_nuovo'"))
+        Assert.Contains("tabelle_nuovo", Colonna(f, "GridOperatori", 1))
     End Sub
 
     <Fact>
     Public Sub DestinazioniDelClienteApplicateAlDocumento()
-        Sql("delete from destinazioni where nominativo like 'I3G%'")
+        Sql("delete from destinazioni where nominativo like '% Tabelle%'")
         ApriProgramma()
-        Dim cli = Nuovo("clienti", "RagSoc", "codcli", "I3G Cliente")
-        Dim altro = Nuovo("clienti", "RagSoc", "codcli", "I3G Altro")
-        Sql("insert into destinazioni (codcli, nominativo) values (@p0, 'I3G Altrui')", altro)
+        Dim cli = Nuovo("clienti", "RagSoc", "codcli", "Cliente Tabelle")
+        Dim altro = Nuovo("clienti", "RagSoc", "codcli", "Cliente Altro Tabelle")
+        Sql("insert into destinazioni (codcli, nominativo) values (@p0, 'Destinazione Altrui Tabelle')", altro)
         'The open document of the client, as frmOrdine's save reads it.
         Dim doc As New Form, docCli As New TextBox With {.Name = "txtIDCli", .Text = cli}, docDest As New TextBox With {.Name = "txtIDDest"}
         doc.Controls.AddRange({docCli, docDest})
@@ -122,11 +122,11 @@ Public Class TabelleMenuTests
         f.CaricaElencoDestinazioni(cli)
         f.cmdApplica.Enabled = True
         f.cmdNuovo.PerformClick()
-        f.txtNominativo.Text = "I3G Magazzino"
+        f.txtNominativo.Text = "Magazzino Tabelle"
         f.txtCitta.Text = "Asti"
         Assert.StartsWith("OK - ", Clic(f, "cmdSalva").Single())
-        Assert.Equal({"I3G Magazzino"}, Colonna(f, "GridDestinazioni", 1))
-        ApriRiga(f, "GridDestinazioni", "I3G Magazzino")
+        Assert.Equal({"Magazzino Tabelle"}, Colonna(f, "GridDestinazioni", 1))
+        ApriRiga(f, "GridDestinazioni", "Magazzino Tabelle")
         f.cmdApplica.PerformClick()
         Assert.Equal(Valore("select concat(idriga, '|', ccitta) from destinazioni where codcli = @p0", cli), docDest.Text & "|Asti")
     End Sub
@@ -176,22 +176,22 @@ Public Class TabelleMenuTests
 
     <Fact>
     Public Sub PrezziPerQuantitaDellArticolo()
-        Sql("delete from pezzature where codicearticolo like 'I3G%'")
+        Sql("delete from pezzature where codicearticolo like 'TAB2-%'")
         ApriProgramma()
-        Dim man = Nuovo("mandanti", "RagSoc", "codman", "I3G Mandante")
-        Sql("insert into pezzature (idman, codicearticolo, numlis, qnt, prezzo) values (@p0, 'I3G-B', 1, 5, 1)", man)
+        Dim man = Nuovo("mandanti", "RagSoc", "codman", "Mandante Tabelle")
+        Sql("insert into pezzature (idman, codicearticolo, numlis, qnt, prezzo) values (@p0, 'TAB2-B', 1, 5, 1)", man)
         'As the order's Prezzi button opens it.
         Dim f As New MelneNix.frmPrezzi
         f.Show()
-        f.CaricaListaPrezziArticolo("I3G-A", man)
+        f.CaricaListaPrezziArticolo("TAB2-A", man)
         f.cmdNuovo.PerformClick()
         f.txtNumLis.Text = "2"
         f.txtQnt.Text = "100"
         f.txtPrezzo.Text = "9,5"
         f.txtSc1.Text = "10"
         Assert.StartsWith("OK - ", Clic(f, "cmdSalva").Single())
-        Assert.Equal("2|100|9.5|10", Valore("select concat(numlis, '|', qnt, '|', prezzo, '|', sc1) from pezzature where codicearticolo = 'I3G-A' and idman = @p0", man))
-        Assert.Equal({"I3G-A"}, Colonna(f, "DettStorico", 3))
+        Assert.Equal("2|100|9.5|10", Valore("select concat(numlis, '|', qnt, '|', prezzo, '|', sc1) from pezzature where codicearticolo = 'TAB2-A' and idman = @p0", man))
+        Assert.Equal({"TAB2-A"}, Colonna(f, "DettStorico", 3))
         Assert.Equal(13, f.DettStorico.Columns.Count)
     End Sub
 

@@ -1,7 +1,7 @@
 Imports ADODB
 
-' p07: the members frmEvasionePiu calls that no file held: CalcolaDateERate (frmFattureM's, into this form's grid),
-' SvuotaCampiFormTipodiPagamento as frmFattureM has it, the open-orders list (F9) and the listed handlers.
+' Fulfilment of the client's orders into an invoice: the instalment dates (frmFattureM's CalcolaDateERate, into this
+' form's grid), the payment fields cleared, the open-orders list (F9), the chosen orders' lines, totals, discount, saving.
 Partial Public Class frmEvasionePiu
     Inherits System.Windows.Forms.Form
 

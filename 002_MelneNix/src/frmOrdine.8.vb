@@ -1,8 +1,7 @@
 Imports ADODB
 
-' p07: the members frmOrdine's code calls that no file held (list, open, new order, principal/client choice, article
-' search, line clearing, promotions, net prices, sizes, order status, print/PDF), modelled on frmInevaso,
-' frmPreventivo/frmPreventivi and frmFattureM.
+' The order form's list, opening, new order, principal/client choice, article search, line clearing, promotions,
+' net prices, sizes, order status and print/PDF.
 Partial Public Class frmOrdine
     Inherits System.Windows.Forms.Form
 
@@ -26,7 +25,7 @@ Partial Public Class frmOrdine
         DateAl.Value = Today
     End Sub
 
-    ''' <summary>Orders matching the list filters, newest first (model frmInevaso.CaricaElencoOrdini).</summary>
+    ''' <summary>Orders matching the list filters, newest first.</summary>
     Public Sub CaricaElencoOrdini()
         Try
             Dim Cnn As New ADODB.Connection
@@ -115,7 +114,7 @@ Partial Public Class frmOrdine
         cbMandante.Focus()
     End Sub
 
-    ''' <summary>Opens the order double-clicked in the list: header, then its lines (model frmPreventivi.GridListaOrdini_DoubleClick).</summary>
+    ''' <summary>Opens the order double-clicked in the list: header, then its lines.</summary>
     Private Sub GridListaOrdini_DoubleClick(sender As Object, e As EventArgs) Handles GridListaOrdini.DoubleClick
         If GridListaOrdini.CurrentRow Is Nothing OrElse GridListaOrdini.CurrentRow.Cells(9).Value & "" = "" Then
             MsgBox("Selezionare un ordine", MsgBoxStyle.Critical)
@@ -288,7 +287,7 @@ Partial Public Class frmOrdine
         optScontoM.Checked = False
     End Sub
 
-    ''' <summary>Adds the article typed in the line fields to the principal's price list (model frmPreventivi).</summary>
+    ''' <summary>Adds the article typed in the line fields to the principal's price list.</summary>
     Private Sub InserisciArticoloNuovoInListino()
         Dim conn As New ADODB.Connection
         Dim rs1 As New ADODB.Recordset

@@ -1,8 +1,8 @@
 Imports ADODB
 Imports EASendMail
 
-' p08: the older quote form's Load and FormClosing (listed as lost) and the members its code calls that no file held
-' (list, line/header clearing, article search, client card, net prices, mail events), as in frmPreventivo.8.
+' The older quote form's Load and FormClosing, its list, line/header clearing, article search, client card, net prices
+' and mail events.
 Partial Public Class frmPreventivi
     Inherits System.Windows.Forms.Form
 
@@ -142,7 +142,7 @@ Partial Public Class frmPreventivi
         End If
     End Sub
 
-    ''' <summary>Agent and payment of the principal-client card (mand_cli), as frmEvasionePiu.3 does.</summary>
+    ''' <summary>Agent and payment of the principal-client card (mand_cli).</summary>
     Public Sub TrovaDatiDaMandCli(IDMandante As String, IDCliente As String)
         If IDMandante = "" Or IDCliente = "" Then Exit Sub
         Dim Cn As New ADODB.Connection
@@ -172,7 +172,7 @@ Partial Public Class frmPreventivi
         Cn.Close()
     End Function
 
-    ' Mail events (pattern of frmClienti.7): status text and progress bar while sending.
+    ' Mail events: status text and progress bar while sending.
     Private Sub _DirectSend(ByRef oMail As SmtpMail, ByRef oSmtp As SmtpClient)
         Dim arrRecipients As AddressCollection = oMail.Recipients.Copy()
         For i As Integer = 0 To arrRecipients.Count - 1

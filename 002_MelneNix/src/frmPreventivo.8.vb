@@ -1,8 +1,8 @@
 Imports ADODB
 Imports EASendMail
 
-' p08: the members frmPreventivo's code calls that no file held (list, line/header clearing, net prices, client card,
-' quote state, print/PDF, mail events, new article), modelled on frmPreventivi, frmClienti.7 and frmEvasionePiu.3.
+' The quote form's list, line/header clearing, net prices, client card, quote state, print/PDF, mail events and new
+' article.
 Partial Public Class frmPreventivo
     Inherits System.Windows.Forms.Form
 
@@ -110,7 +110,7 @@ Partial Public Class frmPreventivo
         optScontoM.Checked = False
     End Sub
 
-    ''' <summary>Adds the article typed in the line fields to the principal's price list (from frmPreventivi.7).</summary>
+    ''' <summary>Adds the article typed in the line fields to the principal's price list.</summary>
     Private Sub InserisciArticoloNuovoInListino()
         Dim conn As New ConnectionClass
         Dim rs1 As New RecordsetClass
@@ -138,7 +138,7 @@ Partial Public Class frmPreventivo
         InserisciNuovoArticoloFlag = False
     End Sub
 
-    ''' <summary>Agent and payment of the principal-client card (mand_cli), as frmEvasionePiu.3 does.</summary>
+    ''' <summary>Agent and payment of the principal-client card (mand_cli).</summary>
     Public Sub TrovaDatiDaMandCli(IDMandante As String, IDCliente As String)
         If IDMandante = "" Or IDCliente = "" Then Exit Sub
         Dim Cn As New ADODB.Connection
@@ -276,7 +276,7 @@ Partial Public Class frmPreventivo
         If tipodoc = "pdf" AndAlso MsgBox("PDF Generato" & vbCrLf & "Aprire la cartella ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Process.Start(PdfDirectory)
     End Sub
 
-    ' Mail events (pattern of frmClienti.7): status text and progress bar while sending.
+    ' Mail events: status text and progress bar while sending.
     Private Sub _DirectSend(ByRef oMail As SmtpMail, ByRef oSmtp As SmtpClient)
         Dim arrRecipients As AddressCollection = oMail.Recipients.Copy()
         For i As Integer = 0 To arrRecipients.Count - 1
@@ -368,7 +368,7 @@ Partial Public Class frmPreventivo
         GroupBox3.Visible = Not visibile
     End Sub
 
-    ''' <summary>Opens the quote double-clicked in the list: header, then its lines (model frmPreventivi.GridListaOrdini_DoubleClick).</summary>
+    ''' <summary>Opens the quote double-clicked in the list: header, then its lines.</summary>
     Private Sub GridListaOrdini_DoubleClick(sender As Object, e As EventArgs) Handles GridListaOrdini.DoubleClick
         If GridListaOrdini.CurrentRow Is Nothing OrElse GridListaOrdini.CurrentRow.Cells(9).Value & "" = "" Then
             MsgBox("Selezionare un preventivo", MsgBoxStyle.Critical)
@@ -458,7 +458,7 @@ Partial Public Class frmPreventivo
     End Sub
 
     ''' <summary>Articles of the principal whose code starts with, or whose description holds, the text typed, into the
-    ''' search grid; none offers to enter it as a new article (model frmPreventivi.TrovaArticolo).</summary>
+    ''' search grid; none offers to enter it as a new article.</summary>
     Private Sub TrovaArticolo()
         If Not IsNumeric(txtIDMan.Text) Then Exit Sub
         Dim Cn As New ADODB.Connection

@@ -1,26 +1,26 @@
 Imports System.Reflection
 
-''' <summary>The orders part: frmOrdine (order entry), frmLista (client summary), frmEvasionePiu (fulfilment), frmInevaso.</summary>
+''' <summary>Orders: frmOrdine (order entry), frmLista (client summary), frmEvasionePiu (fulfilment), frmInevaso.</summary>
 Public Class OrdiniTests
     Implements IDisposable
 
     Private codman, codcli, codage As Integer
 
     Public Sub New()
-        Sql("delete from dettordini where codart like 'P07-%'")
-        Sql("delete from ordini where noteord like 'p07%' or codcli in (select codcli from clienti where RagSoc='p07 Cliente')")
-        Sql("insert into mandanti (RagSoc) select 'p07 Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p07 Mandante')")
-        Sql("insert into clienti (RagSoc) select 'p07 Cliente' from dual where not exists (select 1 from clienti where RagSoc='p07 Cliente')")
-        Sql("insert into agenti (RagSoc) select 'p07 Agente' from dual where not exists (select 1 from agenti where RagSoc='p07 Agente')")
-        codman = CInt(Valore("select codman from mandanti where RagSoc='p07 Mandante'"))
-        codcli = CInt(Valore("select codcli from clienti where RagSoc='p07 Cliente'"))
-        codage = CInt(Valore("select codage from agenti where RagSoc='p07 Agente'"))
-        Sql("insert into tabpagamenti (codpag, despag) select 707, 'p07 Rimessa' from dual where not exists (select 1 from tabpagamenti where codpag=707)")
+        Sql("delete from dettordini where codart like 'ORD-%'")
+        Sql("delete from ordini where noteord like 'Ordini%' or codcli in (select codcli from clienti where RagSoc='Cliente Ordini')")
+        Sql("insert into mandanti (RagSoc) select 'Mandante Ordini' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Ordini')")
+        Sql("insert into clienti (RagSoc) select 'Cliente Ordini' from dual where not exists (select 1 from clienti where RagSoc='Cliente Ordini')")
+        Sql("insert into agenti (RagSoc) select 'Agente Ordini' from dual where not exists (select 1 from agenti where RagSoc='Agente Ordini')")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='Mandante Ordini'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='Cliente Ordini'"))
+        codage = CInt(Valore("select codage from agenti where RagSoc='Agente Ordini'"))
+        Sql("insert into tabpagamenti (codpag, despag) select 707, 'Rimessa Ordini' from dual where not exists (select 1 from tabpagamenti where codpag=707)")
         Sql("delete from mand_cli where codman=@p0", codman)
         Sql("insert into mand_cli (codman, codcli, CodAge, pagam, listin) values (@p0, @p1, @p2, 707, 1)", codman, codcli, codage)
         Sql("delete from listino where idman=@p0", codman)
-        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'P07-A1', 'p07 Vite', 10, 'PZ', 1, 6, 22, 0)", codman)
-        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'P07-B1', 'Dado', 5, 'PZ', 1, 1, 22, 0)", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-A1', 'Vite', 10, 'PZ', 1, 6, 22, 0)", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-B1', 'Dado', 5, 'PZ', 1, 1, 22, 0)", codman)
         Sql("delete from partite where codman=@p0", codman)
         Sql("delete from dettfatture where idfat in (select idfat from fatture where F_CodMan=@p0)", codman)
         Sql("delete from fatture where F_CodMan=@p0", codman)
@@ -54,7 +54,7 @@ Public Class OrdiniTests
                             f.Button6.PerformClick()
                             f.cbMandante.SelectedValue = CStr(codman)
                             f.EasycbCliente.SelectedValue = CStr(codcli)
-                            f.txtCodArticolo.Text = "P07-A1"
+                            f.txtCodArticolo.Text = "ORD-A1"
                             Invio(f.txtCodArticolo)
                             f.txtQnt.Text = "2"
                             f.cmdIns.PerformClick()
@@ -68,7 +68,7 @@ Public Class OrdiniTests
         Dim m = NuovoOrdine(f)
         Assert.Contains("OK - Ordine salvato con successo.", m)
         Dim id = CInt(f.txtNumOrd.Text)
-        Assert.Equal(120.0, CDbl(Valore("select totale from dettordini where idordine=@p0 and codart='P07-A1'", id)))
+        Assert.Equal(120.0, CDbl(Valore("select totale from dettordini where idordine=@p0 and codart='ORD-A1'", id)))
         Assert.Equal(12.0, CDbl(Valore("select Nr from dettordini where idordine=@p0", id)))
         Assert.Equal(120.0, CDbl(Valore("select imponibile from ordini where idordine=@p0", id)))
         Assert.Equal(codage, CInt(Valore("select codage from ordini where idordine=@p0", id)))
@@ -90,7 +90,7 @@ Public Class OrdiniTests
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.GridListaOrdini, {EventArgs.Empty})
         Assert.True(f.Ordine.Visible)
         Assert.Equal(1, f.DettOrdine.Rows.Count)
-        Assert.Equal("P07-A1", f.DettOrdine.Rows(0).Cells(1).Value)
+        Assert.Equal("ORD-A1", f.DettOrdine.Rows(0).Cells(1).Value)
         Assert.Equal("120,00", f.txtTotImponibile.Text)
     End Sub
 
@@ -138,9 +138,9 @@ Public Class OrdiniTests
         Assert.Contains("PDF Generato" & vbCrLf & "Aprire la cartella ?", m)
         Assert.Equal("pdf", Valore("select codban from ordini where idordine=@p0", id))
         Dim dir = IO.Path.Combine(Application.StartupPath, "Ordini-" & Date.Today.Year)
-        Dim file = IO.Directory.GetFiles(dir, "Ordine-" & f.txtNumOrdMand.Text & "-p07*.pdf")
+        Dim file = IO.Directory.GetFiles(dir, "Ordine-" & f.txtNumOrdMand.Text & "-Mandante O*.pdf")
         Assert.Single(file)
-        Assert.Contains("P07-A1", IO.File.ReadAllText(file(0)))
+        Assert.Contains("ORD-A1", IO.File.ReadAllText(file(0)))
     End Sub
 
     <Fact>
@@ -152,7 +152,7 @@ Public Class OrdiniTests
         l.TrovaOrdini(CStr(codcli), "01/01/" & Date.Today.Year, "31/12/" & Date.Today.Year, "Clienti")
         Assert.Equal("Lista ORDINI", l.Label1.Text)
         Assert.Equal(1, l.GridListaOrdini.Rows.Count)
-        Assert.Equal("p07 Mandante", l.GridListaOrdini.Rows(0).Cells(4).Value)
+        Assert.Equal("Mandante Ordini", l.GridListaOrdini.Rows(0).Cells(4).Value)
         l.RadioButton2.Checked = True
         Assert.Equal("Su FATTURE", l.Label12.Text)
     End Sub
@@ -163,13 +163,13 @@ Public Class OrdiniTests
         f.Button6.PerformClick()
         f.cbMandante.SelectedValue = CStr(codman)
         f.EasycbCliente.SelectedValue = CStr(codcli)
-        f.txtCodArticolo.Text = "P07-A1"
+        f.txtCodArticolo.Text = "ORD-A1"
         Messaggi(Sub() Invio(f.txtCodArticolo))
-        Assert.Equal("p07 Vite", f.txtDesArticolo.Text)
-        f.txtCodArticolo.Text = "P07-B1"
+        Assert.Equal("Vite", f.txtDesArticolo.Text)
+        f.txtCodArticolo.Text = "ORD-B1"
         Messaggi(Sub() Invio(f.txtCodArticolo))
         Assert.Equal("Dado", f.txtDesArticolo.Text)
-        f.txtCodArticolo.Text = "P07"
+        f.txtCodArticolo.Text = "ORD"
         Messaggi(Sub() Invio(f.txtCodArticolo))
         Assert.True(f.DataGridView1.Visible)
         Assert.Equal(2, f.DataGridView1.Rows.Count)
@@ -183,17 +183,17 @@ Public Class OrdiniTests
         Dim idord = f.txtNumOrd.Text
         Dim ev = DalMenu(Of MelneNix.frmEvasionePiu)(Function(m) m.EvasioneOrdiniToolStripMenuItem)
         ev.cmdNuovo.PerformClick()
-        ev.cbMandante.SelectedIndex = ev.cbMandante.FindStringExact("p07 Mandante")
-        ev.cbCliente.SelectedIndex = ev.cbCliente.FindStringExact("p07 Cliente")
-        Assert.Equal("p07 Agente", ev.cbAgente.Text)
-        Assert.Equal("p07 Rimessa", ev.cbPagamento.Text)
+        ev.cbMandante.SelectedIndex = ev.cbMandante.FindStringExact("Mandante Ordini")
+        ev.cbCliente.SelectedIndex = ev.cbCliente.FindStringExact("Cliente Ordini")
+        Assert.Equal("Agente Ordini", ev.cbAgente.Text)
+        Assert.Equal("Rimessa Ordini", ev.cbPagamento.Text)
         GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ev.txtNumOrd1, {New KeyEventArgs(Keys.F9)})
         Assert.Equal(1, ev.listaOrdini.Rows.Count)
         ev.listaOrdini.CurrentCell = ev.listaOrdini.Rows(0).Cells(1)
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ev.listaOrdini, {EventArgs.Empty})
         Assert.Equal(f.txtNumOrdMand.Text, ev.txtNumOrd1.Text)
         ev.cmdIns.PerformClick()
-        Assert.Equal("P07-A1", ev.DettOrdine.Rows(0).Cells(1).Value)
+        Assert.Equal("ORD-A1", ev.DettOrdine.Rows(0).Cells(1).Value)
         Assert.Equal("120,00", ev.TextBox2.Text)
         Assert.Equal("146,40", ev.TextBox4.Text)
         Assert.True(ev.Button14.Enabled)
@@ -206,7 +206,7 @@ Public Class OrdiniTests
         Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() ev.cmdSalva.PerformClick()))
         Dim idfat = CInt(ev.txtNumOrd.Text)
         Assert.Equal(131.76, CDbl(Valore("select F_Totalefat from fatture where idfat=@p0 and F_NumFat='77'", idfat)))
-        Assert.Equal(12.0, CDbl(Valore("select df_Nr from dettfatture where idfat=@p0 and DF_CodArt='P07-A1'", idfat)))
+        Assert.Equal(12.0, CDbl(Valore("select df_Nr from dettfatture where idfat=@p0 and DF_CodArt='ORD-A1'", idfat)))
         Assert.Equal(12.0, CDbl(Valore("select fatturato from dettordini where idordine=@p0", idord)))
         Assert.Equal(1, CInt(Valore("select evaso from ordini where idordine=@p0", idord)))
         Assert.Equal(131.76, CDbl(Valore("select sum(importo) from partite where codman=@p0 and numfat='77'", codman)))

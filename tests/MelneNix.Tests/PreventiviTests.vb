@@ -9,20 +9,20 @@ Public Class PreventiviTests
     Private Shared codman, codcli, codage, codpag As Integer
 
     Public Sub New()
-        Sql("insert into mandanti (RagSoc) select 'p08 Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p08 Mandante')")
-        Sql("insert into clienti (RagSoc) select 'p08 Cliente' from dual where not exists (select 1 from clienti where RagSoc='p08 Cliente')")
-        Sql("insert into agenti (RagSoc) select 'p08 Agente' from dual where not exists (select 1 from agenti where RagSoc='p08 Agente')")
-        Sql("insert into tabpagamenti (codpag, despag) select 808, 'p08 Rimessa' from dual where not exists (select 1 from tabpagamenti where codpag=808)")
-        codman = CInt(Valore("select codman from mandanti where RagSoc='p08 Mandante'"))
-        codcli = CInt(Valore("select codcli from clienti where RagSoc='p08 Cliente'"))
-        codage = CInt(Valore("select codage from agenti where RagSoc='p08 Agente'"))
+        Sql("insert into mandanti (RagSoc) select 'Mandante Preventivi' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Preventivi')")
+        Sql("insert into clienti (RagSoc) select 'Cliente Preventivi' from dual where not exists (select 1 from clienti where RagSoc='Cliente Preventivi')")
+        Sql("insert into agenti (RagSoc) select 'Agente Preventivi' from dual where not exists (select 1 from agenti where RagSoc='Agente Preventivi')")
+        Sql("insert into tabpagamenti (codpag, despag) select 808, 'Rimessa Preventivi' from dual where not exists (select 1 from tabpagamenti where codpag=808)")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='Mandante Preventivi'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='Cliente Preventivi'"))
+        codage = CInt(Valore("select codage from agenti where RagSoc='Agente Preventivi'"))
         codpag = 808
         Sql("delete from dettpreventivi where codman=@p0", codman)
         Sql("delete from preventivi where codman=@p0", codman)
         Sql("delete from listino where idman=@p0", codman)
         Sql("delete from tabtrasporti where idman=@p0", codman)
         Sql("delete from mand_cli where codman=@p0", codman)
-        Sql("insert into listino (idman, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva, datalistino2) values (@p0, 'P08ART', 'p08 Articolo', 'PZ', 1, 6, 10, 22, 0)", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva, datalistino2) values (@p0, 'PRE-ART', 'Articolo Preventivi', 'PZ', 1, 6, 10, 22, 0)", codman)
         Sql("insert into mand_cli (codman, codcli, codage, pagam, Sc_1_01, Sc_1_02, Sc_1_03, Sc_1_04, Sc_1_05) values (@p0, @p1, @p2, @p3, 0, 0, 0, 0, 0)", codman, codcli, codage, codpag)
     End Sub
 
@@ -54,13 +54,13 @@ Public Class PreventiviTests
     ''' client's card brings agent and payment).</summary>
     Private Sub Testata(f As MelneNix.frmPreventivo)
         f.Button6.PerformClick()
-        f.cbMandante.SelectedIndex = f.cbMandante.FindStringExact("p08 Mandante")
-        f.EasycbCliente.SelectedIndex = f.EasycbCliente.FindStringExact("p08 Cliente")
+        f.cbMandante.SelectedIndex = f.cbMandante.FindStringExact("Mandante Preventivi")
+        f.EasycbCliente.SelectedIndex = f.EasycbCliente.FindStringExact("Cliente Preventivi")
     End Sub
 
     ''' <summary>Types the article code, Enter, then the quantity, and inserts the line.</summary>
     Private Sub Riga(f As MelneNix.frmPreventivo, qnt As Integer)
-        f.txtCodArticolo.Text = "P08ART"
+        f.txtCodArticolo.Text = "PRE-ART"
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         f.txtQnt.Text = qnt
         Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
@@ -83,7 +83,7 @@ Public Class PreventiviTests
         Riga(f, 2)
         Dim id = CInt(f.txtNumOrd.Text)
         Assert.Equal(1, f.DettOrdine.Rows.Count)
-        Assert.Equal(12.0, CDbl(Valore("select Nr from dettpreventivi where idordine=@p0 and codart='P08ART'", id)))
+        Assert.Equal(12.0, CDbl(Valore("select Nr from dettpreventivi where idordine=@p0 and codart='PRE-ART'", id)))
         Assert.Equal(120.0, CDbl(Valore("select totale from dettpreventivi where idordine=@p0", id)))
         Assert.Equal("120,00", f.txtTotImponibile.Text)
         Assert.Equal("146,40", f.txtTotTotale.Text)
@@ -108,7 +108,7 @@ Public Class PreventiviTests
     Public Sub StessoArticoloSommaLaQuantita()
         Dim f = Apri()
         Dim id = NuovoPreventivo(f)
-        f.txtCodArticolo.Text = "P08ART"
+        f.txtCodArticolo.Text = "PRE-ART"
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         f.txtQnt.Text = 3
         Dim msg = Messaggi(Sub() Clic(f.cmdIns), DialogResult.Yes)
@@ -122,8 +122,8 @@ Public Class PreventiviTests
         Dim f = Apri()
         Testata(f)
         Assert.Contains("Inserire il codice", Messaggi(Sub() Clic(f.cmdIns)))
-        f.txtCodArticolo.Text = "P08ART"
-        f.txtDesArticolo.Text = "p08 Articolo"
+        f.txtCodArticolo.Text = "PRE-ART"
+        f.txtDesArticolo.Text = "Articolo Preventivi"
         Assert.Contains("Inserire la quantità", Messaggi(Sub() Clic(f.cmdIns)))
     End Sub
 
@@ -164,9 +164,9 @@ Public Class PreventiviTests
         Dim f = Apri()
         Dim id = NuovoPreventivo(f)
         Messaggi(Sub() Clic(f.cmdPDF), DialogResult.No)
-        Dim pdf = Path.Combine(Application.StartupPath, "Preventivi-" & Today.Year, "Preventivo-" & f.txtNumOrdMand.Text & "-p08 Mandan-p08 Client.pdf")
+        Dim pdf = Path.Combine(Application.StartupPath, "Preventivi-" & Today.Year, "Preventivo-" & f.txtNumOrdMand.Text & "-Mandante P-Cliente Pr.pdf")
         Assert.True(File.Exists(pdf), pdf)
-        Assert.Contains("P08ART", File.ReadAllText(pdf))
+        Assert.Contains("PRE-ART", File.ReadAllText(pdf))
         Assert.Equal("pdf", CStr(Valore("select stato from preventivi where idordine=@p0", id)))
     End Sub
 
@@ -209,13 +209,13 @@ Public Class PreventiviTests
         Dim o = Application.OpenForms.OfType(Of MelneNix.frmOrdine).First()
         Assert.True(o.Ordine.Visible)
         Assert.StartsWith("Rif. Preventivo n. " & f.txtNumOrdMand.Text, o.txtRifCli.Text)
-        Assert.Equal("P08ART", o.DettOrdine.Rows(0).Cells(1).Value)
+        Assert.Equal("PRE-ART", o.DettOrdine.Rows(0).Cells(1).Value)
         Assert.Contains("OK - Ordine salvato con successo.", Messaggi(Sub() o.cmdSalvaOrdine.PerformClick(), DialogResult.Yes))
         Dim id = CInt(o.txtNumOrd.Text)
         Assert.Equal(codcli, CInt(Valore("select codcli from ordini where idordine=@p0", id)))
         Assert.Equal(codage, CInt(Valore("select codage from ordini where idordine=@p0", id)))
         Assert.Equal(120.0, CDbl(Valore("select imponibile from ordini where idordine=@p0", id)))
-        Assert.Equal(12.0, CDbl(Valore("select Nr from dettordini where idordine=@p0 and codart='P08ART'", id)))
+        Assert.Equal(12.0, CDbl(Valore("select Nr from dettordini where idordine=@p0 and codart='PRE-ART'", id)))
         Assert.Equal(CInt(o.DettOrdine.Rows(0).Cells(0).Value), CInt(Valore("select idriga from dettordini where idordine=@p0", id)))
     End Sub
 
@@ -232,9 +232,9 @@ Public Class PreventiviTests
         f.GridListaOrdini.CurrentCell = riga.Cells(1)
         Evento(f.GridListaOrdini, "DoubleClick")
         Assert.True(f.Ordine.Visible)
-        Assert.Equal("p08 Cliente", f.EasycbCliente.Text)
+        Assert.Equal("Cliente Preventivi", f.EasycbCliente.Text)
         Assert.Equal(codage.ToString, f.txtIDAge.Text)
-        Assert.Equal("P08ART", f.DettOrdine.Rows(0).Cells(1).Value)
+        Assert.Equal("PRE-ART", f.DettOrdine.Rows(0).Cells(1).Value)
         Assert.Equal("120,00", f.txtTotImponibile.Text)
         Assert.True(f.cmdTrasforma.Enabled)
         f.cmdModificaOrdine.PerformClick()
@@ -243,16 +243,16 @@ Public Class PreventiviTests
 
     <Fact>
     Public Sub CodiceCheNeTrovaPiuLasciaLaGriglia()
-        Sql("insert into listino (idman, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva, datalistino2) values (@p0, 'P08ART2', 'Dado', 'PZ', 1, 1, 5, 22, 0)", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva, datalistino2) values (@p0, 'PRE-ART2', 'Dado', 'PZ', 1, 1, 5, 22, 0)", codman)
         Dim f = Apri()
         Testata(f)
-        f.txtCodArticolo.Text = "P08"
+        f.txtCodArticolo.Text = "PRE"
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         Assert.True(f.DataGridView1.Visible)
         Assert.Equal(2, f.DataGridView1.Rows.Count)
         f.ButtonChiudiGrid.PerformClick()
         Assert.False(f.DataGridView1.Visible)
-        f.txtCodArticolo.Text = "P08ART2"
+        f.txtCodArticolo.Text = "PRE-ART2"
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         Assert.False(f.DataGridView1.Visible)
         Assert.Equal("Dado", f.txtDesArticolo.Text)
@@ -316,15 +316,15 @@ Public Class PreventiviTests
             sink.BeginOutputReadLine()
             Try
                 Assert.True(pronto.Wait(10000))
-                Dim prima = Posta({"p08@example.it", "p08", porta.ToString, "127.0.0.1"})
+                Dim prima = Posta({"preventivi@example.it", "preventivi", porta.ToString, "127.0.0.1"})
                 Dim f = Apri()
                 NuovoPreventivo(f)
-                f.txtEmailMandante.Text = "mandante.p08@example.it"
+                f.txtEmailMandante.Text = "mandante.preventivi@example.it"
                 Dim msg = Messaggi(Sub() Clic(f.cmdInvia), DialogResult.Yes)
                 Assert.Contains("OK !!! - Il messaggio è stato inviato correttamente", msg)
                 Assert.True(arrivato.Wait(10000))
-                Assert.Contains("RCPT TO:<mandante.p08@example.it>", ricevuto.ToString)
-                Assert.Contains("Subject: Preventivo n." & f.txtNumOrdMand.Text & " - p08 Mandante - p08 Cliente", ricevuto.ToString)
+                Assert.Contains("RCPT TO:<mandante.preventivi@example.it>", ricevuto.ToString)
+                Assert.Contains("Subject: Preventivo n." & f.txtNumOrdMand.Text & " - Mandante Preventivi - Cliente Preventivi", ricevuto.ToString)
                 Posta(prima)
             Finally
                 sink.Kill()

@@ -7,24 +7,24 @@ Public Class StoricoVariantiTests
     Private codman, codcli As Integer
 
     Public Sub New()
-        Sql("delete from dettordini where codart like 'P06B-%'")
-        Sql("delete from ordini where noteord='p06b'")
-        Sql("insert into mandanti (RagSoc) select 'p06b Mandante' from dual where not exists (select 1 from mandanti where RagSoc='p06b Mandante')")
-        Sql("insert into clienti (RagSoc) select 'p06b Cliente' from dual where not exists (select 1 from clienti where RagSoc='p06b Cliente')")
-        codman = CInt(Valore("select codman from mandanti where RagSoc='p06b Mandante'"))
-        codcli = CInt(Valore("select codcli from clienti where RagSoc='p06b Cliente'"))
+        Sql("delete from dettordini where codart like 'STO-%'")
+        Sql("delete from ordini where noteord='Storico'")
+        Sql("insert into mandanti (RagSoc) select 'Mandante Storico' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Storico')")
+        Sql("insert into clienti (RagSoc) select 'Cliente Storico' from dual where not exists (select 1 from clienti where RagSoc='Cliente Storico')")
+        codman = CInt(Valore("select codman from mandanti where RagSoc='Mandante Storico'"))
+        codcli = CInt(Valore("select codcli from clienti where RagSoc='Cliente Storico'"))
         Sql("update mandanti set TC='NO' where codman=@p0", codman)
         Sql("delete from mand_cli where codman=@p0", codman)
         Sql("insert into mand_cli (codman, codcli, listin) values (@p0, @p1, 1)", codman, codcli)
         Sql("delete from taglie where idart in (select idmag from listino where idman=@p0)", codman)
         Sql("delete from coloriture where idart in (select idmag from listino where idman=@p0)", codman)
         Sql("delete from listino where idman=@p0", codman)
-        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'P06B-V1', 'p06b Maglia', 10, 'PZ', 1, 1, 22, 0)", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'STO-V1', 'Maglia', 10, 'PZ', 1, 1, 22, 0)", codman)
         ' Two past orders: A1 twice (5 + 5 pieces), B2 once (3 pieces).
-        For Each riga In {"P06B-A1", "P06B-B2", "P06B-A1"}
-            Sql("insert into ordini (codman, numOrd, codcli, DataOrd, noteord) values (@p0, 1, @p1, '2024-03-01', 'p06b')", codman, codcli)
+        For Each riga In {"STO-A1", "STO-B2", "STO-A1"}
+            Sql("insert into ordini (codman, numOrd, codcli, DataOrd, noteord) values (@p0, 1, @p1, '2024-03-01', 'Storico')", codman, codcli)
             Sql("insert into dettordini (IDOrdine, NumOrd, codman, codcli, codart, Descrizione, um, Conf, Qnt, Nr, moltiplicatore, PrzListino, PercIva, PrzNetto, scontistica, totale, PercAz, PercAg, PercAg1) " &
-                "values (@p4, 1, @p0, @p1, @p2, 'p06b articolo', 'PZ', 1, @p3, @p3, 1, 4, 22, 4, '', 20, 0, 0, 0)", codman, codcli, riga, If(riga = "P06B-A1", 5, 3), Valore("select max(idordine) from ordini"))
+                "values (@p4, 1, @p0, @p1, @p2, 'Articolo storico', 'PZ', 1, @p3, @p3, 1, 4, 22, 4, '', 20, 0, 0, 0)", codman, codcli, riga, If(riga = "STO-A1", 5, 3), Valore("select max(idordine) from ordini"))
         Next
         MelneNix.Module1.FormOrdine = New MelneNix.frmOrdine
         MelneNix.Module1.FormStorico = New MelneNix.frmStorico
@@ -54,15 +54,15 @@ Public Class StoricoVariantiTests
         Dim s = MelneNix.Module1.FormStorico
         Assert.True(s.Visible)
         Assert.Equal(3, s.DettStorico.Rows.Count)
-        Dim r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "P06B-B2")
+        Dim r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "STO-B2")
         s.DettStorico.ClearSelection()
         r.Selected = True
         Dim m = Messaggi(Sub() s.Button1.PerformClick())
         Assert.Contains("Ok - Aggiunte righe selezionate", m)
         Dim id = CInt(f.txtNumOrd.Text)
         Assert.Equal(1, f.DettOrdine.Rows.Count)
-        Assert.Equal("P06B-B2", CStr(f.DettOrdine.Rows(0).Cells(1).Value))
-        Assert.Equal(3.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='P06B-B2'", id)))
+        Assert.Equal("STO-B2", CStr(f.DettOrdine.Rows(0).Cells(1).Value))
+        Assert.Equal(3.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-B2'", id)))
         Assert.Equal(CStr(Valore("select idriga from dettordini where idordine=@p0", id)), CStr(f.DettOrdine.Rows(0).Cells(0).Value))
     End Sub
 
@@ -73,7 +73,7 @@ Public Class StoricoVariantiTests
         Dim s = MelneNix.Module1.FormStorico
         s.CheckBox2.Checked = True
         Assert.Equal(2, s.DettStorico.Rows.Count)
-        Assert.Equal("P06B-A1", CStr(s.DettStorico.Rows(0).Cells(3).Value))
+        Assert.Equal("STO-A1", CStr(s.DettStorico.Rows(0).Cells(3).Value))
         Assert.Equal("10", CStr(s.DettStorico.Rows(0).Cells(9).Value))
         s.CheckBox2.Checked = False
         Assert.True(s.DettStorico.Columns(3).Visible)
@@ -88,7 +88,7 @@ Public Class StoricoVariantiTests
         Sql("insert into coloriture (idart, descolore) values (@p0, 'Rosso')", idart)
         Dim f = NuovoOrdine()
         Assert.True(f.cmdVarianti.Visible)
-        f.txtCodArticolo.Text = "P06B-V1"
+        f.txtCodArticolo.Text = "STO-V1"
         Messaggi(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtCodArticolo, {New KeyPressEventArgs(Chr(13))}))
         Dim v = Application.OpenForms.OfType(Of MelneNix.frmVarianti2)().Single()
         Assert.Equal(4, v.GridTaglieColori.ColumnCount)
@@ -101,7 +101,7 @@ Public Class StoricoVariantiTests
         Messaggi(Sub() v.cmdIns.PerformClick())
         Dim id = CInt(f.txtNumOrd.Text)
         Assert.Equal(2, f.DettOrdine.Rows.Count)
-        Assert.Equal("p06b Maglia - Rosso - S", CStr(f.DettOrdine.Rows(0).Cells(2).Value))
+        Assert.Equal("Maglia - Rosso - S", CStr(f.DettOrdine.Rows(0).Cells(2).Value))
         Assert.Equal(3.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and Descrizione like '%- S'", id)))
         Assert.Equal(CLng(Valore("select idt from taglie where idart=@p0 and destaglia='M'", idart)), CLng(Valore("select IDTaglia from dettordini where idordine=@p0 and Descrizione like '%- M'", id)))
         Assert.NotEqual(CStr(f.DettOrdine.Rows(0).Cells(0).Value), CStr(f.DettOrdine.Rows(1).Cells(0).Value))

@@ -177,6 +177,7 @@ namespace EASendMail
                         done.WaitOne();
                     }
                 }
+                foreach (var a in msg.Attachments) a.Dispose(); // Mono's MailMessage.Dispose leaves the attached files open
                 Stop(cancelled || cancel); // Mono's SmtpClient reports a cancelled send as done
                 if (error != null) throw Translate(error);
                 if (server.User.Length > 0) OnAuthorized?.Invoke(this, ref cancel);

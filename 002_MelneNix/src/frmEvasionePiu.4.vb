@@ -137,11 +137,18 @@ Partial Public Class frmEvasionePiu
         TrovaDatiDaMandCli(cbMandante.SelectedValue & "", cbCliente.SelectedValue & "")
     End Sub
 
+    ''' <summary>The boxes holding the ids of the orders chosen for the invoice.</summary>
+    Private ReadOnly Property IDOrdini As TextBox()
+        Get
+            Return {txtIDOrd1, txtIDOrd2, txtIDOrd3, txtIDOrd4, txtIDOrd5, txtIDOrd6, txtIDOrd7, txtIDOrd8}
+        End Get
+    End Property
+
     ''' <summary>The order double-clicked in the list goes into the first free box of the orders to fulfil.</summary>
     Private Sub listaOrdini_DoubleClick(sender As Object, e As EventArgs) Handles listaOrdini.DoubleClick
         If listaOrdini.CurrentRow Is Nothing Then Exit Sub
         Dim Numeri() As TextBox = {txtNumOrd1, txtNumOrd2, txtNumOrd3, txtNumOrd4, txtNumOrd5, txtNumOrd6, txtNumOrd7, txtNumOrd8}
-        Dim IDs() As TextBox = {txtIDOrd1, txtIDOrd2, txtIDOrd3, txtIDOrd4, txtIDOrd5, txtIDOrd6, txtIDOrd7, txtIDOrd8}
+        Dim IDs() As TextBox = IDOrdini
         For i As Integer = 0 To 7
             If IDs(i).Text = "" Then
                 Numeri(i).Text = listaOrdini.CurrentRow.Cells(1).Value
@@ -158,7 +165,7 @@ Partial Public Class frmEvasionePiu
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
         DettOrdine.Rows.Clear()
-        For Each t As TextBox In {txtIDOrd1, txtIDOrd2, txtIDOrd3, txtIDOrd4, txtIDOrd5, txtIDOrd6, txtIDOrd7, txtIDOrd8}
+        For Each t As TextBox In IDOrdini
             If t.Text = "" Then Continue For
             Rs.Open(ComandoSql(Cn, "select * from dettordini where idordine = ? order by idriga", CInt(t.Text)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             While Not Rs.EOF
@@ -243,7 +250,7 @@ Partial Public Class frmEvasionePiu
             ComandoSql(mycn, "UPDATE dettordini SET fatturato = IFNULL(fatturato, 0) + ?, ImpFatturato = IFNULL(ImpFatturato, 0) + ? WHERE idriga = ?",
                        Numero(r.Cells(8).Value & ""), Numero(r.Cells(13).Value & ""), CInt(r.Cells(0).Value)).Execute()
         Next
-        For Each t As TextBox In {txtIDOrd1, txtIDOrd2, txtIDOrd3, txtIDOrd4, txtIDOrd5, txtIDOrd6, txtIDOrd7, txtIDOrd8}
+        For Each t As TextBox In IDOrdini
             If t.Text <> "" Then ComandoSql(mycn, "UPDATE ordini SET evaso = IF(EXISTS(SELECT 1 FROM dettordini WHERE idordine = ? AND IFNULL(fatturato, 0) < Nr), 2, 1) WHERE idordine = ?", CInt(t.Text), CInt(t.Text)).Execute()
         Next
         mycn.Close()

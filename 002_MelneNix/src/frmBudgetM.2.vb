@@ -15,8 +15,12 @@ Partial Public Class frmBudgetM
     Private TOTALE As Double = 0
     Private TOTALEF As Double = 0
 
+    ''' <summary>The codes of the principal, client and agent chosen on the card show in txtIDMan, txtIDCli, txtIDAge.</summary>
     Public Sub New()
         InitializeComponent()
+        txtIDMan.DataBindings.Add("Text", cbMandante, "SelectedValue", True, DataSourceUpdateMode.Never)
+        txtIDCli.DataBindings.Add("Text", cbCliente, "SelectedValue", True, DataSourceUpdateMode.Never)
+        txtIDAge.DataBindings.Add("Text", cbAgente, "SelectedValue", True, DataSourceUpdateMode.Never)
     End Sub
 
 End Class

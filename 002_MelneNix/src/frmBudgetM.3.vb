@@ -64,19 +64,19 @@ Partial Class frmBudgetM
         cbAgente.ValueMember = "codage"
         cbAgente.SelectedIndex = -1
         txtIDAge.Text = Nothing
-        ' The lists ending in R use the same tables and the same display and value columns as the
-        ' entry lists above them.
-        cbMandanteR.DataSource = TabellaMandanti
+        ' The lists ending in R use copies of the same tables (each keeps its own choice) and the same
+        ' display and value columns as the entry lists above them.
+        cbMandanteR.DataSource = TabellaMandanti.Copy
         cbMandanteR.DisplayMember = "RagSoc"
         cbMandanteR.ValueMember = "codman"
         cbMandanteR.SelectedIndex = -1
         txtIDManR.Text = Nothing
-        cbClienteR.DataSource = TabellaClienti
+        cbClienteR.DataSource = TabellaClienti.Copy
         cbClienteR.DisplayMember = "RagSoc"
         cbClienteR.ValueMember = "id"
         cbClienteR.SelectedIndex = -1
         txtIDCliR.Text = Nothing
-        cbAgenteR.DataSource = TabellaAgenti
+        cbAgenteR.DataSource = TabellaAgenti.Copy
         cbAgenteR.DisplayMember = "RagSoc"
         cbAgenteR.ValueMember = "codage"
         cbAgenteR.SelectedIndex = -1

@@ -550,4 +550,133 @@ Partial Public Class frmBudgetM
             MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
+
+    Private Sub cmdCerca_Click(sender As Object, e As EventArgs) Handles cmdCerca.Click
+        CaricalistaTarget()
+    End Sub
+
+    Private Sub cmdNuovo_Click(sender As Object, e As EventArgs) Handles cmdNuovo.Click
+        GroupBox5.Visible = False
+        GroupBox6.Visible = True
+        GroupBox3.Visible = True
+        cmdNuovo.Enabled = False
+        cmdSalva.Enabled = True
+        cmdAnnulla.Enabled = True
+        SvuotaCampiForm()
+        cbMandante.Focus()
+        cbCompetenza.Text = Year(txtData.Value)
+    End Sub
+
+    Private Sub cmdModifica_Click(sender As Object, e As EventArgs) Handles cmdModifica.Click
+        cmdModifica.Enabled = False
+        cmdSalva.Enabled = True
+    End Sub
+
+    Private Sub GridTarget_DoubleClick(sender As Object, e As EventArgs) Handles GridTarget.DoubleClick
+        If GridTarget.SelectedRows.Count > 0 Then
+            TrovaDatiBudgetDaIDRiga(CInt(GridTarget.SelectedRows(0).Cells(1).Value))
+        End If
+    End Sub
+
+    ''' <summary>The targetm row into the card: principal, client, agent, year and the 12 months of both groups.</summary>
+    Sub TrovaDatiBudgetDaIDRiga(ByVal idriga As Integer)
+        GroupBox6.Visible = True
+        GroupBox3.Visible = True
+        SvuotaCampiForm()
+        Dim Db As New ADODB.Connection
+        Dim rs As New ADODB.Recordset
+        Dim Cmd As New ADODB.Command
+        Db.Open(strConn)
+        txtIDRiga.Text = idriga
+        Cmd.ActiveConnection = Db
+        Cmd.CommandText = "select * from targetm where idriga = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, idriga))
+        rs.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If Not IsDBNull(rs.Fields("data").Value) Then txtData.Value = rs.Fields("data").Value
+        If Not IsDBNull(rs.Fields("competenza").Value) Then cbCompetenza.Text = rs.Fields("competenza").Value.ToString
+        If Not IsDBNull(rs.Fields("codman").Value) Then cbMandante.Text = TrovaNomedaID("mandanti", rs.Fields("codman").Value)
+        If Not IsDBNull(rs.Fields("codcli").Value) Then cbCliente.Text = TrovaNomedaID("clienti", rs.Fields("codcli").Value)
+        If Not IsDBNull(rs.Fields("codage").Value) Then cbAgente.Text = TrovaNomedaID("agenti", rs.Fields("codage").Value)
+        For i = 1 To 12
+            If Not IsDBNull(rs.Fields("tar" & i).Value) Then Mesi()(i - 1).Text = Format(rs.Fields("tar" & i).Value, "N2")
+            If Not IsDBNull(rs.Fields("tar" & i & "f").Value) Then MesiF()(i - 1).Text = Format(rs.Fields("tar" & i & "f").Value, "N2")
+            If Not IsDBNull(rs.Fields("Perctar" & i).Value) Then PercMesi()(i - 1).Text = Format(rs.Fields("Perctar" & i).Value, "N")
+            If Not IsDBNull(rs.Fields("Perctarf" & i).Value) Then PercMesiF()(i - 1).Text = Format(rs.Fields("Perctarf" & i).Value, "N")
+        Next
+        rs.Close()
+        Db.Close()
+        PictureBox1_Click(Nothing, Nothing)
+        PictureBox7_Click(Nothing, Nothing)
+        GroupBox5.Visible = False
+        cmdSalva.Enabled = False
+        cmdModifica.Enabled = True
+        cmdElimina.Enabled = True
+        cmdStampa.Enabled = True
+        cbMandante.Focus()
+    End Sub
+
+    ''' <summary>Salva: the card into its targetm row (a new row while txtIDRiga is 0), with the yearly totals.</summary>
+    Private Sub cmdSalva_Click(sender As Object, e As EventArgs) Handles cmdSalva.Click
+        If txtIDMan.Text = "" And txtIDCli.Text = "" And txtIDAge.Text = "" Then
+            MsgBox("ATTENZIONE ! - Devi inserire almeno uno dei tre campi Mandante, Cliente o Agente.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        If txtIDMan.Text = "" Then
+            MsgBox("La ditta Mandante non può essere vuota.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        If txtIDRiga.Text = "" Then txtIDRiga.Text = 0
+        Dim Valore As Func(Of TextBox, Double) = Function(t) If(t.Text = "", 0, CDbl(t.Text))
+        Dim Conn As New ADODB.Connection
+        Dim Rec As New ADODB.Recordset
+        Dim Cmd As New ADODB.Command
+        Conn.Open(strConn)
+        Cmd.ActiveConnection = Conn
+        Cmd.CommandText = "select * from targetm where idriga = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, CLng(txtIDRiga.Text)))
+        Rec.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If Rec.EOF Then Rec.AddNew()
+        Rec("codman").Value = txtIDMan.Text
+        If txtIDCli.Text <> "" Then Rec("codcli").Value = txtIDCli.Text
+        If txtIDAge.Text <> "" Then Rec("codage").Value = txtIDAge.Text
+        Rec("data").Value = txtData.Value.Date
+        Rec("competenza").Value = cbCompetenza.Text
+        For i = 1 To 12
+            Rec("tar" & i).Value = Valore(Mesi()(i - 1))
+            Rec("tar" & i & "f").Value = Valore(MesiF()(i - 1))
+            Rec("Perctar" & i).Value = Valore(PercMesi()(i - 1))
+            Rec("Perctarf" & i).Value = Valore(PercMesiF()(i - 1))
+        Next
+        Rec("tottar").Value = Mesi().Sum(Valore)
+        Rec("tottarf").Value = MesiF().Sum(Valore)
+        Rec.UpdateBatch()
+        Rec.Close()
+        Conn.Close()
+        MsgBox("OK ! Budget salvato con successo.", MsgBoxStyle.Exclamation)
+        SvuotaCampiForm()
+        cmdNuovo.Enabled = True
+        cmdSalva.Enabled = False
+    End Sub
+
+    Private Sub cmdElimina_Click(sender As Object, e As EventArgs) Handles cmdElimina.Click
+        If txtIDRiga.Text = "" OrElse txtIDRiga.Text = 0 Then
+            MsgBox("Devi selezionare la riga da eliminare", vbInformation)
+            Exit Sub
+        End If
+        If MsgBox("Sei Sicuro di cancellare il target selezionato ?", vbYesNo + vbQuestion) = MsgBoxResult.No Then Exit Sub
+        Dim Db As New ADODB.Connection
+        Dim Cmd As New ADODB.Command
+        Db.Open(strConn)
+        Cmd.ActiveConnection = Db
+        Cmd.CommandText = "DELETE FROM targetm WHERE idriga = ?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, CLng(txtIDRiga.Text)))
+        Cmd.Execute()
+        Db.Close()
+        MsgBox("OK - Target cancellato con successo.", vbInformation)
+        SvuotaCampiForm()
+        CaricalistaTarget()
+        cmdNuovo.Enabled = True
+        cmdElimina.Enabled = False
+        cmdModifica.Enabled = False
+    End Sub
 End Class

@@ -30,7 +30,7 @@ Partial Public Class frmClienti
             End If
 
         Else
-            resp = MsgBox("Sei Sicuro di cancellare il cliente " & GridOperatori.SelectedCells(1).Value & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
+            resp = MsgBox("Sei Sicuro di cancellare il cliente " & If(txtIDCliente.Text = "", GridOperatori.SelectedCells(1).Value, txtRagSoc.Text) & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
             If resp = vbNo Then
                 Exit Sub
             End If

@@ -7,6 +7,10 @@ Partial Public Class frmConfronti
     Friend WithEvents cbPeriodo2 As System.Windows.Forms.ComboBox
     Friend WithEvents cbPeriodo1 As System.Windows.Forms.ComboBox
 
+    Private Sub cmdChiudi_Click(sender As Object, e As EventArgs) Handles cmdChiudi.Click
+        Me.Close()
+    End Sub
+
     Private Sub frmConfronti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
         Lega(cbCliente, TabellaClienti, "RagSoc", "ID")

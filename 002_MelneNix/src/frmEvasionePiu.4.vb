@@ -149,6 +149,8 @@ Partial Public Class frmEvasionePiu
         If listaOrdini.CurrentRow Is Nothing Then Exit Sub
         Dim Numeri() As TextBox = {txtNumOrd1, txtNumOrd2, txtNumOrd3, txtNumOrd4, txtNumOrd5, txtNumOrd6, txtNumOrd7, txtNumOrd8}
         Dim IDs() As TextBox = IDOrdini
+        ' an order already chosen is not put in again
+        If IDs.Any(Function(t) t.Text = listaOrdini.CurrentRow.Cells(0).Value & "") Then Exit Sub
         For i As Integer = 0 To 7
             If IDs(i).Text = "" Then
                 Numeri(i).Text = listaOrdini.CurrentRow.Cells(1).Value
@@ -271,4 +273,22 @@ Partial Public Class frmEvasionePiu
         cmdNuovo.Enabled = True
     End Sub
 
+    ''' <summary>A double-click on a line fills the panel "Imposta Valori riga selezionata" (quantity to invoice, price,
+    ''' discounts, net price, amount) from it and shows it; Calcola writes the values back into the line.</summary>
+    Private Sub DettOrdine_DoubleClick(sender As Object, e As EventArgs) Handles DettOrdine.DoubleClick
+        If DettOrdine.CurrentRow Is Nothing Then Exit Sub
+        With DettOrdine.CurrentRow
+            txtNR.Text = .Cells(8).Value & ""
+            txtPrezzo.Text = .Cells(9).Value & ""
+            Dim sconti() As String = Split(If(.Cells(11).Value & "" = "0", "", .Cells(11).Value & ""), "+")
+            Dim caselle() As TextBox = {txtSc1, txtSc2, txtSc3, txtSc4, txtSc5}
+            For i As Integer = 0 To 4
+                caselle(i).Text = If(i < sconti.Length, sconti(i), "")
+            Next
+            txtPrzNetto.Text = .Cells(12).Value & ""
+            txtImporto.Text = .Cells(13).Value & ""
+        End With
+        GroupBox5.Visible = True
+        GroupBox5.BringToFront()
+    End Sub
 End Class

@@ -460,7 +460,7 @@ Partial Public Class frmFatture
         Dim Numero As String = rs.Fields("numfat").Value.ToString
         Dim Data As String = Format(CDate(rs.Fields("datafat").Value), "yyyy-MM-dd")
         Dim Tipo As String = If(rs.Fields("tipodoc").Value.ToString = "NC", "TD04", "TD01")
-        Dim Totale As String = Format(Math.Abs(Module1.Numero(rs.Fields("TotFat").Value.ToString)), "0.00").Replace(",", ".")
+        Dim Totale As String = Format(Math.Abs(Module1.Numero(rs.Fields("TotIvato").Value.ToString)), "0.00").Replace(",", ".")
         rs.Close()
         Dim Committente As String = If(Prov, TrovaNomedaID("mandanti", txtIDMan.Text), TrovaNomedaID("clienti", txtIDClienteV.Text))
         Dim Cedente As String = NomeTitolare

@@ -291,6 +291,8 @@ Partial Public Class frmFattureM
         lblNumRigheOrdine.Text = "# Righe: " & DettOrdine.Rows.Count
         frmtDec = NumeroDecimali(txtIDMan.Text)
         TrovaDateERateInPartitario(txtDataOrd.Text, txtNumOrdMan.Text, Val(txtIDMan.Text), Val(txtIDCli.Text), Mid(cbTipoDoc.Text, 1, 2))
+        ' the payment terms (pareggiato ...) that Salva writes the ledger by
+        TrovaDatiPagamento(Val(txtIDPag.Text))
         ChiusuraOrdine = False
         GroupBox2.Visible = False
         GroupBox3.Visible = False

@@ -195,6 +195,9 @@ Public Class frmInevaso
             MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
+    Private Sub frmInevaso_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        FormAttivo = ""
+    End Sub
     Private Sub frmInevaso_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call AggiungiEventoFocus(Me)
         FormAttivo = "Ordini"

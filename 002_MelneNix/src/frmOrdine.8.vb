@@ -5,6 +5,11 @@ Imports ADODB
 Partial Public Class frmOrdine
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>The window closed: a client saved later from Archivi no longer belongs to an order.</summary>
+    Private Sub frmOrdine_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        FormAttivo = ""
+    End Sub
+
     Private Sub frmOrdine_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AggiungiEventoFocus(Me)
         FiltraNumeri = New CKeyFilterPunto
@@ -138,6 +143,8 @@ Partial Public Class frmOrdine
         EasycbCliente.SelectedValue = txtIDCli.Text
         txtIDAge.Text = Rs.Fields("codage").Value & ""
         cbAgente.Text = TrovaNomedaID("agenti", txtIDAge.Text)
+        txtEmailCliente.Text = TrovaEmaildaID("clienti", txtIDCli.Text)
+        If txtIDAge.Text <> "" Then txtEmailAgente.Text = TrovaEmaildaID("agenti", txtIDAge.Text)
         txtIDPag.Text = Rs.Fields("codpag").Value & ""
         cbPagamento.Text = TrovaNomedaID("tabpagamenti", txtIDPag.Text)
         txtIDSped.Text = Rs.Fields("idvet").Value & ""
@@ -214,6 +221,8 @@ Partial Public Class frmOrdine
         Else
             txtIDAge.Text = Rs.Fields("codage").Value & ""
             cbAgente.Text = TrovaNomedaID("agenti", txtIDAge.Text)
+            txtEmailCliente.Text = TrovaEmaildaID("clienti", txtIDCli.Text)
+            If txtIDAge.Text <> "" Then txtEmailAgente.Text = TrovaEmaildaID("agenti", txtIDAge.Text)
             If Not IsDBNull(Rs.Fields("pagam").Value) Then
                 txtIDPag.Text = Rs.Fields("pagam").Value
                 cbPagamento.Text = TrovaNomedaID("tabpagamenti", txtIDPag.Text)
@@ -254,7 +263,7 @@ Partial Public Class frmOrdine
     ''' <summary>Clears the header, the totals and the lines grid.</summary>
     Private Sub svuotacampitestata()
         For Each t As TextBox In {txtNumOrd, txtNumOrdMand, txtIDMan, txtIDCli, txtIDAge, txtIDPag, txtIDSped, txtIDDest, txtNoteOrd, txtRifCli, txtSconto,
-                                  txtTotImponibile, txtTotIva, txtTotTotale, txtTotNr, txtTotQnt, txtTotSconto, txtTotImposte, txtTotTrasporto, txtIvaTrasp}
+                                  txtTotImponibile, txtTotIva, txtTotTotale, txtTotNr, txtTotQnt, txtTotSconto, txtTotImposte, txtTotTrasporto, txtIvaTrasp, txtEmailCliente, txtEmailAgente}
             t.Text = ""
         Next
         cbMandante.SelectedIndex = -1
@@ -466,8 +475,8 @@ Partial Public Class frmOrdine
         Cn.Close()
     End Sub
 
-    ''' <summary>The order through report\Ordine.frx: "stampa" previews it, "pdf" writes Ordini-year\Ordine-N-principal-client.pdf.</summary>
-    Private Sub PreparoDoc(ByVal tipodoc As String)
+    ''' <summary>The order through report\Ordine.frx: "stampa" previews it, "pdf" and "email" write Ordini-year\Ordine-N-principal-client.pdf and return its path.</summary>
+    Private Function PreparoDoc(ByVal tipodoc As String) As String
         Dim report As New FastReport.Report()
         report.Load(Application.StartupPath & "\report\Ordine.frx")
         If report.Dictionary.Connections.Count > 0 Then report.Dictionary.Connections(0).ConnectionString = strConnMySQL
@@ -478,7 +487,7 @@ Partial Public Class frmOrdine
         TryCast(report.GetDataSource("dettordini"), FastReport.Data.TableDataSource).SelectCommand = "select codart, descrizione, um, qnt, nr, przlistino, scontistica, prznetto, totale from dettordini where idordine=" & id & " order by idriga"
         If tipodoc = "stampa" Then
             report.Show()
-            Exit Sub
+            Return Nothing
         End If
         report.Prepare()
         Dim export As New FastReport.Export.Pdf.PDFExport()
@@ -488,7 +497,97 @@ Partial Public Class frmOrdine
         export.Name = "Ordine-" & txtNumOrdMand.Text & "-" & Mid(cbMandante.Text, 1, 10) & "-" & Mid(EasycbCliente.Text, 1, 10) & ".pdf"
         export.Export(report, PdfDirectory & "\" & export.Name)
         report.Dispose()
-        If MsgBox("PDF Generato" & vbCrLf & "Aprire la cartella ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Process.Start(PdfDirectory)
+        If tipodoc = "pdf" AndAlso MsgBox("PDF Generato" & vbCrLf & "Aprire la cartella ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Process.Start(PdfDirectory)
+        Return PdfDirectory & "\" & export.Name
+    End Function
+
+    ''' <summary>Trasporti: the principal's transport costs; Applica writes the chosen one into this order and recalculates.</summary>
+    Private Sub Trasporti_Click(sender As Object, e As EventArgs) Handles Trasporti.Click
+        Dim frmTras As New frmTrasporti
+        frmTras.Show()
+        ' Provenienza "O": opened from an order.
+        frmTras.Provenienza = "O"
+        frmTras.BringToFront()
+        frmTras.cbMandante.Text = cbMandante.Text
+        frmTras.txtIDMandante.Text = txtIDMan.Text
+        frmTras.CaricaElencoTrasporti(0)
+        frmTras.cmdApplica.Enabled = True
+        frmTras.GroupBox3.Visible = False
+        If txtTotImponibile.Text <> "" Then ImponibileOrdine = txtTotImponibile.Text
     End Sub
 
+    ''' <summary>Applica: the cash discount (% on taxable and VAT, or an amount off the taxable) on the recalculated totals; empty, it is taken off.</summary>
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        CalcolaTotaliOrdine()
+        If RadioButton5.Checked = True And txtSconto.Text <> "" Then
+            Dim Sconto As Double = txtSconto.Text
+            Dim ImpScontato As Double = CDbl(txtTotImponibile.Text) * Sconto / 100
+            txtTotIva.Text = CDbl(txtTotIva.Text) - CDbl(txtTotIva.Text) * Sconto / 100
+            txtTotImponibile.Text = CDbl(txtTotImponibile.Text) - ImpScontato
+            txtTotSconto.Text = Format(ImpScontato, "N2")
+            txtPercSc.Text = Format(Sconto, "N2")
+        ElseIf RadioButton6.Checked = True And txtSconto.Text <> "" Then
+            txtTotImponibile.Text = CDbl(txtTotImponibile.Text) - CDbl(txtSconto.Text)
+            txtTotSconto.Text = Format(CDbl(txtSconto.Text), "N2")
+        ElseIf txtSconto.Text = "" Then
+            txtTotSconto.Text = ""
+            txtPercSc.Text = ""
+        End If
+        txtTotIva.Text = Format(Convert.ToDouble(txtTotIva.Text), "###,##0.00")
+        txtTotImponibile.Text = Format(Convert.ToDouble(txtTotImponibile.Text), "###,##0.00")
+        txtTotTotale.Text = Format(Convert.ToDouble(txtTotImponibile.Text) + Convert.ToDouble(txtTotIva.Text), "###,##0.00")
+    End Sub
+
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
+        CalcolaTotaliOrdine()
+    End Sub
+
+    ''' <summary>Chiudi of the order: back to the list, its fields emptied.</summary>
+    Private Sub Button23_Click(sender As Object, e As EventArgs) Handles Button23.Click
+        ChiusuraOrdine = True
+        svuotacampitestata()
+        svuotacampidettaglio()
+        ChiusuraOrdine = False
+        MostraOrdine(False)
+        FormAttivo = ""
+    End Sub
+
+    ''' <summary>Chiudi of the list: closes the window.</summary>
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>Invia: saves, makes the order's PDF and mails it to the principal, client and agent; the order is then "inviat".</summary>
+    Private Sub cmdInvia_Click(sender As Object, e As EventArgs) Handles cmdInvia.Click
+        If Salva(True) = False Then Exit Sub
+        If MsgBox("Vuoi inviare l'ordine per email ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        If GetSetting(Application.ProductName, "PEC", "User", "") = "" Or GetSetting(Application.ProductName, "PEC", "Server", "") = "" Or GetSetting(Application.ProductName, "PEC", "Porta", "") = "" Then
+            MsgBox("Configurare la posta in uscita", vbCritical)
+            Exit Sub
+        End If
+        Dim NameAttachment As String = PreparoDoc("email")
+        Try
+            Dim oMail As New EASendMail.SmtpMail("TryIt")
+            oMail.Reset()
+            oMail.From = New EASendMail.MailAddress(GetSetting(Application.ProductName, "PEC", "User", ""))
+            oMail.To = New EASendMail.AddressCollection(String.Join(",", {txtEmailMandante.Text, txtEmailCliente.Text, txtEmailAgente.Text}.Where(Function(a) a <> "")))
+            oMail.Subject = "Ordine n." & txtNumOrdMand.Text & " - " & cbMandante.Text & " - " & EasycbCliente.Text
+            oMail.TextBody = "In allegato si invia Ordine per la mandante " & cbMandante.Text & " del cliente " & EasycbCliente.Text & vbCrLf & vbCrLf & "Distinti saluti" & vbCrLf & NomeTitolare
+            oMail.AddAttachment(NameAttachment)
+            Dim oServer As New EASendMail.SmtpServer(GetSetting(Application.ProductName, "PEC", "Server", ""))
+            oServer.Protocol = EASendMail.ServerProtocol.Smtp
+            oServer.User = GetSetting(Application.ProductName, "PEC", "User", "")
+            oServer.Password = GetSetting(Application.ProductName, "PEC", "Password", "")
+            oServer.Port = GetSetting(Application.ProductName, "PEC", "Porta", "")
+            oServer.ConnectType = EASendMail.SmtpConnectType.ConnectSSLAuto
+            Dim oSmtp As New EASendMail.SmtpClient()
+            oSmtp.SendMail(oServer, oMail)
+            AggiornaStatoOrdine(CInt(txtNumOrd.Text), "inviat")
+            MsgBox("OK !!! - Il messaggio è stato inviato correttamente", MsgBoxStyle.OkOnly Or MsgBoxStyle.Information)
+        Catch ec As EASendMail.SmtpServerException
+            MsgBox(String.Format("Errore di server: {0}", ec.ErrorMessage), MsgBoxStyle.Critical)
+        Catch ex As Exception
+            MsgBox(String.Format("Errore generico: {0}", ex.Message), MsgBoxStyle.Critical)
+        End Try
+    End Sub
 End Class

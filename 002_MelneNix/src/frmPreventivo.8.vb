@@ -392,6 +392,8 @@ Partial Public Class frmPreventivo
         EasycbCliente.SelectedValue = txtIDCli.Text
         txtIDAge.Text = Rs.Fields("codage").Value & ""
         cbAgente.Text = TrovaNomedaID("agenti", txtIDAge.Text)
+        txtEmailCliente.Text = TrovaEmaildaID("clienti", txtIDCli.Text)
+        If txtIDAge.Text <> "" Then txtEmailAgente.Text = TrovaEmaildaID("agenti", txtIDAge.Text)
         txtIDPag.Text = Rs.Fields("codpag").Value & ""
         cbPagamento.Text = TrovaNomedaID("tabpagamenti", txtIDPag.Text)
         txtIDSped.Text = Rs.Fields("idvet").Value & ""
@@ -501,4 +503,44 @@ Partial Public Class frmPreventivo
         DataGridView1.Visible = False
     End Sub
 
+    ''' <summary>Applica: the cash discount (% on taxable and VAT, or an amount off the taxable) on the recalculated totals; empty, it is taken off.</summary>
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        CalcolaTotaliOrdine()
+        If RadioButton5.Checked = True And txtSconto.Text <> "" Then
+            Dim Sconto As Double = txtSconto.Text
+            Dim ImpScontato As Double = CDbl(txtTotImponibile.Text) * Sconto / 100
+            txtTotIva.Text = CDbl(txtTotIva.Text) - CDbl(txtTotIva.Text) * Sconto / 100
+            txtTotImponibile.Text = CDbl(txtTotImponibile.Text) - ImpScontato
+            txtTotSconto.Text = Format(ImpScontato, "N2")
+            txtPercSc.Text = Format(Sconto, "N2")
+        ElseIf RadioButton6.Checked = True And txtSconto.Text <> "" Then
+            txtTotImponibile.Text = CDbl(txtTotImponibile.Text) - CDbl(txtSconto.Text)
+            txtTotSconto.Text = Format(CDbl(txtSconto.Text), "N2")
+        ElseIf txtSconto.Text = "" Then
+            txtTotSconto.Text = ""
+            txtPercSc.Text = ""
+        End If
+        txtTotIva.Text = Format(Convert.ToDouble(txtTotIva.Text), "###,##0.00")
+        txtTotImponibile.Text = Format(Convert.ToDouble(txtTotImponibile.Text), "###,##0.00")
+        txtTotTotale.Text = Format(Convert.ToDouble(txtTotImponibile.Text) + Convert.ToDouble(txtTotIva.Text), "###,##0.00")
+    End Sub
+
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
+        CalcolaTotaliOrdine()
+    End Sub
+
+    ''' <summary>Chiudi of the quote: back to the list, its fields emptied.</summary>
+    Private Sub Button23_Click(sender As Object, e As EventArgs) Handles Button23.Click
+        ChiusuraOrdine = True
+        svuotacampitestata()
+        svuotacampidettaglio()
+        ChiusuraOrdine = False
+        MostraPreventivo(False)
+        FormAttivo = ""
+    End Sub
+
+    ''' <summary>Chiudi of the list: closes the window.</summary>
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        Me.Close()
+    End Sub
 End Class

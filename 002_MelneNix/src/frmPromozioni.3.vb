@@ -450,4 +450,53 @@ Partial Public Class frmPromozioni
         txtMolt.Text = Nothing
     End Sub
 
+    Private Sub frmPromozioni_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        CaricaElencoPromozioni()
+    End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        CaricaElencoPromozioni()
+    End Sub
+
+    ''' <summary>
+    ''' The list of saved promotions, one row a promotion (number and principal) for the principal and client chosen
+    ''' in cbMan / cbCli: number in cell 1, Attiva (True or False, as text) in cell 9 and the principal's code in cell 11, which the
+    ''' double-click reads.
+    ''' </summary>
+    Public Sub CaricaElencoPromozioni()
+        Dim Cnn As New ADODB.Connection
+        Dim Cmd As New ADODB.Command
+        Dim Rs As New ADODB.Recordset
+        Dim Criteri As String = ""
+        Dim valori As New List(Of Object)
+        GridListaOrdini.Rows.Clear()
+        If cbMan.Text <> "" Then Criteri &= " AND promozioni.codman = ?" : valori.Add(cbMan.SelectedValue)
+        If cbCli.Text <> "" Then Criteri &= " AND promozioni.codcli = ?" : valori.Add(cbCli.SelectedValue)
+        Cnn.Open(strConn)
+        Cmd.ActiveConnection = Cnn
+        Cmd.CommandText = "SELECT MIN(promozioni.idpromo), promozioni.numpromo, MIN(promozioni.datapromo), MIN(mandanti.ragsoc), MIN(clienti.ragsoc), MIN(promozioni.datasellin1), MIN(promozioni.datasellin2), " &
+            "MIN(promozioni.datasellout1), MIN(promozioni.datasellout2), MIN(promozioni.attiva), MIN(promozioni.titolopromo), promozioni.codman " &
+            "FROM promozioni LEFT JOIN mandanti ON promozioni.codman = mandanti.codman LEFT JOIN clienti ON promozioni.codcli = clienti.codcli " &
+            "WHERE promozioni.idpromo > 0" & Criteri & " GROUP BY promozioni.numpromo, promozioni.codman ORDER BY promozioni.numpromo DESC"
+        For Each v In valori
+            Cmd.Parameters.Append(Cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, v & ""))
+        Next
+        Rs.Open(Cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        Do While Not Rs.EOF
+            GridListaOrdini.Rows.Add(Rs.Fields(0).Value.ToString, Rs.Fields(1).Value.ToString, Mid(Rs.Fields(2).Value.ToString, 1, 10), Rs.Fields(3).Value.ToString, Rs.Fields(4).Value.ToString,
+                                     Mid(Rs.Fields(5).Value.ToString, 1, 10), Mid(Rs.Fields(6).Value.ToString, 1, 10), Mid(Rs.Fields(7).Value.ToString, 1, 10), Mid(Rs.Fields(8).Value.ToString, 1, 10),
+                                     CStr(Val(Rs.Fields(9).Value.ToString) <> 0), Rs.Fields(10).Value.ToString, Rs.Fields(11).Value.ToString)
+            Rs.MoveNext()
+        Loop
+        Rs.Close()
+        Cnn.Close()
+    End Sub
+
+    ''' <summary>A double-click on a line picks it for Cancella (cmdCan), which deletes by txtIDRiga.</summary>
+    Private Sub DettOrdine_DoubleClick(sender As Object, e As EventArgs) Handles DettOrdine.DoubleClick
+        If DettOrdine.CurrentRow Is Nothing Then Exit Sub
+        DettOrdine.CurrentRow.Selected = True
+        txtIDRiga.Text = DettOrdine.CurrentRow.Cells(0).Value & ""
+        cmdCan.Enabled = True
+    End Sub
 End Class

@@ -205,6 +205,10 @@ Partial Public Class frmStatistiche
         rs.Open(Sql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs.EOF Then
             MsgBox("ATTENZIONE - Nessun documento trovato!", MsgBoxStyle.Information)
+            rs.Close()
+            Conn.Close()
+            Cursor.Current = MyCursor
+            Exit Sub
         End If
 
         GridOrdini.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft

@@ -123,6 +123,8 @@ Partial Public Class frmVelinatura
     ''' </summary>
     Private Sub GridOrdini_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GridOrdini.CellEndEdit
         ModificaRiga(GridOrdini.Rows(e.RowIndex), e.ColumnIndex, 23)
+        ' a stored row: the TOTALE rows and the labels follow, as after Elimina and Duplica (once the edit has ended)
+        If GridOrdini.Rows(e.RowIndex).Cells(23).Value & "" <> "" Then BeginInvoke(New MethodInvoker(AddressOf CaricaElencoFatture))
     End Sub
 
     ''' <summary>Cells 6 to 15 of the list row r (id of the fattprovpag row in cell colID) after cell col was edited.</summary>

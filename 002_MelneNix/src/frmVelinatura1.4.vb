@@ -714,6 +714,8 @@ Partial Public Class frmVelinatura1
             Dim totmand11ag1 As Double = 0
             Dim totmand12ag1 As Double = 0
 
+            ' The subtotal row of a principal, in the calendar layout with its month columns.
+            Dim RigaTotaleMandante As Func(Of String()) = Function() New String() {(GridOrdini.RowCount), "", "", "", "TOTALE Mandante", "", Format(mymandtotimpprovv, "###,##0.00"), "", "", Format(mymandtotimpaz, "###,##0.00"), Format(mymandtotmataz, "###,##0.00"), "", Format(totmand01az, "N2"), Format(totmand02az, "N2"), Format(totmand03az, "N2"), Format(totmand04az, "N2"), Format(totmand05az, "N2"), Format(totmand06az, "N2"), Format(totmand07az, "N2"), Format(totmand08az, "N2"), Format(totmand09az, "N2"), Format(totmand10az, "N2"), Format(totmand11az, "N2"), Format(totmand12az, "N2"), "", "", Format(mymandtotimpag, "###,##0.00"), Format(mymandtotmatag, "###,##0.00"), "", Format(totmand01ag, "N2"), Format(totmand02ag, "N2"), Format(totmand03ag, "N2"), Format(totmand04ag, "N2"), Format(totmand05ag, "N2"), Format(totmand06ag, "N2"), Format(totmand07ag, "N2"), Format(totmand08ag, "N2"), Format(totmand09ag, "N2"), Format(totmand10ag, "N2"), Format(totmand11ag, "N2"), Format(totmand12ag, "N2"), "", "", Format(mymandtotimpag1, "###,##0.00"), Format(mymandtotmatag1, "###,##0.00"), "", Format(totmand01ag1, "N2"), Format(totmand02ag1, "N2"), Format(totmand03ag1, "N2"), Format(totmand04ag1, "N2"), Format(totmand05ag1, "N2"), Format(totmand06ag1, "N2"), Format(totmand07ag1, "N2"), Format(totmand08ag1, "N2"), Format(totmand09ag1, "N2"), Format(totmand10ag1, "N2"), Format(totmand11ag1, "N2"), Format(totmand12ag1, "N2"), "", Format(totmand01az2, "N2"), Format(totmand02az2, "N2"), Format(totmand03az2, "N2"), Format(totmand04az2, "N2"), Format(totmand05az2, "N2"), Format(totmand06az2, "N2"), Format(totmand07az2, "N2"), Format(totmand08az2, "N2"), Format(totmand09az2, "N2"), Format(totmand10az2, "N2"), Format(totmand11az2, "N2"), Format(totmand12az2, "N2")}
             'le istruzioni di loop sono uguali per tutte le opzioni:
             Dim contatore As Integer = 0
 
@@ -737,7 +739,7 @@ Partial Public Class frmVelinatura1
                 ' A, A, B produce the A subtotal before the first B row is handled.
                 If ragsocprec = "" Or ragsocprec <> (rs("nomemandante").Value).ToString Then
                     If ragsocprec <> "" And ragsocprec <> (rs("nomemandante").Value).ToString Then
-                        GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {(GridOrdini.RowCount), "", "", "TOTALE Mandante", "", "", Format(mymandtotimpprovv, "###,##0.00"), "", Format(mymandtotimpaz, "###,##0.00"), Format(mymandtotmataz, "###,##0.00"), "", Format(mymandtotimpag, "###,##0.00"), Format(mymandtotmatag, "###,##0.00"), "", Format(mymandtotimpag1, "###,##0.00"), Format(mymandtotmatag1, "###,##0.00")})
+                        GridOrdini.Rows.Insert(GridOrdini.RowCount, RigaTotaleMandante())
                         GridOrdini.Rows(GridOrdini.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Aqua
                         GridOrdini.Rows(GridOrdini.Rows.Count - 1).DefaultCellStyle.Font = New Font(GridOrdini.Font, FontStyle.Bold)
                         mymandtotimpprovv = 0
@@ -747,6 +749,10 @@ Partial Public Class frmVelinatura1
                         mymandtotmatag = 0
                         mymandtotimpag1 = 0
                         mymandtotmatag1 = 0
+                        totmand01az = 0 : totmand02az = 0 : totmand03az = 0 : totmand04az = 0 : totmand05az = 0 : totmand06az = 0 : totmand07az = 0 : totmand08az = 0 : totmand09az = 0 : totmand10az = 0 : totmand11az = 0 : totmand12az = 0
+                        totmand01ag = 0 : totmand02ag = 0 : totmand03ag = 0 : totmand04ag = 0 : totmand05ag = 0 : totmand06ag = 0 : totmand07ag = 0 : totmand08ag = 0 : totmand09ag = 0 : totmand10ag = 0 : totmand11ag = 0 : totmand12ag = 0
+                        totmand01ag1 = 0 : totmand02ag1 = 0 : totmand03ag1 = 0 : totmand04ag1 = 0 : totmand05ag1 = 0 : totmand06ag1 = 0 : totmand07ag1 = 0 : totmand08ag1 = 0 : totmand09ag1 = 0 : totmand10ag1 = 0 : totmand11ag1 = 0 : totmand12ag1 = 0
+                        totmand01az2 = 0 : totmand02az2 = 0 : totmand03az2 = 0 : totmand04az2 = 0 : totmand05az2 = 0 : totmand06az2 = 0 : totmand07az2 = 0 : totmand08az2 = 0 : totmand09az2 = 0 : totmand10az2 = 0 : totmand11az2 = 0 : totmand12az2 = 0
                     End If
                 End If
                 ' A document with no matching row in mandanti reads as an empty name, since
@@ -1209,9 +1215,9 @@ Partial Public Class frmVelinatura1
 
 
             ' This is the subtotal for the last principal, which the in-loop check never reaches
-            ' because no further name follows it. Unlike the in-loop subtotal, this row uses the
+            ' because no further name follows it. Like the in-loop subtotal, this row uses the
             ' full detail layout, including the month columns and the to-be-invoiced split.
-            GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {(GridOrdini.RowCount), "", "", "", "TOTALE Mandante", "", Format(mymandtotimpprovv, "###,##0.00"), "", "", Format(mymandtotimpaz, "###,##0.00"), Format(mymandtotmataz, "###,##0.00"), "", Format(totmand01az, "N2"), Format(totmand02az, "N2"), Format(totmand03az, "N2"), Format(totmand04az, "N2"), Format(totmand05az, "N2"), Format(totmand06az, "N2"), Format(totmand07az, "N2"), Format(totmand08az, "N2"), Format(totmand09az, "N2"), Format(totmand10az, "N2"), Format(totmand11az, "N2"), Format(totmand12az, "N2"), "", "", Format(mymandtotimpag, "###,##0.00"), Format(mymandtotmatag, "###,##0.00"), "", Format(totmand01ag, "N2"), Format(totmand02ag, "N2"), Format(totmand03ag, "N2"), Format(totmand04ag, "N2"), Format(totmand05ag, "N2"), Format(totmand06ag, "N2"), Format(totmand07ag, "N2"), Format(totmand08ag, "N2"), Format(totmand09ag, "N2"), Format(totmand10ag, "N2"), Format(totmand11ag, "N2"), Format(totmand12ag, "N2"), "", "", Format(mymandtotimpag1, "###,##0.00"), Format(mymandtotmatag1, "###,##0.00"), "", Format(totmand01ag1, "N2"), Format(totmand02ag1, "N2"), Format(totmand03ag1, "N2"), Format(totmand04ag1, "N2"), Format(totmand05ag1, "N2"), Format(totmand06ag1, "N2"), Format(totmand07ag1, "N2"), Format(totmand08ag1, "N2"), Format(totmand09ag1, "N2"), Format(totmand10ag1, "N2"), Format(totmand11ag1, "N2"), Format(totmand12ag1, "N2"), "", Format(totmand01az2, "N2"), Format(totmand02az2, "N2"), Format(totmand03az2, "N2"), Format(totmand04az2, "N2"), Format(totmand05az2, "N2"), Format(totmand06az2, "N2"), Format(totmand07az2, "N2"), Format(totmand08az2, "N2"), Format(totmand09az2, "N2"), Format(totmand10az2, "N2"), Format(totmand11az2, "N2"), Format(totmand12az2, "N2")})
+            GridOrdini.Rows.Insert(GridOrdini.RowCount, RigaTotaleMandante())
 
             GridOrdini.Rows(GridOrdini.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Aqua
             GridOrdini.Rows(GridOrdini.Rows.Count - 1).DefaultCellStyle.Font = New Font(GridOrdini.Font, FontStyle.Bold)

@@ -1,8 +1,9 @@
 // A stand-in for Microsoft.Office.Interop.Excel (the Excel host program), written for MelneNix from
 // its callers: only the members MelneNix calls. Workbooks are real .xlsx workbooks kept through
 // ClosedXML. Excel shows the user its window; here, when the program hands the visible instance
-// over to the user (UserControl = True), each workbook is saved under %TEMP%\MelneNix-Excel and
-// opened with the desktop's spreadsheet program, where there is one.
+// over to the user (UserControl = True), or once its handler is done with a visible instance, each
+// workbook is saved under %TEMP%\MelneNix-Excel and opened with the desktop's spreadsheet program,
+// where there is one.
 using System;
 using System.Collections.Generic;
 using System.Diagnostics;
@@ -11,6 +12,8 @@ using System.IO;
 using System.Linq;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
+using System.Threading;
+using System.Windows.Forms;
 using ClosedXML.Excel;
 
 namespace Microsoft.Office.Interop.Excel
@@ -32,7 +35,20 @@ namespace Microsoft.Office.Interop.Excel
         public Application() { Workbooks = new Workbooks(this); }
 
         public Workbooks Workbooks { get; }
-        public bool Visible { get; set; }
+
+        // Excel shows a visible workbook to the user as it is: once the program's handler is back in the message
+        // loop, each workbook not yet handed over is, as UserControl = True does at once.
+        public bool Visible
+        {
+            get { return visible; }
+            set
+            {
+                if (value && !visible && SynchronizationContext.Current is WindowsFormsSynchronizationContext)
+                    SynchronizationContext.Current.Post(_ => HandOver(), null);
+                visible = value;
+            }
+        }
+        private bool visible;
         public Workbook ActiveWorkbook { get; internal set; }
         public Worksheet ActiveSheet => ActiveWorkbook?.ActiveSheet;
         public Range Cells => ActiveSheet.Cells;
@@ -40,7 +56,12 @@ namespace Microsoft.Office.Interop.Excel
 
         public bool UserControl
         {
-            set { if (value && Visible) foreach (var wb in Workbooks.Items) wb.ShowToUser(); }
+            set { if (value) HandOver(); }
+        }
+
+        private void HandOver()
+        {
+            if (Visible) foreach (var wb in Workbooks.Items) wb.ShowToUser();
         }
     }
 
@@ -101,8 +122,12 @@ namespace Microsoft.Office.Interop.Excel
             File.WriteAllBytes(fileName, stream.ToArray());
         }
 
+        private bool shown;
+
         internal void ShowToUser()
         {
+            if (shown) return;
+            shown = true;
             var dir = Path.Combine(Path.GetTempPath(), "MelneNix-Excel");
             Directory.CreateDirectory(dir);
             var file = Path.Combine(dir, name + "-" + DateTime.Now.ToString("yyyyMMdd-HHmmss") + ".xlsx");

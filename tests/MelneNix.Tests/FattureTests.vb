@@ -170,7 +170,7 @@ Public Class FattureTests
         Messaggi(Sub() f.cmdFattEl.PerformClick())
         Dim xml = IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "FattureElettroniche", "Fattura-9001-" & Now.Year & ".xml"))
         Assert.Contains("<Numero>9001</Numero>", xml)
-        Assert.Contains("<ImportoTotaleDocumento>1025.00</ImportoTotaleDocumento>", xml)
+        Assert.Contains("<ImportoTotaleDocumento>1220.00</ImportoTotaleDocumento>", xml)
         Assert.Contains("<Denominazione>Mandante Fatture</Denominazione>", xml)
         ' Mail to the principal through the SMTP sink.
         Dim porta = 2590

@@ -290,9 +290,9 @@ Partial Public Class frmFattureM
         cn.Close()
         lblNumRigheOrdine.Text = "# Righe: " & DettOrdine.Rows.Count
         frmtDec = NumeroDecimali(txtIDMan.Text)
-        TrovaDateERateInPartitario(txtDataOrd.Text, txtNumOrdMan.Text, Val(txtIDMan.Text), Val(txtIDCli.Text), Mid(cbTipoDoc.Text, 1, 2))
         ' the payment terms (pareggiato ...) that Salva writes the ledger by
         TrovaDatiPagamento(Val(txtIDPag.Text))
+        TrovaDateERateInPartitario(txtDataOrd.Text, txtNumOrdMan.Text, Val(txtIDMan.Text), Val(txtIDCli.Text), Mid(cbTipoDoc.Text, 1, 2))
         ChiusuraOrdine = False
         GroupBox2.Visible = False
         GroupBox3.Visible = False

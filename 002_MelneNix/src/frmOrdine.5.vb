@@ -154,7 +154,7 @@ Partial Public Class frmOrdine
                 ' With type "P" the box holds a percentage of the line taxable total, e.g. 500 at
                 ' 10 gives a transport charge of 50. The charge is then added to the taxable
                 ' total, and its VAT at perctrasp (50 at 22 gives 11.00, rounded to two decimals)
-                ' goes into the order total.
+                ' to the VAT; both go into the order total.
                 Dim iperc As Double = txtTotTrasporto.Text
                 Dim elem As Double
                 '
@@ -171,7 +171,9 @@ Partial Public Class frmOrdine
             '
             txtTotNr.Text = TotNr
             '
-            Tottotale += ivatrasp
+            ' the transport and its VAT in the order total, as in a quote (taxable 130, VAT 28,60, total 158,60)
+            TotIva += ivatrasp
+            Tottotale = TotImponibile + TotIva
             '
             txtTotQnt.Text = TotQnt
             '

@@ -107,4 +107,50 @@ Public Module Aiuti
         Return testi
     End Function
 
+    ''' <summary>Runs the action with the program's outgoing mail ("PEC" settings) pointed at the SMTP sink
+    ''' (stubs/smtpsink.py) on 127.0.0.1, and returns what the sink received; the settings are put back.</summary>
+    Public Function PostaInviata(azione As Action) As String
+        Dim libera As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        libera.Start()
+        Dim porta = CType(libera.LocalEndpoint, Net.IPEndPoint).Port
+        libera.Stop()
+        Dim radice = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(IO.Path.Combine(radice, "stubs", "smtpsink.py"))
+            radice = IO.Path.GetDirectoryName(radice.TrimEnd(IO.Path.DirectorySeparatorChar))
+        Loop
+        Dim app = GetType(MelneNix.frmMain).Assembly.GetCustomAttribute(Of AssemblyProductAttribute)().Product
+        Dim nomi = {"User", "Password", "Porta", "Server"}
+        Dim prima = nomi.Select(Function(n) GetSetting(app, "PEC", n, "")).ToArray()
+        Dim ricevuto As New Text.StringBuilder
+        Dim pronto As New Threading.ManualResetEventSlim, arrivato As New Threading.ManualResetEventSlim
+        Using sink = Process.Start(New ProcessStartInfo("python3", """" & IO.Path.Combine(radice, "stubs", "smtpsink.py") & """ " & porta) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            AddHandler sink.OutputDataReceived, Sub(o, e)
+                                                    If e.Data Is Nothing Then Return
+                                                    SyncLock ricevuto
+                                                        ricevuto.AppendLine(e.Data)
+                                                    End SyncLock
+                                                    If e.Data.StartsWith("SMTP sink listening") Then pronto.Set()
+                                                    If e.Data = "=== END" Then arrivato.Set()
+                                                End Sub
+            sink.BeginOutputReadLine()
+            Try
+                pronto.Wait(10000)
+                Dim valori = {"agenzia@example.it", "x", CStr(porta), "127.0.0.1"}
+                For i = 0 To 3
+                    SaveSetting(app, "PEC", nomi(i), valori(i))
+                Next
+                azione()
+                arrivato.Wait(10000)
+            Finally
+                For i = 0 To 3
+                    SaveSetting(app, "PEC", nomi(i), prima(i))
+                Next
+                sink.Kill()
+            End Try
+        End Using
+        SyncLock ricevuto
+            Return ricevuto.ToString()
+        End SyncLock
+    End Function
+
 End Module

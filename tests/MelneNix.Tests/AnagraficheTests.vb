@@ -124,6 +124,21 @@ Public Class AnagraficheTests
     End Sub
 
     <Fact>
+    Public Sub Cliente_salvato_dopo_gli_articoli_inevasi_ed_eliminato()
+        'a window of the orders (Articoli inevasi) opened and closed: the client saved later is a plain client
+        Apri(Of MelneNix.frmInevaso)(main.ArticoliInevasiToolStripMenuItem).Close()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
+        Assert.Contains("OK - Cliente Salvato.", NuovoCliente(f, "Cliente Due"))
+        Assert.Equal(0L, CLng(Valore("select count(*) from mand_cli where codcli in (select codcli from clienti where RagSoc='Cliente Due')")))
+        Assert.True(f.Visible)
+        'Elimina on the client just saved asks about it by the card's name
+        Dim m = Messaggi(Sub() f.Button4.PerformClick(), DialogResult.Yes)
+        Assert.Equal("Sei Sicuro di cancellare il cliente Cliente Due ?", m(0))
+        Assert.Contains("OK - Cliente Cancellato.", m)
+        Assert.Equal(0L, CLng(Valore("select count(*) from clienti where RagSoc='Cliente Due'")))
+    End Sub
+
+    <Fact>
     Public Sub Cliente_ordini_e_fatture_dalla_scheda()
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         NuovoCliente(f, "Cliente Ordini")

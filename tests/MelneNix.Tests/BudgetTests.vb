@@ -263,4 +263,76 @@ Public Class BudgetTests
         Assert.Equal(0L, CLng(Valore("select count(*) from promozioni where codman=@p0", codman)))
     End Sub
 
+    ''' <summary>A monthly budget entered on the card: principal and agent in their combos, January, July (ordered
+    ''' and invoiced) and January's %, saved.</summary>
+    Private Function NuovoBudgetMensile(f As MelneNix.frmBudgetM, gennaio As String) As List(Of String)
+        f.cmdNuovo.PerformClick()
+        f.cbMandante.SelectedValue = codman.ToString
+        f.cbAgente.SelectedValue = codage
+        f.txtImporto1.Text = gennaio
+        f.txtImporto7.Text = "300"
+        f.txtImportoF7.Text = "250"
+        f.txtPerc1.Text = "5"
+        Return Messaggi(Sub() f.cmdSalva.PerformClick())
+    End Function
+
+    <Fact>
+    Public Sub BudgetMensileSalvaCercaApreModificaElimina()
+        Dim f = Apri(Of MelneNix.frmBudgetM)(Function(m) m.BudgetMensileToolStripMenuItem)
+        Assert.Equal({"OK ! Budget salvato con successo."}, NuovoBudgetMensile(f, "1.000,50"))
+        Assert.Equal({"OK ! Budget salvato con successo."}, NuovoBudgetMensile(f, "200"))
+        Dim id = CInt(Valore("select idriga from targetm where codman=@p0 and tar1=1000.5", codman))
+        Assert.Equal($"{codage}|{Year(Today)}|300.00|250.00|5.00|1300.50|250.00", Valore("select concat_ws('|', codage, competenza, 0+tar7, 0+tar7f, 0+Perctar1, 0+tottar, 0+tottarf) from targetm where idriga=@p0", id))
+        'the list's own principal combo searches; the card's choice does not move it
+        Assert.Equal(-1, f.cbMandanteR.SelectedIndex)
+        f.cbMandanteR.SelectedValue = codman.ToString
+        f.cmdCerca.PerformClick()
+        Assert.Equal(2, f.GridTarget.Rows.Count)
+        ApriRiga(f.GridTarget, id)
+        Assert.Equal({"Mandante Budget", "Agente Budget", "1.000,50", "1.300,50"}, {f.cbMandante.Text, f.cbAgente.Text, f.txtImporto1.Text, f.txtTotO.Text})
+        f.cmdModifica.PerformClick()
+        f.txtImporto2.Text = "100"
+        Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
+        Assert.Equal("100.00|1400.50", Valore("select concat_ws('|', 0+tar2, 0+tottar) from targetm where idriga=@p0", id))
+        f.cmdCerca.PerformClick()
+        Assert.Equal(2, f.GridTarget.Rows.Count)
+        ApriRiga(f.GridTarget, id)
+        Assert.Equal({"Sei Sicuro di cancellare il target selezionato ?", "OK - Target cancellato con successo."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
+        Assert.Equal(1L, CLng(Valore("select count(*) from targetm where codman=@p0", codman)))
+        Assert.Equal(1, f.GridTarget.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PromozioneElencataRiapertaERigaCancellata()
+        Dim f = ApriPromozioni()
+        Scegli(f)
+        f.txtTitoloPromo.Text = "Promo inverno"
+        Riga(f, "ART-E", "2", "3")
+        f.cmdIns.PerformClick()
+        Riga(f, "ART-F", "1", "4")
+        f.cmdIns.PerformClick()
+        Assert.Equal({"OK - PROMOZIONE salvata con successo."}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        'the window opened again lists the promotions; searched by the principal chosen in its combo
+        f.Close()
+        Dim main = MelneNix.My.MyProject.Forms.frmMain
+        main.PromozioniToolStripMenuItem.PerformClick()
+        f = main.MdiChildren.OfType(Of MelneNix.frmPromozioni)().Single()
+        Assert.Contains(f.GridListaOrdini.Rows.Cast(Of DataGridViewRow), Function(x) x.Cells(10).Value = "Promo inverno")
+        f.cbMan.SelectedValue = codman.ToString
+        f.Button4.PerformClick()
+        Dim r = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Single()
+        Assert.Equal({"Mandante Budget", "Cliente Budget", "Promo inverno"}, {r.Cells(3).Value, r.Cells(4).Value, r.Cells(10).Value})
+        f.GridListaOrdini.CurrentCell = r.Cells(1)
+        Evento(f.GridListaOrdini, "DoubleClick")
+        Assert.Equal("Promo inverno", f.txtTitoloPromo.Text)
+        Assert.Equal({"ART-E", "ART-F"}, f.DettOrdine.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(1).Value)))
+        'a line picked by double-click and cancelled
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(1).Cells(1)
+        Evento(f.DettOrdine, "DoubleClick")
+        Assert.True(f.cmdCan.Enabled)
+        Assert.Equal({"Sei sicuro di cancellare la riga selezionata ?  ", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdCan.PerformClick(), DialogResult.Yes))
+        Assert.Equal({"ART-E"}, f.DettOrdine.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(1).Value)))
+        Assert.Equal("ART-E", Valore("select group_concat(codart) from promozioni where codman=@p0", codman))
+    End Sub
+
 End Class

@@ -307,7 +307,13 @@ Public Class ContabilitaTests
         p.cmdCerca.PerformClick()
         Seleziona(p.GridPartite, Riga(p.GridPartite, 0, CStr(id)), 3)
         Messaggi(Sub() Evento(p.GridPartite, "DoubleClick", EventArgs.Empty))
+        prima = Now.AddSeconds(-1)
         Assert.Empty(Messaggi(Sub() p.cmdExcel.PerformClick()))
+        'once the handler is done, the visible letter reaches the user
+        file = IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetTempPath(), "MelneNix-Excel"), "Incasso-*.xlsx").Single(Function(x) IO.File.GetLastWriteTime(x) >= prima)
+        foglio = xl.Workbooks.Open(file).ActiveSheet
+        Assert.Equal("Mandante Contabilità", foglio.Cells(14, 7).Value)
+        Assert.Contains("30,00", Enumerable.Range(18, 20).Select(Function(r) CStr(foglio.Cells(r, 10).Value)))
         Sql("delete from agenzia where ragsoc='Agenzia Rossi'")
     End Sub
 

@@ -16,10 +16,11 @@ Public Class FattureTests
         Sql("delete from listino where codicearticolo like 'FAT-%'")
         Sql("delete from mandanti where RagSoc like '% Fatture'")
         Sql("delete from clienti where RagSoc like '% Fatture'")
-        Sql("delete from tabpagamenti where codpag = 9091")
+        Sql("delete from tabpagamenti where codpag in (9091, 9092)")
         Sql("insert into mandanti (RagSoc, email) values ('Mandante Fatture', 'mandante.fatture@example.it')")
         Sql("insert into clienti (RagSoc) values ('Cliente Fatture')")
         Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9091, 'Rimessa 30 Fatture', 1, 30, 30, 0, 0, 'N', 'N', 0)")
+        Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9092, 'Rimessa Diretta Fatture', 1, 0, 0, 1, 0, 'N', 'N', 0)")
         Sql("insert into configurazione (AnnoRif, PercIva, PercRit, PercSuRit, PercEna, MaxEnasarco) select @p0, 22, 23, 50, 8, 5000 from dual where not exists (select 1 from configurazione where AnnoRif = @p0)", CStr(Now.Year))
         CodMan = CStr(Valore("select codman from mandanti where RagSoc = 'Mandante Fatture'"))
         CodCli = CStr(Valore("select codcli from clienti where RagSoc = 'Cliente Fatture'"))
@@ -200,7 +201,7 @@ Public Class FattureTests
     ' ---- frmFattureM ----
 
     ''' <summary>A new document: header, one line of 3 x 12.50 less 10%, payment, save.</summary>
-    Private Function NuovoDocumento(f As MelneNix.frmFattureM) As List(Of String)
+    Private Function NuovoDocumento(f As MelneNix.frmFattureM, Optional pagamento As String = "Rimessa 30 Fatture") As List(Of String)
         f.Button6.PerformClick()
         f.txtNumOrdMan.Text = "FAT-1"
         Scegli(f.cbMandante, "Mandante Fatture")
@@ -211,7 +212,7 @@ Public Class FattureTests
         f.txtSc1.Text = "10"
         Evento(f.txtSc1, "OnLostFocus", EventArgs.Empty)
         Dim m = Messaggi(Sub() f.cmdIns.PerformClick())
-        Scegli(f.cbPagamento, "Rimessa 30 Fatture")
+        Scegli(f.cbPagamento, pagamento)
         f.Button14.PerformClick()
         m.AddRange(Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
         Return m
@@ -259,6 +260,24 @@ Public Class FattureTests
         Messaggi(Sub() f.cmdEliminaOrdine.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, CLng(Valore("select count(*) from fatture where F_NumFat='FAT-1'")))
         Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='FAT-1'")))
+    End Sub
+
+    <Fact>
+    Public Sub Documenti_RiapertoERisalvatoTieneLePartite()
+        Dim f = ApriDocumenti()
+        NuovoDocumento(f, "Rimessa Diretta Fatture")
+        Dim partite = "select group_concat(concat_ws(':', 0+importo, pagato) order by importo, pagato) from partite where numfat='FAT-1'"
+        Dim primo = CStr(Valore(partite))
+        Scegli(f.cbMan, "Mandante Fatture")
+        f.chkDate.Checked = True
+        Messaggi(Sub() f.Button4.PerformClick())
+        f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows(0).Cells(1)
+        Evento(f.GridListaOrdini, "OnDoubleClick", EventArgs.Empty)
+        f.cmdModificaOrdine.PerformClick()
+        Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        'paid on the spot: the re-saved document keeps its paid instalment
+        Assert.Contains(":S", primo)
+        Assert.Equal(primo, CStr(Valore(partite)))
     End Sub
 
     <Fact>

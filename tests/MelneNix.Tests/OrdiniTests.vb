@@ -233,4 +233,90 @@ Public Class OrdiniTests
         Assert.Contains("120,00", i.lblTot2.Text)
     End Sub
 
+    <Fact>
+    Public Sub TrasportoScontoCassaERicalcolo()
+        Sql("delete from tabtrasporti where idman=@p0", codman)
+        Sql("insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (@p0, 'Corriere Ordini', 'I', 10, 22, 0)", codman)
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Messaggi(Sub() f.Trasporti.PerformClick())
+        Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti).First()
+        t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t.GridTrasporti, {EventArgs.Empty})
+        t.cmdApplica.PerformClick()
+        '120 + transport 10; VAT 22% of 130 = 28,60
+        Assert.Equal({"130,00", "28,60", "158,60"}, {f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
+        'cash discount 10%: 13,00 off the taxable, 2,86 off the VAT
+        f.RadioButton5.Checked = True
+        f.txtSconto.Text = "10"
+        f.Button5.PerformClick()
+        Assert.Equal({"117,00", "25,74", "142,74", "13,00"}, {f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text, f.txtTotSconto.Text})
+        Messaggi(Sub() f.cmdSalvaOrdine.PerformClick())
+        Assert.Equal("10|13|117|142.74", Valore("select concat_ws('|', 0+SpeseTrasporto, 0+scontocassa, 0+imponibile, 0+totaleord) from ordini where idordine=@p0", id))
+        'Ricalcola: the totals from the lines and the transport again
+        f.Button10.PerformClick()
+        Assert.Equal("158,60", f.txtTotTotale.Text)
+        'Chiudi goes back to the list, and the list's Chiudi closes the window
+        f.Button23.PerformClick()
+        Assert.False(f.Ordine.Visible)
+        Assert.True(f.GroupBox2.Visible)
+        f.Button3.PerformClick()
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Invia_OrdineConPdfAClienteEAgente()
+        Sql("update clienti set email='cliente.ordini@example.it' where codcli=@p0", codcli)
+        Sql("update agenti set email='agente.ordini@example.it' where codage=@p0", codage)
+        Dim rep = IO.Path.Combine(Application.StartupPath, "report")
+        IO.Directory.CreateDirectory(rep)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(OrdiniTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/Ordine.frx"), IO.Path.Combine(rep, "Ordine.frx"), True)
+        Dim f = ApriOrdini()
+        Dim m As List(Of String) = Nothing
+        Dim posta = PostaInviata(Sub()
+                                     NuovoOrdine(f)
+                                     m = Messaggi(Sub() f.cmdInvia.PerformClick(), DialogResult.Yes)
+                                 End Sub)
+        Assert.Contains("OK !!! - Il messaggio è stato inviato correttamente", m)
+        Assert.Contains("<cliente.ordini@example.it>", posta)
+        Assert.Contains("<agente.ordini@example.it>", posta)
+        Assert.Contains("Ordine-" & f.txtNumOrdMand.Text & "-Mandante O", posta)
+        Assert.Equal("inviat", Valore("select codban from ordini where idordine=@p0", CInt(f.txtNumOrd.Text)))
+    End Sub
+
+    <Fact>
+    Public Sub Evasione_ParzialeDallaRigaEOrdineUnaVolta()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim idord = f.txtNumOrd.Text
+        Dim ev = DalMenu(Of MelneNix.frmEvasionePiu)(Function(m) m.EvasioneOrdiniToolStripMenuItem)
+        ev.cmdNuovo.PerformClick()
+        ev.cbMandante.SelectedIndex = ev.cbMandante.FindStringExact("Mandante Ordini")
+        ev.cbCliente.SelectedIndex = ev.cbCliente.FindStringExact("Cliente Ordini")
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ev.txtNumOrd1, {New KeyEventArgs(Keys.F9)})
+        ev.listaOrdini.CurrentCell = ev.listaOrdini.Rows(0).Cells(1)
+        'double-clicked twice, the order is taken once
+        For i = 1 To 2
+            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ev.listaOrdini, {EventArgs.Empty})
+        Next
+        Assert.Equal("", ev.txtNumOrd2.Text)
+        ev.cmdIns.PerformClick()
+        'the line's panel: 5 of the 12 to invoice
+        ev.DettOrdine.CurrentCell = ev.DettOrdine.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ev.DettOrdine, {EventArgs.Empty})
+        Assert.True(ev.GroupBox5.Visible)
+        Assert.Equal("12", ev.txtNR.Text)
+        ev.txtNR.Text = "5"
+        ev.Button15.PerformClick()
+        Assert.Equal({"50,00", "50,00", "61,00"}, {CStr(ev.DettOrdine.Rows(0).Cells(13).Value), ev.TextBox2.Text, ev.TextBox4.Text})
+        ev.Button16.PerformClick()
+        ev.TextBox1.Text = "78"
+        Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() ev.cmdSalva.PerformClick()))
+        Dim idfat = CInt(ev.txtNumOrd.Text)
+        Assert.Equal(61.0, CDbl(Valore("select F_Totalefat from fatture where idfat=@p0", idfat)))
+        Assert.Equal("5|50", Valore("select concat_ws('|', 0+df_Nr, 0+DF_Totale) from dettfatture where idfat=@p0", idfat))
+        Assert.Equal(2, CInt(Valore("select evaso from ordini where idordine=@p0", idord)))
+    End Sub
+
 End Class

@@ -186,6 +186,13 @@ Public Class PreventiviTests
         Assert.Equal("10,00", f.txtTotTrasporto.Text)
         Assert.Equal("28,60", f.txtTotIva.Text)
         Assert.Equal("158,60", f.txtTotTotale.Text)
+        'cash discount 10%, then Ricalcola takes it off again
+        f.RadioButton5.Checked = True
+        f.txtSconto.Text = "10"
+        f.Button5.PerformClick()
+        Assert.Equal({"117,00", "25,74", "142,74"}, {f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
+        f.Button10.PerformClick()
+        Assert.Equal("158,60", f.txtTotTotale.Text)
     End Sub
 
     <Fact>
@@ -290,46 +297,27 @@ Public Class PreventiviTests
     End Function
 
     <Fact>
-    Public Sub EmailAlMandanteConAllegato()
+    Public Sub EmailDelPreventivoRiaperto()
         Dim dir = Path.Combine(Application.StartupPath, "report")
         Directory.CreateDirectory(dir)
         File.Copy(Path.Combine(Path.GetDirectoryName(New Uri(GetType(PreventiviTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/Preventivo.frx"), Path.Combine(dir, "Preventivo.frx"), True)
-        Dim libera As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        libera.Start()
-        Dim porta = CType(libera.LocalEndpoint, IPEndPoint).Port
-        libera.Stop()
-        Dim radice = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(radice, "stubs", "smtpsink.py"))
-            radice = Path.GetDirectoryName(radice.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim ricevuto As New Text.StringBuilder
-        Dim pronto As New Threading.ManualResetEventSlim, arrivato As New Threading.ManualResetEventSlim
-        Using sink = Process.Start(New ProcessStartInfo("python3", """" & Path.Combine(radice, "stubs", "smtpsink.py") & """ " & porta) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            AddHandler sink.OutputDataReceived, Sub(o, e)
-                                                    If e.Data Is Nothing Then Return
-                                                    SyncLock ricevuto
-                                                        ricevuto.AppendLine(e.Data)
-                                                    End SyncLock
-                                                    If e.Data.StartsWith("SMTP sink listening") Then pronto.Set()
-                                                    If e.Data = "=== END" Then arrivato.Set()
-                                                End Sub
-            sink.BeginOutputReadLine()
-            Try
-                Assert.True(pronto.Wait(10000))
-                Dim prima = Posta({"preventivi@example.it", "preventivi", porta.ToString, "127.0.0.1"})
-                Dim f = Apri()
-                NuovoPreventivo(f)
-                f.txtEmailMandante.Text = "mandante.preventivi@example.it"
-                Dim msg = Messaggi(Sub() Clic(f.cmdInvia), DialogResult.Yes)
-                Assert.Contains("OK !!! - Il messaggio è stato inviato correttamente", msg)
-                Assert.True(arrivato.Wait(10000))
-                Assert.Contains("RCPT TO:<mandante.preventivi@example.it>", ricevuto.ToString)
-                Assert.Contains("Subject: Preventivo n." & f.txtNumOrdMand.Text & " - Mandante Preventivi - Cliente Preventivi", ricevuto.ToString)
-                Posta(prima)
-            Finally
-                sink.Kill()
-            End Try
-        End Using
+        Sql("update clienti set email='cliente.preventivi@example.it' where codcli=@p0", codcli)
+        Sql("update agenti set email='agente.preventivi@example.it' where codage=@p0", codage)
+        Dim f = Apri()
+        Dim id = NuovoPreventivo(f)
+        'back to the list, then the quote reopened by double-click
+        f.Button23.PerformClick()
+        Assert.False(f.Ordine.Visible)
+        f.chkDate.Checked = True
+        f.Button4.PerformClick()
+        f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id).Cells(1)
+        Evento(f.GridListaOrdini, "DoubleClick")
+        Dim msg As List(Of String) = Nothing
+        Dim ricevuto = PostaInviata(Sub() msg = Messaggi(Sub() Clic(f.cmdInvia), DialogResult.Yes))
+        Assert.Contains("OK !!! - Il messaggio è stato inviato correttamente", msg)
+        Assert.Contains("<cliente.preventivi@example.it>", ricevuto)
+        Assert.Contains("<agente.preventivi@example.it>", ricevuto)
+        Assert.Contains("Subject: Preventivo n." & f.txtNumOrdMand.Text & " - Mandante Preventivi - Cliente Preventivi", ricevuto)
     End Sub
 
 End Class

@@ -167,6 +167,11 @@ Public Class StatisticheTests
         f.cmdCerca.PerformClick()
         Assert.Equal({"Altro Cliente Statistiche"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(1).Value)).ToArray())
         Assert.True(f.Button10.Enabled)
+        'every client of the agent invoiced: the message alone, and an empty list
+        Sql("insert into fatture (F_TipoDoc, F_NumFat, F_DataFat, F_CodMan, F_CodCli, F_CodAge, F_Imponibile) select 'FA', 'STAT-3', @p0, @p1, codcli, @p2, 100 from clienti where RagSoc='Altro Cliente Statistiche'", New Date(anno, 3, 20), codman, codage)
+        Assert.Equal({"ATTENZIONE - Nessun documento trovato!"}, Messaggi(Sub() f.cmdCerca.PerformClick()))
+        Assert.Equal(0, f.GridOrdini.Rows.Count)
+        Assert.False(f.Button10.Enabled)
     End Sub
 
     <Fact>

@@ -127,8 +127,13 @@ Public Class VelinaturaTests
         'refused and the cell and the database keep the amount.
         Scrivi(f.GridOrdini, 0, 10, "4")
         Assert.Equal("40,00", f.GridOrdini.Rows(0).Cells(11).Value)
-        Assert.Equal({"Valore non numerico"}, Messaggi(Sub() Scrivi(f.GridOrdini, 0, 11, "x")))
-        Assert.Equal("40,00", f.GridOrdini.Rows(0).Cells(11).Value)
+        'the TOTALE rows and the labels follow the stored figure (30 + 40)
+        Attendi(Function() f.lblTot3.Text = "Totale Importo Ag: 70,00")
+        Assert.Equal("Totale Importo Ag: 70,00", f.lblTot3.Text)
+        Assert.Equal({"70,00", "70,00"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(x) x.Cells(4).Value & "" Like "TOTAL*").Select(Function(x) CStr(x.Cells(11).Value)))
+        Dim r4 = f.GridOrdini.Rows.Cast(Of DataGridViewRow).First(Function(x) x.Cells(11).Value & "" = "40,00" And x.Cells(3).Value & "" = "VEL-5").Index
+        Assert.Equal({"Valore non numerico"}, Messaggi(Sub() Scrivi(f.GridOrdini, r4, 11, "x")))
+        Assert.Equal("40,00", f.GridOrdini.Rows(r4).Cells(11).Value)
         Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-5' and mediaag=4 and impag=40")))
         Alza(f.GridOrdini, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
@@ -227,6 +232,28 @@ Public Class VelinaturaTests
         Assert.Equal({"ATTENZIONE ! - Nessun documento trovato."}, Messaggi(Sub() f.cbComp2.SelectedItem = "2022"))
         f.cbComp2.SelectedItem = "2023"
         Assert.Equal("5,00", RigaDoc(f.GridOrdini, "VEL-9").Cells(13).Value)
+    End Sub
+
+    <Fact>
+    Public Sub MensileCalendarioSubtotaliPerMandante()
+        Sql("insert into mandanti (RagSoc) select 'Mandante Velinatura Z' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Velinatura Z')")
+        Dim codman2 = CInt(Valore("select codman from mandanti where RagSoc='Mandante Velinatura Z'"))
+        Dim nuova = "insert into fattprovpag1 (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimpdoc, provvaz, impaz, maturatoAz, `01Az`, `02Az`, computata) values ('FA', @p0, curdate(), @p1, @p2, 7, 3, 1000, 5, 50, @p3, @p4, @p5, 'T')"
+        Sql(nuova, "VEL-11", codman, codcli, 70, 30, 40)
+        Sql(nuova, "VEL-12", codman2, codcli, 10, 10, 0)
+        'and their statement rows, which the list shows before the calendar
+        Riga("VEL-11")
+        Riga("VEL-12")
+        Sql("update fattprovpag set computata='T', codman=if(numfat='VEL-12', @p0, codman) where numfat in ('VEL-11', 'VEL-12')", codman2)
+        Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
+        f.ComputateAll.Checked = True
+        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='Cliente Velinatura'")(0)("ID")
+        f.Button1.PerformClick()
+        f.cmdMesi.PerformClick()
+        'each principal's subtotal in the calendar layout: label, amounts and its own months (Gennaio, Febbraio)
+        Dim subtotali = f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(4).Value & "" = "TOTALE Mandante").
+            Select(Function(r) String.Join("|", {3, 8, 10, 12, 13}.Select(Function(i) r.Cells(i).Value & ""))).ToList()
+        Assert.Equal({"||70,00|30,00|40,00", "||10,00|10,00|0,00"}, subtotali)
     End Sub
 
     <Fact>

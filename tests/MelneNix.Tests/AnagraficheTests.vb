@@ -126,7 +126,7 @@ Public Class AnagraficheTests
     <Fact>
     Public Sub Cliente_salvato_dopo_gli_articoli_inevasi_ed_eliminato()
         'a window of the orders (Articoli inevasi) opened and closed: the client saved later is a plain client
-        Apri(Of MelneNix.frmInevaso)(main.ArticoliInevasiToolStripMenuItem).Close()
+        Messaggi(Sub() Apri(Of MelneNix.frmInevaso)(main.ArticoliInevasiToolStripMenuItem).Close())
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         Assert.Contains("OK - Cliente Salvato.", NuovoCliente(f, "Cliente Due"))
         Assert.Equal(0L, CLng(Valore("select count(*) from mand_cli where codcli in (select codcli from clienti where RagSoc='Cliente Due')")))

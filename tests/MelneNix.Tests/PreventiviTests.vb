@@ -318,6 +318,10 @@ Public Class PreventiviTests
         Assert.Contains("<cliente.preventivi@example.it>", ricevuto)
         Assert.Contains("<agente.preventivi@example.it>", ricevuto)
         Assert.Contains("Subject: Preventivo n." & f.txtNumOrdMand.Text & " - Mandante Preventivi - Cliente Preventivi", ricevuto)
+        'Chiudi back to the list, then the list's Chiudi closes the window
+        f.Button23.PerformClick()
+        f.Button3.PerformClick()
+        Assert.True(f.IsDisposed)
     End Sub
 
 End Class

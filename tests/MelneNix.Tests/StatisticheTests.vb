@@ -198,6 +198,8 @@ Public Class StatisticheTests
         Dim foglio = UltimoExcel(prima)
         Assert.StartsWith("CONFRONTO FATTURATO PER CLIENTE", CStr(foglio.Cells(1, 1).Value))
         Assert.Equal("Cliente", foglio.Cells(2, 1).Value)
+        f.cmdChiudi.PerformClick()
+        Assert.True(f.IsDisposed)
     End Sub
 
     <Fact>

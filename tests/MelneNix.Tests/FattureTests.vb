@@ -174,28 +174,10 @@ Public Class FattureTests
         Assert.Contains("<ImportoTotaleDocumento>1220.00</ImportoTotaleDocumento>", xml)
         Assert.Contains("<Denominazione>Mandante Fatture</Denominazione>", xml)
         ' Mail to the principal through the SMTP sink.
-        Dim porta = 2590
-        Using sink As New Process
-            sink.StartInfo = New ProcessStartInfo("python3", "../../../../../stubs/smtpsink.py " & porta) With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = IO.Path.GetDirectoryName(New Uri(GetType(FattureTests).Assembly.CodeBase).LocalPath)}
-            Dim testo As New Text.StringBuilder
-            AddHandler sink.OutputDataReceived, Sub(s, e) If e.Data IsNot Nothing Then SyncLock testo : testo.AppendLine(e.Data) : End SyncLock
-            sink.Start()
-            sink.BeginOutputReadLine()
-            Try
-                Threading.Thread.Sleep(1500)
-                ' Application.ProductName as the program's code sees it (its own assembly's product).
-                Dim prodotto = CType(Attribute.GetCustomAttribute(GetType(MelneNix.frmFatture).Assembly, GetType(AssemblyProductAttribute)), AssemblyProductAttribute).Product
-                SaveSetting(prodotto, "PEC", "User", "agenzia.fatture@example.it")
-                SaveSetting(prodotto, "PEC", "Password", "x")
-                SaveSetting(prodotto, "PEC", "Server", "127.0.0.1")
-                SaveSetting(prodotto, "PEC", "Porta", CStr(porta))
-                Assert.Equal({"OK !!! - Il messaggio è stato inviato correttamente"}, Messaggi(Sub() f.cmdInvia.PerformClick()))
-                Attendi(Function() testo.ToString().Contains("=== END"), 5000)
-                Assert.Contains("RCPT TO:<mandante.fatture@example.it>", testo.ToString())
-            Finally
-                sink.Kill()
-            End Try
-        End Using
+        Dim m As List(Of String) = Nothing
+        Dim ricevuto = PostaInviata(Sub() m = Messaggi(Sub() f.cmdInvia.PerformClick()))
+        Assert.Equal({"OK !!! - Il messaggio è stato inviato correttamente"}, m)
+        Assert.Contains("RCPT TO:<mandante.fatture@example.it>", ricevuto)
     End Sub
 
     ' ---- frmFattureM ----

@@ -458,6 +458,17 @@ Partial Public Class frmPromozioni
         CaricaElencoPromozioni()
     End Sub
 
+    ''' <summary>Chiudi of the entry: empties it and shows the list again, reloaded (as the order window's Chiudi).</summary>
+    Private Sub Button23_Click(sender As Object, e As EventArgs) Handles Button23.Click
+        svuotacampitestata()
+        svuotacampidettaglio()
+        GroupBox1.Visible = False
+        Ordine.Visible = False
+        GroupBox2.Visible = True
+        GroupBox3.Visible = True
+        CaricaElencoPromozioni()
+    End Sub
+
     ''' <summary>
     ''' The list of saved promotions, one row a promotion (number and principal) for the principal and client chosen
     ''' in cbMan / cbCli: number in cell 1, Attiva (True or False, as text) in cell 9 and the principal's code in cell 11, which the

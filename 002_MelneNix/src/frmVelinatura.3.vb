@@ -123,8 +123,8 @@ Partial Public Class frmVelinatura
     ''' </summary>
     Private Sub GridOrdini_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GridOrdini.CellEndEdit
         ModificaRiga(GridOrdini.Rows(e.RowIndex), e.ColumnIndex, 23)
-        ' a stored row: the TOTALE rows and the labels follow, as after Elimina and Duplica (once the edit has ended)
-        If GridOrdini.Rows(e.RowIndex).Cells(23).Value & "" <> "" Then BeginInvoke(New MethodInvoker(AddressOf CaricaElencoFatture))
+        ' the TOTALE rows and the labels follow the edit, on a stored row and on an invoice of the list alike
+        Totali(GridOrdini, {NB, lblTot1, lblTot2, lblTot3, lblTot4})
     End Sub
 
     ''' <summary>Cells 6 to 15 of the list row r (id of the fattprovpag row in cell colID) after cell col was edited.</summary>

@@ -162,12 +162,12 @@ Partial Public Class frmVelinatura
             cn.Close()
             Return False
         End If
-        ' tot / mand: imponibile, Az, Ag, Ag1 of all documents / of the current principal; v: cells 6 to 15
-        Dim tot(3), mand(3), v(9) As Double
+        ' v: cells 6 to 15
+        Dim v(9) As Double
         Dim prec As String = Nothing
         Dim n As Integer = 0
         Do Until rs.EOF
-            If prec IsNot Nothing AndAlso prec <> rs("nomemandante").Value.ToString Then RigaTotale(grid, "TOTALE Mandante", mand)
+            If prec IsNot Nothing AndAlso prec <> rs("nomemandante").Value.ToString Then RigaTotale(grid, "TOTALE Mandante")
             prec = rs("nomemandante").Value.ToString
             Dim c() As String
             If daFatture.Checked Then
@@ -195,31 +195,47 @@ Partial Public Class frmVelinatura
             For Each cella As DataGridViewCell In grid.Rows(grid.RowCount - 1).Cells
                 cella.Tag = cella.Value
             Next
-            For k = 0 To 3
-                mand(k) += v(If(k = 0, 0, k * 3 - 1))
-                tot(k) += v(If(k = 0, 0, k * 3 - 1))
-            Next
             rs.MoveNext()
         Loop
         rs.Close()
         cn.Close()
-        RigaTotale(grid, "TOTALE Mandante", mand)
-        RigaTotale(grid, "TOTALI", tot)
+        RigaTotale(grid, "TOTALE Mandante")
+        RigaTotale(grid, "TOTALI")
+        Totali(grid, etichette)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The figures of the TOTALE rows (a principal's documents above its subtotal, all of them in TOTALI) and the
+    ''' count and totals in etichette (NB, lblTot1-4), from the document rows as the grid shows them: after the
+    ''' search and after an edit of a row.
+    ''' </summary>
+    Friend Shared Sub Totali(ByVal grid As DataGridView, ByVal etichette() As Label)
+        ' tot / mand: imponibile, Az, Ag, Ag1 (cells 6, 8, 11, 14) of all documents / of the current principal
+        Dim tot(3), mand(3) As Double
+        Dim n As Integer = 0
+        For Each r As DataGridViewRow In grid.Rows
+            Dim documento As Boolean = r.Cells(1).Value & "" <> ""
+            If documento Then n = n + 1
+            For k = 0 To 3
+                Dim c As Integer = {6, 8, 11, 14}(k)
+                If documento Then mand(k) += CDbl(r.Cells(c).Value) : tot(k) += CDbl(r.Cells(c).Value)
+                If Not documento Then r.Cells(c).Value = Format(If(r.Cells(4).Value = "TOTALI", tot(k), mand(k)), "###,##0.00") : mand(k) = 0
+            Next
+        Next
         etichette(0).Text = "Numero documenti: " & n
         etichette(1).Text = "Totale Imponibile: " & Format(tot(0), "##,#0.00")
         etichette(2).Text = "Totale Importo Az: " & Format(tot(1), "##,#0.00")
         etichette(3).Text = "Totale Importo Ag: " & Format(tot(2), "##,#0.00")
         etichette(4).Text = "Totale Importo Ag1: " & Format(tot(3), "##,#0.00")
         etichette(4).Visible = True
-        Return True
-    End Function
+    End Sub
 
-    ''' <summary>A bold total row (imponibile, Az, Ag, Ag1 under their columns); a subtotal restarts its sums.</summary>
-    Private Shared Sub RigaTotale(ByVal grid As DataGridView, ByVal testo As String, ByVal t() As Double)
-        grid.Rows.Add(New String() {grid.RowCount + 1, "", "", "", testo, "", Format(t(0), "###,##0.00"), "", Format(t(1), "###,##0.00"), "", "", Format(t(2), "###,##0.00"), "", "", Format(t(3), "###,##0.00"), ""})
+    ''' <summary>A bold total row; Totali writes its figures (imponibile, Az, Ag, Ag1 under their columns).</summary>
+    Private Shared Sub RigaTotale(ByVal grid As DataGridView, ByVal testo As String)
+        grid.Rows.Add(New String() {grid.RowCount + 1, "", "", "", testo, "", "", "", "", "", "", "", "", "", "", ""})
         grid.Rows(grid.RowCount - 1).DefaultCellStyle.BackColor = If(testo = "TOTALI", Color.Aquamarine, Color.Aqua)
         grid.Rows(grid.RowCount - 1).DefaultCellStyle.Font = New Font(grid.Font, FontStyle.Bold)
-        If testo <> "TOTALI" Then Array.Clear(t, 0, 4)
     End Sub
 
 End Class

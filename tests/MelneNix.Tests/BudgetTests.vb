@@ -244,6 +244,10 @@ Public Class BudgetTests
         Assert.Equal(2.5, CDbl(Valore("select importo from promozioni where codman=@p0 and codart='ART-A'", codman)))
         Assert.Equal("10+5", Valore("select scontistica from promozioni where codman=@p0 and codart='ART-A'", codman))
         Assert.False(f.cmdSalvaOrdine.Enabled)
+        'Chiudi leaves the entry and shows the list again, reloaded: the promotion just saved is there
+        f.Button23.PerformClick()
+        Assert.Equal({False, False, True, True}, {f.GroupBox1.Visible, f.Ordine.Visible, f.GroupBox2.Visible, f.GroupBox3.Visible})
+        Assert.Contains(f.GridListaOrdini.Rows.Cast(Of DataGridViewRow), Function(x) x.Cells(10).Value = "Promo estate")
     End Sub
 
     <Fact>

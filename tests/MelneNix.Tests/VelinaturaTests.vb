@@ -87,8 +87,14 @@ Public Class VelinaturaTests
         Assert.Equal("Numero documenti: 2", f.NB.Text)
         Assert.Equal("Totale Importo Az: 100,00", f.lblTot2.Text)
         Assert.Contains(f.GridOrdini.Rows.Cast(Of DataGridViewRow), Function(x) x.Cells(4).Value & "" = "TOTALE Mandante" And x.Cells(8).Value = "100,00")
+        'a %Ag typed on an invoice of the list: its amount, the TOTALE rows and the label follow (50 + 30)
+        Scrivi(f.GridOrdini, r.Index, 10, "5")
+        Assert.Equal("50,00", r.Cells(11).Value)
+        Assert.Equal("Totale Importo Ag: 80,00", f.lblTot3.Text)
+        Assert.Equal({"80,00", "80,00"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(x) x.Cells(4).Value & "" Like "TOTAL*").Select(Function(x) CStr(x.Cells(11).Value)))
         Assert.Equal({"Ok ! Operazione eseguita con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
         Assert.Equal(2L, CLng(Valore("select count(*) from fattprovpag where numfat like 'VEL-%' and impaz=50 and impag1=10 and totimp=1000 and datafat=curdate()")))
+        Assert.Equal(80.0, CDbl(Valore("select sum(impag) from fattprovpag where numfat like 'VEL-%'")))
     End Sub
 
     <Fact>

@@ -151,11 +151,11 @@ Partial Public Class frmOrdine
             End If
             '
             If lblTipoTrasporto.Text = "P" Then
-                ' With type "P" the box holds a percentage of the line taxable total, e.g. 500 at
-                ' 10 gives a transport charge of 50. The charge is then added to the taxable
+                ' With type "P" the label's Tag holds a percentage of the line taxable total, e.g. 500 at
+                ' 10 gives a transport charge of 50, which the box then shows. The charge is then added to the taxable
                 ' total, and its VAT at perctrasp (50 at 22 gives 11.00, rounded to two decimals)
                 ' to the VAT; both go into the order total.
-                Dim iperc As Double = txtTotTrasporto.Text
+                Dim iperc As Double = lblTipoTrasporto.Tag
                 Dim elem As Double
                 '
                 elem = (TotImponibile * iperc) / 100

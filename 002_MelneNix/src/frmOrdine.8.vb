@@ -154,7 +154,12 @@ Partial Public Class frmOrdine
         txtRifCli.Text = Rs.Fields("rifcli").Value & ""
         If Not IsDBNull(Rs.Fields("SpeseTrasporto").Value) Then txtTotTrasporto.Text = Format(Rs.Fields("SpeseTrasporto").Value, "N2")
         If Not IsDBNull(Rs.Fields("PercIvaST").Value) Then txtIvaTrasp.Text = Format(Rs.Fields("PercIvaST").Value, "N0")
-        If Not IsDBNull(Rs.Fields("scontocassa").Value) AndAlso Rs.Fields("scontocassa").Value <> 0 Then txtTotSconto.Text = Format(Rs.Fields("scontocassa").Value, "N2")
+        If Not IsDBNull(Rs.Fields("scontocassa").Value) AndAlso Rs.Fields("scontocassa").Value <> 0 Then
+            ' the cash discount as Salva stores it (tiposcontocassa 1: the amount in scontocassa, else the % in ivas), applied below as Applica does
+            RadioButton6.Checked = Rs.Fields("tiposcontocassa").Value & "" = "1"
+            RadioButton5.Checked = Not RadioButton6.Checked
+            txtSconto.Text = If(RadioButton6.Checked, Rs.Fields("scontocassa").Value, Rs.Fields("ivas").Value)
+        End If
         Rs.Close()
         frmtDec = NumeroDecimali(txtIDMan.Text)
 
@@ -172,7 +177,7 @@ Partial Public Class frmOrdine
         Rs.Close()
         Cn.Close()
         ChiusuraOrdine = False
-        CalcolaTotaliOrdine()
+        Button5_Click(Nothing, Nothing)
         lblNumRigheOrdine.Text = "# Righe: " & DettOrdine.Rows.Count
         Azionecorrente = ""
         IDAssegnati = True
@@ -277,6 +282,7 @@ Partial Public Class frmOrdine
         txtDataEva.Value = Today
         DettOrdine.Rows.Clear()
         lblNumRigheOrdine.Text = "# Righe: 0"
+        lblTipoTrasporto.Text = "I" 'the transport box holds an amount, as Salva stores it in SpeseTrasporto
         Destinazioni.BackColor = Color.LightGray
         Button1.BackColor = Color.LightGray
         ButtonPROMO.BackColor = Color.LightGray
@@ -539,7 +545,7 @@ Partial Public Class frmOrdine
     End Sub
 
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
-        CalcolaTotaliOrdine()
+        Button5_Click(sender, e)
     End Sub
 
     ''' <summary>Chiudi of the order: back to the list, its fields emptied.</summary>

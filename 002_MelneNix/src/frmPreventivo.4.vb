@@ -438,7 +438,7 @@ Partial Public Class frmPreventivo
             If lblTipoTrasporto.Text = "P" Then
                 Dim pTrasp As Double
                 Dim VSpesetrasp As Double
-                pTrasp = txtTotTrasporto.Text
+                pTrasp = lblTipoTrasporto.Tag
                 VSpesetrasp = 0
                 VSpesetrasp = (TOTIMPONIBILE * pTrasp) / 100
                 SpeseTrasp = VSpesetrasp

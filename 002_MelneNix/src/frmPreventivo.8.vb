@@ -92,6 +92,7 @@ Partial Public Class frmPreventivo
         txtDataEva.Value = Today
         DettOrdine.Rows.Clear()
         lblNumRigheOrdine.Text = "# Righe: 0"
+        lblTipoTrasporto.Text = "I" 'the transport box holds an amount, as Salva stores it in SpeseTrasporto
         Button1.BackColor = Color.LightGray
         ButtonPROMO.BackColor = Color.LightGray
     End Sub
@@ -404,7 +405,12 @@ Partial Public Class frmPreventivo
         txtRifCli.Text = Rs.Fields("rifcli").Value & ""
         If Not IsDBNull(Rs.Fields("SpeseTrasporto").Value) Then txtTotTrasporto.Text = Format(Rs.Fields("SpeseTrasporto").Value, "N2")
         If Not IsDBNull(Rs.Fields("PercIvaST").Value) Then txtIvaTrasp.Text = Format(Rs.Fields("PercIvaST").Value, "N0")
-        If Not IsDBNull(Rs.Fields("scontocassa").Value) AndAlso Rs.Fields("scontocassa").Value <> 0 Then txtTotSconto.Text = Format(Rs.Fields("scontocassa").Value, "N2")
+        If Not IsDBNull(Rs.Fields("scontocassa").Value) AndAlso Rs.Fields("scontocassa").Value <> 0 Then
+            ' the cash discount as Salva stores it (tiposcontocassa 1: the amount in scontocassa, else the % in ivas), applied below as Applica does
+            RadioButton6.Checked = Rs.Fields("tiposcontocassa").Value & "" = "1"
+            RadioButton5.Checked = Not RadioButton6.Checked
+            txtSconto.Text = If(RadioButton6.Checked, Rs.Fields("scontocassa").Value, Rs.Fields("ivas").Value)
+        End If
         Rs.Close()
         frmtDec = NumeroDecimali(txtIDMan.Text)
 
@@ -419,7 +425,7 @@ Partial Public Class frmPreventivo
         Rs.Close()
         Cn.Close()
         ChiusuraOrdine = False
-        CalcolaTotaliOrdine()
+        Button5_Click(Nothing, Nothing)
         lblNumRigheOrdine.Text = "# Righe: " & DettOrdine.Rows.Count
         Azionecorrente = ""
         IDAssegnati = True
@@ -526,7 +532,7 @@ Partial Public Class frmPreventivo
     End Sub
 
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
-        CalcolaTotaliOrdine()
+        Button5_Click(sender, e)
     End Sub
 
     ''' <summary>Chiudi of the quote: back to the list, its fields emptied.</summary>

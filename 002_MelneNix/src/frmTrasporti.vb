@@ -4,8 +4,8 @@ Imports ADODB
 ''' Transport costs of a principal (tabtrasporti): a carrier with an amount (tipo I) or a percentage of the taxable
 ''' total (tipo P), its VAT and the taxable total from which the goods travel free. The caller lists a principal's
 ''' costs with CaricaElencoTrasporti; new, save (insert, or update of the row opened by double-click), delete, close.
-''' Applica hands the opened cost to the open invoice (Provenienza "F") or quote of the same principal;
-''' ImponibileOrdine is that document's taxable total.
+''' Applica hands the opened cost to the window that opened it (Provenienza "F" an invoice, "O" the order, "P" the
+''' quote, none frmPreventivi) for the same principal; ImponibileOrdine is that document's taxable total.
 ''' </summary>
 Public Class frmTrasporti
 
@@ -71,8 +71,8 @@ Public Class frmTrasporti
         cmdElimina.Enabled = True
     End Sub
 
-    ''' <summary>The opened cost goes into the document's transport boxes (amount or %, VAT, kind), then its totals are
-    ''' recalculated; above the free-transport threshold the amount is 0.</summary>
+    ''' <summary>The opened cost goes into the document's transport boxes (amount or %, VAT, kind; the % of a "P" cost
+    ''' stays in the kind label's Tag), then its totals are recalculated; above the free-transport threshold the amount is 0.</summary>
     Private Sub cmdApplica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApplica.Click
         If txtIDTras.Text = "" Then
             MsgBox("Selezionare un trasporto (doppio click sulla riga)", MsgBoxStyle.Exclamation)
@@ -80,14 +80,15 @@ Public Class frmTrasporti
         End If
         Dim Importo As Double = CDbl(txtImporto.Text)
         If Numero(txtSoglia.Text) > 0 And ImponibileOrdine >= Numero(txtSoglia.Text) Then Importo = 0
+        Dim Finestra As String = If(Provenienza = "F", "frmFattureM", If(Provenienza = "O", "frmOrdine", If(Provenienza = "P", "frmPreventivo", "frmPreventivi")))
         For Each f As Form In Application.OpenForms
             Dim Man() As Control = f.Controls.Find("txtIDMan", True)
             Dim Tot() As Control = f.Controls.Find("txtTotTrasporto", True)
-            If f IsNot Me And Not f.IsMdiContainer And (f.Name = "frmFattureM") = (Provenienza = "F") And Man.Length > 0 And Tot.Length > 0 AndAlso Man(0).Text = txtIDMandante.Text Then
+            If f IsNot Me And Not f.IsMdiContainer And f.Name = Finestra And Man.Length > 0 And Tot.Length > 0 AndAlso Man(0).Text = txtIDMandante.Text Then
                 Tot(0).Text = Importo
                 f.Controls.Find("txtIvaTrasp", True)(0).Text = txtPercIva.Text
                 Dim Tipo() As Control = f.Controls.Find("lblTipoTrasporto", True)
-                If Tipo.Length > 0 Then Tipo(0).Text = cbTipo.Text
+                If Tipo.Length > 0 Then Tipo(0).Text = cbTipo.Text : Tipo(0).Tag = Importo
                 If Provenienza <> "F" Then CallByName(f, "CalcolaTotaliOrdine", CallType.Method)
             End If
         Next

@@ -233,10 +233,11 @@ Public Class OrdiniTests
         Assert.Contains("120,00", i.lblTot2.Text)
     End Sub
 
+    ''' <summary>A transport by percentage through Ricalcola, another line, a cash discount, Salva and a reopen.</summary>
     <Fact>
     Public Sub TrasportoScontoCassaERicalcolo()
         Sql("delete from tabtrasporti where idman=@p0", codman)
-        Sql("insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (@p0, 'Corriere Ordini', 'I', 10, 22, 0)", codman)
+        Sql("insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (@p0, 'Corriere Ordini', 'P', 5, 22, 0)", codman)
         Dim f = ApriOrdini()
         NuovoOrdine(f)
         Dim id = CInt(f.txtNumOrd.Text)
@@ -245,26 +246,40 @@ Public Class OrdiniTests
         t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t.GridTrasporti, {EventArgs.Empty})
         t.cmdApplica.PerformClick()
-        '120 + transport 10; VAT 22% of 130 = 28,60
-        Assert.Equal({"130,00", "28,60", "158,60"}, {f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
-        'cash discount 10%: 13,00 off the taxable, 2,86 off the VAT
+        '120 + transport 5% = 6,00; VAT 22% of 126 = 27,72
+        Assert.Equal({"6,00", "126,00", "27,72", "153,72"}, {f.txtTotTrasporto.Text, f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
+        f.Button10.PerformClick()
+        Assert.Equal({"6,00", "153,72"}, {f.txtTotTrasporto.Text, f.txtTotTotale.Text})
+        'another line, 2 at 5: 5% of 130 = 6,50; VAT 22% of 136,50 = 30,03
+        f.txtCodArticolo.Text = "ORD-B1"
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        f.txtQnt.Text = "2"
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Assert.Equal({"6,50", "136,50", "30,03", "166,53"}, {f.txtTotTrasporto.Text, f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
+        'cash discount 10%: 13,65 off the taxable, 3,00 off the VAT; Ricalcola keeps it
         f.RadioButton5.Checked = True
         f.txtSconto.Text = "10"
         f.Button5.PerformClick()
-        Assert.Equal({"117,00", "25,74", "142,74", "13,00"}, {f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text, f.txtTotSconto.Text})
-        Messaggi(Sub() f.cmdSalvaOrdine.PerformClick())
-        Assert.Equal("10|13|117|142.74", Valore("select concat_ws('|', 0+SpeseTrasporto, 0+scontocassa, 0+imponibile, 0+totaleord) from ordini where idordine=@p0", id))
-        'Ricalcola: the totals from the lines and the transport again
         f.Button10.PerformClick()
-        Assert.Equal("158,60", f.txtTotTotale.Text)
-        'Chiudi goes back to the list, and the list's Chiudi closes the window
+        Assert.Equal({"122,85", "27,03", "149,88", "13,65"}, {f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text, f.txtTotSconto.Text})
+        Messaggi(Sub() f.cmdSalvaOrdine.PerformClick())
+        Assert.Equal("6.5|13.65|122.85|149.88", Valore("select concat_ws('|', 0+SpeseTrasporto, 0+scontocassa, 0+imponibile, 0+totaleord) from ordini where idordine=@p0", id))
+        'Chiudi goes back to the list; the order reopened from it has the same transport, discount and totals
         f.Button23.PerformClick()
         Assert.False(f.Ordine.Visible)
-        Assert.True(f.GroupBox2.Visible)
+        f.cbCli.SelectedValue = CStr(codcli)
+        f.Button4.PerformClick()
+        f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.GridListaOrdini, {EventArgs.Empty})
+        f.Button10.PerformClick()
+        Assert.Equal({"6,50", "10", "122,85", "149,88"}, {f.txtTotTrasporto.Text, f.txtSconto.Text, f.txtTotImponibile.Text, f.txtTotTotale.Text})
+        'the list's Chiudi closes the window
+        f.Button23.PerformClick()
         f.Button3.PerformClick()
         Assert.True(f.IsDisposed)
     End Sub
 
+    ''' <summary>An order with a cash discount, reopened from the list and mailed: Invia saves it with the same totals.</summary>
     <Fact>
     Public Sub Invia_OrdineConPdfAClienteEAgente()
         Sql("update clienti set email='cliente.ordini@example.it' where codcli=@p0", codcli)
@@ -273,16 +288,28 @@ Public Class OrdiniTests
         IO.Directory.CreateDirectory(rep)
         IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(OrdiniTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/Ordine.frx"), IO.Path.Combine(rep, "Ordine.frx"), True)
         Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim id = CInt(f.txtNumOrd.Text)
+        'a cash discount of 20,00 "in Importo" off the taxable 120, saved; the order reopened from the list
+        f.RadioButton6.Checked = True
+        f.txtSconto.Text = "20"
+        f.Button5.PerformClick()
+        Messaggi(Sub() f.cmdSalvaOrdine.PerformClick())
+        f.Button23.PerformClick()
+        f.cbCli.SelectedValue = CStr(codcli)
+        f.Button4.PerformClick()
+        f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.GridListaOrdini, {EventArgs.Empty})
+        Assert.True(f.RadioButton6.Checked)
+        Assert.Equal({"20", "20,00", "100,00", "26,40", "126,40"}, {f.txtSconto.Text, f.txtTotSconto.Text, f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
         Dim m As List(Of String) = Nothing
-        Dim posta = PostaInviata(Sub()
-                                     NuovoOrdine(f)
-                                     m = Messaggi(Sub() f.cmdInvia.PerformClick(), DialogResult.Yes)
-                                 End Sub)
+        Dim posta = PostaInviata(Sub() m = Messaggi(Sub() f.cmdInvia.PerformClick(), DialogResult.Yes))
         Assert.Contains("OK !!! - Il messaggio è stato inviato correttamente", m)
         Assert.Contains("<cliente.ordini@example.it>", posta)
         Assert.Contains("<agente.ordini@example.it>", posta)
         Assert.Contains("Ordine-" & f.txtNumOrdMand.Text & "-Mandante O", posta)
-        Assert.Equal("inviat", Valore("select codban from ordini where idordine=@p0", CInt(f.txtNumOrd.Text)))
+        'Invia saved it again with the same totals
+        Assert.Equal("inviat|20|100|126.4|1", Valore("select concat_ws('|', codban, 0+scontocassa, 0+imponibile, 0+totaleord, tiposcontocassa) from ordini where idordine=@p0", id))
     End Sub
 
     <Fact>

@@ -170,29 +170,39 @@ Public Class PreventiviTests
         Assert.Equal("pdf", CStr(Valore("select stato from preventivi where idordine=@p0", id)))
     End Sub
 
+    ''' <summary>A transport by percentage applied to the quote, with an order of the same principal open; a cash
+    ''' discount, then Ricalcola.</summary>
     <Fact>
     Public Sub TrasportoApplicatoAlPreventivo()
-        Sql("insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (@p0, 'Corriere Prova', 'I', 10, 22, 0)", codman)
+        Sql("insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (@p0, 'Corriere Prova', 'P', 5, 22, 0)", codman)
         Dim f = Apri()
+        'an order of the same principal open: 2 packs of 6 at 10
+        Messaggi(Sub() MelneNix.My.MyProject.Forms.frmMain.OrdiniToolStripMenuItem1.PerformClick())
+        Dim o = MelneNix.Module1.FormOrdine
+        o.Button6.PerformClick()
+        o.cbMandante.SelectedValue = CStr(codman)
+        o.EasycbCliente.SelectedValue = CStr(codcli)
+        o.txtCodArticolo.Text = "PRE-ART"
+        Messaggi(Sub() Invio(o.txtCodArticolo))
+        o.txtQnt.Text = "2"
+        Messaggi(Sub() o.cmdIns.PerformClick())
         NuovoPreventivo(f)
-        Dim msg = Messaggi(Sub() Clic(f.Trasporti))
+        Messaggi(Sub() Clic(f.Trasporti))
         Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti).First()
-        ' the principal's carrier opened by double-click and applied
+        ' the principal's carrier opened by double-click and applied: 5% of 120 = 6,00, VAT 22% of 126 = 27,72
         Assert.Equal(1, t.GridTrasporti.Rows.Count)
         t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
         Evento(t.GridTrasporti, "DoubleClick")
         t.cmdApplica.PerformClick()
-        Assert.Equal("130,00", f.txtTotImponibile.Text)
-        Assert.Equal("10,00", f.txtTotTrasporto.Text)
-        Assert.Equal("28,60", f.txtTotIva.Text)
-        Assert.Equal("158,60", f.txtTotTotale.Text)
-        'cash discount 10%, then Ricalcola takes it off again
+        Assert.Equal({"6,00", "126,00", "27,72", "153,72"}, {f.txtTotTrasporto.Text, f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
+        'the order is left as it was: 120 and its VAT 26,40
+        Assert.Equal({"0,00", "120,00", "146,40"}, {o.txtTotTrasporto.Text, o.txtTotImponibile.Text, o.txtTotTotale.Text})
+        'cash discount 10%, and Ricalcola keeps it and the 5% transport
         f.RadioButton5.Checked = True
         f.txtSconto.Text = "10"
         f.Button5.PerformClick()
-        Assert.Equal({"117,00", "25,74", "142,74"}, {f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
         f.Button10.PerformClick()
-        Assert.Equal("158,60", f.txtTotTotale.Text)
+        Assert.Equal({"6,00", "113,40", "24,95", "138,35"}, {f.txtTotTrasporto.Text, f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
     End Sub
 
     <Fact>

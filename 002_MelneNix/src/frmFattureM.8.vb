@@ -173,6 +173,7 @@ Partial Public Class frmFattureM
         gh = New frmTrasporti()
         gh.Show()
         gh.Provenienza = "F"
+        gh.Documento = Me
         gh.BringToFront()
         gh.cbMandante.Text = cbMandante.Text
         gh.txtIDMandante.Text = txtIDMan.Text

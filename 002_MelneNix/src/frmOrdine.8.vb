@@ -513,6 +513,7 @@ Partial Public Class frmOrdine
         frmTras.Show()
         ' Provenienza "O": opened from an order.
         frmTras.Provenienza = "O"
+        frmTras.Documento = Me
         frmTras.BringToFront()
         frmTras.cbMandante.Text = cbMandante.Text
         frmTras.txtIDMandante.Text = txtIDMan.Text

@@ -561,6 +561,7 @@ Partial Public Class frmPreventivi
     Private Sub Trasporti_Click(sender As Object, e As EventArgs) Handles Trasporti.Click, Button11.Click
         Dim frmTrasp As New frmTrasporti
         frmTrasp.Show()
+        frmTrasp.Documento = Me
         frmTrasp.BringToFront()
         frmTrasp.cbMandante.Text = cbMandante.Text
         frmTrasp.txtIDMandante.Text = txtIDMan.Text

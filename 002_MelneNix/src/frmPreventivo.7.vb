@@ -293,6 +293,7 @@ Partial Public Class frmPreventivo
             frmTras.Show()
             ' Provenienza "P" tells the transport form it was opened from a quote.
             frmTras.Provenienza = "P"
+            frmTras.Documento = Me
             frmTras.BringToFront()
 
             frmTras.cbMandante.Text = cbMandante.Text

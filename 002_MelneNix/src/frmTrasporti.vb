@@ -4,12 +4,14 @@ Imports ADODB
 ''' Transport costs of a principal (tabtrasporti): a carrier with an amount (tipo I) or a percentage of the taxable
 ''' total (tipo P), its VAT and the taxable total from which the goods travel free. The caller lists a principal's
 ''' costs with CaricaElencoTrasporti; new, save (insert, or update of the row opened by double-click), delete, close.
-''' Applica hands the opened cost to the window that opened it (Provenienza "F" an invoice, "O" the order, "P" the
-''' quote, none frmPreventivi) for the same principal; ImponibileOrdine is that document's taxable total.
+''' Applica hands the opened cost to the window that opened it (Documento; Provenienza "F" an invoice, "O" an order,
+''' "P" a quote) for the same principal; ImponibileOrdine is that document's taxable total.
 ''' </summary>
 Public Class frmTrasporti
 
     Public Provenienza As String = ""
+    ''' <summary>The window that opened it: Applica writes into this one only.</summary>
+    Public Documento As Form
 
     Private Sub frmTrasporti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
@@ -80,11 +82,10 @@ Public Class frmTrasporti
         End If
         Dim Importo As Double = CDbl(txtImporto.Text)
         If Numero(txtSoglia.Text) > 0 And ImponibileOrdine >= Numero(txtSoglia.Text) Then Importo = 0
-        Dim Finestra As String = If(Provenienza = "F", "frmFattureM", If(Provenienza = "O", "frmOrdine", If(Provenienza = "P", "frmPreventivo", "frmPreventivi")))
         For Each f As Form In Application.OpenForms
             Dim Man() As Control = f.Controls.Find("txtIDMan", True)
             Dim Tot() As Control = f.Controls.Find("txtTotTrasporto", True)
-            If f IsNot Me And Not f.IsMdiContainer And f.Name = Finestra And Man.Length > 0 And Tot.Length > 0 AndAlso Man(0).Text = txtIDMandante.Text Then
+            If f Is Documento And Man.Length > 0 And Tot.Length > 0 AndAlso Man(0).Text = txtIDMandante.Text Then
                 Tot(0).Text = Importo
                 f.Controls.Find("txtIvaTrasp", True)(0).Text = txtPercIva.Text
                 Dim Tipo() As Control = f.Controls.Find("lblTipoTrasporto", True)

@@ -146,7 +146,7 @@ Public Class StatisticheTests
         Dim f = ApriStatistiche()
         f.cbTipoStat.SelectedItem = "ELENCO ARTICOLI ORDINATI"
         f.txtCerca1.Text = "STAT-NESSUNO"
-        Assert.Equal({"ATTENZIONE - Nessun ordine trovato!"}, Messaggi(Sub() f.cmdCerca.PerformClick()))
+        Assert.Equal({"ATTENZIONE - Nessun documento trovato!"}, Messaggi(Sub() f.cmdCerca.PerformClick()))
         Assert.Equal(0, f.GridOrdini.Rows.Count)
         Assert.False(f.Button1.Enabled)
         Assert.False(f.Button10.Enabled)
@@ -172,6 +172,60 @@ Public Class StatisticheTests
         Assert.Equal({"ATTENZIONE - Nessun documento trovato!"}, Messaggi(Sub() f.cmdCerca.PerformClick()))
         Assert.Equal(0, f.GridOrdini.Rows.Count)
         Assert.False(f.Button10.Enabled)
+    End Sub
+
+    ''' <summary>Cerca as the user sees it: the visible cells of each row (cell 0 is the hidden id), then NB and lblTot1 (when shown).</summary>
+    Private Shared Function Cerca(f As MelneNix.frmStatistiche, tipo As String) As String()
+        f.cbTipoStat.SelectedItem = tipo
+        f.cmdCerca.PerformClick()
+        Return f.GridOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" | ", r.Cells.Cast(Of DataGridViewCell).Where(Function(c) c.ColumnIndex > 0 AndAlso c.OwningColumn.Visible).Select(Function(c) CStr(c.Value)))).Concat({f.NB.Text, If(f.lblTot1.Visible, f.lblTot1.Text, "")}).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub StatisticheCercaLeAltreUndiciVoci()
+        Sql("update mand_cli set SC_1_01 = 10, SC_1_02 = 5, portofranco = 'S' where codman = @p0", codman)
+        Dim f = ApriStatistiche()
+        f.cbMandante.Text = "Mandante Statistiche"
+        Dim a = anno.ToString, gg = (Today - New Date(anno, 3, 10)).Days.ToString
+        Assert.Equal({"10/03/" & a & " |  | 91301 | Mandante Statistiche | Cliente Statistiche | 9.000.000,00 |  | ", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ORDINATO"))
+        Assert.Equal({"Agente Statistiche | 9.000.000,00 | 1 | Mandante Statistiche", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO AGENTI CON ORDINATO"))
+        Assert.Equal({"Cliente Statistiche | Mandante Statistiche | 9.000.000,00 | 1 | Padova |  | S | 10+5", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON ORDINATO"))
+        Assert.Equal({"Mandante Statistiche | 9.000.000,00 | 1 |  | ", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO DITTE CON ORDINATO"))
+        f.cbAgente.Text = "Agente Statistiche"
+        Assert.Equal({"Altro Cliente Statistiche |  |  |  |  |  |  | ", "Numero Clienti con Ordinato ZERO: 1", ""}, Cerca(f, "ELENCO CLIENTI CON ORDINATO ZERO"))
+        f.chkDate.Checked = True   ' Escludi Date: last year's order too
+        Assert.Equal({"Cliente Statistiche | Mandante Statistiche | 6.000.000,00 | 91302 | 10/03/" & (anno - 1) & " | Padova |  | S | 10+5 | ",
+                      "Cliente Statistiche | Mandante Statistiche | 9.000.000,00 | 91301 | 10/03/" & a & " | Padova |  | S | 10+5 | ", "Numero documenti: 2", "Totale Imponibile: 15.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON ORDINATO DETTAGLIATO"))
+        Assert.Equal({"2 | Cliente Statistiche | Mandante Statistiche | 10/03/" & a & " | 15.000.000,00 | " & gg, "Numero documenti: 2", "Totale Imponibile: 15.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON DATA ULTIMO ORDINE"))
+
+        f.optFatture.PerformClick()
+        Assert.Equal({"Mandante Statistiche | 10.000.000,00 | 2 |  | ", "Numero documenti: 2", "Totale Imponibile: 10.000.000,00"}, Cerca(f, "ELENCO DITTE CON FATTURATO"))
+        f.chkDate.Checked = False
+        Assert.Equal({"20/03/" & a & " | FA | STAT-1 | Mandante Statistiche | Cliente Statistiche | 6.000.000,00 | 0,00 | 0,00 |  | ", "Numero documenti: 1", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "FATTURATO"))
+        Assert.Equal({"Cliente Statistiche | Mandante Statistiche | 6.000.000,00 | 1 | Padova | PD |  | S", "Numero documenti: 1", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON FATTURATO"))
+        Assert.Equal({"STAT-A | Articolo Statistiche |  | 0,00 | 0,00 | 3.500.000,00 | 20/03/" & a & " | Mandante Statistiche | Cliente Statistiche",
+                      "STAT-B | Articolo Statistiche |  | 0,00 | 0,00 | 2.500.000,00 | 20/03/" & a & " | Mandante Statistiche | Cliente Statistiche", "Numero articoli: 2", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "ELENCO ARTICOLI FATTURATI"))
+        f.txtData1.Value = New Date(1990, 1, 1) : f.txtData2.Value = New Date(1990, 12, 31)
+        Assert.Equal({"ATTENZIONE - Nessun documento trovato!"}, Messaggi(Sub() Cerca(f, "ELENCO CLIENTI CON FATTURATO")))
+        Assert.Equal(0, f.GridOrdini.Rows.Count)
+        Assert.False(f.Button1.Enabled)
+    End Sub
+
+    ''' <summary>The article code or description picks the documents that hold it; their sums stay whole (an invoice of two lines, an order of three).</summary>
+    <Fact>
+    Public Sub StatisticheAgentiFiltroArticolo()
+        Dim f = ApriStatistiche()
+        f.cbMandante.Text = "Mandante Statistiche"
+        f.optFatture.PerformClick()
+        f.txtCerca1.Text = "STAT-"
+        Assert.Equal({"Agente Statistiche | 6.000.000,00 | 1 | Mandante Statistiche", "Numero documenti: 1", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "ELENCO AGENTI CON FATTURATO"))
+        f.txtCerca1.Text = "STAT-X"
+        Assert.Equal({"ATTENZIONE - Nessun ordine trovato!"}, Messaggi(Sub() Cerca(f, "ELENCO AGENTI CON FATTURATO")))
+        Assert.Equal(0, f.GridOrdini.Rows.Count)
+        f.optOrdini.PerformClick()
+        f.txtCerca1.Text = ""
+        f.txtCerca2.Text = "Articolo Statistiche"
+        Assert.Equal({"Agente Statistiche | 9.000.000,00 | 1 | Mandante Statistiche", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO AGENTI CON ORDINATO"))
     End Sub
 
     <Fact>

@@ -433,4 +433,8 @@ UP:
     Private Sub SalvaOrdine_Click(sender As Object, e As EventArgs) Handles cmdSalvaOrdine.Click
         Salva(False)
     End Sub
+    Private Sub ModificaOrdine_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdModificaOrdine.Click
+        cmdSalvaOrdine.Enabled = True
+        cmdModificaOrdine.Enabled = False
+    End Sub
 End Class

@@ -339,4 +339,38 @@ Public Class BudgetTests
         Assert.Equal("ART-E", Valore("select group_concat(codart) from promozioni where codman=@p0", codman))
     End Sub
 
+    <Fact>
+    Public Sub PromozioneRiapertaModificataESalvata()
+        Dim f = ApriPromozioni()
+        Scegli(f)
+        f.txtDataOrd.Value = New Date(2026, 12, 1)
+        f.txtTitoloPromo.Text = "Natale 2026"
+        Riga(f, "PN1", "12", "9,80")
+        f.cmdIns.PerformClick()
+        Riga(f, "PN2", "6", "7,50")
+        f.cmdIns.PerformClick()
+        Messaggi(Sub() f.cmdSalvaOrdine.PerformClick())
+        Dim riapri = Sub(titolo As String)
+                         f.Button23.PerformClick()
+                         f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells(10).Value = titolo).Cells(1)
+                         Evento(f.GridListaOrdini, "DoubleClick")
+                     End Sub
+        riapri("Natale 2026")
+        f.cmdModificaOrdine.PerformClick()
+        Assert.Equal({True, False}, {f.cmdSalvaOrdine.Enabled, f.cmdModificaOrdine.Enabled})
+        'a new title, PN1's quantity typed in its cell and a line added
+        f.txtTitoloPromo.Text = "Natale 2026 bis"
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells(1).Value = "PN1").Cells(6)
+        f.DettOrdine.BeginEdit(True)
+        f.DettOrdine.EditingControl.Text = "20"
+        f.DettOrdine.EndEdit()
+        Riga(f, "PN3", "4", "5")
+        f.cmdIns.PerformClick()
+        Assert.Equal({"OK - PROMOZIONE salvata con successo."}, Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        Assert.Equal("PN1|20|9.8|1|2026-12-01|Natale 2026 bis;PN2|6|7.5|1|2026-12-01|Natale 2026 bis;PN3|4|5|1|2026-12-01|Natale 2026 bis",
+                     Valore("select group_concat(concat_ws('|', codart, qnt, importo, numpromo, datapromo, titolopromo) order by codart separator ';') from promozioni where codman=@p0", codman))
+        riapri("Natale 2026 bis")
+        Assert.Equal({"PN1 20 9,80", "PN2 6 7,50", "PN3 4 5,00"}, f.DettOrdine.Rows.Cast(Of DataGridViewRow).Select(Function(x) $"{x.Cells(1).Value} {x.Cells(6).Value} {x.Cells(7).Value}"))
+    End Sub
+
 End Class

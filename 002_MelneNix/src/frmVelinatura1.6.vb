@@ -133,7 +133,7 @@ Partial Public Class frmVelinatura1
     End Sub
 
     Private Sub GridOrdini_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GridOrdini.CellEndEdit
-        If Not Label64.Visible Then frmVelinatura.ModificaRiga(GridOrdini.Rows(e.RowIndex), e.ColumnIndex, 23)
+        If Not Label64.Visible Then frmVelinatura.ModificaRiga(GridOrdini.Rows(e.RowIndex), e.ColumnIndex, 23) : frmVelinatura.Totali(GridOrdini, {NB, lblTot1, lblTot2, lblTot3, lblTot4})
     End Sub
 
     Private Sub GridOrdini_KeyPress(sender As Object, e As KeyPressEventArgs) Handles GridOrdini.KeyPress

@@ -202,6 +202,11 @@ Public Class VelinaturaTests
         Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag1 where numfat='VEL-7'")))
         'and the document's statement row is back as before the save
         Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-7' and impazl=0 and impagl=0 and impag1l=0 and computata is null and competenza is null")))
+        'a %Ag typed on the list: its amount, the TOTALE rows and the label follow (30 to 40)
+        Scrivi(f.GridOrdini, 0, 10, "4")
+        Assert.Equal("40,00", f.GridOrdini.Rows(0).Cells(11).Value)
+        Assert.Equal({"40,00", "40,00"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(x) x.Cells(4).Value & "" Like "TOTAL*").Select(Function(x) CStr(x.Cells(11).Value)))
+        Assert.Equal("Totale Importo Ag: 40,00", f.lblTot3.Text)
     End Sub
 
     <Fact>

@@ -130,6 +130,7 @@ Partial Public Class frmStatistiche
             GridOrdini(1, 0).Selected = True
             NB.Text = "Numero documenti: " & TotNumeroDoc
             lblTot1.Text = "Totale Imponibile: " & Format(TotImponibile, "##,#0.00")
+            lblTot1.Visible = True
             lblTot2.Visible = False
         End If
 
@@ -399,6 +400,7 @@ Partial Public Class frmStatistiche
         If Me.cbTipoStat.Text = "ELENCO AGENTI CON FATTURATO" Then CaricaElencoAgentiConFatturato()
         If Me.cbTipoStat.Text = "ELENCO CLIENTI CON FATTURATO ZERO" Then CaricaElencoClientiConFatturatoZero()
         If Me.cbTipoStat.Text = "ELENCO ARTICOLI ORDINATI" Then CaricaElencoArticoliOrdinati()
+        If Me.cbTipoStat.Text = "ELENCO ARTICOLI ORDINATI CON CLIENTI" Then CaricaElencoArticoliOrdinatiConClienti()
         If Me.cbTipoStat.Text = "ELENCO AGENTI CON ORDINATO" Then CaricaElencoAgentiConFatturato(False)
         If Me.cbTipoStat.Text = "ELENCO CLIENTI CON ORDINATO ZERO" Then CaricaElencoClientiConFatturatoZero(False)
         If Me.cbTipoStat.Text = "ELENCO ARTICOLI FATTURATI" Then CaricaElencoArticoliOrdinati(True)
@@ -526,6 +528,14 @@ Partial Public Class frmStatistiche
         End If
         Riempi(Documenti(Fatture, Campi, If(Raggruppata, "GROUP BY dett{0}.{4}CodArt, {1}CodMan " & If(chkCifre.Checked, "ORDER BY SUM(dett{0}.{4}totale) DESC", "ORDER BY dett{0}.{4}CodArt"), "ORDER BY {2}, dett{0}.{4}CodArt"), Valori, True),
                Valori, {"Codice Art.", "Descrizione Art.", "UM", "Q.ntà", "Prz. Medio", "Totale", "Data", "Mandante", "Cliente"}, 5, -1, "Numero articoli: ")
+    End Sub
+
+    ''' <summary>ELENCO ARTICOLI ORDINATI CON CLIENTI, one row per order line: cells 1 Codice Art., 2 Descrizione Art., 3 UM, 4 Q.ntà,
+    ''' 5 Prezzo, 6 NumOrd, 7 DataOrd, 8 Mandante, 9 Cliente; lblTot1 adds up the lines' totals.</summary>
+    Private Sub CaricaElencoArticoliOrdinatiConClienti()
+        Dim Valori As New List(Of String)
+        Riempi(Documenti(False, "dettordini.CodArt, dettordini.Descrizione, dettordini.um, dettordini.Qnt, dettordini.PrzNetto, ordini.NumOrd, ordini.DataOrd, mandanti.ragsoc, clienti.ragsoc, dettordini.totale",
+               "ORDER BY ordini.DataOrd, ordini.NumOrd, dettordini.idriga", Valori, True), Valori, {"Codice Art.", "Descrizione Art.", "UM", "Q.ntà", "Prezzo", "NumOrd", "DataOrd", "Mandante", "Cliente"}, 9, -1, "Numero articoli: ")
     End Sub
 
     ''' <summary>ELENCO CLIENTI CON ORDINATO / FATTURATO, per client and principal: cells 1 Cliente, 2 Mandante, 3 Imponibile, 4 N° documenti,

@@ -172,6 +172,8 @@ Public Class StatisticheTests
         Assert.Equal({"ATTENZIONE - Nessun documento trovato!"}, Messaggi(Sub() f.cmdCerca.PerformClick()))
         Assert.Equal(0, f.GridOrdini.Rows.Count)
         Assert.False(f.Button10.Enabled)
+        'the agents again: their total shows again
+        Assert.Equal({"Agente Statistiche | 6.000.100,00 | 2 | Mandante Statistiche", "Numero documenti: 2", "Totale Imponibile: 6.000.100,00"}, Cerca(f, "ELENCO AGENTI CON FATTURATO"))
     End Sub
 
     ''' <summary>Cerca as the user sees it: the visible cells of each row (cell 0 is the hidden id), then NB and lblTot1 (when shown).</summary>
@@ -209,6 +211,23 @@ Public Class StatisticheTests
         Assert.Equal({"ATTENZIONE - Nessun documento trovato!"}, Messaggi(Sub() Cerca(f, "ELENCO CLIENTI CON FATTURATO")))
         Assert.Equal(0, f.GridOrdini.Rows.Count)
         Assert.False(f.Button1.Enabled)
+    End Sub
+
+    ''' <summary>A line of each order (91301 of three lines, 91303 of another client), after ORDINATO, and the cells Excel takes.</summary>
+    <Fact>
+    Public Sub StatisticheCercaArticoliOrdinatiConClienti()
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, CodAge, Imponibile) select 91303, @p0, @p1, codcli, @p2, 250.5 from clienti where RagSoc = 'Altro Cliente Statistiche'", New Date(anno, 3, 12), codman, codage)
+        Sql("insert into dettordini (IDOrdine, NumOrd, CodArt, Descrizione, um, Qnt, PrzNetto, totale, codman, codcli) select idordine, 91303, 'STAT-C', 'Altro Articolo', 'KG', 2.5, 100.2, 250.5, CodMan, CodCli from ordini where numOrd = 91303")
+        Dim f = ApriStatistiche()
+        f.cbMandante.Text = "Mandante Statistiche"
+        Cerca(f, "ORDINATO")
+        Dim d = " | 91301 | 10/03/" & anno & " | Mandante Statistiche | Cliente Statistiche"
+        Assert.Equal({"STAT-A | Articolo Statistiche | PZ | 2,00 | 1.000.000,00" & d, "STAT-A | Articolo Statistiche | PZ | 3,00 | 1.000.000,00" & d, "STAT-B | Articolo Statistiche | PZ | 1,00 | 4.000.000,00" & d,
+                      "STAT-C | Altro Articolo | KG | 2,50 | 100,20 | 91303 | 12/03/" & anno & " | Mandante Statistiche | Altro Cliente Statistiche", "Numero articoli: 4", "Totale Imponibile: 9.000.250,50"}, Cerca(f, "ELENCO ARTICOLI ORDINATI CON CLIENTI"))
+        Dim prima = Date.Now.AddSeconds(-1)
+        f.Button1.PerformClick()
+        Dim foglio = UltimoExcel(prima)
+        Assert.Equal({"NumOrd", "91303", "Altro Cliente Statistiche"}, {CStr(foglio.Cells(2, 6).Value), CStr(foglio.Cells(7, 6).Value), CStr(foglio.Cells(7, 9).Value)})
     End Sub
 
     ''' <summary>The article code or description picks the documents that hold it; their sums stay whole (an invoice of two lines, an order of three).</summary>

@@ -64,9 +64,9 @@ Partial Public Class frmPromozioni
             ' Each grid row becomes one promozioni record, so header fields (principal, customer,
             ' dates, type, title, notes) are repeated on every line of the promotion.
             For r = 0 To DettOrdine.Rows.Count - 1
-                ' A saved promotion's records are read again for each line, up to the line's own (its IDpromo is
+                ' A saved promotion's records are read again for each line after the first, up to the line's own (its IDpromo is
                 ' in cell 0); a line added since has none and is added with the promotion's number and date.
-                If Azionecorrente <> "nuovo" Then rsOrd.Close() : rsOrd.Open(sSQL, db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                If Azionecorrente <> "nuovo" And r > 0 Then rsOrd.Close() : rsOrd.Open(sSQL, db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 Do Until Azionecorrente = "nuovo" OrElse rsOrd.EOF OrElse rsOrd("IDpromo").Value & "" = DettOrdine.Rows(r).Cells(0).Value & ""
                     rsOrd.MoveNext()
                 Loop

@@ -146,6 +146,7 @@ Partial Public Class frmBudget
 
         Conn.ConnectionString = strConn
         Conn.Open()
+        Try
 
 
         Dim numero As Double = 0
@@ -192,16 +193,20 @@ Partial Public Class frmBudget
                 Rec.AddNew()
             End If
 
-            ' Only codes that are filled are written, so on an existing row an emptied customer or
-            ' agent field leaves the stored code as it was.
+            ' Only codes that are filled are written on a new row; on an existing row an emptied
+            ' customer or agent field clears the stored code.
             If txtIDMan.Text <> "" Then
                 Rec("codman").Value = txtIDMan.Text
             End If
             If txtIDCli.Text <> "" Then
                 Rec("codcli").Value = txtIDCli.Text
+            ElseIf CDbl(txtIDRiga.Text) <> 0 Then
+                Rec("codcli").Value = DBNull.Value
             End If
             If txtIDAge.Text <> "" Then
                 Rec("codage").Value = txtIDAge.Text
+            ElseIf CDbl(txtIDRiga.Text) <> 0 Then
+                Rec("codage").Value = DBNull.Value
             End If
 
             ' Keeps only the first 10 characters of the picker's text, the date part without any
@@ -378,6 +383,9 @@ Partial Public Class frmBudget
             cmdSalva.Enabled = False
 
         End If
+        Finally
+            Conn.Close()
+        End Try
 
     End Sub
 

@@ -103,12 +103,12 @@ Public Class frmBudgetS
     End Sub
     ' carico la griglia  con la lista dei target
     Sub CaricalistaTarget()
+        Dim Db As ADODB.Connection = New ADODB.Connection
+        Dim rs As ADODB.Recordset = New ADODB.Recordset
         Try
             GroupBox5.Visible = True
             GroupBox5.Top = 9
             GroupBox5.Left = 113
-            Dim Db As ADODB.Connection = New ADODB.Connection
-            Dim rs As ADODB.Recordset = New ADODB.Recordset
 
             Dim ssql As String
             Dim filtroricerca As String
@@ -117,8 +117,8 @@ Public Class frmBudgetS
             ssql = ""
 
 
-            If Not cbMandanteR.Text = "" Then filtroricerca = "  And targets.CodMan = " & cbMandanteR.SelectedValue
-            If Not cbClienteR.Text = "" Then filtroricerca = filtroricerca & "  And targets.Codcli = " & cbClienteR.SelectedValue
+            If Not cbMandanteR.Text = "" AndAlso cbMandanteR.SelectedValue IsNot Nothing Then filtroricerca = "  And targets.CodMan = " & cbMandanteR.SelectedValue
+            If Not cbClienteR.Text = "" AndAlso cbClienteR.SelectedValue IsNot Nothing Then filtroricerca = filtroricerca & "  And targets.Codcli = " & cbClienteR.SelectedValue
 
             ssql = "SELECT targets.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC "
             ssql = ssql & "FROM targets LEFT JOIN mandanti ON targets.codman = mandanti.codman "
@@ -175,6 +175,9 @@ Public Class frmBudgetS
 
             MsgBox(ex.Message, vbExclamation)
 
+        Finally
+            If rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
+            If Db.State <> ObjectStateEnum.adStateClosed Then Db.Close()
         End Try
 
 
@@ -254,6 +257,7 @@ Public Class frmBudgetS
 
         If txtIDMan.Text = "" Then
             MsgBox("La ditta Mandante non può essere vuota.", vbCritical)
+            Db.Close()
             Exit Sub
         End If
 
@@ -275,7 +279,7 @@ Public Class frmBudgetS
             rs.Open(sSQL, Db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If txtIDRiga.Text = 0 Or txtIDRiga.Text = "" Then rs.AddNew()
             If txtIDMan.Text <> "" Then rs.Fields("codman").Value = txtIDMan.Text
-            If txtIDCli.Text <> "" Then rs.Fields("codcli").Value = txtIDCli.Text
+            If txtIDCli.Text <> "" Then rs.Fields("codcli").Value = txtIDCli.Text Else rs.Fields("codcli").Value = DBNull.Value
             rs.Fields("data").Value = Mid(txtData.Text, 1, 10)
             rs.Fields("periodo").Value = cbCompetenza.Text
 
@@ -390,6 +394,7 @@ Public Class frmBudgetS
             SvuotaCampiForm()
             CaricalistaTarget()
         End If
+        Db.Close()
 
 
         cmdNuovo.Enabled = True
@@ -467,6 +472,7 @@ Public Class frmBudgetS
 
 
         rs.Close()
+        Db.Close()
 
         GroupBox5.Visible = False
         cmdSalva.Enabled = False
@@ -511,7 +517,7 @@ Public Class frmBudgetS
         Dim APP As Double = 0
         If txtImporto1.Text <> "" Then APP = txtImporto1.Text
 
-        TOTALE = TOTALE + APP
+        TOTALE = SommaImportiO()
         txtTotO.Text = Format(TOTALE, "N2")
         txtImportoF1.Text = txtImporto1.Text
     End Sub
@@ -520,7 +526,7 @@ Public Class frmBudgetS
         Dim APP As Double = 0
         If txtImporto2.Text <> "" Then APP = txtImporto2.Text
 
-        TOTALE = TOTALE + APP
+        TOTALE = SommaImportiO()
         txtTotO.Text = Format(TOTALE, "N2")
         txtImportoF2.Text = txtImporto2.Text
     End Sub
@@ -529,7 +535,7 @@ Public Class frmBudgetS
         Dim APP As Double = 0
         If txtImporto3.Text <> "" Then APP = txtImporto3.Text
 
-        TOTALE = TOTALE + APP
+        TOTALE = SommaImportiO()
         txtTotO.Text = Format(TOTALE, "N2")
         txtImportoF3.Text = txtImporto3.Text
     End Sub
@@ -538,10 +544,19 @@ Public Class frmBudgetS
         Dim APP As Double = 0
         If txtImporto4.Text <> "" Then APP = txtImporto4.Text
 
-        TOTALE = TOTALE + APP
+        TOTALE = SommaImportiO()
         txtTotO.Text = Format(TOTALE, "N2")
         txtImportoF4.Text = txtImporto4.Text
     End Sub
+
+    Private Function SommaImportiO() As Double
+        Dim somma As Double = 0
+        If txtImporto1.Text <> "" Then somma += CDbl(txtImporto1.Text)
+        If txtImporto2.Text <> "" Then somma += CDbl(txtImporto2.Text)
+        If txtImporto3.Text <> "" Then somma += CDbl(txtImporto3.Text)
+        If txtImporto4.Text <> "" Then somma += CDbl(txtImporto4.Text)
+        Return somma
+    End Function
 
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Dim TOT1 As Double = 0
@@ -610,7 +625,8 @@ Public Class frmBudgetS
     End Sub
 
     Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
-        Dim TOT1 As Double = txtTotO.Text
+        Dim TOT1 As Double = 0
+        If txtTotO.Text <> "" Then TOT1 = txtTotO.Text
         Dim importo1 As Double = 0
         Dim importo2 As Double = 0
         Dim importo3 As Double = 0
@@ -629,7 +645,8 @@ Public Class frmBudgetS
     End Sub
 
     Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox6.Click
-        Dim TOT1 As Double = txtTotF.Text
+        Dim TOT1 As Double = 0
+        If txtTotF.Text <> "" Then TOT1 = txtTotF.Text
         Dim importo1 As Double = 0
         Dim importo2 As Double = 0
         Dim importo3 As Double = 0

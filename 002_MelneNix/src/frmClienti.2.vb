@@ -83,7 +83,7 @@ Partial Public Class frmClienti
         rec.Open(strSQL, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         ' Index 5 is Sum(ordini.imponibile), the sixth column of the SELECT. Reordering the column
         ' list changes which total is read here.
-        If rec.Fields(5).Value > 0 Then
+        If Not IsDBNull(rec.Fields(5).Value) AndAlso rec.Fields(5).Value > 0 Then
             ' The label is written only for a positive total. Otherwise it keeps whatever text it
             ' already had.
             My.Forms.frmLista.lblTot1.Text = rec.Fields(5).Value
@@ -176,8 +176,8 @@ Partial Public Class frmClienti
         strSQL = strSQL & "FROM preventivi LEFT JOIN mandanti ON preventivi.codman = mandanti.codman "
         strSQL = strSQL & "WHERE preventivi.CodCli = " & IDCliente & ""
         Try
-            ' If opening the query throws, the message is shown and Result stays True. The caller
-            ' then opens the quote list anyway.
+            ' If opening the query throws, the message is shown and Result turns False. The caller
+            ' then does not open the quote list.
             rec.Open(strSQL, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If rec.EOF Then Result = False
 
@@ -191,6 +191,7 @@ Partial Public Class frmClienti
             Conn.Close()
 
         Catch ex As Exception
+            Result = False
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 

@@ -75,11 +75,13 @@ Partial Public Class frmClienti
                 If Not IsDBNull(rsT.Fields("username").Value) Then txtUsername.Text = rsT.Fields("username").Value
                 If Not IsDBNull(rsT.Fields("password").Value) Then txtPassword.Text = rsT.Fields("password").Value
                 ' Button133 is shown only when appid and cin are both non-null and cin is
-                ' numerically zero. If both are non-null and cin is non-zero, its visibility stays
-                ' as it was. A non-numeric cin makes CDbl throw, and the Catch reports it.
+                ' numerically zero. Otherwise it is hidden.
+                ' A non-numeric cin makes CDbl throw, and the Catch reports it.
                 If Not IsDBNull(rsT.Fields("appid").Value) And Not IsDBNull(rsT.Fields("cin").Value) Then
                     If CDbl((rsT.Fields("cin").Value).ToString) = 0 Then
                         Button133.Visible = True
+                    Else
+                        Button133.Visible = False
                     End If
                 Else
                     Button133.Visible = False
@@ -125,6 +127,8 @@ Partial Public Class frmClienti
             Button10.Enabled = False
 
         Catch ex As Exception
+            If rsT.State = ADODB.ObjectStateEnum.adStateOpen Then rsT.Close()
+            If Cnn.State = ADODB.ObjectStateEnum.adStateOpen Then Cnn.Close()
             MsgBox(ex.Message, vbExclamation)
         End Try
 
@@ -395,6 +399,9 @@ Partial Public Class frmClienti
         If Cliente.Visible = True Then
             Cliente.Visible = False
             GroupBox5.Visible = False
+            GroupBox2.Visible = True
+            GroupBox3.Visible = True
+            If Button11.Enabled = False Then Button11.Enabled = True
         End If
         CaricaClienti()
     End Sub

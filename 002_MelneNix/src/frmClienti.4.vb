@@ -113,6 +113,7 @@ Partial Public Class frmClienti
         End If
 
 
+        Try
         Conn.BeginTrans()
         rsCliente.Open(sqlupd, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If txtIDCliente.Text = "0" Then
@@ -203,6 +204,12 @@ Partial Public Class frmClienti
 
         rsCliente.UpdateBatch()
         Conn.CommitTrans()
+        Catch ex As Exception
+            Conn.RollbackTrans()
+            Conn.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         rsCliente.Close()
 
         If txtIDCliente.Text = 0 Or txtIDCliente.Text = "" Then
@@ -285,12 +292,14 @@ Partial Public Class frmClienti
                 rsCliente.UpdateBatch()
                 Conn.CommitTrans()
                 rsCliente.Close()
+                Conn.Close()
 
                 Close()
                 FormOrdine.cbSpedizione.Focus()
             End If
 
         ElseIf SchedeMandCli.BackColor = Color.LightGray Then 'vuol dire che non esiste alcuna riga associata nella mand_cli
+            Conn.Close()
 
             Dim resp = MsgBox("Nessuna scheda MandCli associata al cliente selezionato. Vuoi Caricarla ora ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
             If resp = vbNo Then

@@ -108,7 +108,7 @@ Partial Public Class frmClienti
         objApp.Range(objApp.Cells(1, 10), objApp.Cells(1, 10)).ColumnWidth = 15
         objApp.Range(objApp.Cells(1, 11), objApp.Cells(1, 11)).ColumnWidth = 15
         objApp.Range(objApp.Cells(1, 12), objApp.Cells(1, 12)).ColumnWidth = 20
-        objApp.Range(objApp.Cells(1, 13), objApp.Cells(1, 12)).ColumnWidth = 5
+        objApp.Range(objApp.Cells(1, 13), objApp.Cells(1, 13)).ColumnWidth = 5
         If GridOperatori.Columns(12).Width = 180 Then
             objApp.Range(objApp.Cells(1, 13), objApp.Cells(1, 13)).ColumnWidth = 10
             objApp.Range(objApp.Cells(1, 14), objApp.Cells(1, 14)).ColumnWidth = 10
@@ -140,6 +140,7 @@ Partial Public Class frmClienti
             If GridOperatori.Columns(12).Width = 180 Then
                 objApp.Cells(riga + col, 13).Characters.Text = GridOperatori.Rows(col).Cells(12).Value
                 objApp.Cells(riga + col, 14).Characters.Text = GridOperatori.Rows(col).Cells(13).Value
+                objApp.Cells(riga + col, 15).Characters.Text = GridOperatori.Rows(col).Cells(14).Value
             End If
             ' Label41 shows the total and Label40 the rows written so far.
             Label41.Text = righe

@@ -346,7 +346,7 @@ point_1:
     End Sub
 
     Private Function EsistonoBudgetStep(IDCliente As Integer) As Boolean
-        ' The result starts as True and becomes False only when the query returns no rows.
+        ' The result starts as True and becomes False when the query returns no rows or fails.
         EsistonoBudgetStep = True
         Dim ADOTargets As New ADODB.Connection
         Dim rttargets As New Recordset
@@ -382,8 +382,9 @@ point_1:
             ADOTargets.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
-            ' Leaving here returns the value set so far, which is True unless the empty check had
-            ' already run.
+            If ADOTargets.State = ObjectStateEnum.adStateOpen Then ADOTargets.Close()
+            ' Leaving here returns False.
+            EsistonoBudgetStep = False
             Exit Function
         End Try
         Return EsistonoBudgetStep

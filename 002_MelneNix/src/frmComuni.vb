@@ -38,6 +38,7 @@ Public Class frmComuni
         If rs.EOF Then
             rs.Close()
             cn.Close()
+            Label12.Text = GridOperatori.RowCount
             Cursor.Current = cur
             MsgBox("Nessuna corrispondenza trovata", MsgBoxStyle.Information)
         Else

@@ -98,6 +98,8 @@ Partial Public Class frmConfronti
 
         Dim Rs2 As New ADODB.Recordset
 
+        Try
+
 
         Dim cmd As String = ""
         Dim SommaImponbile As Integer = 0
@@ -455,7 +457,7 @@ Partial Public Class frmConfronti
                         ' 1,000.00 then 1,200.00 gives (1200 / 1000 - 1) * 100 = 20. A customer
                         ' present only in period 1 is fixed at -100 and one present only in period
                         ' 2 at +100.
-                        If rowsPeriodo1.Count > 0 And rowsPeriodo2.Count > 0 Then TotPerc = (ImportoPeriodo2 / ImportoPeriodo1 - 1) * 100
+                        If rowsPeriodo1.Count > 0 And rowsPeriodo2.Count > 0 And ImportoPeriodo1 <> 0 Then TotPerc = (ImportoPeriodo2 / ImportoPeriodo1 - 1) * 100
                         If rowsPeriodo1.Count > 0 And rowsPeriodo2.Count = 0 Then TotPerc = -100
                         If rowsPeriodo1.Count = 0 And rowsPeriodo2.Count > 0 Then TotPerc = 100
 
@@ -535,7 +537,7 @@ Partial Public Class frmConfronti
                         If rowsPeriodo1.Count = 0 And rowsPeriodo2.Count = 0 Then TotPerc = 0
                         ' Same percentage rule as for orders. For example, 2,000.00 then 1,500.00
                         ' gives (1500 / 2000 - 1) * 100 = -25.
-                        If rowsPeriodo1.Count > 0 And rowsPeriodo2.Count > 0 Then TotPerc = (ImportoPeriodo2 / ImportoPeriodo1 - 1) * 100
+                        If rowsPeriodo1.Count > 0 And rowsPeriodo2.Count > 0 And ImportoPeriodo1 <> 0 Then TotPerc = (ImportoPeriodo2 / ImportoPeriodo1 - 1) * 100
                         If rowsPeriodo1.Count > 0 And rowsPeriodo2.Count = 0 Then TotPerc = -100
                         If rowsPeriodo1.Count = 0 And rowsPeriodo2.Count > 0 Then TotPerc = 100
 
@@ -581,6 +583,12 @@ Partial Public Class frmConfronti
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
 
+        End Try
+
+        Finally
+            If Rs.State <> ADODB.ObjectStateEnum.adStateClosed Then Rs.Close()
+            If Rs2.State <> ADODB.ObjectStateEnum.adStateClosed Then Rs2.Close()
+            If Cn.State <> ADODB.ObjectStateEnum.adStateClosed Then Cn.Close()
         End Try
 
     End Sub

@@ -143,8 +143,8 @@ Partial Public Class frmFatture
 
 
     Public Function CalcolaNumeroUltimaFattProv(Anno As String) As String
-        ' Errors are swallowed; if the connection or query fails before a value is assigned, the
-        ' function returns an empty string.
+        ' If the connection or a query fails, the connection is closed and the error is passed on
+        ' to the caller instead of a number being returned.
         On Error Resume Next
         Dim Numero As String
 
@@ -164,6 +164,12 @@ Partial Public Class frmFatture
         ' gives "13".
         xSQL = "SELECT  Max((numfat)) FROM fattprov WHERE year(datafat)= '" & Val(Anno) & "'"
         xRs.Open(xSQL, xCOnnection, 2, 3)
+        If Err.Number <> 0 Then
+            Dim ex As Exception = Err.GetException()
+            xCOnnection.Close()
+            On Error GoTo 0
+            Throw ex
+        End If
 
 
         ' No invoice in that year yields NULL, so numbering restarts at 1 each year.
@@ -205,6 +211,12 @@ Partial Public Class frmFatture
         ' Delivery notes keep their own yearly sequence in the ddt table, separate from fattprov.
         xSQL = "SELECT  Max((numfat)) FROM ddt WHERE year(datafat)= '" & Val(Anno) & "'"
         xRs.Open(xSQL, xCOnnection, 2, 3)
+        If Err.Number <> 0 Then
+            Dim ex As Exception = Err.GetException()
+            xCOnnection.Close()
+            On Error GoTo 0
+            Throw ex
+        End If
 
 
         If IsDBNull(xRs(0).Value) Then

@@ -73,6 +73,7 @@ Partial Public Class frmFatture
 
         DbC.ConnectionString = strConn
         DbC.Open()
+        Try
 
 
         ' An empty txtIDFatV means no header exists yet. The first row creates it, and the number
@@ -267,6 +268,10 @@ Partial Public Class frmFatture
         cmdFattEl.Enabled = True
         cmdInvia.Enabled = True
         cmdPDF.Enabled = True
+        Finally
+            If RsC.State = ObjectStateEnum.adStateOpen Then RsC.Close()
+            If DbC.State = ObjectStateEnum.adStateOpen Then DbC.Close()
+        End Try
 
     End Sub
 

@@ -153,7 +153,7 @@ Partial Public Class frmFatture
             ' Writes the edited row back to the table. Values set after this point are not saved.
             rsFat.UpdateBatch(AffectEnum.adAffectAll)
             rsFat.Close()
-            If SoloSalva = True Then Exit Sub
+            If SoloSalva = True Then db.Close() : Exit Sub
             MsgBox("OK !" & messa & " Provvigioni salvata con successo", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
 
         End If
@@ -201,7 +201,7 @@ Partial Public Class frmFatture
             rsFat.Fields("IDBan").Value = 0
             rsFat.UpdateBatch(AffectEnum.adAffectAll)
             rsFat.Close()
-            If SoloSalva = True Then Exit Sub
+            If SoloSalva = True Then db.Close() : Exit Sub
             MsgBox("OK ! Fattura Vendita salvata con successo", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
         End If
         ' Delivery notes use the ddt table with the same number-plus-period lookup. TipoDoc is
@@ -256,11 +256,12 @@ Partial Public Class frmFatture
 
             rsFat.UpdateBatch(AffectEnum.adAffectAll)
             rsFat.Close()
-            If SoloSalva = True Then Exit Sub
+            If SoloSalva = True Then db.Close() : Exit Sub
             MsgBox("OK ! Documento di Trasporto salvato con successo", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
         End If
 
         ' This point is reached only when SoloSalva is False.
+        db.Close()
         cmdNuovo.Enabled = True
         cmdSalva.Enabled = False
         cmdStampa.Enabled = True
@@ -377,6 +378,9 @@ Partial Public Class frmFatture
         ' With no match, the grid and the totals keep their previous contents.
         If elenco.EOF Then
             MsgBox("ATTENZIONE ! - Nessun DDT trovato.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
+            elenco.Close()
+            db.Close()
+            Cursor.Current = d
 
         Else
             GroupBox9.Visible = True

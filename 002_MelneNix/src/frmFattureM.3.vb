@@ -48,6 +48,7 @@ Partial Public Class frmFattureM
 
         rh.ConnectionString = strConn
         rh.Open()
+        Try
         ' Opens only the invoice line being edited, by its row id; the recordset is updatable so
         ' the fields below can be written back.
         sql = "select * from dettfatture where df_idriga=" & CLng(txtIDRiga.Text)
@@ -128,8 +129,8 @@ Partial Public Class frmFattureM
         Dim imp As Double = txtImporto.Text
 
         ' The net unit price is the amount divided by the piece count, for example 120 / 4 = 30. A
-        ' count of 0 gives Infinity, or NaN when the amount is also 0.
-        netto = imp / nr
+        ' count of 0 leaves the net price at 0.
+        If nr <> 0 Then netto = imp / nr
         rhsc.Fields("DF_PrzNetto").Value = netto
         rhsc.Fields("DF_Totale").Value = nr * netto
 
@@ -188,6 +189,9 @@ Partial Public Class frmFattureM
         rhfat.Fields("f_totalefat").Value = txtTotTotale.Text
         rhfat.UpdateBatch(AffectEnum.adAffectAll)
         rhfat.Close()
+        Finally
+            rh.Close()
+        End Try
         txtIDRiga.Text = ""
         svuotacampidettaglio()
 
@@ -317,6 +321,8 @@ Partial Public Class frmFattureM
 
                         rsF.MoveNext()
                     Loop
+                    rsF.Close()
+                    rC.Close()
                 End If
 
 

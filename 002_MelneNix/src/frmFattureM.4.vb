@@ -236,19 +236,19 @@ Partial Public Class frmFattureM
                     txtSc4.Text = myReaderMySQLa.GetString("ScontoArticolo4").ToString
                     txtSc5.Text = myReaderMySQLa.GetString("ScontoArticolo5").ToString
 
-                    If Not IsDBNull(myReaderMySQLa.GetString("Soglia").ToString) Then
+                    If Not myReaderMySQLa.IsDBNull(myReaderMySQLa.GetOrdinal("Soglia")) Then
                         txtPercAz.Text = myReaderMySQLa.GetString("Soglia").ToString
                     Else
                         txtPercAz.Text = 0
                     End If
 
-                    If Not IsDBNull(myReaderMySQLa.GetString("IDPos").ToString) Then
+                    If Not myReaderMySQLa.IsDBNull(myReaderMySQLa.GetOrdinal("IDPos")) Then
                         txtPercAg.Text = myReaderMySQLa.GetString("IDPos").ToString
                     Else
                         txtPercAg.Text = 0
                     End If
 
-                    If Not IsDBNull(myReaderMySQLa.GetString("IDCat").ToString) Then
+                    If Not myReaderMySQLa.IsDBNull(myReaderMySQLa.GetOrdinal("IDCat")) Then
                         txtPercAg1.Text = myReaderMySQLa.GetString("IDCat").ToString
                     Else
                         txtPercAg1.Text = 0
@@ -384,19 +384,19 @@ Partial Public Class frmFattureM
 
                 Do While myReaderMySQLa.Read()
 
-                    If Not IsDBNull(myReaderMySQLa.GetString("Soglia").ToString) Then
+                    If Not myReaderMySQLa.IsDBNull(myReaderMySQLa.GetOrdinal("Soglia")) Then
                         txtPercAz.Text = myReaderMySQLa.GetString("Soglia").ToString
                     Else
                         txtPercAz.Text = 0
                     End If
 
-                    If Not IsDBNull(myReaderMySQLa.GetString("IDPos").ToString) Then
+                    If Not myReaderMySQLa.IsDBNull(myReaderMySQLa.GetOrdinal("IDPos")) Then
                         txtPercAg.Text = myReaderMySQLa.GetString("IDPos").ToString
                     Else
                         txtPercAg.Text = 0
                     End If
 
-                    If Not IsDBNull(myReaderMySQLa.GetString("IDCat").ToString) Then
+                    If Not myReaderMySQLa.IsDBNull(myReaderMySQLa.GetOrdinal("IDCat")) Then
                         txtPercAg1.Text = myReaderMySQLa.GetString("IDCat").ToString
                     Else
                         txtPercAg1.Text = 0
@@ -555,19 +555,19 @@ Partial Public Class frmFattureM
                     txtSc4.Text = myReaderMySQLa.GetString("ScontoArticolo4").ToString
                     txtSc5.Text = myReaderMySQLa.GetString("ScontoArticolo5").ToString
 
-                    If Not IsDBNull(myReaderMySQLa.GetString("Soglia").ToString) Then
+                    If Not myReaderMySQLa.IsDBNull(myReaderMySQLa.GetOrdinal("Soglia")) Then
                         txtPercAz.Text = myReaderMySQLa.GetString("Soglia").ToString
                     Else
                         txtPercAz.Text = 0
                     End If
 
-                    If Not IsDBNull(myReaderMySQLa.GetString("IDPos").ToString) Then
+                    If Not myReaderMySQLa.IsDBNull(myReaderMySQLa.GetOrdinal("IDPos")) Then
                         txtPercAg.Text = myReaderMySQLa.GetString("IDPos").ToString
                     Else
                         txtPercAg.Text = 0
                     End If
 
-                    If Not IsDBNull(myReaderMySQLa.GetString("IDCat").ToString) Then
+                    If Not myReaderMySQLa.IsDBNull(myReaderMySQLa.GetOrdinal("IDCat")) Then
                         txtPercAg1.Text = myReaderMySQLa.GetString("IDCat").ToString
                     Else
                         txtPercAg1.Text = 0
@@ -578,6 +578,9 @@ Partial Public Class frmFattureM
                 myReaderMySQLa.Close()
 
             End If
+
+            ConnectionMySQL.Close()
+            If cn.State <> ADODB.ObjectStateEnum.adStateClosed Then cn.Close()
 
             Application.DoEvents()
 

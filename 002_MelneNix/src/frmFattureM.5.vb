@@ -54,8 +54,8 @@ Partial Public Class frmFattureM
         ' An Integer equal to Nothing is 0, so the lookup is cached only once it returns a
         ' non-zero count.
         If frmtDec = Nothing Then frmtDec = NumeroDecimali(txtIDMan.Text)
-        If txtCF.Text <> "" Then CF = CDbl(txtCF.Text) Else txtCF.Text = 1
-        If txtQnt.Text <> "" Then CL = CDbl(txtQnt.Text) Else txtQnt.Text = 1
+        If txtCF.Text <> "" Then CF = CDbl(txtCF.Text) Else CF = 1 : txtCF.Text = 1
+        If txtQnt.Text <> "" Then CL = CDbl(txtQnt.Text) Else CL = 1 : txtQnt.Text = 1
         Molt = 1
         ' An empty price counts as 1, so the amount then shows the bare quantity.
         If txtPrezzo.Text <> "" Then Prz = CDbl(txtPrezzo.Text) Else Prz = 1

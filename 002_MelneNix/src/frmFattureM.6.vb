@@ -15,6 +15,7 @@ Partial Public Class frmFattureM
 
         Cn.ConnectionString = strConn
         Cn.Open()
+        Try
 
         ' An empty box is set to "0" so the CDbl calls below do not throw. Any other non-numeric
         ' text still throws InvalidCastException.
@@ -103,6 +104,9 @@ Partial Public Class frmFattureM
             RsDett.Close()
             Cn.Close()
         End If
+        Finally
+            If Cn.State <> ObjectStateEnum.adStateClosed Then Cn.Close()
+        End Try
 
         cmdApplicaSconto.Enabled = True
         cmdSalvaOrdine.Enabled = True
@@ -347,6 +351,7 @@ Partial Public Class frmFattureM
 
         RecLetture.UpdateBatch()
         RecLetture.Close()
+        Cn.Close()
 
     End Sub
     ''' <summary>
@@ -407,6 +412,7 @@ Partial Public Class frmFattureM
         Next
 
         RecLetture.Close()
+        Cn.Close()
 
     End Sub
     ''' <summary>
@@ -488,6 +494,7 @@ Partial Public Class frmFattureM
 
         RecLetture.Close()
         RecLetture = Nothing
+        Cn.Close()
 
     End Sub
 End Class

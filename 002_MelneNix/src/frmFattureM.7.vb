@@ -39,6 +39,7 @@ Partial Public Class frmFattureM
         rs.Fields("impag1").Value = impag1
         rs.UpdateBatch()
         rs.Close()
+        cn.Close()
     End Sub
 
     Public Sub TrovaDatiPagamento(ByVal IDPag As Integer)
@@ -110,6 +111,12 @@ Partial Public Class frmFattureM
             totimponibile = 0
             totIVA = 0
 
+            ' The discount always starts from the totals recomputed from the lines, so applying it
+            ' again replaces it instead of compounding it.
+            Dim Sconto As String = txtSconto.Text
+            txtSconto.Text = "" : txtTotSconto.Text = ""
+            CalcolaTotaliOrdine()
+            txtSconto.Text = Sconto
             totimponibile = CDbl(txtTotImponibile.Text)
             totIVA = CDbl(txtTotIva.Text)
             If txtSconto.Text <> "" Then
@@ -128,6 +135,10 @@ Partial Public Class frmFattureM
             Dim ImportoSconto As Double, totimponibile As Double
             ImportoSconto = 0
             totimponibile = 0
+            Dim Sconto As String = txtSconto.Text
+            txtSconto.Text = "" : txtTotSconto.Text = ""
+            CalcolaTotaliOrdine()
+            txtSconto.Text = Sconto
             totimponibile = CDbl(txtTotImponibile.Text)
             If txtSconto.Text <> "" Then
                 ImportoSconto = CDbl(txtSconto.Text)
@@ -227,6 +238,7 @@ Partial Public Class frmFattureM
         Dim giorno As String = ""
         Dim anno As String = ""
         Dim MeseNum As Integer
+        Dim meseEsatto As Double
         Dim datascad As String = ""
         Lista.Rows.Clear()
         If DataDecorrenza <> "" Then
@@ -316,10 +328,13 @@ Partial Public Class frmFattureM
                 ' The due date fills both the first and third columns, and the formatted amount
                 ' goes in the second.
                 Lista.Rows.Insert(Lista.RowCount, {datascad, Format(Rata1, "###,##0.00"), datascad})
+                ' The part of a month that the truncation above drops is carried into the next
+                ' instalments.
+                meseEsatto = CDbl(mese) + (PrimaRata Mod 30) / 30
             End If
 
             If i > 1 Then
-                If i = Numrate Then
+                If i = If(IvaSuPR = "Si" And AQuantiGG <> 0, Numrate + 1, Numrate) Then
                     ' The For bound was fixed on entry, so lowering Numrate above does not shorten
                     ' the loop. Later instalments are still divided by the reduced count.
                     Rata1 = (UltimaRata(ImportoFattura, (ImportoFattura / Numrate), Numrate))
@@ -329,21 +344,23 @@ Partial Public Class frmFattureM
                 If AQuantiGG <> 0 Then
                     If i = 2 Then
                         PrimaRata = CInt(txtPrima.Text)
-                        mese = Val(Val(MeseNum) + Val(PrimaRata) / 30)
+                        anno = Mid(DataDecorrenza, 7, 4)
+                        meseEsatto = Val(Val(MeseNum) + Val(PrimaRata) / 30)
                     Else
                         ' From the third instalment on, the interval in days is added as a
                         ' fraction of a month and carried into the next step.
-                        mese = CDbl(mese) + Val(IntervalloRate) / 30
+                        meseEsatto = meseEsatto + Val(IntervalloRate) / 30
                     End If
                 Else
-                    mese = CDbl(mese) + Val(IntervalloRate) / 30
+                    meseEsatto = meseEsatto + Val(IntervalloRate) / 30
                 End If
                 ' Only 12 is subtracted, and only once per step, so each offset must stay under a
                 ' year.
-                If CDbl(mese) > 12 Then
-                    mese = Val(mese) - 12
+                If meseEsatto >= 13 Then
+                    meseEsatto = meseEsatto - 12
                     anno = CDbl(anno) + 1
                 End If
+                mese = Int(meseEsatto)
                 If Len(mese) = 1 Then
                     mese = "0" & mese
                 End If
@@ -437,6 +454,7 @@ Partial Public Class frmFattureM
         ' commission rows, and also leaves the form uncleared and the list not reloaded.
         Risposta = MsgBox("Vuoi cancellare anche tutti i riferimenti nel partitario e in velinatura ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If Risposta = MsgBoxResult.No Then
+            cnOrd.Close()
             Exit Sub
         End If
         mySql = "DELETE FROM partite WHERE codman=? AND codcli=? AND numfat=? AND datafat=? AND tipodoc=?"

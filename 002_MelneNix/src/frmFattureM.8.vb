@@ -265,6 +265,7 @@ Partial Public Class frmFattureM
         rs = New ADODB.Recordset
         cn.ConnectionString = strConn
         cn.Open()
+        Try
 
         DataFat = DateMySql(DataDoc)
         cm = New ADODB.Command
@@ -311,6 +312,7 @@ Partial Public Class frmFattureM
             If Not IsDBNull(rs.Fields("datasca").Value) Then
 
                 scadenza = rs.Fields("datasca").Value
+                Importo = 0
                 If Not IsDBNull(rs.Fields("importo").Value) Then
                     Importo = rs.Fields("importo").Value
                 End If
@@ -326,8 +328,10 @@ Partial Public Class frmFattureM
         End While
 
         NB.Text = "Numero rate: " & Lista.Rows.Count
-        rs.Close()
-        cn.Close()
+        Finally
+            If rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
+            cn.Close()
+        End Try
 
     End Sub
 
@@ -500,7 +504,7 @@ Partial Public Class frmFattureM
 
         For x As Integer = 1 To Lista.Rows.Count
             ' The grid's new-row placeholder has no amount and is skipped.
-            If Not Lista.Rows(x - 1).IsNewRow Then
+            If Not Lista.Rows(x - 1).IsNewRow AndAlso IsNumeric(Lista.Rows(x - 1).Cells(1).Value) Then
                 TotaleLista = TotaleLista + CDbl(Lista.Rows(x - 1).Cells(1).Value.ToString)
             End If
         Next

@@ -125,6 +125,10 @@ Partial Public Class frmGiornaleAgenzia
         End If
 
     End Sub
+    Private Sub GridOrdini_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles GridOrdini.EditingControlShowing
+        RemoveHandler e.Control.KeyPress, AddressOf GridOrdini_KeyPress
+        AddHandler e.Control.KeyPress, AddressOf GridOrdini_KeyPress
+    End Sub
 
 
     Private Sub TrovaDataUltimaScadenza(ByVal numfat As String, ByVal datafat As String, ByVal codman As Integer)

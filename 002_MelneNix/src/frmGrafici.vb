@@ -32,10 +32,11 @@ Partial Public Class frmGrafici
         Select Case lblTipoStampa.Text
             Case "ARTICOLI TOP 10 ORDINATI"
 
-                ' Rows 0 to 9 are read with no row-count check, so this report needs at least ten
-                ' grid rows; with fewer, Rows(n) throws ArgumentOutOfRangeException. Each cell
+                ' Rows 0 to 9 are read, so this report needs at least ten grid rows and exits
+                ' with fewer. Each cell
                 ' Value is converted to Double on assignment, so an empty (DBNull) or non-numeric
                 ' cell throws InvalidCastException.
+                If GridListaOrdini.Rows.Count < 10 Then Exit Sub
                 arrValori = {GridListaOrdini.Rows(0).Cells(3).Value,
                             GridListaOrdini.Rows(1).Cells(3).Value,
                             GridListaOrdini.Rows(2).Cells(3).Value,
@@ -300,9 +301,9 @@ Partial Public Class frmGrafici
 
                 End If
 
-                ' A single row exits here, after Chart3 was already made visible, so the chart
-                ' keeps whatever series and title it showed before.
-                If GridListaOrdini.Rows.Count = 1 Then Exit Sub
+                ' A single row or an empty grid exits here, after Chart3 was already made visible,
+                ' so the chart keeps whatever series and title it showed before.
+                If GridListaOrdini.Rows.Count <= 1 Then Exit Sub
 
                 Dim nomeSerieInv As String = Nothing
 
@@ -325,10 +326,12 @@ Partial Public Class frmGrafici
 
                 'Imposto il colore delle fette nel caso in cui non utilizzi un tema particolare
                 Chart3.Series(nomeSerieInv).Points(0).Color = Color.MediumSeaGreen
-                ' The same three-colour rule applies, so this line needs at least three bound
-                ' points.
+                ' The same three-colour rule applies, and the third colour is set only when at
+                ' least three points are bound.
                 Chart3.Series(nomeSerieInv).Points(1).Color = Color.PaleGreen
-                Chart3.Series(nomeSerieInv).Points(2).Color = Color.LawnGreen
+                If Chart3.Series(nomeSerieInv).Points.Count > 2 Then
+                    Chart3.Series(nomeSerieInv).Points(2).Color = Color.LawnGreen
+                End If
 
                 'Imposto l'etichetta pop con proprieta predefinita Text di arrEtichette
                 Chart3.Series(nomeSerieInv).ChartType = DataVisualization.Charting.SeriesChartType.Pie
@@ -532,7 +535,7 @@ Partial Public Class frmGrafici
 
                     Chart3.Legends.Item(0).Enabled = True
 
-                    Chart3.Series(nomeSerieInv)("PieLabelStyle") = "Abilited"
+                    Chart3.Series(nomeSerieInv)("PieLabelStyle") = "inside"
                     Chart3.Series("ChartInv").IsValueShownAsLabel = True
                     Chart3.Series("ChartInv").IsValueShownAsLabel = True
 

@@ -13,9 +13,11 @@ Partial Public Class frmImport
             Exit Sub
         End If
 
+        Dim conn As New ADODB.Connection
+
         Try
-            ' The previous cursor is kept so it can be put back after each pass; the early exits
-            ' and the Catch do not put it back.
+            ' The previous cursor is kept so it can be put back after each pass; the first early
+            ' exits do not put it back.
             Dim vecchioCursore As System.Windows.Forms.Cursor = System.Windows.Forms.Cursor.Current
 
             'Imposto il cursore a clessidra per far capire all'utente che sta avvenendo qualcosa
@@ -26,7 +28,6 @@ Partial Public Class frmImport
             ' turns it back on.
             Button1.Enabled = False
 
-            Dim conn As New ADODB.Connection
             Dim rsImportazione As New ADODB.Recordset
             Dim rsFT As New ADODB.Recordset
             Dim rscerca As New ADODB.Recordset
@@ -246,14 +247,14 @@ Partial Public Class frmImport
                             rsImportazione.UpdateBatch(ADODB.AffectEnum.adAffectAll)
 
                             riga = riga + 1
-                            PB1.Value = PB1.Value + 1
+                            If PB1.Value < PB1.Maximum Then PB1.Value = PB1.Value + 1
                             Label1.Text = PB1.Value
 
                             alqIvaRiga = True
 
                         Else
 
-                            imponibileRiga = colonne(6)
+                            imponibileRiga = imponibileRiga + CDbl(colonne(6))
                             ivaRiga = imponibileRiga * alqSpeseNonDich / 100
                             totRiga = imponibileRiga + imponibileRiga * alqSpeseNonDich / 100
                             imponibilePrec = imponibileRiga
@@ -370,12 +371,14 @@ Partial Public Class frmImport
 
                     rsFT.UpdateBatch(ADODB.AffectEnum.adAffectAll)
 
-                    PB1.Value = PB1.Value + 1
+                    If PB1.Value < PB1.Maximum Then PB1.Value = PB1.Value + 1
                     Label1.Text = PB1.Value
 
                     Application.DoEvents()
 
                 Next
+
+                rsFT.Close()
 
                 System.Windows.Forms.Cursor.Current = vecchioCursore
 
@@ -390,6 +393,9 @@ Partial Public Class frmImport
 
             ' Answering No keeps the imported invoices but calculates no instalments for them.
             If risposta = MsgBoxResult.No Then
+                If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
+                System.Windows.Forms.Cursor.Current = vecchioCursore
+                Button1.Enabled = True
                 Exit Sub
             Else
 
@@ -478,7 +484,7 @@ Partial Public Class frmImport
 
                 DBtipo = ad.khz(13404)
 
-                conn.Close()
+                If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
 
                 ' hjk is cleared at the start; when it is True here, no completion message or log
                 ' entry is written and the buttons are turned back on.
@@ -512,10 +518,15 @@ Partial Public Class frmImport
 
                 ' conn was closed above, so this Execute depends on the connection being reopened
                 ' before the log is written.
+                If conn.State = ADODB.ObjectStateEnum.adStateClosed Then conn.Open(t.kba)
                 conn.Execute(cerca1)
+                conn.Close()
             End If
 
         Catch Ex As Exception
+            If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            Button1.Enabled = True
             MsgBox(Ex.Message, MsgBoxStyle.Exclamation)
         End Try
 

@@ -15,6 +15,8 @@ Partial Public Class frmImport
         If _Module_Utility.Risorse.Verifica(2644) Then
             Exit Sub
         End If
+        Dim Cn As New ADODB.Connection
+        Dim RDett1 As New ADODB.Recordset
         Try
             Dim OldCursor As Windows.Forms.Cursor
             OldCursor = Cursor.Current
@@ -24,9 +26,7 @@ Partial Public Class frmImport
 
             Button1.Enabled = False
 
-            Dim Cn As New ADODB.Connection
             Dim RDett As New ADODB.Recordset
-            Dim RDett1 As New ADODB.Recordset
             Dim RsRigheFatt As New ADODB.Recordset
             Dim StrSQLDett As String = Nothing
             Dim strSqlRigFat As String = Nothing
@@ -186,7 +186,7 @@ Partial Public Class frmImport
                         Label1.Text = PB1.Value
                         RecAperto = True
                     Else
-                        Imponibile = myLine(13)
+                        Imponibile = Imponibile + CDbl(myLine(13))
                         ImportoIva = Imponibile * IvaTot / 100
                         ImportoTot = Imponibile + Imponibile * IvaTot / 100
                         ImpPrec = Imponibile
@@ -216,7 +216,7 @@ Partial Public Class frmImport
                 RDett1.Open(strSqlRigFat, _Module_Utility.Dati.StringaConnessione, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 For Each Str In List
-                    If Str <> "" Then
+                    If Str <> "" AndAlso Len(Str) >= 10 Then
                         Dim sStr As String = Str
                         Dim Separatore As Char = ";"c
                         Dim myLine As String() = sStr.Split(Separatore)
@@ -279,7 +279,11 @@ Partial Public Class frmImport
             End If
 
             Dim myRes As MsgBoxResult = MsgBox(_Module_Utility.Risorse.Testo(19200) & car & _Module_Utility.Risorse.Testo(19204), MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
-            If myRes = MsgBoxResult.No Then Exit Sub
+            If myRes = MsgBoxResult.No Then
+                Button1.Enabled = True
+                Cursor.Current = OldCursor
+                Exit Sub
+            End If
 
             Cursor.Current = Cursors.WaitCursor
             For i As Integer = 0 To Me.listaFatture.RowCount - 1
@@ -326,7 +330,6 @@ Partial Public Class frmImport
             Next
             sSQLUpd1 = _Module_Utility.Risorse.Testo(13404)
 
-            Cn.Close()
             If bAnnulla = True Then
 
                 MsgBox(_Module_Utility.Risorse.Testo(9764), MsgBoxStyle.Exclamation)
@@ -350,6 +353,9 @@ Partial Public Class frmImport
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If RDett1.State <> ADODB.ObjectStateEnum.adStateClosed Then RDett1.Close()
+            If Cn.State <> ADODB.ObjectStateEnum.adStateClosed Then Cn.Close()
         End Try
     End Sub
 

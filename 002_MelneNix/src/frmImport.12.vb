@@ -8,7 +8,8 @@ Partial Public Class frmImport
         If Res.Check(2648) Then Exit Sub
 
         Dim oldCursor As Windows.Forms.Cursor
-
+        Dim cn As New ADODB.Connection
+        Dim oReader As System.IO.StreamReader = Nothing
 
         Try
             oldCursor = Cursor.Current
@@ -16,7 +17,6 @@ Partial Public Class frmImport
 
             StoppaTutto = False
             Button1.Enabled = False
-            Dim cn As New ADODB.Connection
             Dim rs As New ADODB.Recordset
             Dim rsVers As New ADODB.Recordset
             Dim rsBil As New ADODB.Recordset
@@ -65,7 +65,7 @@ Partial Public Class frmImport
 
                 Dim art As String
 
-                Dim oReader As New System.IO.StreamReader(txtFile.Text)
+                oReader = New System.IO.StreamReader(txtFile.Text)
 
                 art = ""
 
@@ -164,7 +164,7 @@ Partial Public Class frmImport
 
                     If prima_fat = cur_id Then
 
-                        TotDocB = CDbl(tokens(10))
+                        TotDocB = TotDocB + CDbl(tokens(10))
                         TotIVAb = TotDocB * percIvaT / 100
                         TotAGEB = TotDocB + TotDocB * percIvaT / 100
                         TotDocC = TotDocB
@@ -231,15 +231,17 @@ Partial Public Class frmImport
 
                 rs.Open(sSql, Db.ConnectionString, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-                rs.Fields(Res.Str(7580)).Value = TotDocB
-                rs.Fields(Res.Str(7584)).Value = TotDocB * percIvaT / 100
-                rs.Fields(Res.Str(7588)).Value = TotDocB + TotDocB * percIvaT / 100
-
+                If Not rs.EOF Then
+                    rs.Fields(Res.Str(7580)).Value = TotDocB
+                    rs.Fields(Res.Str(7584)).Value = Format(TotDocB * percIvaT / 100, Res.Str(460))
+                    rs.Fields(Res.Str(7588)).Value = Format(TotDocB + TotDocB * percIvaT / 100, Res.Str(460))
+                    rs.Fields(Res.Str(7592)).Value = Format(TotDocB, Res.Str(460))
+                End If
 
                 erroreT = False
                 TotDocB = 0
 
-                rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
+                If Not rs.EOF Then rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
 
                 rs.Close()
 
@@ -248,6 +250,8 @@ Partial Public Class frmImport
 
 
                 For Each art In cnt_ar
+
+                    If Len(art) < 10 Then Continue For
 
                     If art = "" Then Continue For
 
@@ -308,6 +312,8 @@ Partial Public Class frmImport
 
                 Next
 
+                rsVers.Close()
+
                 pTag1 = Res.Str(13380)
 
                 Cursor.Current = oldCursor
@@ -319,7 +325,12 @@ Partial Public Class frmImport
 
             Dim dialogResult As MsgBoxResult = MsgBox(Res.Str(19200) & cnti & Res.Str(19204), MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
 
-            If dialogResult = MsgBoxResult.No Then Exit Sub
+            If dialogResult = MsgBoxResult.No Then
+                If cn.State = ADODB.ObjectStateEnum.adStateOpen Then cn.Close()
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
+                Exit Sub
+            End If
 
             Cursor.Current = Cursors.WaitCursor
 
@@ -377,7 +388,7 @@ Partial Public Class frmImport
             Next
 
             pTag2 = Res.Str(13404)
-            cn.Close()
+            If cn.State = ADODB.ObjectStateEnum.adStateOpen Then cn.Close()
 
             If StoppaTutto = True Then
 
@@ -407,7 +418,11 @@ Partial Public Class frmImport
 
 
         Catch ex As Exception
+            If oReader IsNot Nothing Then oReader.Close()
+            If cn.State = ADODB.ObjectStateEnum.adStateOpen Then cn.Close()
+            Cursor.Current = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Button1.Enabled = True
 
         End Try
 

@@ -109,7 +109,7 @@ Partial Public Class frmImport
 
                     If ultdocPos <> posCur And soloRigaDiVendita Then
                         myrec.Close()
-                        sql = ad.khz(19164) & ultdocPos & ad.khz(19168) & txtIDMan.Text & ad.khz(19172) & t.kdm(strTotKTotAgeVero) & ad.khz(2072)
+                        sql = ad.khz(19164) & Replace(ultdocPos, "'", "''") & ad.khz(19168) & txtIDMan.Text & ad.khz(19172) & t.kdm(strTotKTotAgeVero) & ad.khz(2072)
                         myrec.Open(sql, t.kba, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                         myrec.Fields(ad.khz(7580)).Value = Format(sumImportoTotale, ad.khz(460))
                         Dim ivaDoc As Double = sumImportoTotale * douPercIva / 100
@@ -171,7 +171,7 @@ Partial Public Class frmImport
                 PB1.Value = 1
                 Application.DoEvents()
                 myrec.Close()
-                sql = ad.khz(19164) & ultdocPos & ad.khz(19168) & txtIDMan.Text & ad.khz(19172) & t.kdm(strTotKTotAgeVero) & ad.khz(2072)
+                sql = ad.khz(19164) & Replace(ultdocPos, "'", "''") & ad.khz(19168) & txtIDMan.Text & ad.khz(19172) & t.kdm(strTotKTotAgeVero) & ad.khz(2072)
                 myrec.Open(sql, t.kba, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 myrec.Fields(ad.khz(7580)).Value = Format(sumImportoTotale, ad.khz(460))
                 myrec.Fields(ad.khz(7584)).Value = Format((sumImportoTotale * douPercIva / 100), ad.khz(460))
@@ -185,6 +185,7 @@ Partial Public Class frmImport
                 sql1 = ad.khz(7616)
                 myrec1.Open(sql1, t.kba, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 For Each strLine In arr
+                    If Len(strLine) < 10 Then Continue For
                     If strLine = "" Then Continue For
 
                     Dim nextLine As String = strLine
@@ -239,6 +240,7 @@ Partial Public Class frmImport
                     Label1.Text = PB1.Value
                     Application.DoEvents()
                 Next
+                myrec1.Close()
 
                 System.Windows.Forms.Cursor.Current = prev
 
@@ -248,7 +250,11 @@ Partial Public Class frmImport
                 Dim Buttone7 As MsgBoxResult = MsgBox(ad.khz(19200) & contaDocNonInseriti & ad.khz(19204), vbQuestion + vbYesNo)
 
 
-                If Buttone7 = vbNo Then Exit Sub
+                If Buttone7 = vbNo Then
+                    Connessione.Close()
+                    Button1.Enabled = True
+                    Exit Sub
+                End If
 
 
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -259,7 +265,7 @@ Partial Public Class frmImport
                     Dim campos As String = listaFatture.Rows(i).Cells(2).Value.ToString
                     Dim campod As String = listaFatture.Rows(i).Cells(3).Value.ToString
 
-                    sql = ad.khz(19164) & campos & ad.khz(19208) & txtIDMan.Text & ad.khz(19212) & t.kdm(campod) & ad.khz(19216) & k & ad.khz(2072)
+                    sql = ad.khz(19164) & Replace(campos, "'", "''") & ad.khz(19208) & txtIDMan.Text & ad.khz(19212) & t.kdm(campod) & ad.khz(19216) & Replace(k, "'", "''") & ad.khz(2072)
 
                     myrec.Open(sql, t.kba, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     Dim imp As Double = 0
@@ -310,6 +316,8 @@ Partial Public Class frmImport
 
             Button1.Enabled = True
         Catch ex As Exception
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            Button1.Enabled = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             Exit Sub
         End Try

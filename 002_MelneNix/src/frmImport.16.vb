@@ -6,6 +6,10 @@ Partial Public Class frmImport
     Inherits System.Windows.Forms.Form
 
     Private Sub Button1_Click(ByVal e As System.Object, ByVal s As System.EventArgs)
+        Dim Conn As Connection = Nothing
+        Dim rsScad As Recordset = Nothing
+        Dim rsFatture As Recordset = Nothing
+        Dim rsTitoliMan As Recordset = Nothing
         Try
             ' The previous cursor is kept so it can be restored before each message box.
             Dim cursore As Cursor = Cursor.Current
@@ -64,10 +68,10 @@ Partial Public Class frmImport
                 Label2.Text = cont_file
                 Application.DoEvents()
 
-                Dim Conn As Connection = New Connection
-                Dim rsScad As Recordset = New Recordset
-                Dim rsFatture As Recordset = New Recordset
-                Dim rsTitoliMan As Recordset = New Recordset
+                Conn = New Connection
+                rsScad = New Recordset
+                rsFatture = New Recordset
+                rsTitoliMan = New Recordset
 
                 Dim strSQL As String = Nothing
                 Dim strSQL1 As String = Nothing
@@ -96,8 +100,11 @@ Partial Public Class frmImport
 
                 If (CheckBox1.Checked = True) Then
                     rsFatture.Open("select * from Tab_Scadenzario", StringaConnessione, 2, 3)
+                    rsFatture.Close()
                     rsFatture.Open("select * from Tab_FatturePer", StringaConnessione, 2, 3)
+                    rsFatture.Close()
                     rsFatture.Open("select * from Tab_CoEle", StringaConnessione, 2, 3)
+                    rsFatture.Close()
                 End If
 
                 strSQL = "SELECT * FROM Tab_Fatturazione"
@@ -219,7 +226,7 @@ Partial Public Class frmImport
                         rsFatture.UpdateBatch()
 
                         campo2 += 1
-                        PB1.Value += 1
+                        If PB1.Value < PB1.Maximum Then PB1.Value += 1
                         Label1.Text = PB1.Value
                         flag_riga1 = True
                     End If
@@ -318,10 +325,11 @@ Partial Public Class frmImport
 
                     rsScad.UpdateBatch()
 
-                    PB1.Value += 1
+                    If PB1.Value < PB1.Maximum Then PB1.Value += 1
                     Label1.Text = PB1.Value
                     Application.DoEvents()
                 Next
+                rsScad.Close()
 
                 Cursor.Current = cursore
                 MsgBox("" & campo2 & "", MsgBoxStyle.Information)
@@ -395,8 +403,18 @@ Partial Public Class frmImport
             MsgBox("", MsgBoxStyle.Exclamation)
             Button1.Enabled = True
         Catch ex As Exception
+            Cursor.Current = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Button1.Enabled = True
+        Finally
+            ChiudiRecordset(rsScad)
+            ChiudiRecordset(rsFatture)
+            If Conn IsNot Nothing AndAlso (Conn.State And CInt(ObjectStateEnum.adStateOpen)) <> 0 Then Conn.Close()
         End Try
+    End Sub
+
+    Private Sub ChiudiRecordset(ByVal rs As Recordset)
+        If rs IsNot Nothing AndAlso (rs.State And CInt(ObjectStateEnum.adStateOpen)) <> 0 Then rs.Close()
     End Sub
 
 End Class

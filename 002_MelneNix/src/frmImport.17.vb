@@ -142,7 +142,7 @@ Partial Public Class frmImport
 
                         rs.Close()
 
-                        sKey = AppCore.Texts.Read(19164) + protPrecedente + AppCore.Texts.Read(19168) + txtIDMan.Text + AppCore.Texts.Read(19172) + AppCore.Db.SqlDate(dataDichiaraz) + AppCore.Texts.Read(2072)
+                        sKey = AppCore.Texts.Read(19164) + Replace(protPrecedente, "'", "''") + AppCore.Texts.Read(19168) + txtIDMan.Text + AppCore.Texts.Read(19172) + AppCore.Db.SqlDate(dataDichiaraz) + AppCore.Texts.Read(2072)
 
                         rs.Open(sKey, AppCore.Db.ConnectionString, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
@@ -257,7 +257,7 @@ Partial Public Class frmImport
                 Application.DoEvents()
                 rs.Close()
 
-                sKey = AppCore.Texts.Read(19164) + protPrecedente + AppCore.Texts.Read(19168) + txtIDMan.Text + AppCore.Texts.Read(19172) + AppCore.Db.SqlDate(dataDichiaraz) + AppCore.Texts.Read(2072)
+                sKey = AppCore.Texts.Read(19164) + Replace(protPrecedente, "'", "''") + AppCore.Texts.Read(19168) + txtIDMan.Text + AppCore.Texts.Read(19172) + AppCore.Db.SqlDate(dataDichiaraz) + AppCore.Texts.Read(2072)
 
                 rs.Open(sKey, AppCore.Db.ConnectionString, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
@@ -359,6 +359,8 @@ Partial Public Class frmImport
                 Next
 
 
+                rs2.Close()
+
                 Cursor.Current = cursore
 
                 MsgBox(AppCore.Texts.Read(19192) + CType(ccont, String) + AppCore.Texts.Read(19196), MsgBoxStyle.Information)
@@ -366,7 +368,11 @@ Partial Public Class frmImport
 
                 messag = MsgBox(AppCore.Texts.Read(19200) + CType(ccont, String) + AppCore.Texts.Read(19204), MsgBoxStyle.YesNo + MsgBoxStyle.Question)
 
-                If messag = MsgBoxResult.No Then Exit Sub
+                If messag = MsgBoxResult.No Then
+                    cn.Close()
+                    Button1.Enabled = True
+                    Exit Sub
+                End If
 
                 Cursor.Current = Cursors.WaitCursor
 
@@ -396,7 +402,7 @@ Partial Public Class frmImport
                     prot123 = listaFatture.Rows(j).Cells(2).Value.ToString
                     dataDic = listaFatture.Rows(j).Cells(3).Value.ToString
 
-                    sKey = AppCore.Texts.Read(19164) + prot123 + AppCore.Texts.Read(19208) + txtIDMan.Text + AppCore.Texts.Read(19212) + AppCore.Db.SqlDate(dataDic) + AppCore.Texts.Read(19216) + macro + AppCore.Texts.Read(2072)
+                    sKey = AppCore.Texts.Read(19164) + Replace(prot123, "'", "''") + AppCore.Texts.Read(19208) + txtIDMan.Text + AppCore.Texts.Read(19212) + AppCore.Db.SqlDate(dataDic) + AppCore.Texts.Read(19216) + macro + AppCore.Texts.Read(2072)
 
 
                     rs.Open(sKey, AppCore.Db.ConnectionString, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -449,6 +455,7 @@ Partial Public Class frmImport
                 If txtFile.Text = "" Then
 
                     MsgBox(AppCore.Texts.Read(9604), MsgBoxStyle.Critical)
+                    Button1.Enabled = True
                     Exit Sub
 
                 End If
@@ -457,6 +464,7 @@ Partial Public Class frmImport
                 If cbMandante.SelectedIndex = -1 Then
 
                     MsgBox(AppCore.Texts.Read(2216), MsgBoxStyle.Critical)
+                    Button1.Enabled = True
                     Exit Sub
 
                 End If

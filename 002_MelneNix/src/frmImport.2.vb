@@ -53,6 +53,7 @@ Partial Public Class frmImport
                 ' is imported.
                 If Mid(stringa, 1, 13) <> Stringhe.Testo(9800) Then
                     MsgBox(Stringhe.Testo(9804), MsgBoxStyle.Critical)
+                    sr.Close()
                     Exit Sub
                 End If
 
@@ -100,7 +101,7 @@ Partial Public Class frmImport
                         ParamentroT = RTrim(Mid(stringa, 4, 16))
                         Provincia = RTrim(Mid(stringa, 33, 43))
                         CentroDiCosto = RTrim(Mid(stringa, 98, 9))
-                        ImportoDocumento = CInt(RTrim(Mid(stringa, 98, 9)) + CInt(Stringhe.Testo(9816) + Mid(Mid(stringa, 98, 11), 10, 2)))
+                        ImportoDocumento = CDbl(RTrim(Mid(stringa, 98, 9)) + CDbl(Stringhe.Testo(9816) + Mid(Mid(stringa, 98, 11), 10, 2)))
                         cod = RTrim(Mid(stringa, 129, 3))
                         ' A non-numeric value here throws and ends the import in the Catch below.
                         NumDocumento = CInt(RTrim(Mid(stringa, 76, 5)))
@@ -147,6 +148,12 @@ Partial Public Class frmImport
                 MsgBox(Stringhe.Testo(9820), MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox(Err.Description, MsgBoxStyle.Critical)
+                If incr IsNot Nothing Then
+                    incr.Close()
+                End If
+                If RS IsNot Nothing AndAlso RS.State = ADODB.ObjectStateEnum.adStateOpen Then
+                    RS.Close()
+                End If
             End Try
         End If
     End Sub

@@ -51,10 +51,14 @@ Partial Public Class frmImport
 
             If txtFile.Text = "" Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
             If cbMandante.SelectedIndex = -1 Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
 
@@ -163,7 +167,11 @@ Partial Public Class frmImport
                     ' 122 give 22.
                     rs.Fields("").Value = CDbl(Replace(parts(44).ToString(), "", "")) - CDbl(Replace(parts(43).ToString(), "", ""))
                     rs.Fields("").Value = CDbl(Replace(parts(44).ToString(), "", ""))
-                    counterId = kew(CInt(txtIDMan.Text), CInt(customerId))
+                    If customerId <> "" Then
+                        counterId = kew(CInt(txtIDMan.Text), CInt(customerId))
+                    Else
+                        counterId = 0
+                    End If
                     rs.Fields("").Value = counterId
                     rs.Fields("").Value = ""
                     rs.UpdateBatch()
@@ -172,7 +180,7 @@ Partial Public Class frmImport
                     ' PB1 starts at 1, so it equals 2 right after the first header is saved, and
                     ' the jump leaves the loop. Each run therefore writes one header, and every
                     ' row below carries the same docId.
-                    If PB1.Value = 2 Then GoTo DocumentRows
+                    If PB1.Value = 2 Then Exit For
                     Application.DoEvents()
                 End If
             Next
@@ -274,6 +282,7 @@ DocumentRows:
                 Label1.Text = PB1.Value
                 Application.DoEvents()
             Next
+            rsDoc.Close()
         End If
 
         If Me.Text = "" Then
@@ -282,6 +291,8 @@ DocumentRows:
 
             If txtFile.Text = "" Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
 
@@ -401,6 +412,8 @@ DocumentRows:
         If Me.Text = "" Then
             If txtFile.Text = "" Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
 
@@ -498,6 +511,7 @@ DocumentRows:
                 rs.Fields("").Value = rs.Fields("").Value
                 rs.MoveNext()
             Loop
+            rs.Close()
         End If
 
         If Me.Text = "" Then
@@ -505,10 +519,14 @@ DocumentRows:
 
             If txtFile.Text = "" Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
             If cbMandante.SelectedIndex = -1 Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
 
@@ -631,9 +649,11 @@ DocumentRows:
                 End Try
                 ' The Continue For checks come before rs.Open, so a skipped line never leaves rs
                 ' open. Every line that was opened is closed here before the next lookup.
-                rs.Close()
+                If (rs.State And ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             Next
             conn.Close()
+            btnAnnulla.Visible = False
+            Button1.Visible = True
         End If
 
         If Me.Text = "" Then
@@ -754,6 +774,7 @@ DocumentRows:
                 rs.Fields("").Value = rs.Fields("").Value
                 rs.MoveNext()
             Loop
+            rs.Close()
         End If
 
         If Me.Text = "" Then
@@ -873,15 +894,20 @@ DocumentRows:
                 rs.Fields("").Value = rs.Fields("").Value
                 rs.MoveNext()
             Loop
+            rs.Close()
         End If
 
         If Me.Text = "" Then
             If txtFile.Text = "" Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
             If cbMandante.SelectedIndex = -1 Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
 
@@ -963,6 +989,7 @@ DocumentRows:
                     Application.DoEvents()
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                    If rs.EditMode = EditModeEnum.adEditAdd Then rs.CancelUpdate()
                 End Try
             Next
             rs.Close()
@@ -1077,8 +1104,8 @@ DocumentRows:
                     line = Replace(line, "", "")
                     line = Regex.Replace(line, "", String.Empty)
                     lines.Add(line)
-                    ' rowCount counts only lines longer than ten characters and becomes
-                    ' PB1.Maximum, so the bar measures records, not raw lines.
+                    ' rowCount counts only lines longer than ten characters; plus one (the bar
+                    ' starts at 1) it becomes PB1.Maximum, so the bar measures records, not raw lines.
                     If Len(line) > 10 Then
                         rowCount += 1
                     End If
@@ -1086,7 +1113,7 @@ DocumentRows:
             Loop Until line Is Nothing
             reader.Close()
             PB1.Value = 1
-            PB1.Maximum = rowCount
+            PB1.Maximum = rowCount + 1
             Label2.Text = rowCount
             Application.DoEvents()
 
@@ -1203,6 +1230,7 @@ DocumentRows:
             rs.Fields("").Value = amount
             rs.Fields("").Value = amount * vatRate / 100
             rs.Fields("").Value = amount + amount * vatRate / 100
+            rs.Fields("").Value = amount
             pending = False
             amount = 0
             rs.UpdateBatch()
@@ -1257,6 +1285,7 @@ DocumentRows:
                 Label1.Text = PB1.Value
                 Application.DoEvents()
             Next
+            rsRows.Close()
 
             Cursor.Current = oldCursor
             ' Headers and rows are already saved when this question is asked. Answering No skips
@@ -1264,6 +1293,8 @@ DocumentRows:
             MsgBox("" & savedCount & "", MsgBoxStyle.Information)
             answer = MsgBox("" & savedCount & "", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
             If answer = MsgBoxResult.No Then
+                conn.Close()
+                Button1.Enabled = True
                 Exit Sub
             End If
             Cursor.Current = Cursors.WaitCursor
@@ -1312,10 +1343,14 @@ DocumentRows:
         If Me.Text = "" Then
             If txtFile.Text = "" Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
             If cbMandante.SelectedIndex = -1 Then
                 MsgBox("", MsgBoxStyle.Critical)
+                Cursor.Current = oldCursor
+                Button1.Enabled = True
                 Exit Sub
             End If
 

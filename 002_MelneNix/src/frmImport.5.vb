@@ -136,7 +136,7 @@ Partial Public Class frmImport
 
             If DopoPrima Then
 
-                UltimaRata0 = NumRig = Numrate
+                UltimaRata0 = NumRig = If(PRSolaIva And AQuantiGG <> 0, Numrate + 1, Numrate)
 
                 If UltimaRata0 Then
                     ' The last instalment absorbs the rounding remainder so the instalments add up
@@ -152,7 +152,10 @@ Partial Public Class frmImport
                     SecondaRata = NumRig = 2
                     If SecondaRata Then
                         PrimaRata = AQuantiGG
-                        CMese = Val(Val(MeseIniziale) + Val(PrimaRata) / 30)
+                        CMese = Int(Val(Val(MeseIniziale) + Val(PrimaRata) / 30))
+                        If CMese > 12 Then
+                            CMese = Val(CMese) - 12
+                        End If
                     Else
                         ' Each later date steps forward from the previous month by the interval in
                         ' days/30.

@@ -67,6 +67,7 @@ Partial Public Class frmImport
 
         RsCSLocale.UpdateBatch()
         RsCSLocale.Close()
+        DBxCSLocale.Close()
 
     End Sub
 
@@ -92,6 +93,7 @@ Partial Public Class frmImport
         DBxCSLocale.ConnectionString = strConn
         DBxCSLocale.Open()
 
+        Try
         filtro = "Cassett"
         RsCSLocale.Open(filtro, DBxCSLocale, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
@@ -139,6 +141,10 @@ Partial Public Class frmImport
         Next
 
         RsCSLocale.Close()
+        Finally
+            ' Closing the connection also closes any recordset still open on it.
+            DBxCSLocale.Close()
+        End Try
 
 
     End Sub
@@ -233,6 +239,7 @@ Partial Public Class frmImport
 
         RsCSLocale.Close()
         RsCSLocale = Nothing
+        DBxCSLocale.Close()
 
     End Sub
 

@@ -5,14 +5,13 @@ Partial Public Class frmImport
     Inherits Form
 
     Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
+        Dim cn As ADODB.Connection
+        Dim rs, rs1, rs2 As ADODB.Recordset
         Try
             Dim save_cursor As Cursor = Cursor.Current
             Cursor.Current = Cursors.WaitCursor
             importAnnullato = False
             Button1.Enabled = False
-
-            Dim cn As ADODB.Connection
-            Dim rs, rs1, rs2 As ADODB.Recordset
 
             cn = New ADODB.Connection
             rs = New ADODB.Recordset
@@ -84,7 +83,6 @@ Partial Public Class frmImport
                         ' split without their delimiters.
                         sLine = Replace(sLine, """", "")
                         sLine = Replace(sLine, "&quot", "")
-                        sLine = Replace(sLine, ";", "")
                         ' Each run of non-ASCII characters is removed outright, not
                         ' transliterated. For example, "Città" becomes "Citt".
                         sLine = Regex.Replace(sLine, "[^\u0000-\u007F]+", String.Empty)
@@ -246,7 +244,7 @@ Partial Public Class frmImport
                 Next
 
                 ' The progress bar restarts for the movement pass.
-                PB1.Value = 1
+                PB1.Value = 0
                 Application.DoEvents()
 
                 ' The loop only flushes when the client code changes, so the last client's
@@ -353,6 +351,7 @@ Partial Public Class frmImport
                         Application.DoEvents()
                     End If
                 Next
+                rs1.Close()
 
                 Cursor.Current = save_cursor
                 MsgBox("Trasferiti n." & CStr(car) & " Documenti", MsgBoxStyle.Information)
@@ -362,7 +361,11 @@ Partial Public Class frmImport
             ' Instalments and ledger entries are built only after this confirmation. Answering
             ' No leaves the documents and movements already written.
             Dim risposta As MsgBoxResult = MsgBox("" & CStr(car) & "", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
-            If risposta = MsgBoxResult.No Then Exit Sub
+            If risposta = MsgBoxResult.No Then
+                Button1.Enabled = True
+                Cursor.Current = save_cursor
+                Exit Sub
+            End If
 
             Cursor.Current = Cursors.WaitCursor
 
@@ -410,7 +413,7 @@ Partial Public Class frmImport
             Next
 
             etxlg5 = ""
-            cn.Close()
+            If cn.State <> 0 Then cn.Close()
 
             ' importAnnullato is reset at the start and checked only here, after every
             ' instalment has been written, so it does not stop the earlier loops.
@@ -429,10 +432,18 @@ Partial Public Class frmImport
 
             Dim etxLog As String = "" & etxdb5 & "" & etxlg5 & "" & etxtb5
             Dim sqlLog As String = "" & CStr(IdUtente) & "" & EscapeSqlText(NomeUtente) & "" & EscapeSqlText(txtIDMan.Text) & etxLog & ""
+            cn.Open(CnAz)
             cn.Execute(sqlLog)
+            cn.Close()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            ChiudiSeAperto(rs)
+            ChiudiSeAperto(rs1)
+            ChiudiSeAperto(rs2)
+            If cn IsNot Nothing AndAlso cn.State <> 0 Then cn.Close()
+            Button1.Enabled = True
+            Cursor.Current = Cursors.Default
         End Try
     End Sub
 
@@ -443,5 +454,14 @@ Partial Public Class frmImport
     Private Function EscapeSqlText(ByVal value As String) As String
         Return Replace(Replace(value, "\", "\\"), "'", "''")
     End Function
+
+    Private Sub ChiudiSeAperto(ByVal rec As ADODB.Recordset)
+        If rec Is Nothing OrElse rec.State = 0 Then Exit Sub
+        Try
+            If rec.EditMode <> 0 Then rec.CancelUpdate()
+            rec.Close()
+        Catch
+        End Try
+    End Sub
 
 End Class

@@ -80,6 +80,11 @@ Public Class frmImportExcel
     End Sub
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
+        Dim conn As New MySqlConnection
+        Dim RSExcel As New ADODB.Connection
+        Dim rsxls As New ADODB.Recordset
+        Dim conn2 As New ADODB.Connection
+        Dim rs2 As New ADODB.Recordset
         Try
             FlagAnnulla = False
             Dim aggiunte As Integer = 0
@@ -125,15 +130,11 @@ Public Class frmImportExcel
 
             'Prima di tutto mi connetto al DB
             Dim stringa As String = strConnMySQL
-            Dim conn As New MySqlConnection(stringa)
+            conn.ConnectionString = stringa
 
             'Poi mi connetto al file excel e apro le connessioni che mi servono
-            Dim RSExcel As New ADODB.Connection
-            Dim rsxls As New ADODB.Recordset
 
             Dim RecordEsiste As String = ""
-            Dim conn2 As New ADODB.Connection
-            Dim rs2 As New ADODB.Recordset
 
             RSExcel.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & OpenFileDialog1.FileName & ";Extended Properties=""Excel 8.0;HDR=Yes;"";"
             RSExcel.Open()
@@ -147,8 +148,8 @@ Public Class frmImportExcel
             Label2.Text = rsxls.Fields(0).Value
             PB1.Value = 0
             Label1.Text = 0
-            ' Both buttons stay disabled during the import. They are re-enabled at the end or on
-            ' cancel.
+            ' Both buttons stay disabled during the import. They are re-enabled at the end, on
+            ' cancel or on an error.
             BtnChiudi.Enabled = False
             BtnOK.Enabled = False
 
@@ -183,7 +184,7 @@ Public Class frmImportExcel
                 RecordEsiste = "select * from listino where codicearticolo = ? AND idman = " & txtIDMan.Text & ""
             End If
 
-            Dim codiceEsiste As String = Convert.ToString(rsxls.Fields(ComboCodice.Text).Value)
+            Dim codiceEsiste As String = If(rsxls.EOF, "", Convert.ToString(rsxls.Fields(ComboCodice.Text).Value))
             Dim cmdEsiste As New ADODB.Command
             cmdEsiste.ActiveConnection = conn2
             cmdEsiste.CommandText = RecordEsiste
@@ -255,7 +256,7 @@ Public Class frmImportExcel
 
                                 testo = "update listinoprezzinetti set prezzo=@prezzo where codart = @codart and idman=" & txtIDMan.Text & " and idcli=" & txtIDCli.Text & ""
                             Else
-                                insert.Parameters.AddWithValue("@listinoass", rsxls.Fields(ComboPrezzo.Text).Value)
+                                insert.Parameters.AddWithValue("@listinoass", Replace(rsxls.Fields(ComboPrezzo.Text).Value, ",", "."))
                                 insert.Parameters.AddWithValue("@codicearticolo", rsxls.Fields(ComboCodice.Text).Value.ToString)
 
                                 testo = "update listino set listinoass=@listinoass where codicearticolo = @codicearticolo and idman=" & txtIDMan.Text
@@ -335,7 +336,7 @@ Public Class frmImportExcel
                 End If
 
                 If txtIDCli.Text <> "" Then
-                    If ComboUnità.SelectedIndex >= 0 And Not IsDBNull(rsxls.Fields(ComboUnità.Text).Value) Then
+                    If ComboUnità.SelectedIndex >= 0 AndAlso Not IsDBNull(rsxls.Fields(ComboUnità.Text).Value) Then
                         ' An empty unit cell is stored as "PZ".
                         If rsxls.Fields(ComboUnità.Text).Value <> "" Then
                             item.Parameters.AddWithValue("@unitadimisura", rsxls.Fields(ComboUnità.Text).Value)
@@ -346,7 +347,7 @@ Public Class frmImportExcel
                         item.Parameters.AddWithValue("@unitadimisura", "PZ")
                     End If
                 Else
-                    If ComboUnità.SelectedIndex >= 0 And Not IsDBNull(rsxls.Fields(ComboUnità.Text).Value) Then
+                    If ComboUnità.SelectedIndex >= 0 AndAlso Not IsDBNull(rsxls.Fields(ComboUnità.Text).Value) Then
                         If rsxls.Fields(ComboUnità.Text).Value <> "" Then
                             item.Parameters.AddWithValue("@unitadimisura", rsxls.Fields(ComboUnità.Text).Value)
                         Else
@@ -401,6 +402,16 @@ Prox:
             If conn.State = ConnectionState.Open Then conn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            BtnChiudi.Enabled = True
+            BtnOK.Enabled = True
+            BtnOK.Visible = True
+            btnAnnulla.Visible = False
+        Finally
+            If rs2.State = 1 Then rs2.Close()
+            If rsxls.State = 1 Then rsxls.Close()
+            If conn2.State = 1 Then conn2.Close()
+            If RSExcel.State = 1 Then RSExcel.Close()
+            If conn.State = ConnectionState.Open Then conn.Close()
         End Try
     End Sub
 

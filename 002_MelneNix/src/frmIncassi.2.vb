@@ -153,9 +153,9 @@ Partial Public Class frmIncassi
             End If
 
             RecordsetMy.Close()
-            ConnectionMy.Close()
 
         End If
+        ConnectionMy.Close()
     End Sub
     Public Sub TrovaAgente(ByVal IDMandante As String, ByVal IDCliente As String)
         ' Exits without touching txtIDAge when either id is missing.
@@ -262,6 +262,7 @@ Partial Public Class frmIncassi
             DettIncasso.CurrentRow.Cells(6).Value = txtFile.Text
 
         End If
+        connessione.Close()
 
 
     End Sub
@@ -328,6 +329,7 @@ Partial Public Class frmIncassi
             MsgBox("OK ! - Velinatura aggiornata con data incasso: " & txtScadenzaT.Text & "", MsgBoxStyle.Information)
 
         End If
+        connessione.Close()
     End Sub
 
     ' Restituisce il valore racchiuso tra apici, con apici e backslash raddoppiati

@@ -45,11 +45,11 @@ Public Class frmInevaso
     ''' costs one extra query for its open lines.
     ''' </summary>
     Public Sub CaricaElencoOrdini()
+        Dim Cnn As New ADODB.Connection
+        Dim RsOrdini As New ADODB.Recordset
+        Dim Rs As New ADODB.Recordset
         Try
             Dim StringaSql As String = ""
-            Dim Cnn As New ADODB.Connection
-            Dim RsOrdini As New ADODB.Recordset
-            Dim Rs As New ADODB.Recordset
 
             Dim Criteri As String = ""
 
@@ -192,6 +192,11 @@ Public Class frmInevaso
             lblCaric1.Visible = False
             Application.DoEvents()
         Catch ex As Exception
+            If Rs.State = 1 Then Rs.Close()
+            If RsOrdini.State = 1 Then RsOrdini.Close()
+            If Cnn.State = 1 Then Cnn.Close()
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            lblCaric1.Visible = False
             MsgBox(ex.Message, vbExclamation)
         End Try
     End Sub
@@ -330,6 +335,7 @@ Public Class frmInevaso
 
         Dim Old1 As System.Windows.Forms.Cursor = System.Windows.Forms.Cursor.Current
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         StringaSql = "SELECT ordini.CodMan, ordini.NumOrd, ordini.DataOrd, ordini.DataEva, ordini.noteord, ordini.imponibile, ordini.totaleord, ordini.idordine, mandanti.ragsoc, clienti.ragsoc, ordini.evaso, ordini.codban, ordini.iddest, destinazioni.nominativo, destinazioni.indiri "
         StringaSql = StringaSql & "FROM ordini LEFT JOIN mandanti ON ordini.codman = mandanti.codman "
@@ -503,15 +509,21 @@ Public Class frmInevaso
         lblTot2.Visible = True
         lblTot3.Visible = True
 
-        System.Windows.Forms.Cursor.Current = Old1
-        lblCaric.Visible = False
+        Finally
+            If Rs.State = 1 Then Rs.Close()
+            If RsDett.State = 1 Then RsDett.Close()
+            If Rs1.State = 1 Then Rs1.Close()
+            If Cnn.State = 1 Then Cnn.Close()
+            System.Windows.Forms.Cursor.Current = Old1
+            lblCaric.Visible = False
+        End Try
     End Sub
     Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox6.Click
         MsgBox("Elenco ordini con articoli non evasi e evasi parzialmente.", MsgBoxStyle.Information)
 
     End Sub
     Private Sub PictureBox6_MouseHover(sender As Object, e As EventArgs) Handles PictureBox6.MouseHover
-        Dim ToolTip1 As New ToolTip()
+        Static ToolTip1 As New ToolTip()
         ToolTip1.ShowAlways = True
         ToolTip1.SetToolTip(PictureBox6, "Elenco ordini con articoli non evasi e evasi parzialmente.")
     End Sub

@@ -61,6 +61,7 @@ Partial Public Class frmLista
             ' added.
             If RadioButton1.Checked = True Then Condizionedata = " AND ordini.dataord between '" & DateMySql(data1) & "' AND '" & DateMySql(data2) & "'"
             If RadioButton2.Checked = True Then Condizionedata = " AND fatture.F_datafat between '" & DateMySql(data1) & "' AND '" & DateMySql(data2) & "'"
+            Try
             cn2.ConnectionString = strConn                        'ConnectionString
             cn2.Open()
             DataGridBudgetO.Visible = True
@@ -167,7 +168,11 @@ Partial Public Class frmLista
                     If IsDBNull(rs2.Fields("ragsocA").Value) Then
                         MsgBox("ATTENZIONE ! - Nessuna corrispondenza trovata.", vbCritical)
                         Chart1.Series("Target").Points.Clear()
-                        Chart1.Series("Ordinato").Points.Clear()
+                        Try
+                            Chart1.Series("Ordinato").Points.Clear()
+                        Catch ex As Exception
+                            Chart1.Series("Fatturato").Points.Clear()
+                        End Try
                         If Chart1.Visible = True Then
                             Chart1.Visible = False
                             GroupPerc.Visible = False
@@ -403,7 +408,7 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
                                                 Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - rs2.Fields(6).Value, "N2"),
+                                                Format(tratrattarsi2 - totori2, "N2"),
                                                 perori2, "", "", "", "",
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
@@ -426,9 +431,9 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
                                                 Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - rs2.Fields(6).Value, "N2"),
+                                                Format(tratrattarsi2 - totori2, "N2"),
                                                 perori2,
-                                                Format(tratrattarsi3 - rs2.Fields(7).Value, "N2"),
+                                                Format(tratrattarsi3 - totori3, "N2"),
                                                 perori3,
                                                 "", "",
                                                 Format(totoo, "N2"),
@@ -452,11 +457,11 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
                                                 Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - rs2.Fields(6).Value, "N2"),
+                                                Format(tratrattarsi2 - totori2, "N2"),
                                                 perori2,
-                                                Format(tratrattarsi3 - rs2.Fields(7).Value, "N2"),
+                                                Format(tratrattarsi3 - totori3, "N2"),
                                                 perori3,
-                                                Format(tratrattarsi4 - rs2.Fields(8).Value, "N2"),
+                                                Format(tratrattarsi4 - totori4, "N2"),
                                                 perori4,
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
@@ -604,7 +609,7 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
                                                 Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - rs2.Fields(6).Value, "N2"),
+                                                Format(tratrattarsi2 - totori2, "N2"),
                                                 perori2, "", "", "", "",
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
@@ -627,9 +632,9 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
                                                 Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - rs2.Fields(6).Value, "N2"),
+                                                Format(tratrattarsi2 - totori2, "N2"),
                                                 perori2,
-                                                Format(tratrattarsi3 - rs2.Fields(7).Value, "N2"),
+                                                Format(tratrattarsi3 - totori3, "N2"),
                                                 perori3,
                                                 "", "",
                                                 Format(totoo, "N2"),
@@ -653,11 +658,11 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
                                                 Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - rs2.Fields(6).Value, "N2"),
+                                                Format(tratrattarsi2 - totori2, "N2"),
                                                 perori2,
-                                                Format(tratrattarsi3 - rs2.Fields(7).Value, "N2"),
+                                                Format(tratrattarsi3 - totori3, "N2"),
                                                 perori3,
-                                                Format(tratrattarsi4 - rs2.Fields(8).Value, "N2"),
+                                                Format(tratrattarsi4 - totori4, "N2"),
                                                 perori4,
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
@@ -669,7 +674,7 @@ Partial Public Class frmLista
                         End If
                     End If
                     ' This is the row just added. It sets only that row's height.
-                    DataGridBudgetO.Rows(DataGridBudgetO.Rows.Count - 1).Height = 35
+                    If DataGridBudgetO.Rows.Count > 0 Then DataGridBudgetO.Rows(DataGridBudgetO.Rows.Count - 1).Height = 35
                     rs2.MoveNext()
                 Loop
                 rsman.MoveNext()
@@ -684,6 +689,7 @@ Partial Public Class frmLista
                 Chart1.Series("Fatturato").Points.Clear()
                 Chart1.Series("Fatturato").Name = "Ordinato"
             End Try
+            If DataGridBudgetO.Rows.Count = 0 Then GoTo Chiudi
             ' RigaSelezionata picks which grid row is charted. The default 0 charts the first
             ' principal.
             Dim q As Integer = RigaSelezionata
@@ -759,9 +765,11 @@ Partial Public Class frmLista
 
 ' Reached both at the normal end and through every GoTo. Only the objects still open are closed.
 Chiudi:
+            Finally
             If rsman.State = 1 Then rsman.Close()
             If rs2.State = 1 Then rs2.Close()
             If cn2.State = 1 Then cn2.Close()
+            End Try
         End If
 
         ' Runs after either mode, including after an early exit to Chiudi.

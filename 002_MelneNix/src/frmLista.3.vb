@@ -338,7 +338,7 @@ Partial Public Class frmLista
                 End If
 
                 If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = False And CheckBox4.Checked = False Then
-                    DataGridBudgetO.Rows.Add(Mandante, Format(rs(5).Value, "N2"), Format(rs(11).Value, "N"), Format(rs(6).Value, "N2"), Format(rs(12).Value, "N"), Format(rs(7).Value, "N2"), Format(rs(13).Value, "N"), Format(rs(8).Value, "N2"), Format(rs(14).Value, "N"), Format(rs("totaleordini").Value, "N"), Format(T1 - rs(5).Value, "N2"), PercOrdinatoI, Format(T2 - rs(6).Value, "N2"), PercOrdinatoII, "", "", "", "", Format(totOrdinatoAnnoP, "N2"), Format(totOrdinatoAnnoP - ordinatoY, "N2"), percAnnoP, Format(T1, "N2"), Format(T2, "N2"), Format(T3, "N2"), Format(T4, "N2"))
+                    DataGridBudgetO.Rows.Add(Mandante, Format(rs(5).Value, "N2"), Format(rs(11).Value, "N"), Format(rs(6).Value, "N2"), Format(rs(12).Value, "N"), Format(rs(7).Value, "N2"), Format(rs(13).Value, "N"), Format(rs(8).Value, "N2"), Format(rs(14).Value, "N"), Format(rs("totaleordini").Value, "N"), Format(T1 - rs(5).Value, "N2"), PercOrdinatoI, Format(T2 - targetII, "N2"), PercOrdinatoII, "", "", "", "", Format(totOrdinatoAnnoP, "N2"), Format(totOrdinatoAnnoP - ordinatoY, "N2"), percAnnoP, Format(T1, "N2"), Format(T2, "N2"), Format(T3, "N2"), Format(T4, "N2"))
                 End If
 
                 If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = True And CheckBox4.Checked = False Then
@@ -363,7 +363,7 @@ Partial Public Class frmLista
                 cTarget0T1 = "Select target.*, SUM(fatture.F_imponibile) as totaleordiniT "
                 cTarget0T1 = cTarget0T1 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                 cTarget0T1 = cTarget0T1 & "Left Join fatture ON fatture.F_codman = target.codman "
-                cTarget0T1 = cTarget0T1 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q1) & "' AND '" & DateMySql(dataalPeriodo0Q1) & "' "
+                cTarget0T1 = cTarget0T1 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q1) & "' AND '" & DateMySql(dataalPeriodo0Q1) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T1 = cTarget0T1 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If rs000.State = 1 Then rs000.Close()
@@ -385,7 +385,7 @@ Partial Public Class frmLista
                 cTarget0T2 = "Select target.*, SUM(fatture.F_imponibile) as totaleordiniT "
                 cTarget0T2 = cTarget0T2 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                 cTarget0T2 = cTarget0T2 & "Left Join fatture ON fatture.F_codman = target.codman "
-                cTarget0T2 = cTarget0T2 & "WHERE idriga > 0 And fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q2) & "' AND '" & DateMySql(dataalPeriodo0Q2) & "'"
+                cTarget0T2 = cTarget0T2 & "WHERE idriga > 0 And fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q2) & "' AND '" & DateMySql(dataalPeriodo0Q2) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T2 = cTarget0T2 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If rs00.State = 1 Then rs00.Close()
@@ -407,7 +407,7 @@ Partial Public Class frmLista
                 cTarget0T3 = "Select target.*, SUM(fatture.F_imponibile) as totaleordiniT "
                 cTarget0T3 = cTarget0T3 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                 cTarget0T3 = cTarget0T3 & "Left Join fatture ON fatture.F_codman = target.codman "
-                cTarget0T3 = cTarget0T3 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q3) & "' AND '" & DateMySql(dataalPeriodo0Q3) & "'"
+                cTarget0T3 = cTarget0T3 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q3) & "' AND '" & DateMySql(dataalPeriodo0Q3) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T3 = cTarget0T3 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If rs01.State = 1 Then rs01.Close()
@@ -429,7 +429,7 @@ Partial Public Class frmLista
                 cTarget0T4 = "Select target.*, SUM(fatture.F_imponibile) as totaleordiniT "
                 cTarget0T4 = cTarget0T4 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                 cTarget0T4 = cTarget0T4 & "Left Join fatture ON fatture.F_codman = target.codman "
-                cTarget0T4 = cTarget0T4 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q4) & "' AND '" & DateMySql(dataalPeriodo0Q4) & "'"
+                cTarget0T4 = cTarget0T4 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q4) & "' AND '" & DateMySql(dataalPeriodo0Q4) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T4 = cTarget0T4 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If rs02.State = 1 Then rs02.Close()
@@ -471,7 +471,7 @@ Partial Public Class frmLista
                 End If
 
                 If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = False And CheckBox4.Checked = False Then
-                    DataGridBudgetO.Rows.Add(Mandante, Format(rs(5).Value, "N2"), Format(rs(11).Value, "N"), Format(rs(6).Value, "N2"), Format(rs(12).Value, "N"), Format(rs(7).Value, "N2"), Format(rs(13).Value, "N"), Format(rs(8).Value, "N2"), Format(rs(14).Value, "N"), Format(rs("totaleordini").Value, "N"), Format(T1 - rs(5).Value, "N2"), PercOrdinatoI, Format(T2 - rs(6).Value, "N2"), PercOrdinatoII, "", "", "", "", Format(totOrdinatoAnnoP, "N2"), Format(totOrdinatoAnnoP - ordinatoY, "N2"), percAnnoP, Format(T1, "N2"), Format(T2, "N2"), Format(T3, "N2"), Format(T4, "N2"))
+                    DataGridBudgetO.Rows.Add(Mandante, Format(rs(5).Value, "N2"), Format(rs(11).Value, "N"), Format(rs(6).Value, "N2"), Format(rs(12).Value, "N"), Format(rs(7).Value, "N2"), Format(rs(13).Value, "N"), Format(rs(8).Value, "N2"), Format(rs(14).Value, "N"), Format(rs("totaleordini").Value, "N"), Format(T1 - rs(5).Value, "N2"), PercOrdinatoI, Format(T2 - targetII, "N2"), PercOrdinatoII, "", "", "", "", Format(totOrdinatoAnnoP, "N2"), Format(totOrdinatoAnnoP - ordinatoY, "N2"), percAnnoP, Format(T1, "N2"), Format(T2, "N2"), Format(T3, "N2"), Format(T4, "N2"))
                 End If
 
                 If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = True And CheckBox4.Checked = False Then
@@ -483,7 +483,7 @@ Partial Public Class frmLista
                 End If
 
             End If
-            DataGridBudgetO.Rows(DataGridBudgetO.Rows.Count - 1).Height = 35
+            If DataGridBudgetO.Rows.Count > 0 Then DataGridBudgetO.Rows(DataGridBudgetO.Rows.Count - 1).Height = 35
 
             rs.MoveNext()
         Loop
@@ -499,6 +499,7 @@ Partial Public Class frmLista
             Chart1.Series("Fatturato").Points.Clear()
             Chart1.Series("Fatturato").Name = "Ordinato"
         End Try
+        If DataGridBudgetO.Rows.Count = 0 Then GoTo nextcliente
 
         'PRIMA RIGA SELEZIONATA DEL GRID
         Dim r As Integer
@@ -592,7 +593,7 @@ nextcliente:
         Me.Show()
         ' Renamed so the legend reads Fatturato in invoice mode. The Try block at the next call
         ' reverses it.
-        If RadioButton2.Checked = True Then Chart1.Series("Ordinato").Name = "Fatturato"
+        If RadioButton2.Checked = True And Chart1.Series.Any(Function(s) s.Name = "Ordinato") Then Chart1.Series("Ordinato").Name = "Fatturato"
 
         GroupBox3.Visible = False
         GridListaMandCli.Visible = False

@@ -37,6 +37,7 @@ Partial Public Class frmLista
         Label5.Text = "Lista DITTE MANDANTI-" & "CLIENTE"
         GridListaMandCli.Rows.Clear()
         Label6.Text = TrovaNomedaID("clienti", IDCliente)
+        Try
         With Conn
             .ConnectionString = strConn
             .Open()
@@ -80,9 +81,11 @@ Partial Public Class frmLista
         Label7.Text = "Record : " & GridListaMandCli.Rows.Count
         txtID.Visible = False
         lblTot1.Visible = False
+        Finally
         ' Close the recordset before the connection it was opened on.
-        RecL.Close()
-        Conn.Close()
+        If RecL.State = ADODB.ObjectStateEnum.adStateOpen Then RecL.Close()
+        If Conn.State = ADODB.ObjectStateEnum.adStateOpen Then Conn.Close()
+        End Try
 
         GroupBox6.Visible = False
         GroupBox4.Visible = True

@@ -82,6 +82,7 @@ Partial Public Class frmLista
         Db1.ConnectionString = strConn
         ' One connection serves the main query and all twelve month queries. It is closed at the
         ' end of the method.
+        Try
         Db1.Open()
 
 
@@ -113,10 +114,10 @@ Partial Public Class frmLista
                 MySQLL = MySQLL & "WHERE idriga >0 " & ClausolaWhere & " AND targetm.codage = " & IDAgente & " AND targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL "
             End If
             If Formattivo = "Clienti" Then
-                MySQLL = MySQLL & "LEFT JOIN clienti ON target.codcli = clienti.codcli "
-                MySQLL = MySQLL & "LEFT JOIN agenti ON target.codage = agenti.codage "
-                MySQLL = MySQLL & "LEFT JOIN ordini ON target.codcli = ordini.codcli AND ordini.codman = target.codman "
-                MySQLL = MySQLL & "WHERE idriga >0 " & ClausolaWhere & " AND target.codcli = " & IDAgente & " AND target.codman = " & IDMandante & " "
+                MySQLL = MySQLL & "LEFT JOIN clienti ON targetm.codcli = clienti.codcli "
+                MySQLL = MySQLL & "LEFT JOIN agenti ON targetm.codage = agenti.codage "
+                MySQLL = MySQLL & "LEFT JOIN ordini ON targetm.codcli = ordini.codcli AND ordini.codman = targetm.codman "
+                MySQLL = MySQLL & "WHERE idriga >0 " & ClausolaWhere & " AND targetm.codcli = " & IDAgente & " AND targetm.codman = " & IDMandante & " "
             End If
         End If
         If RadioButton2.Checked = True Then
@@ -129,10 +130,10 @@ Partial Public Class frmLista
                 MySQLL = MySQLL & "WHERE idriga >0 " & ClausolaWhere & " AND targetm.codage = " & IDAgente & " AND targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL "
             End If
             If Formattivo = "Clienti" Then
-                MySQLL = MySQLL & "LEFT JOIN clienti ON target.codcli = clienti.codcli "
-                MySQLL = MySQLL & "LEFT JOIN agenti ON target.codage = agenti.codage "
-                MySQLL = MySQLL & "LEFT JOIN fatture ON target.codcli = fatture.F_codcli AND fatture.F_codman = target.codman "
-                MySQLL = MySQLL & "WHERE idriga >0 " & ClausolaWhere & " AND target.codcli = " & IDAgente & " AND target.codman = " & IDMandante & " "
+                MySQLL = MySQLL & "LEFT JOIN clienti ON targetm.codcli = clienti.codcli "
+                MySQLL = MySQLL & "LEFT JOIN agenti ON targetm.codage = agenti.codage "
+                MySQLL = MySQLL & "LEFT JOIN fatture ON targetm.codcli = fatture.F_codcli AND fatture.F_codman = targetm.codman "
+                MySQLL = MySQLL & "WHERE idriga >0 " & ClausolaWhere & " AND targetm.codcli = " & IDAgente & " AND targetm.codman = " & IDMandante & " "
             End If
         End If
 
@@ -249,7 +250,7 @@ Partial Public Class frmLista
                 Dim tbOrdinestca As New ADODB.Recordset
                 Dim MySQLtca As String
                 Dim data01 As String = "01/02/" & VB.Year(data1)
-                Dim data31 As String = "28/02/" & VB.Year(data2)
+                Dim data31 As String = DateTime.DaysInMonth(VB.Year(data2), 2) & "/02/" & VB.Year(data2)
                 ' The February total goes into importotot and is set against ordineLM, the
                 ' FEBBRAIO target.
                 Dim importotot As Double = 0
@@ -732,15 +733,17 @@ Partial Public Class frmLista
                 Dim data30 As String = "31/01/" & VB.Year(data2)
                 Dim importotot0 As Double = 0
                 ' Invoice mode repeats the order-mode steps on fatture, summing F_imponibile and
-                ' filtering on F_datafat. Only the Agenti join and filter are added here, matching
-                ' on F_codage and F_codman.
+                ' filtering on F_datafat. The Agenti join matches on F_codage and F_codman, the
+                ' Clienti join on F_codcli and F_codman.
                 MySQLtca0 = "Select targetm.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA, SUM(fatture.F_imponibile) as totaleordiniT "
                 MySQLtca0 = MySQLtca0 & "From targetm Left Join mandanti ON targetm.codman = mandanti.codman "
                 MySQLtca0 = MySQLtca0 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca0 = MySQLtca0 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca0 = MySQLtca0 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca0 = MySQLtca0 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca0 = MySQLtca0 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data00) & "' AND '" & DateMySql(data30) & "'"
                 If Formattivo = "Agenti" Then MySQLtca0 = MySQLtca0 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca0 = MySQLtca0 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca0.State = 1 Then tbOrdinestca0.Close()
                 tbOrdinestca0.Open(MySQLtca0, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -755,15 +758,17 @@ Partial Public Class frmLista
                 Dim tbOrdinestca As New ADODB.Recordset
                 Dim MySQLtca As String
                 Dim data01 As String = "01/02/" & VB.Year(data1)
-                Dim data31 As String = "28/02/" & VB.Year(data2)
+                Dim data31 As String = DateTime.DaysInMonth(VB.Year(data2), 2) & "/02/" & VB.Year(data2)
                 Dim importotot As Double = 0
                 MySQLtca = "Select targetm.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA, SUM(fatture.F_imponibile) as totaleordiniT "
                 MySQLtca = MySQLtca & "From targetm Left Join mandanti ON targetm.codman = mandanti.codman "
                 MySQLtca = MySQLtca & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca = MySQLtca & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca = MySQLtca & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca = MySQLtca & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca = MySQLtca & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data01) & "' AND '" & DateMySql(data31) & "'"
                 If Formattivo = "Agenti" Then MySQLtca = MySQLtca & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca = MySQLtca & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca.State = 1 Then tbOrdinestca.Close()
                 tbOrdinestca.Open(MySQLtca, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -785,8 +790,10 @@ Partial Public Class frmLista
                 MySQLtca1 = MySQLtca1 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca1 = MySQLtca1 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca1 = MySQLtca1 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca1 = MySQLtca1 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca1 = MySQLtca1 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data02) & "' AND '" & DateMySql(data32) & "'"
                 If Formattivo = "Agenti" Then MySQLtca1 = MySQLtca1 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca1 = MySQLtca1 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca1.State = 1 Then tbOrdinestca1.Close()
                 tbOrdinestca1.Open(MySQLtca1, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -807,8 +814,10 @@ Partial Public Class frmLista
                 MySQLtca2 = MySQLtca2 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca2 = MySQLtca2 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca2 = MySQLtca2 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca2 = MySQLtca2 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca2 = MySQLtca2 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data03) & "' AND '" & DateMySql(data33) & "'"
                 If Formattivo = "Agenti" Then MySQLtca2 = MySQLtca2 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca2 = MySQLtca2 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca2.State = 1 Then tbOrdinestca2.Close()
                 tbOrdinestca2.Open(MySQLtca2, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -829,8 +838,10 @@ Partial Public Class frmLista
                 MySQLtca3 = MySQLtca3 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca3 = MySQLtca3 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca3 = MySQLtca3 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca3 = MySQLtca3 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca3 = MySQLtca3 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data04) & "' AND '" & DateMySql(data34) & "'"
                 If Formattivo = "Agenti" Then MySQLtca3 = MySQLtca3 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca3 = MySQLtca3 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca3.State = 1 Then tbOrdinestca2.Close()
                 tbOrdinestca3.Open(MySQLtca3, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -851,8 +862,10 @@ Partial Public Class frmLista
                 MySQLtca4 = MySQLtca4 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca4 = MySQLtca4 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca4 = MySQLtca4 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca4 = MySQLtca4 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca4 = MySQLtca4 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data05) & "' AND '" & DateMySql(data35) & "'"
                 If Formattivo = "Agenti" Then MySQLtca4 = MySQLtca4 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca4 = MySQLtca4 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca4.State = 1 Then tbOrdinestca4.Close()
                 tbOrdinestca4.Open(MySQLtca4, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -873,8 +886,10 @@ Partial Public Class frmLista
                 MySQLtca5 = MySQLtca5 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca5 = MySQLtca5 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca5 = MySQLtca5 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca5 = MySQLtca5 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca5 = MySQLtca5 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data06) & "' AND '" & DateMySql(data36) & "'"
                 If Formattivo = "Agenti" Then MySQLtca5 = MySQLtca5 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca5 = MySQLtca5 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca5.State = 1 Then tbOrdinestca5.Close()
                 tbOrdinestca5.Open(MySQLtca5, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -895,8 +910,10 @@ Partial Public Class frmLista
                 MySQLtca6 = MySQLtca6 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca6 = MySQLtca6 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca6 = MySQLtca6 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca6 = MySQLtca6 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca6 = MySQLtca6 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data07) & "' AND '" & DateMySql(data37) & "'"
                 If Formattivo = "Agenti" Then MySQLtca6 = MySQLtca6 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca6 = MySQLtca6 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca6.State = 1 Then tbOrdinestca6.Close()
                 tbOrdinestca6.Open(MySQLtca6, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -918,8 +935,10 @@ Partial Public Class frmLista
                 MySQLtca7 = MySQLtca7 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca7 = MySQLtca7 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca7 = MySQLtca7 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca7 = MySQLtca7 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca7 = MySQLtca7 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data08) & "' AND '" & DateMySql(data38) & "'"
                 If Formattivo = "Agenti" Then MySQLtca7 = MySQLtca7 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca7 = MySQLtca7 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca7.State = 1 Then tbOrdinestca7.Close()
                 tbOrdinestca7.Open(MySQLtca7, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -940,8 +959,10 @@ Partial Public Class frmLista
                 MySQLtca8 = MySQLtca8 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca8 = MySQLtca8 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca8 = MySQLtca8 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca8 = MySQLtca8 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca8 = MySQLtca8 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data09) & "' AND '" & DateMySql(data39) & "'"
                 If Formattivo = "Agenti" Then MySQLtca8 = MySQLtca8 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca8 = MySQLtca8 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca8.State = 1 Then tbOrdinestca8.Close()
                 tbOrdinestca8.Open(MySQLtca8, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -963,8 +984,10 @@ Partial Public Class frmLista
                 MySQLtca9 = MySQLtca9 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca9 = MySQLtca9 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca9 = MySQLtca9 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca9 = MySQLtca9 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca9 = MySQLtca9 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data010) & "' AND '" & DateMySql(data310) & "' "
                 If Formattivo = "Agenti" Then MySQLtca9 = MySQLtca9 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca9 = MySQLtca9 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca9.State = 1 Then tbOrdinestca9.Close()
                 tbOrdinestca9.Open(MySQLtca9, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -986,8 +1009,10 @@ Partial Public Class frmLista
                 MySQLtca10 = MySQLtca10 & "Left Join clienti ON targetm.codcli = clienti.codcli "
                 MySQLtca10 = MySQLtca10 & "Left Join agenti ON targetm.codage = agenti.codage "
                 If Formattivo = "Agenti" Then MySQLtca10 = MySQLtca10 & "Left Join fatture ON targetm.codage = fatture.F_codage And fatture.F_codman = targetm.codman "
+                If Formattivo = "Clienti" Then MySQLtca10 = MySQLtca10 & "Left Join fatture ON targetm.codcli = fatture.F_codcli And fatture.F_codman = targetm.codman "
                 MySQLtca10 = MySQLtca10 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data011) & "' AND '" & DateMySql(data311) & "' "
                 If Formattivo = "Agenti" Then MySQLtca10 = MySQLtca10 & "And targetm.codage = " & IDAgente & " AND targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
+                If Formattivo = "Clienti" Then MySQLtca10 = MySQLtca10 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
                 If tbOrdinestca10.State = 1 Then tbOrdinestca10.Close()
                 tbOrdinestca10.Open(MySQLtca10, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -1176,12 +1201,14 @@ Partial Public Class frmLista
         End If
 
 
+        Finally
         ' This is reached after the no-match message as well, so the main recordset is released on
         ' both paths.
         If tbTarget.State = 1 Then tbTarget.Close()
 
         ' The shared connection closes last, after every recordset that used it has been closed.
         If Db1.State = 1 Then Db1.Close()
+        End Try
 
     End Sub
 

@@ -35,6 +35,8 @@ Public Class frmLogin
         End If
         'CODICE AGENZIA VERIFICA
 
+        Dim CnAdmin As New ADODB.Connection
+        Dim RsAdmin As New ADODB.Recordset
         Try
             If txtCodAge.Text = "" Or PasswordTextBox.Text = "" Or UsernameTextBox.Text = "" Then
                 MsgBox("Inserire tutte le credenziali di accesso", MsgBoxStyle.Critical)
@@ -42,8 +44,6 @@ Public Class frmLogin
                 Exit Try
             End If
 
-            Dim CnAdmin As New ADODB.Connection
-            Dim RsAdmin As New ADODB.Recordset
             CnAdmin.ConnectionString = xStr
             CnAdmin.Open()
 
@@ -151,6 +151,8 @@ Public Class frmLogin
             RsAdmin.Open("SELECT PathOrdini FROM configurazione", strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If RsAdmin.Fields("PathOrdini").Value = "" Then
                 MsgBox("PathOrdini non impostato", MsgBoxStyle.Critical)
+                Button1.Enabled = True
+                OK.Enabled = True
                 RsAdmin.Close()
                 CnAdmin.Close()
                 Exit Sub
@@ -176,6 +178,8 @@ Public Class frmLogin
             Me.Dispose()
 
         Catch ex As Exception
+            If RsAdmin.State = ADODB.ObjectStateEnum.adStateOpen Then RsAdmin.Close()
+            If CnAdmin.State = ADODB.ObjectStateEnum.adStateOpen Then CnAdmin.Close()
             OK.Enabled = True
             OK.Visible = True
             Button1.Enabled = True

@@ -374,10 +374,10 @@ Partial Public Class frmMandanti
         rs.Close()
         cn.Close()
 
-        ' The id box text is converted to Integer for these checks, so it must hold a number at
-        ' this point.
-        EsistonoTrasporti(txtIDMandante.Text)
-        EsisteListino(txtIDMandante.Text)
+        ' These checks use the requested id, so an id with no row simply finds nothing for
+        ' either of them.
+        EsistonoTrasporti(XXX)
+        EsisteListino(XXX)
 
         Mandante.Visible = True
         Mandante.BringToFront()

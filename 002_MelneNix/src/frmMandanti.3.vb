@@ -135,15 +135,15 @@ Partial Public Class frmMandanti
 
         Dim capage As FastReport.TextObject = report1.FindObject("text76")
         capage.Visible = True
-        capage.Text = rs.Fields("codcap").Value
+        capage.Text = rs.Fields("codcap").Value.ToString
 
         Dim ccittaage As FastReport.TextObject = report1.FindObject("text78")
         ccittaage.Visible = True
-        ccittaage.Text = rs.Fields("ccitta").Value
+        ccittaage.Text = rs.Fields("ccitta").Value.ToString
 
         Dim provinage As FastReport.TextObject = report1.FindObject("text77")
         provinage.Visible = True
-        provinage.Text = rs.Fields("provin").Value
+        provinage.Text = rs.Fields("provin").Value.ToString
 
         Dim cellage As FastReport.TextObject = report1.FindObject("text43")
         cellage.Visible = True
@@ -158,7 +158,7 @@ Partial Public Class frmMandanti
         End If
 
         Dim teleage As FastReport.TextObject = report1.FindObject("text19")
-        If IsDBNull(rs.Fields("telefo").Value) Then
+        If IsDBNull(rs.Fields("telefo").Value) Or rs.Fields("telefo").Value.ToString = "" Then
             teleage.Text = ""
             teleage.Visible = False
         Else
@@ -220,15 +220,15 @@ Partial Public Class frmMandanti
 
             Dim cap As FastReport.TextObject = report1.FindObject("text23")
             cap.Visible = True
-            cap.Text = rs.Fields("codcap").Value
+            cap.Text = rs.Fields("codcap").Value.ToString
 
             Dim ccitta As FastReport.TextObject = report1.FindObject("text24")
             ccitta.Visible = True
-            ccitta.Text = rs.Fields("ccitta").Value
+            ccitta.Text = rs.Fields("ccitta").Value.ToString
 
             Dim provin As FastReport.TextObject = report1.FindObject("text26")
             provin.Visible = True
-            provin.Text = rs.Fields("provin").Value
+            provin.Text = rs.Fields("provin").Value.ToString
 
             Dim telef1 As FastReport.TextObject = report1.FindObject("text137")
             ' Unlike the agency header, empty principal fields stay visible with blank text.
@@ -333,7 +333,7 @@ Partial Public Class frmMandanti
             End If
 
             Dim sedeoper As FastReport.TextObject = report1.FindObject("text168")
-            Dim proveni = rs.Fields("sedeoperativa").Value.ToString
+            Dim proveni = rs.Fields("sedeoperativa").Value
             If IsDBNull(proveni) Then
                 sedeoper.Text = ""
             Else
@@ -365,7 +365,7 @@ Partial Public Class frmMandanti
             Dim pathPDF As String
             ' Exports go into a folder named after today's date under the startup path. The folder
             ' is created only if missing.
-            pathPDF = Application.StartupPath & "\" & "SchedaMandante-" & Today()
+            pathPDF = Application.StartupPath & "\" & "SchedaMandante-" & Replace(CStr(Today()), "/", "-")
             If System.IO.Directory.Exists(pathPDF) = False Then System.IO.Directory.CreateDirectory(pathPDF)
             PDFExport1.SaveInitialDirectory = pathPDF
 
@@ -382,6 +382,9 @@ Partial Public Class frmMandanti
                 Dim p As Process = Process.Start(pathPDF)
             End If
         End If
+
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+        cn.Close()
     End Sub
 
     ''' <summary>

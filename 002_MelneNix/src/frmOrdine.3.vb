@@ -35,6 +35,7 @@ Partial Public Class frmOrdine
       Cf = CDbl(txtCF.Text)
     Else
       txtCF.Text = 1
+      Cf = 1
     End If
     Dim Qnt As Double
     If txtQnt.Text <> "" Then
@@ -45,6 +46,7 @@ Partial Public Class frmOrdine
       Mlt = txtMolt.Text
     Else
       txtMolt.Text = 1
+      Mlt = 1
     End If
     Dim NR As Double
     Dim Prz As Double
@@ -95,6 +97,10 @@ Partial Public Class frmOrdine
     If txtSc3.Text = "" Then txtSc3.Text = 0
     If txtSc4.Text = "" Then txtSc4.Text = 0
     If txtSc5.Text = "" Then txtSc5.Text = 0
+    If Not (IsNumeric(txtSc1.Text) And IsNumeric(txtSc2.Text) And IsNumeric(txtSc3.Text) And IsNumeric(txtSc4.Text) And IsNumeric(txtSc5.Text)) Then
+      MsgBox("Sconto non valido", vbOKOnly + MsgBoxStyle.Exclamation)
+      Exit Sub
+    End If
     On Error Resume Next
     If txtSc1.Text <> "" And CDbl(txtSc1.Text) <> 0 Then
       Sc1 = CDbl(txtSc1.Text)
@@ -122,9 +128,9 @@ Partial Public Class frmOrdine
       PrzImp = PrzImp - NetSc5
     End If
 
-    ' The net unit price is the discounted amount divided by units. When units are 0, Double
-    ' division gives NaN or infinity instead of raising an error.
-    txtPrzNetto.Text = Format(PrzImp / NR, "N" & frmtDec)
+    ' The net unit price is the discounted amount divided by units. When units are 0, it is
+    ' left as it is.
+    If NR <> 0 Then txtPrzNetto.Text = Format(PrzImp / NR, "N" & frmtDec)
     txtImporto.Text = Format(PrzImp, "N3")
   End Sub
 
@@ -138,10 +144,10 @@ Partial Public Class frmOrdine
   ''' </summary>
   Private Function Salva(SoloSalva As Boolean) As Boolean
     Salva = False
+    Dim mycn As ADODB.Connection = Nothing
     Try
       Dim miorec As ADODB.Recordset
       Dim dr1 As ADODB.Recordset
-      Dim mycn As ADODB.Connection
       Dim strSQL As String = Nothing
       mycn = New ADODB.Connection
       miorec = New ADODB.Recordset
@@ -348,6 +354,8 @@ Partial Public Class frmOrdine
       Azionecorrente = ""
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+    Finally
+      If mycn IsNot Nothing AndAlso mycn.State <> ObjectStateEnum.adStateClosed Then mycn.Close()
     End Try
   End Function
 
@@ -362,7 +370,7 @@ Partial Public Class frmOrdine
         risp = MsgBox("Sei sicuro di voler Cancellare l'ordine selezionato ?", vbYesNo + MsgBoxStyle.Question)
       Else
         risp = MsgBox("Sei sicuro di voler Annullare l'ordine selezionato ?", vbYesNo + MsgBoxStyle.Question)
-        If txtNumOrd.Text = "" Then GoTo svuota
+        If risp = vbYes And txtNumOrd.Text = "" Then GoTo svuota
       End If
       If risp = vbNo Then Exit Sub
 

@@ -30,6 +30,7 @@ Partial Public Class frmOrdine
 
             connessione.ConnectionString = strConnMySQL
             connessione.Open()
+            Try
 
             If txtCodArticolo.Text <> "" Then
                 testsql2 = testsql2 & " and listino.codicearticolo ='" & Replace(Replace(XXX, "\", "\\"), "'", "''") & "'"
@@ -103,6 +104,9 @@ Partial Public Class frmOrdine
 
             End While
             reader.Close()
+            Finally
+                connessione.Close()
+            End Try
 
 
             If opt2.Checked And opt4.Checked Then
@@ -183,8 +187,8 @@ Partial Public Class frmOrdine
                         txtPercAg1.Text = 0
                     End If
 
-                    rs2.Close()
                 End If
+                rs2.Close()
 
             End If
 
@@ -306,9 +310,21 @@ Partial Public Class frmOrdine
 
                 If rs2.EOF = False Then
 
-                    txtPercAz.Text = rs2.Fields.Item("clipercaz").Value
-                    txtPercAg.Text = rs2.Fields.Item("clipercag").Value
-                    txtPercAg1.Text = rs2.Fields.Item("clipercag1").Value
+                    If IsDBNull(rs2.Fields.Item("clipercaz").Value) = False Then
+                        txtPercAz.Text = rs2.Fields.Item("clipercaz").Value
+                    Else
+                        txtPercAz.Text = 0
+                    End If
+                    If IsDBNull(rs2.Fields.Item("clipercag").Value) = False Then
+                        txtPercAg.Text = rs2.Fields.Item("clipercag").Value
+                    Else
+                        txtPercAg.Text = 0
+                    End If
+                    If IsDBNull(rs2.Fields.Item("clipercag1").Value) = False Then
+                        txtPercAg1.Text = rs2.Fields.Item("clipercag1").Value
+                    Else
+                        txtPercAg1.Text = 0
+                    End If
 
                 End If
                 rs2.Close()
@@ -382,9 +398,21 @@ Partial Public Class frmOrdine
 
                 If rs2.EOF = False Then
 
-                    txtPercAz.Text = rs2.Fields.Item("clipercaz").Value
-                    txtPercAg.Text = rs2.Fields.Item("clipercag").Value
-                    txtPercAg1.Text = rs2.Fields.Item("clipercag1").Value
+                    If IsDBNull(rs2.Fields.Item("clipercaz").Value) = False Then
+                        txtPercAz.Text = rs2.Fields.Item("clipercaz").Value
+                    Else
+                        txtPercAz.Text = 0
+                    End If
+                    If IsDBNull(rs2.Fields.Item("clipercag").Value) = False Then
+                        txtPercAg.Text = rs2.Fields.Item("clipercag").Value
+                    Else
+                        txtPercAg.Text = 0
+                    End If
+                    If IsDBNull(rs2.Fields.Item("clipercag1").Value) = False Then
+                        txtPercAg1.Text = rs2.Fields.Item("clipercag1").Value
+                    Else
+                        txtPercAg1.Text = 0
+                    End If
 
                 End If
                 rs2.Close()
@@ -439,11 +467,12 @@ Partial Public Class frmOrdine
                         txtPercAg1.Text = 0
                     End If
 
-                    rs2.Close()
                 End If
+                rs2.Close()
 
             End If
 
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
 
             EsistonoPezzature(txtCodArticolo.Text, txtIDMan.Text)
             System.Windows.Forms.Application.DoEvents()

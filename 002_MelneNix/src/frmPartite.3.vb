@@ -35,6 +35,7 @@ Partial Public Class frmPartite
 
         cn.ConnectionString = strConn
         cn.Open()
+        Try
         If txtIDP.Text = "" Then
             txtIDP.Text = 0
         End If
@@ -127,6 +128,9 @@ Partial Public Class frmPartite
 
         rs.UpdateBatch(AffectEnum.adAffectAll)
         rs.Close()
+        Finally
+            cn.Close()
+        End Try
 
 
         MsgBox("OK - Partita salvata con successo.", MsgBoxStyle.Information)

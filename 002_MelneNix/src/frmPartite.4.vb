@@ -134,9 +134,10 @@ Partial Public Class frmPartite
         End If
         ' The year comes from the document date, so the two fields stay in step.
         If Not txtDataDoc.Text = "" Then txtAnnoDoc.Text = CStr(Year(CDate(txtDataDoc.Text)))
-        ' CInt requires txtIDMan to hold an integer and raises otherwise. A duplicate only
-        ' triggers a warning and refocuses the number; nothing is cleared or blocked here.
-        If ControllaDocumento(CInt(txtIDMan.Text), txtNumDoc.Text, txtDataDoc.Text, Mid(cbTipoDoc.Text, 1, 2)) = True Then
+        ' An empty txtIDMan skips the check; otherwise CInt requires it to hold an integer and
+        ' raises. A duplicate only triggers a warning and refocuses the number; nothing is
+        ' cleared or blocked here.
+        If Not txtIDMan.Text = "" AndAlso ControllaDocumento(CInt(txtIDMan.Text), txtNumDoc.Text, txtDataDoc.Text, Mid(cbTipoDoc.Text, 1, 2)) = True Then
             MsgBox("ATTENZIONE!!! - Documento già presente in archivio.", MsgBoxStyle.Critical)
             txtNumDoc.Focus()
         End If

@@ -39,6 +39,8 @@ Partial Public Class frmPartite
         If GroupBox4.Visible = True Then   '-- HO SCELTO DI FARE IL REPORT CON L'INCASSO MANUALE (PER STAMPA ADHOC)
             ' From here on, excelApp and excelBook refer to the Incasso.xls template instance, and
             ' every write below goes to its active sheet.
+            excelBook.Close(False)
+            excelApp.Quit()
             excelApp = CreateObject("Excel.Application")
             excelBook = excelApp.Workbooks.Open(Application.StartupPath & "\Report\" & "Incasso.xls")
             excelSheet = CType(excelBook.ActiveSheet, Microsoft.Office.Interop.Excel.Worksheet)
@@ -57,7 +59,7 @@ Partial Public Class frmPartite
 
             ' With a logo present, the agency header in rows 2 to 5 is not written, and the
             ' database connection is never opened.
-            If File.Exists("Logo.jpg") Then
+            If File.Exists(Application.StartupPath & "\Logo.jpg") Then
                 excelApp.ActiveSheet.Shapes.AddPicture(Application.StartupPath & "\Logo.jpg", False, True, 5, 15, 230, 105)
 
 
@@ -79,17 +81,24 @@ Partial Public Class frmPartite
                 excelApp.Range(excelApp.Cells(5, 1), excelApp.Cells(5, 5)).VerticalAlignment = Excel.Constants.xlCenter
 
                 cn.ConnectionString = strConn
-                cn.Open()
-                strSQL = "select * from agenzia"
-                rs.Open(strSQL, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                Try
+                    cn.Open()
+                    strSQL = "select * from agenzia"
+                    rs.Open(strSQL, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
 
-                ' Fields are read by position from the first agenzia row: heading, description,
-                ' then three fields joined with " - ". An empty table leaves the recordset at EOF,
-                ' where reading a field raises an error.
-                sIntestAgenzia = rs(0).Value.ToString
-                sDESC = rs(1).Value.ToString
-                ssoggettoEmissione = rs(2).Value.ToString + " - " + rs(3).Value.ToString + " - " + rs(4).Value.ToString
+                    ' Fields are read by position from the first agenzia row: heading, description,
+                    ' then three fields joined with " - ". An empty table leaves the recordset at EOF,
+                    ' where reading a field raises an error.
+                    sIntestAgenzia = rs(0).Value.ToString
+                    sDESC = rs(1).Value.ToString
+                    ssoggettoEmissione = rs(2).Value.ToString + " - " + rs(3).Value.ToString + " - " + rs(4).Value.ToString
+                Catch ex As Exception
+                    If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
+                    If cn.State = ObjectStateEnum.adStateOpen Then cn.Close()
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Exit Sub
+                End Try
 
                 excelApp.Cells(2, 1).Characters.Text = sIntestAgenzia
                 excelApp.Cells(4, 1).Characters.Text = sDESC
@@ -139,10 +148,10 @@ Partial Public Class frmPartite
             If riga_inizio < GridPartite.Rows.Count Then
 
                 excelApp.Cells(riga_inizio + 22, 1).Cells.Font.Size = 8
-                excelApp.Cells(riga_inizio + 22, 1).Characters.Text = GridPartite.SelectedRows(0).Cells(1).Value & " - " & txtDescMov.Text
-                ' The amount text is converted implicitly using the current culture. Text that is
-                ' not a number throws here.
-                iDImpExp = txtImpMov.Text
+                excelApp.Cells(riga_inizio + 22, 1).Characters.Text = If(GridPartite.SelectedRows.Count > 0, GridPartite.SelectedRows(0).Cells(1).Value & " - ", "") & txtDescMov.Text
+                ' The amount text is converted using the current culture. Text that is
+                ' not a number leaves the amount at 0.
+                Double.TryParse(txtImpMov.Text, iDImpExp)
                 ' N2 gives two decimals with group separators, for example 1234.5 becomes
                 ' "1,234.50" under an English culture.
                 excelApp.Cells(riga_inizio + 22, 10).Characters.Text = Format(CDbl(iDImpExp), "N2")

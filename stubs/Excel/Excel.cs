@@ -59,6 +59,9 @@ namespace Microsoft.Office.Interop.Excel
             set { if (value) HandOver(); }
         }
 
+        // Excel closes with its workbooks, unsaved: none of them is shown to the user.
+        public void Quit() => Workbooks.Items.Clear();
+
         private void HandOver()
         {
             if (Visible) foreach (var wb in Workbooks.Items) wb.ShowToUser();
@@ -90,6 +93,7 @@ namespace Microsoft.Office.Interop.Excel
         {
             Items.Add(wb);
             app.ActiveWorkbook = wb;
+            wb.Owner = this;
             return wb;
         }
     }
@@ -111,8 +115,12 @@ namespace Microsoft.Office.Interop.Excel
             ActiveSheet = new Worksheet(this, xl.Worksheets.First());
         }
 
+        internal Workbooks Owner;
         public Worksheet ActiveSheet { get; }
         public Styles Styles { get; } = new Styles();
+
+        // Close(False) closes without saving; a closed workbook is not shown to the user.
+        public void Close(object saveChanges) => Owner.Items.Remove(this);
 
         public void SaveAs(string fileName)
         {

@@ -55,15 +55,14 @@ Partial Public Class frmPreventivi
                     ' the edit of a selected row.
                     GoTo InserisciRiga
                 End If
-                ' The typed amounts are added to what the row already holds, while the piece count
-                ' is replaced by the current txtNR value.
-                DettOrdine.CurrentRow.Cells(5).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(5).Value) + Convert.ToDouble(txtQnt.Text)
-                DettOrdine.CurrentRow.Cells(4).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(4).Value) + Convert.ToDouble(txtCF.Text)
-                DettOrdine.CurrentRow.Cells(6).Value = txtNR.Text
+                ' The typed quantity and pieces are added to what the row already holds; the package
+                ' stays as it is.
+                DettOrdine.CurrentRow.Cells(6).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(6).Value) + Convert.ToDouble(txtQnt.Text)
+                DettOrdine.CurrentRow.Cells(7).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(7).Value) + Convert.ToDouble(txtNR.Text)
                 Conn.ConnectionString = strConn
                 Conn.Open()
                 ' The stored line is found by the idriga kept in cell 0.
-                Sql = "update dettPreventivi set Qnt =" & DettOrdine.CurrentRow.Cells(5).Value & ", Conf =" & DettOrdine.CurrentRow.Cells(4).Value & " , Nr =" & CDbl(DettOrdine.CurrentRow.Cells(6).Value) & " where idriga=" & CLng(DettOrdine.CurrentRow.Cells(0).Value)
+                Sql = "update dettPreventivi set Qnt =" & CDbl(DettOrdine.CurrentRow.Cells(6).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Conf =" & CDbl(DettOrdine.CurrentRow.Cells(5).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " , Nr =" & CDbl(DettOrdine.CurrentRow.Cells(7).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where idriga=" & CLng(DettOrdine.CurrentRow.Cells(0).Value)
                 RsArt.Open(Sql, Conn, 2, 3)
                 Conn.Close()
 
@@ -71,6 +70,7 @@ Partial Public Class frmPreventivi
                 txtCodArticolo.Text = Nothing
                 txtDesArticolo.Text = Nothing
                 txtCodArticolo.Focus()
+                CalcolaTotaliOrdine()
                 Exit Sub
 
             End If
@@ -208,9 +208,9 @@ InserisciRiga:
         NR = txtNR.Text
         TotRiga = txtImporto.Text
         qnt = NR * TotRiga
-        ' Net unit price is the line amount divided by the pieces, for example 90 / 12 = 7.5. A
-        ' Double division by 0 pieces gives Infinity or NaN.
-        PrezzoNetto = TotRiga / NR
+        ' Net unit price is the line amount divided by the pieces, for example 90 / 12 = 7.5. With
+        ' 0 pieces the net price stays 0.
+        If NR <> 0 Then PrezzoNetto = TotRiga / NR
         RsArt.Fields("PrzNetto").Value = PrezzoNetto
         If txtPercAz.Text <> "" Then
             RsArt.Fields("PercAz").Value = txtPercAz.Text
@@ -236,6 +236,7 @@ InserisciRiga:
         RsArt.Close()
         ' The array order has to follow the grid's column order.
         DettOrdine.Rows.Insert(DettOrdine.RowCount, New String() {txtIDRiga.Text, txtCodArticolo.Text, txtDesArticolo.Text, cbUM.Text, txtMolt.Text, txtCF.Text, txtQnt.Text, txtNR.Text, txtPrezzo.Text, txtPercIva.Text, ScontiParz, PrezzoNetto, txtImporto.Text, txtNoteR.Text, txtPercAz.Text, txtPercAg.Text, txtPercAg1.Text})
+        Dim nuovaRiga As DataGridViewRow = DettOrdine.Rows(DettOrdine.RowCount - 1)
 
         svuotacampidettaglio()
         txtCodArticolo.Text = Nothing
@@ -256,8 +257,8 @@ InserisciRiga:
         Conn.Close()
         DettOrdine.Sort(Me.DettOrdine.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
 
-        DettOrdine.FirstDisplayedScrollingRowIndex = DettOrdine.RowCount - 1
-        DettOrdine.Rows(DettOrdine.RowCount - 1).Selected = True
+        DettOrdine.FirstDisplayedScrollingRowIndex = nuovaRiga.Index
+        nuovaRiga.Selected = True
         CalcolaTotaliOrdine()
     End Sub
     Private Sub txtQnt_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtQnt.KeyPress
@@ -275,12 +276,13 @@ InserisciRiga:
 
     Private Sub txtQnt_TextChanged(sender As Object, e As EventArgs) Handles txtQnt.TextChanged
         Dim conf As Double
-        ' When the box was empty only the box gets 1, and the local value stays 0 for this pass.
-        If txtCF.Text <> "" Then conf = txtCF.Text Else txtCF.Text = 1
+        ' When the box was empty it gets 1, and that value is also used for this pass.
+        If txtCF.Text = "" Then txtCF.Text = 1
+        conf = txtCF.Text
         Dim qnt As Double
         If txtQnt.Text <> "" Then qnt = txtQnt.Text
         Dim mol As Double
-        If txtMolt.Text <> "" Then mol = txtMolt.Text Else txtMolt.Text = 1
+        If txtMolt.Text <> "" Then mol = txtMolt.Text Else txtMolt.Text = 1 : mol = 1
         Dim TotNR As Double
         Dim prezzo As Double
         If txtPrezzo.Text <> "" Then prezzo = txtPrezzo.Text
@@ -343,8 +345,8 @@ InserisciRiga:
             valsconto5 = imponibile * sconto5 / 100
             imponibile = imponibile - valsconto5
         End If
-        ' Net price per piece; with 0 pieces the division gives NaN or Infinity.
-        txtPrzNetto.Text = Format(imponibile / TotNR, "N" & frmtDec)
+        ' Net price per piece; with 0 pieces it is left as it was.
+        If TotNR <> 0 Then txtPrzNetto.Text = Format(imponibile / TotNR, "N" & frmtDec)
         txtImporto.Text = Format(imponibile, "N3")
     End Sub
 
@@ -357,6 +359,7 @@ InserisciRiga:
     ''' </summary>
     Private Function Salva(SoloSalva As Boolean) As Boolean
         Salva = False
+        Dim Conn As New ADODB.Connection
         Try
 
             If txtIDMan.Text = Nothing Then
@@ -376,7 +379,6 @@ InserisciRiga:
                 Exit Function
             End If
             Dim Sql As String = Nothing
-            Dim Conn As New ADODB.Connection
             Dim Rs As New ADODB.Recordset
             Dim Rs1 As New ADODB.Recordset
             Conn.ConnectionString = strConn
@@ -431,6 +433,11 @@ InserisciRiga:
             End If
             If Destinazioni.BackColor = Color.GreenYellow Then
                 Dim risposta As MsgBoxResult = MsgBox("Esiste destinazione diversa - Vuoi assegnarla ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
+                ' Yes opens the destination list and leaves without writing; the user saves again afterwards.
+                If risposta = MsgBoxResult.Yes Then
+                    Destinazioni_Click(Me, EventArgs.Empty)
+                    Exit Function
+                End If
             End If
             ' Whatever the colour checks above did, iddest ends up as txtIDDest, or 0 when it is
             ' empty.
@@ -462,6 +469,8 @@ InserisciRiga:
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If Conn.State <> ADODB.ObjectStateEnum.adStateClosed Then Conn.Close()
         End Try
 
 

@@ -72,7 +72,7 @@ Partial Public Class frmPreventivi
         txtNumOrd.Text = Tabella0.Fields("IDOrdine").Value
         txtDataOrd.Text = Tabella0.Fields("DataOrd").Value
         If Not IsDBNull(Tabella0.Fields("DataEva").Value) Then txtDataEva.Text = Tabella0.Fields("DataEva").Value
-        If Not IsDBNull(Tabella0.Fields("evaso").Value) And Tabella0.Fields("evaso").Value = True Then
+        If Not IsDBNull(Tabella0.Fields("evaso").Value) AndAlso Tabella0.Fields("evaso").Value = True Then
             cmdEvadi.BackColor = Color.MediumSpringGreen
             cmdEvadi.Text = "Evaso"
         Else
@@ -191,6 +191,7 @@ Partial Public Class frmPreventivi
                 CheckMoltiplicatore.Checked = False
                 moltiplicatore = 1
             Else
+                moltiplicatore = Tabella0.Fields("moltiplicatore").Value
                 If EsisteMoltiplicatore(txtIDCli.Text, txtIDMan.Text) Then
                     If Tabella0.Fields("moltiplicatore").Value >= 1 Then
                         moltiplicatore = Tabella0.Fields("moltiplicatore").Value
@@ -234,6 +235,8 @@ Partial Public Class frmPreventivi
 
             Tabella0.MoveNext()
         Loop
+        Tabella0.Close()
+        Conn0.Close()
         DataGridView1.Rows.Clear()
         DataGridView1.Visible = False
         GroupBox2.Visible = False

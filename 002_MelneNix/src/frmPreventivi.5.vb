@@ -438,6 +438,7 @@ Partial Public Class frmPreventivi
 
         rec2.UpdateBatch()
         rec2.Close()
+        conn.Close()
 
         txtIDRiga.Text = ""
         svuotacampidettaglio()

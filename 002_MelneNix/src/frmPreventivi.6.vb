@@ -77,6 +77,9 @@ Partial Public Class frmPreventivi
                 p4.Visible = True
                 p4.Text = rs.Fields(0).Value
             End If
+        Finally
+            If rs.State <> 0 Then rs.Close()
+            connessione.Close()
         End Try
 
         Dim ds = TryCast(report.GetDataSource("preventivi"), FastReport.Data.TableDataSource)
@@ -416,13 +419,14 @@ Partial Public Class frmPreventivi
 
     Private Function EsistonoSpeseTrasporti(ByVal IDMandante As Integer) As Boolean
         EsistonoSpeseTrasporti = False
+        Dim connessione As ADODB.Connection = Nothing
         Try
             ' The result is preset to True inside the Try. It becomes False only when the query
             ' runs and returns no rows; an exception after this point shows a message and still
             ' returns True.
             EsistonoSpeseTrasporti = True
 
-            Dim connessione = New ADODB.Connection
+            connessione = New ADODB.Connection
             Dim rs = New ADODB.Recordset
 
             Dim stringasql As String = ""
@@ -457,6 +461,8 @@ Partial Public Class frmPreventivi
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If connessione IsNot Nothing AndAlso connessione.State <> 0 Then connessione.Close()
         End Try
 
         Return EsistonoSpeseTrasporti
@@ -464,10 +470,11 @@ Partial Public Class frmPreventivi
 
     Private Function EsistonoDestinazioni(ByVal IDCliente As Integer) As Boolean
         EsistonoDestinazioni = False
+        Dim connessione As ADODB.Connection = Nothing
         Try
             EsistonoDestinazioni = True
 
-            Dim connessione = New ADODB.Connection
+            connessione = New ADODB.Connection
             Dim rs = New ADODB.Recordset
 
             Dim stringasql As String = ""
@@ -499,6 +506,8 @@ Partial Public Class frmPreventivi
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If connessione IsNot Nothing AndAlso connessione.State <> 0 Then connessione.Close()
         End Try
 
         Return EsistonoDestinazioni

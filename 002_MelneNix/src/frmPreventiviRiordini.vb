@@ -18,6 +18,7 @@ Partial Public Class frmPreventivi
 
         Connection.ConnectionString = strConn
         Connection.Open()
+        Try
 
 
         ' The order id comes from the tenth entry of the selected cells collection, so the
@@ -50,7 +51,10 @@ Partial Public Class frmPreventivi
 
         Next
 
-        Connection.Close()
+        Finally
+            If RC.State <> ADODB.ObjectStateEnum.adStateClosed Then RC.Close()
+            Connection.Close()
+        End Try
 
     End Sub
 

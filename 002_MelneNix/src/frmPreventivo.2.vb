@@ -72,6 +72,8 @@ Partial Public Class frmPreventivo
     Dim RecDett As New ADODB.Recordset
     Dim Prz, Qt, Importo As Double
     Dim ScontoTot As String = Nothing
+    Dim TransAperta As Boolean = False
+    Try
 
         ' --------------------------------------------------------------------------------
         ' se mi trovo in inserimento riga e non in modifica verifico che l'articolo non sia
@@ -157,12 +159,13 @@ Partial Public Class frmPreventivo
 
                         Cn.Close()
 
-                        ' This path returns before the quote totals and the row count label are
-                        ' refreshed.
+                        ' This path returns before the row count label is refreshed; the row count
+                        ' does not change.
                         svuotacampidettaglio()
                         txtCodArticolo.Text = Nothing
                         txtDesArticolo.Text = Nothing
                         txtCodArticolo.Focus()
+                        CalcolaTotaliOrdine()
                         Exit Sub
                     ElseIf intt = MsgBoxResult.Cancel Then
                         Exit Sub
@@ -202,6 +205,7 @@ Partial Public Class frmPreventivo
       ' The max lookup and the header insert share one transaction, so a failure rolls back the
       ' header row.
       Cn.BeginTrans()
+      TransAperta = True
       ' Numbering restarts each year for each codman: max + 1, or 1 when the year has no quotes.
       ' Example: a max of 41 gives 42.
       SQL = "SELECT max(numOrd) FROM preventivi WHERE codman=? AND year(dataord) = " & Year(CDate(txtDataOrd.Text))
@@ -236,10 +240,12 @@ Partial Public Class frmPreventivo
       If txtNumOrd.Text = "" Then
         MsgBox("Errore durante la generazione del preventivo.", MsgBoxStyle.Critical)
         Cn.RollbackTrans()
+        TransAperta = False
         Exit Sub
       End If
 
       Cn.CommitTrans()
+      TransAperta = False
 
     End If
 ' The "add as new row" answer resumes here with Cn already open.
@@ -261,6 +267,7 @@ ControlloTrovatoNO:
     End If
 
     Cn.BeginTrans()
+    TransAperta = True
 
     cmdDett.ActiveConnection = Cn
     cmdDett.CommandText = SQLDett
@@ -429,6 +436,7 @@ ControlloTrovatoNO:
     txtIDRiga.Text = RecDett.Fields(0).Value
     RecDett.Close()
     Cn.CommitTrans()
+    TransAperta = False
     ' se avevo uno sconto puntuale messo in pratica INT lo rimetto a PRZ. NETTO
     If ScontoTot = "0" Then
       ScontoTot = "Prz. Netto"
@@ -442,6 +450,7 @@ ControlloTrovatoNO:
     DettOrdine.Rows.Insert(DettOrdine.RowCount, txtIDRiga.Text, txtCodArticolo.Text,
                          txtDesArticolo.Text, cbUM.Text, txtMolt.Text, txtCF.Text, txtQnt.Text, txtNR.Text, txtPrezzo.Text,
                          txtPercIva.Text, ScontoTot, Format(Prz, "N" & frmtDec), txtImporto.Text, txtNoteR.Text, txtPercAz.Text, txtPercAg.Text, txtPercAg1.Text, "", "", txtFamiglia.Text)
+    Dim nuovaRiga As DataGridViewRow = DettOrdine.Rows(DettOrdine.RowCount - 1)
 
     ' se è già presente l'articolo lo inserisco come nuovo con alcuni parametri diversi
     If InserisciNuovoArticoloFlag = True Then
@@ -473,11 +482,16 @@ ControlloTrovatoNO:
     ' ordino per positionald
     DettOrdine.Sort(DettOrdine.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
 
-    DettOrdine.FirstDisplayedScrollingRowIndex = DettOrdine.RowCount - 1
-    DettOrdine.Rows(DettOrdine.RowCount - 1).Selected = True
+    DettOrdine.FirstDisplayedScrollingRowIndex = nuovaRiga.Index
+    nuovaRiga.Selected = True
 
     ' aggiorno i campi 
     CalcolaTotaliOrdine()
+
+    Finally
+      If TransAperta Then Cn.RollbackTrans()
+      If Cn.State = ObjectStateEnum.adStateOpen Then Cn.Close()
+    End Try
 
     End Sub
 

@@ -20,12 +20,12 @@ Partial Public Class frmPreventivo
     ''' </summary>
     Public Sub CalcolaImporto()
         Dim nCF As Double
-        If txtCF.Text <> "" Then nCF = CDbl(txtCF.Text) Else txtCF.Text = 1
+        If txtCF.Text <> "" Then nCF = CDbl(txtCF.Text) Else txtCF.Text = 1 : nCF = 1
         Dim nQNT As Double
         If txtQnt.Text <> "" Then nQNT = CDbl(txtQnt.Text)
 
         Dim nMolt As Double
-        If txtMolt.Text <> "" Then nMolt = CDbl(txtMolt.Text) Else txtMolt.Text = 1
+        If txtMolt.Text <> "" Then nMolt = CDbl(txtMolt.Text) Else txtMolt.Text = 1 : nMolt = 1
 
         Dim nPrz As Double
         If txtPrezzo.Text <> "" Then nPrz = CDbl(txtPrezzo.Text)
@@ -106,7 +106,7 @@ Partial Public Class frmPreventivo
         End If
 
         'riporto ed arrotondo
-        txtPrzNetto.Text = Format(vImporto / Nr, "N" & frmtDec)
+        If Nr <> 0 Then txtPrzNetto.Text = Format(vImporto / Nr, "N" & frmtDec)
         ' The net unit price is the discounted amount divided back by Nr. The amount keeps three
         ' decimals, while the unit price uses frmtDec.
         txtImporto.Text = Format(vImporto, "N3")
@@ -121,10 +121,10 @@ Partial Public Class frmPreventivo
     ''' </summary>
     Private Function Salva(SoloSalva As Boolean) As Boolean
         Salva = False
+        Dim Cnn As New ADODB.Connection
         Try
             Dim Sql As String = Nothing
 
-            Dim Cnn As New ADODB.Connection
             Dim rsRighe As New ADODB.Recordset
             Dim rsTmp As New ADODB.Recordset
 
@@ -249,6 +249,8 @@ Partial Public Class frmPreventivo
             Azionecorrente = ""
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation)
+        Finally
+            If Cnn.State <> ADODB.ObjectStateEnum.adStateClosed Then Cnn.Close()
         End Try
     End Function
 
@@ -262,7 +264,8 @@ Partial Public Class frmPreventivo
             Else
                 Rsp = MsgBox("Sei sicuro di voler Annullare il preventivo selezionato?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
                 ' With no quote number, nothing is deleted and control jumps straight to clearing
-                ' the form. The jump happens before the answer is checked.
+                ' the form. The answer is checked before the jump.
+                If Rsp = MsgBoxResult.No Then Exit Sub
                 If txtNumOrd.Text = Nothing Then GoTo Svuota
             End If
 

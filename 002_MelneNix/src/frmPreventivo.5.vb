@@ -208,10 +208,10 @@ Partial Public Class frmPreventivo
     ''' </summary>
     Private Function EsistonoPezzature(ByVal CodiceArticolo As String, ByVal codiceMandante As String) As Boolean
         Dim EsistePezzature As Boolean = False
+        Dim Conn As New ConnectionClass
+        Dim RsOrdini As New ADODB.Recordset
 
         Try
-            Dim Conn As New ConnectionClass
-            Dim RsOrdini As New ADODB.Recordset
             Dim SQL As String = ""
 
             Dim oldCursor As Cursor = Cursor.Current
@@ -267,6 +267,9 @@ Partial Public Class frmPreventivo
             ' On an error the result is whatever was set before it, which is False unless the
             ' query had already found rows.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If RsOrdini.State <> ObjectStateEnum.adStateClosed Then RsOrdini.Close()
+            If Conn.State <> ObjectStateEnum.adStateClosed Then Conn.Close()
         End Try
 
         Return EsistePezzature
@@ -333,7 +336,7 @@ Partial Public Class frmPreventivo
             Ordini.MoveNext()
         End While
 
-        lblNumRigheOrdine.Text = "#: " & DataGridView1.Rows.Count
+        lblNumRigheOrdine.Text = "# Righe: " & DettOrdine.Rows.Count
 
         Ordini.Close()
         DBC.Close()
@@ -343,10 +346,10 @@ Partial Public Class frmPreventivo
     End Sub
     Private Function EsistePROMO(ByVal CodiceArticolo As String, ByVal codiceMandante As String, ByVal codiceCliente As String) As Boolean
         Dim EsistePromozione As Boolean = False
+        Dim Conn As New ConnectionClass
+        Dim RsOrdini As New ADODB.Recordset
 
         Try
-            Dim Conn As New ConnectionClass
-            Dim RsOrdini As New ADODB.Recordset
             Dim SQL As String = ""
             Dim ScontestircaPROMO As String = ""
             Dim posizione As Integer
@@ -388,7 +391,7 @@ Partial Public Class frmPreventivo
             ' Only the first returned row is read. Any further matching promotions are ignored.
             If EsistePromozione Then
 
-                If RsOrdini.Fields("scontoextra").Value = "" Then
+                If RsOrdini.Fields("scontoextra").Value.ToString = "" Then
                     MsgBox("Esiste una PROMO sull'articolo selezionato. Il prezzo in Promo è: " & vbCr & Format(RsOrdini.Fields("importo").Value, "N2") & " con scontistica " & RsOrdini.Fields("scontistica").Value.ToString, MsgBoxStyle.Exclamation)
                 Else
                     MsgBox("Esiste una PROMO sull'articolo selezionato. Il prezzo in Promo è: " & vbCr & Format(RsOrdini.Fields("importo").Value, "N2") & " con scontistica " & RsOrdini.Fields("scontistica").Value.ToString & " più Sconto Extra:  " & RsOrdini.Fields("scontoextra").Value.ToString, MsgBoxStyle.Exclamation)
@@ -499,6 +502,9 @@ Partial Public Class frmPreventivo
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If RsOrdini.State <> ObjectStateEnum.adStateClosed Then RsOrdini.Close()
+            If Conn.State <> ObjectStateEnum.adStateClosed Then Conn.Close()
         End Try
         Return EsistePromozione
     End Function

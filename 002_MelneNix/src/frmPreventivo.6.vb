@@ -32,6 +32,7 @@ Partial Public Class frmPreventivo
             Dim prezzo As Double
             conn.ConnectionString = strConnMySQL
             conn.Open()
+            Try
 
             If txtCodArticolo.Text <> "" Then
                 ' Backslashes and single quotes in the code are doubled before being placed in the
@@ -100,6 +101,9 @@ Partial Public Class frmPreventivo
 
             Loop
             rs.Close()
+            Finally
+                conn.Close()
+            End Try
 
             ' Discounts come from the client's row for the chosen list and commissions from the
             ' article. A NULL commission column becomes 0.
@@ -177,8 +181,8 @@ Partial Public Class frmPreventivo
                     Else
                         txtPercAg1.Text = 0
                     End If
-                    rs2.Close()
                 End If
+                rs2.Close()
             End If
 
 
@@ -287,11 +291,23 @@ Partial Public Class frmPreventivo
                 stringa3 = stringa3 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
                 rs2.Open(stringa3, conn1, 2, 3)
                 If Not rs2.EOF Then
-                    ' These three columns have no DBNull check here, unlike the other client
+                    ' A NULL in these three columns is shown as 0, as in the other client
                     ' branches.
-                    txtPercAz.Text = rs2.Fields("clipercaz").Value
-                    txtPercAg.Text = rs2.Fields("clipercag").Value
-                    txtPercAg1.Text = rs2.Fields("clipercag1").Value
+                    If Not IsDBNull(rs2.Fields("clipercaz").Value) Then
+                        txtPercAz.Text = rs2.Fields("clipercaz").Value
+                    Else
+                        txtPercAz.Text = 0
+                    End If
+                    If Not IsDBNull(rs2.Fields("clipercag").Value) Then
+                        txtPercAg.Text = rs2.Fields("clipercag").Value
+                    Else
+                        txtPercAg.Text = 0
+                    End If
+                    If Not IsDBNull(rs2.Fields("clipercag1").Value) Then
+                        txtPercAg1.Text = rs2.Fields("clipercag1").Value
+                    Else
+                        txtPercAg1.Text = 0
+                    End If
                 End If
                 rs2.Close()
             End If
@@ -350,9 +366,21 @@ Partial Public Class frmPreventivo
                 stringa3 = stringa3 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
                 rs2.Open(stringa3, conn1, 2, 3)
                 If Not rs2.EOF Then
-                    txtPercAz.Text = rs2.Fields("clipercaz").Value
-                    txtPercAg.Text = rs2.Fields("clipercag").Value
-                    txtPercAg1.Text = rs2.Fields("clipercag1").Value
+                    If Not IsDBNull(rs2.Fields("clipercaz").Value) Then
+                        txtPercAz.Text = rs2.Fields("clipercaz").Value
+                    Else
+                        txtPercAz.Text = 0
+                    End If
+                    If Not IsDBNull(rs2.Fields("clipercag").Value) Then
+                        txtPercAg.Text = rs2.Fields("clipercag").Value
+                    Else
+                        txtPercAg.Text = 0
+                    End If
+                    If Not IsDBNull(rs2.Fields("clipercag1").Value) Then
+                        txtPercAg1.Text = rs2.Fields("clipercag1").Value
+                    Else
+                        txtPercAg1.Text = 0
+                    End If
                 End If
                 rs2.Close()
             End If
@@ -407,9 +435,10 @@ Partial Public Class frmPreventivo
                     Else
                         txtPercAg1.Text = 0
                     End If
-                    rs2.Close()
                 End If
+                rs2.Close()
             End If
+            If conn1.State <> 0 Then conn1.Close()
             ' This runs with the code left in the form, which is the last row read.
             EsistonoPezzature(txtCodArticolo.Text, txtIDMan.Text)
             Application.DoEvents()

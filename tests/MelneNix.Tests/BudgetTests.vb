@@ -70,6 +70,7 @@ Public Class BudgetTests
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = codman.ToString
         f.cbAgente.SelectedValue = codage
+        f.cbCliente.SelectedValue = codcli.ToString
         f.txtImporto1.Text = "1.500,50"
         f.txtPerc1.Text = "10"
         Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
@@ -84,8 +85,11 @@ Public Class BudgetTests
         Assert.Equal("1.500,50", f.txtImporto1.Text)
         f.cmdModifica.PerformClick()
         f.txtImporto2.Text = "200"
+        'the customer erased on the card is erased in the stored row too
+        f.cbCliente.Text = "" : Evento(f.cbCliente, "LostFocus")
         Messaggi(Sub() f.cmdSalva.PerformClick())
         Assert.Equal(200D, CDec(Valore("select tar2 from target where idriga=@p0", id)))
+        Assert.Equal(1L, CLng(Valore("select count(*) from target where idriga=@p0 and codcli is null", id)))
         Assert.Equal(1L, CLng(Valore("select count(*) from target where codman=@p0", codman)))
         'the search combos keep their own choice: with none made, the list holds every principal
         f.cmdCerca.PerformClick()
@@ -150,8 +154,12 @@ Public Class BudgetTests
         ApriRiga(f.GridTarget, id)
         f.cmdModifica.PerformClick()
         f.txtImporto2.Text = "100"
+        'leaving the box twice counts its amount once in the total
+        Evento(f.txtImporto2, "LostFocus") : Evento(f.txtImporto2, "LostFocus")
+        Assert.Equal("500,00", f.txtTotO.Text)
         Assert.Equal({"OK ! Budget salvato con successo."}, Messaggi(Sub() f.cmdSalva.PerformClick()))
         Assert.Equal(100D, CDec(Valore("select Imp02O from targets where idriga=@p0", id)))
+        Assert.Equal(500D, CDec(Valore("select OTot from targets where idriga=@p0", id)))
 
         'a second budget for the same client, principal and year is refused
         f.cmdNuovo.PerformClick()

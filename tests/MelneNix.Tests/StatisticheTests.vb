@@ -271,6 +271,16 @@ Public Class StatisticheTests
         Dim foglio = UltimoExcel(prima)
         Assert.StartsWith("CONFRONTO FATTURATO PER CLIENTE", CStr(foglio.Cells(1, 1).Value))
         Assert.Equal("Cliente", foglio.Cells(2, 1).Value)
+
+        'a client whose orders of period 1 total zero still gets its row, and the totals are written
+        Dim altro = CInt(Valore("select codcli from clienti where RagSoc='Altro Cliente Statistiche'"))
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, CodAge, Imponibile) values (91303, @p0, @p1, @p2, @p3, 0)", New Date(anno - 1, 5, 10), codman, altro, codage)
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, CodAge, Imponibile) values (91304, @p0, @p1, @p2, @p3, 1000)", New Date(anno, 5, 10), codman, altro, codage)
+        f.optOrdini.Checked = True
+        Assert.Empty(Messaggi(Sub() f.Button2.PerformClick()))
+        Assert.Equal({"Altro Cliente Statistiche", "Cliente Statistiche"}, f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(1).Value)).ToArray())
+        Assert.Equal("6.000.000,00", f.Label11.Text)
+        Assert.Equal("9.001.000,00", f.Label18.Text)
         f.cmdChiudi.PerformClick()
         Assert.True(f.IsDisposed)
     End Sub

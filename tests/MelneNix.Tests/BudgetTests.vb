@@ -139,6 +139,9 @@ Public Class BudgetTests
         Sql("insert into targets (codman, codcli, periodo) values (@p0, @p1, year(curdate()))", codmanProva, codcli)
         Dim f = Apri(Of MelneNix.frmBudgetS)(Function(m) m.BudgetClienteToolStripMenuItem)
         f.cmdNuovo.PerformClick()
+        'splitting an empty total gives four zero amounts
+        Evento(f.PictureBox5, "Click")
+        Assert.Equal("0,00", f.txtImporto4.Text)
         f.cbMandante.SelectedValue = codman.ToString
         f.cbCliente.SelectedValue = codcli.ToString
         f.txtImporto1.Text = "400"

@@ -11,6 +11,7 @@ Public Class AnagraficheTests
     Public Sub New()
         Sql("delete from mand_cli where codcli in (select codcli from clienti where RagSoc like '% Anagrafiche')")
         Sql("delete from targets where codcli in (select codcli from clienti where RagSoc like '% Anagrafiche')")
+        Sql("delete from target where codcli in (select codcli from clienti where RagSoc like '% Anagrafiche')")
         Sql("delete from ordini where codcli in (select codcli from clienti where RagSoc like '% Anagrafiche')")
         Sql("delete from clienti where RagSoc like '% Anagrafiche'")
         Sql("delete from listino where codicearticolo like 'ANA-%' or codicearticolo = 'RON-1'")
@@ -237,6 +238,23 @@ Public Class AnagraficheTests
         Assert.Equal("50%", l.GridListaOrdini.Rows(0).Cells(4).Value)
         Assert.Equal("-25%", l.GridListaOrdini.Rows(1).Cells(4).Value)
         Assert.Equal("0", l.GridListaOrdini.Rows(2).Cells(4).Value)
+    End Sub
+
+    <Fact>
+    Public Sub Budget_del_cliente_senza_il_primo_trimestre()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
+        NuovoCliente(f, "Budget Anagrafiche")
+        Dim id = CInt(f.txtIDCliente.Text)
+        Sql("insert into target (codman, codcli, data, competenza, tar1, tar2, tar3, tar4) values (@p0, @p1, curdate(), year(curdate()), 1000, 1000, 1000, 1000)", codman, id)
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, Imponibile) values (1, curdate(), @p0, @p1, 500)", codman, id)
+        f.cbCompetenza.Text = CStr(Date.Today.Year)
+        Messaggi(Sub() f.cmdBudget.PerformClick())
+        Dim l = MelneNix.My.MyProject.Forms.frmLista
+        Assert.Equal(1, l.DataGridBudgetO.Rows.Count)
+        ' Target I unticked (quarters II-IV only): Cerca lists no row and does not fail.
+        l.CheckBox1.Checked = False
+        Messaggi(Sub() l.cmdCerca.PerformClick())
+        Assert.Equal(0, l.DataGridBudgetO.Rows.Count)
     End Sub
 
     <Fact>

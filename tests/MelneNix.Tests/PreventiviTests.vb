@@ -115,6 +115,21 @@ Public Class PreventiviTests
         Assert.Contains("già presente", String.Join("|", msg))
         Assert.Equal(5.0, CDbl(Valore("select Qnt from dettpreventivi where idordine=@p0", id)))
         Assert.Equal(30.0, CDbl(Valore("select Nr from dettpreventivi where idordine=@p0", id)))
+        Assert.Equal("300,00", f.txtTotImponibile.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ConfezioneVuotaContaUno()
+        Dim f = Apri()
+        Testata(f)
+        f.txtCodArticolo.Text = "PRE-ART"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        f.txtCF.Text = ""
+        f.txtQnt.Text = 2
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal(2.0, CDbl(Valore("select Nr from dettpreventivi where idordine=@p0", id)))
+        Assert.Equal(20.0, CDbl(Valore("select totale from dettpreventivi where idordine=@p0", id)))
     End Sub
 
     <Fact>

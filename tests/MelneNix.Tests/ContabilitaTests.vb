@@ -160,6 +160,19 @@ Public Class ContabilitaTests
         Assert.Equal("Rimessa diretta Contabilità", f.txtPagamento.Text)
     End Sub
 
+    <Fact>
+    Public Sub PartitarioDataPrimaDellaMandante()
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
+        f.cmdNuovaP.PerformClick()
+        f.cbTipoDoc.SelectedIndex = 0
+        f.txtNumDoc.Text = "CON-D"
+        f.txtDataDoc.Value = New Date(2025, 3, 15)
+        'Leaving the date before the principal is chosen writes the description and the year.
+        Assert.Empty(Messaggi(Sub() Evento(f.txtDataDoc, "LostFocus", EventArgs.Empty)))
+        Assert.Equal("FA. n. CON-D del 15/03/2025", f.txtDescMov.Text)
+        Assert.Equal("2025", f.txtAnnoDoc.Text)
+    End Sub
+
     '--- Commissions of a document, from the ledger
 
     <Fact>

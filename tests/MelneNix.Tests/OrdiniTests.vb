@@ -75,6 +75,26 @@ Public Class OrdiniTests
         Assert.Equal(707, CInt(Valore("select codpag from ordini where idordine=@p0", id)))
     End Sub
 
+    ''' <summary>The pack box emptied by the user: it counts as 1, so 2 at 10 make 2 pieces and 20.</summary>
+    <Fact>
+    Public Sub ConfezioneVuota_ContaUno()
+        Dim f = ApriOrdini()
+        Messaggi(Sub()
+                     f.Button6.PerformClick()
+                     f.cbMandante.SelectedValue = CStr(codman)
+                     f.EasycbCliente.SelectedValue = CStr(codcli)
+                     f.txtCodArticolo.Text = "ORD-A1"
+                     Invio(f.txtCodArticolo)
+                     f.txtCF.Text = ""
+                     f.txtQnt.Text = "2"
+                     f.cmdIns.PerformClick()
+                     f.cmdSalvaOrdine.PerformClick()
+                 End Sub)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal(2.0, CDbl(Valore("select Nr from dettordini where idordine=@p0", id)))
+        Assert.Equal(20.0, CDbl(Valore("select totale from dettordini where idordine=@p0", id)))
+    End Sub
+
     <Fact>
     Public Sub ElencoOrdini_CercaEApre()
         Dim f = ApriOrdini()

@@ -16,11 +16,12 @@ Public Class FattureTests
         Sql("delete from listino where codicearticolo like 'FAT-%'")
         Sql("delete from mandanti where RagSoc like '% Fatture'")
         Sql("delete from clienti where RagSoc like '% Fatture'")
-        Sql("delete from tabpagamenti where codpag in (9091, 9092)")
+        Sql("delete from tabpagamenti where codpag in (9091, 9092, 9093)")
         Sql("insert into mandanti (RagSoc, email) values ('Mandante Fatture', 'mandante.fatture@example.it')")
         Sql("insert into clienti (RagSoc) values ('Cliente Fatture')")
         Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9091, 'Rimessa 30 Fatture', 1, 30, 30, 0, 0, 'N', 'N', 0)")
         Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9092, 'Rimessa Diretta Fatture', 1, 0, 0, 1, 0, 'N', 'N', 0)")
+        Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9093, 'Tre Rate 45 Fatture', 3, 45, 45, 0, 0, 'N', 'N', 0)")
         Sql("insert into configurazione (AnnoRif, PercIva, PercRit, PercSuRit, PercEna, MaxEnasarco) select @p0, 22, 23, 50, 8, 5000 from dual where not exists (select 1 from configurazione where AnnoRif = @p0)", CStr(Now.Year))
         CodMan = CStr(Valore("select codman from mandanti where RagSoc = 'Mandante Fatture'"))
         CodCli = CStr(Valore("select codcli from clienti where RagSoc = 'Cliente Fatture'"))
@@ -260,6 +261,65 @@ Public Class FattureTests
         'paid on the spot: the re-saved document keeps its paid instalment
         Assert.Contains(":S", primo)
         Assert.Equal(primo, CStr(Valore(partite)))
+    End Sub
+
+    <Fact>
+    Public Sub Documenti_QuantitaSvuotataContaUno()
+        Dim f = ApriDocumenti()
+        f.Button6.PerformClick()
+        f.txtNumOrdMan.Text = "FAT-1"
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Scegli(f.cbCliente, "Cliente Fatture")
+        f.txtCodArticolo.Text = "FAT-ART"
+        Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+        ' The quantity emptied: the box shows 1 again and the line is worth 1 x 12.50.
+        f.txtQnt.Text = ""
+        Assert.Equal("1", f.txtQnt.Text)
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Assert.Equal(12.5, CDbl(Valore("select DF_Totale from dettfatture d join fatture f on f.idfat=d.idfat where F_NumFat='FAT-1'")))
+    End Sub
+
+    <Fact>
+    Public Sub Documenti_ScontoApplicatoDueVolteNonSiSomma()
+        Dim f = ApriDocumenti()
+        f.Button6.PerformClick()
+        f.txtNumOrdMan.Text = "FAT-1"
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Scegli(f.cbCliente, "Cliente Fatture")
+        f.txtCodArticolo.Text = "FAT-ART"
+        Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+        f.txtQnt.Text = "3"
+        f.txtSc1.Text = "10"
+        Evento(f.txtSc1, "OnLostFocus", EventArgs.Empty)
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        ' 20% off 33.75 is 27.00, however many times Applica is pressed.
+        f.RadioButton5.Checked = True
+        f.txtSconto.Text = "20"
+        f.cmdApplicaSconto.PerformClick()
+        f.cmdApplicaSconto.PerformClick()
+        Scegli(f.cbPagamento, "Rimessa 30 Fatture")
+        f.Button14.PerformClick()
+        Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        Assert.Equal(27D, CDec(Valore("select F_imponibile from fatture where F_NumFat='FAT-1'")))
+    End Sub
+
+    <Fact>
+    Public Sub Documenti_RateOgni45Giorni()
+        Dim f = ApriDocumenti()
+        f.Button6.PerformClick()
+        f.txtNumOrdMan.Text = "FAT-1"
+        f.txtDataOrd.Value = New Date(Now.Year, 1, 15)
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Scegli(f.cbCliente, "Cliente Fatture")
+        f.txtCodArticolo.Text = "FAT-ART"
+        Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+        f.txtQnt.Text = "3"
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Scegli(f.cbPagamento, "Tre Rate 45 Fatture")
+        f.Button14.PerformClick()
+        Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        ' 45, 90 and 135 days from 15 January: 1, 3 and 4 whole months of 30 days.
+        Assert.Equal("15/02,15/04,15/05", CStr(Valore("select group_concat(date_format(datasca, '%d/%m') order by datasca) from partite where numfat='FAT-1'")))
     End Sub
 
     <Fact>

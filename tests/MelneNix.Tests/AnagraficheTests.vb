@@ -101,6 +101,22 @@ Public Class AnagraficheTests
     End Sub
 
     <Fact>
+    Public Sub Cliente_con_fido_non_numerico_segnalato_poi_salvato()
+        Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
+        f.Button11.PerformClick()
+        f.txtRagSoc.Text = "Fido Anagrafiche"
+        Scegli(f.cbCategoria, "Dettaglio")
+        f.txtMaxFido.Text = "1000 euro"
+        ' A fido that is not a number is reported: nothing is written and the card stays open for a retry.
+        Assert.Single(Messaggi(Sub() f.Button10.PerformClick()))
+        Assert.Equal(0L, Valore("select count(*) from clienti where RagSoc='Fido Anagrafiche'"))
+        Assert.True(f.Cliente.Visible)
+        f.txtMaxFido.Text = "1000"
+        Assert.Contains("OK - Cliente Salvato.", Messaggi(Sub() f.Button10.PerformClick(), DialogResult.No))
+        Assert.Equal(1000.0, CDbl(Valore("select maxfid from clienti where RagSoc='Fido Anagrafiche'")))
+    End Sub
+
+    <Fact>
     Public Sub Cliente_aperto_modificato_ed_eliminato()
         Dim f = Apri(Of MelneNix.frmClienti)(main.ClientiToolStripMenuItem)
         NuovoCliente(f, "Cliente Uno")

@@ -362,6 +362,8 @@ Partial Public Class frmFatture
             AdoRs.Fields("idpag").Value = txtIDPag.Text
         End If
         AdoRs.UpdateBatch()
+        AdoRs.Close()
+        AdoConn.Close()
         ' Clears the line inputs for the next entry. The invoice now exists, so the actions on it
         ' are enabled.
         opt1.Checked = False

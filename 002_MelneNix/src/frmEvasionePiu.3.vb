@@ -135,6 +135,7 @@ Partial Public Class frmEvasionePiu
         objrspar.Fields("pagato").Value = "S"
         objrspar.UpdateBatch()
         objrspar.Close()
+        ObjCn.Close()
 
     End Sub
 
@@ -188,6 +189,7 @@ Partial Public Class frmEvasionePiu
             objrspar.UpdateBatch()
         Next
         objrspar.Close()
+        ObjCn.Close()
 
     End Sub
 
@@ -271,6 +273,7 @@ Partial Public Class frmEvasionePiu
 
         objrspar.Close()
         objrspar = Nothing
+        ObjCn.Close()
 
     End Sub
 #End Region

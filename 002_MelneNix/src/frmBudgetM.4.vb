@@ -637,8 +637,8 @@ Partial Public Class frmBudgetM
         Rec.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Rec.EOF Then Rec.AddNew()
         Rec("codman").Value = txtIDMan.Text
-        If txtIDCli.Text <> "" Then Rec("codcli").Value = txtIDCli.Text
-        If txtIDAge.Text <> "" Then Rec("codage").Value = txtIDAge.Text
+        If txtIDCli.Text <> "" Then Rec("codcli").Value = txtIDCli.Text Else Rec("codcli").Value = DBNull.Value
+        If txtIDAge.Text <> "" Then Rec("codage").Value = txtIDAge.Text Else Rec("codage").Value = DBNull.Value
         Rec("data").Value = txtData.Value.Date
         Rec("competenza").Value = cbCompetenza.Text
         For i = 1 To 12

@@ -16,12 +16,13 @@ Public Class FattureTests
         Sql("delete from listino where codicearticolo like 'FAT-%'")
         Sql("delete from mandanti where RagSoc like '% Fatture'")
         Sql("delete from clienti where RagSoc like '% Fatture'")
-        Sql("delete from tabpagamenti where codpag in (9091, 9092, 9093)")
+        Sql("delete from tabpagamenti where codpag in (9091, 9092, 9093, 9094)")
         Sql("insert into mandanti (RagSoc, email) values ('Mandante Fatture', 'mandante.fatture@example.it')")
         Sql("insert into clienti (RagSoc) values ('Cliente Fatture')")
         Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9091, 'Rimessa 30 Fatture', 1, 30, 30, 0, 0, 'N', 'N', 0)")
         Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9092, 'Rimessa Diretta Fatture', 1, 0, 0, 1, 0, 'N', 'N', 0)")
         Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9093, 'Tre Rate 45 Fatture', 3, 45, 45, 0, 0, 'N', 'N', 0)")
+        Sql("insert into tabpagamenti (codpag, despag, numrat, int_rata, rata_1, paregg, mes_es, fine_m, ivapri, ggiva) values (9094, 'Iva 30 Rata 60 Fatture', 2, 30, 60, 0, 0, 'N', 'S', 30)")
         Sql("insert into configurazione (AnnoRif, PercIva, PercRit, PercSuRit, PercEna, MaxEnasarco) select @p0, 22, 23, 50, 8, 5000 from dual where not exists (select 1 from configurazione where AnnoRif = @p0)", CStr(Now.Year))
         CodMan = CStr(Valore("select codman from mandanti where RagSoc = 'Mandante Fatture'"))
         CodCli = CStr(Valore("select codcli from clienti where RagSoc = 'Cliente Fatture'"))
@@ -320,6 +321,25 @@ Public Class FattureTests
         Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
         ' 45, 90 and 135 days from 15 January: 1, 3 and 4 whole months of 30 days.
         Assert.Equal("15/02,15/04,15/05", CStr(Valore("select group_concat(date_format(datasca, '%d/%m') order by datasca) from partite where numfat='FAT-1'")))
+    End Sub
+
+    <Fact>
+    Public Sub Documenti_RateIvaPrimaAFineAnno()
+        Dim f = ApriDocumenti()
+        f.Button6.PerformClick()
+        f.txtNumOrdMan.Text = "FAT-1"
+        f.txtDataOrd.Value = New Date(Now.Year, 12, 15)
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Scegli(f.cbCliente, "Cliente Fatture")
+        f.txtCodArticolo.Text = "FAT-ART"
+        Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Scegli(f.cbPagamento, "Iva 30 Rata 60 Fatture")
+        f.Button14.PerformClick()
+        Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        ' The VAT 30 days and the rest 60 days from 15 December: both in the next year, once.
+        Dim y = CStr(Now.Year + 1)
+        Assert.Equal("15/01/" & y & ",15/02/" & y, CStr(Valore("select group_concat(date_format(datasca, '%d/%m/%Y') order by datasca) from partite where numfat='FAT-1'")))
     End Sub
 
     <Fact>

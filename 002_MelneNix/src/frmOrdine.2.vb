@@ -111,6 +111,7 @@ Partial Public Class frmOrdine
                         txtCodArticolo.Text = Nothing
                         txtDesArticolo.Text = Nothing
                         txtCodArticolo.Focus()
+                        CalcolaTotaliOrdine()
                         Exit Sub
                     End If
 
@@ -378,6 +379,7 @@ jump:
         DettOrdine.Rows.Insert(DettOrdine.RowCount, txtIDRiga.Text, txtCodArticolo.Text, txtDesArticolo.Text, cbUM.Text,
                          txtMolt.Text, txtCF.Text, txtQnt.Text, txtNR.Text, txtPrezzo.Text, txtPercIva.Text, Scontistica, Format(fPrezzoNetto, "N" & frmtDec),
                          txtImporto.Text, txtNoteR.Text, txtPercAz.Text, txtPercAg.Text, txtPercAg1.Text, "", "", txtFamiglia.Text, Format(ftmpImposta, "N2"), Format(ftmpImposta * fPZ, "N2"))
+        Dim nuovaRiga As DataGridViewRow = DettOrdine.Rows(DettOrdine.RowCount - 1)
 
 
         ' Once a line exists the order is tied to this principal and customer, so they can no
@@ -412,11 +414,11 @@ jump:
         txtDataOrd.Enabled = False
         txtDataEva.Enabled = False
 
-        ' Sorting by row id puts the newest row last, which the next two lines scroll to and
-        ' select.
+        ' The ids sort as text, so the new row need not be last; the next two lines scroll to it
+        ' and select it.
         DettOrdine.Sort(DettOrdine.Columns(0), ComponentModel.ListSortDirection.Ascending)
-        DettOrdine.FirstDisplayedScrollingRowIndex = DettOrdine.RowCount - 1
-        DettOrdine.Rows(DettOrdine.RowCount - 1).Selected = True
+        DettOrdine.FirstDisplayedScrollingRowIndex = nuovaRiga.Index
+        nuovaRiga.Selected = True
         CalcolaTotaliOrdine()
 
     End Sub

@@ -251,8 +251,8 @@ Partial Public Class frmPreventivo
 
 
         ' The net price is the line total divided by the piece count. For example, 120 / 36 = 3.33
-        ' with two decimals.
-        PrezzoNetto = importok / nr
+        ' with two decimals. A count of 0 leaves the net price at 0.
+        If nr <> 0 Then PrezzoNetto = importok / nr
 
         rs1.Fields.Item("PrzNetto").Value = Format(PrezzoNetto, "N" & frmtDec)
 

@@ -133,6 +133,19 @@ Public Class PreventiviTests
     End Sub
 
     <Fact>
+    Public Sub RigaModificataAZeroPezzi()
+        Dim f = Apri()
+        Dim id = NuovoPreventivo(f)
+        f.DettOrdine.Rows(0).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+        Evento(f.DettOrdine, "DoubleClick")
+        f.txtQnt.Text = 0
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+        'a line edited down to 0 pieces is stored with a net price of 0
+        Assert.Equal("0|0", CStr(Valore("select concat_ws('|', 0+Nr, 0+PrzNetto) from dettpreventivi where idordine=@p0", id)))
+    End Sub
+
+    <Fact>
     Public Sub SalvaSenzaRigheESenzaCodice()
         Dim f = Apri()
         Testata(f)

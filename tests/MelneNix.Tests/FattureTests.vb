@@ -185,9 +185,10 @@ Public Class FattureTests
     ' ---- frmFattureM ----
 
     ''' <summary>A new document: header, one line of 3 x 12.50 less 10%, payment, save.</summary>
-    Private Function NuovoDocumento(f As MelneNix.frmFattureM, Optional pagamento As String = "Rimessa 30 Fatture") As List(Of String)
+    Private Function NuovoDocumento(f As MelneNix.frmFattureM, Optional pagamento As String = "Rimessa 30 Fatture", Optional data As Date? = Nothing) As List(Of String)
         f.Button6.PerformClick()
         f.txtNumOrdMan.Text = "FAT-1"
+        If data.HasValue Then f.txtDataOrd.Value = data.Value
         Scegli(f.cbMandante, "Mandante Fatture")
         Scegli(f.cbCliente, "Cliente Fatture")
         f.txtCodArticolo.Text = "FAT-ART"
@@ -306,37 +307,14 @@ Public Class FattureTests
 
     <Fact>
     Public Sub Documenti_RateOgni45Giorni()
-        Dim f = ApriDocumenti()
-        f.Button6.PerformClick()
-        f.txtNumOrdMan.Text = "FAT-1"
-        f.txtDataOrd.Value = New Date(Now.Year, 1, 15)
-        Scegli(f.cbMandante, "Mandante Fatture")
-        Scegli(f.cbCliente, "Cliente Fatture")
-        f.txtCodArticolo.Text = "FAT-ART"
-        Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
-        f.txtQnt.Text = "3"
-        Messaggi(Sub() f.cmdIns.PerformClick())
-        Scegli(f.cbPagamento, "Tre Rate 45 Fatture")
-        f.Button14.PerformClick()
-        Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        Assert.Contains("OK ! Documento salvato con successo", NuovoDocumento(ApriDocumenti(), "Tre Rate 45 Fatture", New Date(Now.Year, 1, 15)))
         ' 45, 90 and 135 days from 15 January: 1, 3 and 4 whole months of 30 days.
         Assert.Equal("15/02,15/04,15/05", CStr(Valore("select group_concat(date_format(datasca, '%d/%m') order by datasca) from partite where numfat='FAT-1'")))
     End Sub
 
     <Fact>
     Public Sub Documenti_RateIvaPrimaAFineAnno()
-        Dim f = ApriDocumenti()
-        f.Button6.PerformClick()
-        f.txtNumOrdMan.Text = "FAT-1"
-        f.txtDataOrd.Value = New Date(Now.Year, 12, 15)
-        Scegli(f.cbMandante, "Mandante Fatture")
-        Scegli(f.cbCliente, "Cliente Fatture")
-        f.txtCodArticolo.Text = "FAT-ART"
-        Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
-        Messaggi(Sub() f.cmdIns.PerformClick())
-        Scegli(f.cbPagamento, "Iva 30 Rata 60 Fatture")
-        f.Button14.PerformClick()
-        Assert.Contains("OK ! Documento salvato con successo", Messaggi(Sub() f.cmdSalvaOrdine.PerformClick()))
+        Assert.Contains("OK ! Documento salvato con successo", NuovoDocumento(ApriDocumenti(), "Iva 30 Rata 60 Fatture", New Date(Now.Year, 12, 15)))
         ' The VAT 30 days and the rest 60 days from 15 December: both in the next year, once.
         Dim y = CStr(Now.Year + 1)
         Assert.Equal("15/01/" & y & ",15/02/" & y, CStr(Valore("select group_concat(date_format(datasca, '%d/%m/%Y') order by datasca) from partite where numfat='FAT-1'")))

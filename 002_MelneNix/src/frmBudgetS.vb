@@ -514,49 +514,24 @@ Public Class frmBudgetS
     End Sub
 
     Private Sub txtImporto1_LostFocus(sender As Object, e As EventArgs) Handles txtImporto1.LostFocus
-        Dim APP As Double = 0
-        If txtImporto1.Text <> "" Then APP = txtImporto1.Text
-
-        TOTALE = SommaImportiO()
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF1.Text = txtImporto1.Text
     End Sub
 
     Private Sub txtImporto2_LostFocus(sender As Object, e As EventArgs) Handles txtImporto2.LostFocus
-        Dim APP As Double = 0
-        If txtImporto2.Text <> "" Then APP = txtImporto2.Text
-
-        TOTALE = SommaImportiO()
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF2.Text = txtImporto2.Text
     End Sub
 
     Private Sub txtImporto3_LostFocus(sender As Object, e As EventArgs) Handles txtImporto3.LostFocus
-        Dim APP As Double = 0
-        If txtImporto3.Text <> "" Then APP = txtImporto3.Text
-
-        TOTALE = SommaImportiO()
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF3.Text = txtImporto3.Text
     End Sub
 
     Private Sub txtImporto4_LostFocus(sender As Object, e As EventArgs) Handles txtImporto4.LostFocus
-        Dim APP As Double = 0
-        If txtImporto4.Text <> "" Then APP = txtImporto4.Text
-
-        TOTALE = SommaImportiO()
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF4.Text = txtImporto4.Text
     End Sub
-
-    Private Function SommaImportiO() As Double
-        Dim somma As Double = 0
-        If txtImporto1.Text <> "" Then somma += CDbl(txtImporto1.Text)
-        If txtImporto2.Text <> "" Then somma += CDbl(txtImporto2.Text)
-        If txtImporto3.Text <> "" Then somma += CDbl(txtImporto3.Text)
-        If txtImporto4.Text <> "" Then somma += CDbl(txtImporto4.Text)
-        Return somma
-    End Function
 
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Dim TOT1 As Double = 0

@@ -184,8 +184,8 @@ Public Class FattureTests
 
     ' ---- frmFattureM ----
 
-    ''' <summary>A new document: header, one line of 3 x 12.50 less 10%, payment, save.</summary>
-    Private Function NuovoDocumento(f As MelneNix.frmFattureM, Optional pagamento As String = "Rimessa 30 Fatture", Optional data As Date? = Nothing) As List(Of String)
+    ''' <summary>A new document FAT-1 for the test's principal and client, with the article FAT-ART called up.</summary>
+    Private Shared Sub NuovaTestata(f As MelneNix.frmFattureM, Optional data As Date? = Nothing)
         f.Button6.PerformClick()
         f.txtNumOrdMan.Text = "FAT-1"
         If data.HasValue Then f.txtDataOrd.Value = data.Value
@@ -193,6 +193,11 @@ Public Class FattureTests
         Scegli(f.cbCliente, "Cliente Fatture")
         f.txtCodArticolo.Text = "FAT-ART"
         Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+    End Sub
+
+    ''' <summary>A new document: header, one line of 3 x 12.50 less 10%, payment, save.</summary>
+    Private Function NuovoDocumento(f As MelneNix.frmFattureM, Optional pagamento As String = "Rimessa 30 Fatture", Optional data As Date? = Nothing) As List(Of String)
+        NuovaTestata(f, data)
         f.txtQnt.Text = "3"
         f.txtSc1.Text = "10"
         Evento(f.txtSc1, "OnLostFocus", EventArgs.Empty)
@@ -268,12 +273,7 @@ Public Class FattureTests
     <Fact>
     Public Sub Documenti_QuantitaSvuotataContaUno()
         Dim f = ApriDocumenti()
-        f.Button6.PerformClick()
-        f.txtNumOrdMan.Text = "FAT-1"
-        Scegli(f.cbMandante, "Mandante Fatture")
-        Scegli(f.cbCliente, "Cliente Fatture")
-        f.txtCodArticolo.Text = "FAT-ART"
-        Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+        NuovaTestata(f)
         ' The quantity emptied: the box shows 1 again and the line is worth 1 x 12.50.
         f.txtQnt.Text = ""
         Assert.Equal("1", f.txtQnt.Text)
@@ -284,12 +284,7 @@ Public Class FattureTests
     <Fact>
     Public Sub Documenti_ScontoApplicatoDueVolteNonSiSomma()
         Dim f = ApriDocumenti()
-        f.Button6.PerformClick()
-        f.txtNumOrdMan.Text = "FAT-1"
-        Scegli(f.cbMandante, "Mandante Fatture")
-        Scegli(f.cbCliente, "Cliente Fatture")
-        f.txtCodArticolo.Text = "FAT-ART"
-        Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+        NuovaTestata(f)
         f.txtQnt.Text = "3"
         f.txtSc1.Text = "10"
         Evento(f.txtSc1, "OnLostFocus", EventArgs.Empty)

@@ -78,6 +78,7 @@ Partial Public Class frmPromozioni
                 If CDbl(ds.GetString("datalistino2").ToString) = 0 Then CheckConfezione.Checked = False
             Loop
             ds.Close()
+            cn.Close()
             Application.DoEvents()
             lblCaric.Visible = False
             Application.DoEvents()
@@ -164,9 +165,15 @@ Partial Public Class frmPromozioni
                     ' Salta is set only when the user accepts the price that has no customer.
                     Salta = True
                 Else
+                    rs1.Close()
+                    cn1.Close()
+                    Cursor.Current = oldCursor
                     Exit Sub
                 End If
             Else
+                rs1.Close()
+                cn1.Close()
+                Cursor.Current = oldCursor
                 Exit Sub
             End If
         End If

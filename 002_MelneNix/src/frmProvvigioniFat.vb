@@ -188,6 +188,7 @@ Public Class frmProvvigioniFat
 
         adoCOM.ConnectionString = strConn
         adoCOM.Open()
+        Try
 
         '1-UPDATE TOTALEMERCE in FATTURE!!!!!!!!
 
@@ -275,6 +276,9 @@ Public Class frmProvvigioniFat
         ' The message comes first, then both this form and frmFattureM close.
         Me.Close()
         frmFattureM.Close()
+        Finally
+            adoCOM.Close()
+        End Try
     End Sub
 
     Public Sub AggRiga_FattProvPag(ByVal NumFat As String, ByVal CodMan As String, ByVal tipodoc As String, ByVal Anno As String, ByVal DataFattura As Date, ByVal TotaleFattura As Double, ByVal IDAge As String, ByVal IDCli As String, ByVal idPag As String, ByVal percAz As Double, ByVal percAg As Double, ByVal percAg1 As Double, ByVal impaz As Double, ByVal impag As Double, ByVal impag1 As Double)
@@ -368,6 +372,7 @@ Public Class frmProvvigioniFat
 
         adoCOM.ConnectionString = strConn
         adoCOM.Open()
+        Try
 
         sSQL = "select * from partite where attivo= 'P' and codman= ? and numfat = ? and datafat=? and tipodoc=?"
         adoRS.Open(ComandoSQL(adoCOM, sSQL, TextBox1.Text, NumFat.Text, DateMySql(DataFat.Text), TextBox2.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -395,6 +400,9 @@ Public Class frmProvvigioniFat
         Next
 
         MsgBox("OK partitario provvigionale aggiornato.", MsgBoxStyle.Exclamation, Nothing)
+        Finally
+            adoCOM.Close()
+        End Try
 
     End Sub
 

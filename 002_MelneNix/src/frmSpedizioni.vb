@@ -111,7 +111,7 @@ Public Class frmSpedizioni
     End Sub
 
     Private Sub GridSpedizioni_DoubleClick(sender As Object, e As EventArgs) Handles GridSpedizioni.DoubleClick
-        If GridSpedizioni.SelectedCells(0).Value = "" Then
+        If GridSpedizioni.SelectedCells.Count = 0 OrElse GridSpedizioni.SelectedCells(0).Value = "" Then
             MsgBox("Selezionare la spedizione da modificare !", MsgBoxStyle.Critical)
             Exit Sub
         End If

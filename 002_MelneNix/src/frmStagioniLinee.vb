@@ -31,11 +31,11 @@ Public Class frmStagioniLinee
             Loop
 
             NB.Text = "Numero descizioni: " & GridSpedizioni.Rows.Count
-            rs.Close()
-            cn.Close()
 
 
         End If
+        rs.Close()
+        cn.Close()
 
 
     End Sub
@@ -114,6 +114,7 @@ Public Class frmStagioniLinee
     End Sub
 
     Private Sub GridSpedizioni_DoubleClick(sender As Object, e As EventArgs) Handles GridSpedizioni.DoubleClick
+        If GridSpedizioni.SelectedCells.Count = 0 Then Exit Sub
 
         Dim cn As New ADODB.Connection
         Dim rs As New ADODB.Recordset

@@ -54,7 +54,7 @@ Partial Public Class frmStatistiche
             appExcel.Cells(2, 4).Characters.Text = "Importo Doc."
             appExcel.Cells(2, 5).Characters.Text = "N°.Doc."
 
-            appExcel.Range(appExcel.Cells(1, 1), appExcel.Cells(2, 3)).Font.Bold = True
+            appExcel.Range(appExcel.Cells(1, 1), appExcel.Cells(2, 5)).Font.Bold = True
 
             ' Adds a workbook style named "NewStyle". Only one layout branch runs per export, and
             ' each adds the style once to the workbook just created, so the name is unique within
@@ -521,10 +521,10 @@ Partial Public Class frmStatistiche
                         ' a height of 25 points before its values are written.
                         If GridOrdini.Rows(riga).Cells(1).Value = "" And GridOrdini.Rows(riga).Cells(4).Value <> "" Then
                             style.Font.Bold = True
-                            style.Font.Italic = True
                             style.Font.Color = System.Drawing.ColorTranslator.ToOle(Color.White)
                             style.Interior.Color = System.Drawing.ColorTranslator.ToOle(Color.DarkBlue)
                             appExcel.Range(appExcel.Cells(R + riga, 1), appExcel.Cells(R + riga, 8)).Style = "NewStyle"
+                            appExcel.Range(appExcel.Cells(R + riga, 1), appExcel.Cells(R + riga, 8)).Font.Italic = True
                             appExcel.Range(appExcel.Cells(R + riga, 1), appExcel.Cells(R + riga, 8)).RowHeight = 25
 
                         End If

@@ -182,7 +182,7 @@ Public Class frmTabellaPagamenti
 
     Private Sub GridTrasporti_DoubleClick(sender As Object, e As EventArgs) Handles GridTrasporti.DoubleClick
 
-        If Me.GridTrasporti.SelectedCells(0).Value = "" Then
+        If Me.GridTrasporti.SelectedCells.Count = 0 OrElse Me.GridTrasporti.SelectedCells(0).Value = "" Then
             MsgBox("Selezionare il pagamento da modificare !", 16)
             Exit Sub
         End If
@@ -408,6 +408,8 @@ Public Class frmTabellaPagamenti
 
             FormOrdine.txtIDPag.Text = txtCod.Text
             FormOrdine.cbPagamento.Text = txtDescrizione.Text
+
+            cn.Close()
 
 
         Else

@@ -173,16 +173,17 @@ Public Class frmVarianti
 
         Cn.ConnectionString = strConn
         Cn.Open()
+        Try
 
         ' The row counts act as starting indexes, so grid rows below them are not written. With
-        ' the box empty, saving starts from index 1.
+        ' the box empty, saving starts from index 0.
         If txtNumRigheT.Text = "" Then
-            i = 1
+            i = 0
         Else
             i = CInt(txtNumRigheT.Text)
         End If
         If txtNumRigheC.Text = "" Then
-            ii = 1
+            ii = 0
         Else
             ii = CInt(txtNumRigheC.Text)
         End If
@@ -255,6 +256,9 @@ Public Class frmVarianti
             rs.Close()
             Cn.Close()
         End If
+        Finally
+            If Cn.State = ADODB.ObjectStateEnum.adStateOpen Then Cn.Close()
+        End Try
 
         MsgBox("OK - Varianti Salvate.", MsgBoxStyle.Information)
 
@@ -388,6 +392,7 @@ Public Class frmVarianti
         Dim i As Double
         Dim PassoAllaTaglia As Double
 
+        If Me.TextBox2.Text = "" Or Me.TextBox3.Text = "" Then Exit Sub
         DallaTaglia = Me.TextBox2.Text
         AllaTaglia = Me.TextBox3.Text
 
@@ -494,18 +499,18 @@ Public Class frmVarianti
             costo = Me.GridTaglie.CurrentRow.Cells(2).Value
 
             Me.GridTaglie.CurrentRow.Cells(2).Value = Format(costo, "N2")
-            sSQL = "UPDATE tagli SET  costoagg =  " & Replace(costo, ",", ".")
+            sSQL = "UPDATE taglie SET  costoagg =  " & Replace(costo, ",", ".")
             sSQL = sSQL & " WHERE idt = ?"
 
             Dim Comando As New ADODB.Command
             Comando.ActiveConnection = cn
             Comando.CommandText = sSQL
-            ' The row is chosen by txtIDT, which the last double-click on the grid fills, not by
-            ' the row just edited.
-            Comando.Parameters.Append(Comando.CreateParameter("idt", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 50, Me.txtIDT.Text))
+            ' The row is chosen by the hidden ID of the row just edited.
+            Comando.Parameters.Append(Comando.CreateParameter("idt", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 50, Me.GridTaglie.Rows(e.RowIndex).Cells(0).Value))
             Comando.Execute()
 
         End If
+        cn.Close()
 
     End Sub
     Private Sub GridTaglie_DoubleClick(sender As Object, e As EventArgs) Handles GridTaglie.DoubleClick

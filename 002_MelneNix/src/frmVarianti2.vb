@@ -4,6 +4,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.ComponentModel
 Imports MySql.Data.MySqlClient
 Imports System.Math
+Imports System.Globalization
 
 Public Class frmVarianti2
     Public FromOrdini As Boolean = False
@@ -101,9 +102,9 @@ Public Class frmVarianti2
                         FormOrdine.DettOrdine.CurrentRow.Cells(12).Value = Convert.ToDouble(FormOrdine.DettOrdine.CurrentRow.Cells(11).Value) * Convert.ToDouble(FormOrdine.DettOrdine.CurrentRow.Cells(7).Value)
                         cnTrovaOrd.ConnectionString = strConn
                         cnTrovaOrd.Open()
-                        sqlUpdate = "update dettordini set Qnt =" & FormOrdine.DettOrdine.CurrentRow.Cells(6).Value & _
-                                    ", Conf =" & FormOrdine.DettOrdine.CurrentRow.Cells(5).Value & " , Nr =" & FormOrdine.DettOrdine.CurrentRow.Cells(7).Value & _
-                                    ", totale ='" & FormOrdine.DettOrdine.CurrentRow.Cells(12).Value & "' where idriga=" & CLng(FormOrdine.DettOrdine.CurrentRow.Cells(0).Value)
+                        sqlUpdate = "update dettordini set Qnt =" & Convert.ToString(FormOrdine.DettOrdine.CurrentRow.Cells(6).Value, CultureInfo.InvariantCulture) & _
+                                    ", Conf =" & Convert.ToString(FormOrdine.DettOrdine.CurrentRow.Cells(5).Value, CultureInfo.InvariantCulture) & " , Nr =" & Convert.ToString(FormOrdine.DettOrdine.CurrentRow.Cells(7).Value, CultureInfo.InvariantCulture) & _
+                                    ", totale ='" & Convert.ToString(FormOrdine.DettOrdine.CurrentRow.Cells(12).Value, CultureInfo.InvariantCulture) & "' where idriga=" & CLng(FormOrdine.DettOrdine.CurrentRow.Cells(0).Value)
                         rsMiniOrd.Open(sqlUpdate, cnTrovaOrd, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                         cnTrovaOrd.Close()
                         txtCodArt.Text = Nothing
@@ -141,6 +142,7 @@ Public Class frmVarianti2
                 If FormOrdine.txtNumOrd.Text = "" Then
                     MsgBox("Errore durante la generazione dell'ordine", vbOKOnly + MsgBoxStyle.Critical)
                     cnTrovaOrd.RollbackTrans()
+                    cnTrovaOrd.Close()
                     Exit Sub
                 Else
                     cnTrovaOrd.CommitTrans()
@@ -154,6 +156,7 @@ Public Class frmVarianti2
         Else
             strSQL = "select * from dettordini where idriga=" & FormOrdine.txtIDRiga.Text
         End If
+        Dim NoteR As String = FormOrdine.txtNoteR.Text
         cnTrovaOrd.BeginTrans()
         rsTrovaOrd.Open(strSQL, cnTrovaOrd, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If contatore = "0" Then contatore = "Prz. Netto"
@@ -192,6 +195,7 @@ Public Class frmVarianti2
                     rsTrovaOrd.Fields("Nr").Value = qnt
                     If FormOrdine.txtMolt.Visible = False Then FormOrdine.txtMolt.Text = 1
                     rsTrovaOrd.Fields("moltiplicatore").Value = FormOrdine.txtMolt.Text
+                    FormOrdine.txtNoteR.Text = NoteR
                     If FormOrdine.optOmaggio.Checked = True Then
                         If FormOrdine.txtNoteR.Text <> "" Then FormOrdine.txtNoteR.Text = "OMAGGIO - " & FormOrdine.txtNoteR.Text
                         If FormOrdine.txtNoteR.Text = "" Then FormOrdine.txtNoteR.Text = "OMAGGIO"
@@ -220,6 +224,7 @@ Public Class frmVarianti2
                         FormOrdine.txtPrzNetto.Text = 0
                         FormOrdine.txtImporto.Text = 0
                     Else
+                        contatore = Nothing
                         Dim scont1 As Double = 0
                         Dim scont2 As Double = 0
                         Dim scont3 As Double = 0
@@ -430,9 +435,9 @@ Public Class frmVarianti2
                         FormPreventivo.DettOrdine.CurrentRow.Cells(12).Value = Convert.ToDouble(FormPreventivo.DettOrdine.CurrentRow.Cells(11).Value) * Convert.ToDouble(FormPreventivo.DettOrdine.CurrentRow.Cells(7).Value)
                         cnTrovaOrd.ConnectionString = strConn
                         cnTrovaOrd.Open()
-                        sqlUpdate = "update dettpreventivi set Qnt =" & FormPreventivo.DettOrdine.CurrentRow.Cells(6).Value & _
-                                    ", Conf =" & FormPreventivo.DettOrdine.CurrentRow.Cells(5).Value & " , Nr =" & FormPreventivo.DettOrdine.CurrentRow.Cells(7).Value & _
-                                    ", totale ='" & FormPreventivo.DettOrdine.CurrentRow.Cells(12).Value & "' where idriga=" & CLng(FormPreventivo.DettOrdine.CurrentRow.Cells(0).Value)
+                        sqlUpdate = "update dettpreventivi set Qnt =" & Convert.ToString(FormPreventivo.DettOrdine.CurrentRow.Cells(6).Value, CultureInfo.InvariantCulture) & _
+                                    ", Conf =" & Convert.ToString(FormPreventivo.DettOrdine.CurrentRow.Cells(5).Value, CultureInfo.InvariantCulture) & " , Nr =" & Convert.ToString(FormPreventivo.DettOrdine.CurrentRow.Cells(7).Value, CultureInfo.InvariantCulture) & _
+                                    ", totale ='" & Convert.ToString(FormPreventivo.DettOrdine.CurrentRow.Cells(12).Value, CultureInfo.InvariantCulture) & "' where idriga=" & CLng(FormPreventivo.DettOrdine.CurrentRow.Cells(0).Value)
                         rsMiniOrd.Open(sqlUpdate, cnTrovaOrd, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                         cnTrovaOrd.Close()
                         txtCodArt.Text = Nothing
@@ -470,6 +475,7 @@ Public Class frmVarianti2
                 If FormPreventivo.txtNumOrd.Text = "" Then
                     MsgBox("Errore durante la generazione del Preventivo.", vbOKOnly + MsgBoxStyle.Critical)
                     cnTrovaOrd.RollbackTrans()
+                    cnTrovaOrd.Close()
                     Exit Sub
                 Else
                     cnTrovaOrd.CommitTrans()
@@ -483,6 +489,7 @@ Public Class frmVarianti2
         Else
             strSQL = "select * from dettpreventivi where idriga=" & FormPreventivo.txtIDRiga.Text
         End If
+        Dim NoteR As String = FormPreventivo.txtNoteR.Text
         cnTrovaOrd.BeginTrans()
         rsTrovaOrd.Open(strSQL, cnTrovaOrd, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If contatore = "0" Then contatore = "Prz. Netto"
@@ -521,6 +528,7 @@ Public Class frmVarianti2
                     rsTrovaOrd.Fields("Nr").Value = qnt
                     If FormPreventivo.txtMolt.Visible = False Then FormPreventivo.txtMolt.Text = 1
                     rsTrovaOrd.Fields("moltiplicatore").Value = FormPreventivo.txtMolt.Text
+                    FormPreventivo.txtNoteR.Text = NoteR
                     If FormPreventivo.optOmaggio.Checked = True Then
                         If FormPreventivo.txtNoteR.Text <> "" Then FormPreventivo.txtNoteR.Text = "OMAGGIO - " & FormPreventivo.txtNoteR.Text
                         If FormPreventivo.txtNoteR.Text = "" Then FormPreventivo.txtNoteR.Text = "OMAGGIO"

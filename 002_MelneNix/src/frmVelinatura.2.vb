@@ -149,6 +149,7 @@ Partial Public Class frmVelinatura
 
         cn3.ConnectionString = strConn
         cn3.Open()
+        Try
 
 
         ' The condition is always false, so no existing rows are read. The recordset is opened
@@ -202,6 +203,9 @@ Partial Public Class frmVelinatura
         rsC3.Close()
         ' This message is reached only after every row has been sent without error.
         MsgBox("Ok ! Operazione eseguita con successo.", MsgBoxStyle.Exclamation)
+        Finally
+            cn3.Close()
+        End Try
 
     End Sub
 

@@ -98,6 +98,7 @@ Partial Public Class frmVelinatura1
         cmd.Parameters.Append(cmd.CreateParameter("datafat", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(strData)), If(strData, "")))
         cmd.Parameters.Append(cmd.CreateParameter("codman", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, , idman))
         k.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         ' With no matching row, every amount field stays as it was before the query and no totals
         ' are computed.
         If k.EOF Then
@@ -761,8 +762,10 @@ Partial Public Class frmVelinatura1
         txtMaturato.Text = Format(Totale2, "N2")
         txtResiduo.Text = Format(Totale2 - ImpAz, "N2")
 
+        Finally
         ' The recordset is closed before the connection it was opened on.
         k.Close()
         c.Close()
+        End Try
     End Sub
 End Class

@@ -73,6 +73,7 @@ Partial Public Class frmVelinatura1
         Dim strsql As String = ""
         Cn.ConnectionString = strConn
         Cn.Open()
+        Try
 
         If txtIDRiga.Text <> "" Then
             strsql = "SELECT * FROM fattprovpag1 WHERE idriga= '" & txtIDRiga.Text.Replace("\", "\\").Replace("'", "''") & "'"
@@ -693,9 +694,9 @@ COMP_EXTRA:
         rs.Fields("impaz2").Value = GridOrdini.CurrentRow.Cells(8).Value
 
 
-        ' The extra total is added to the stored one. Example: 300 already accrued plus 150 extra
-        ' gives 450. Saving the same extra year again adds it a second time.
-        rs.Fields("maturatoAz").Value = rs.Fields("maturatoAz").Value + TotaleAz
+        ' The extra total is added to the first-year months stored on the row. Example: 300 for
+        ' the first year plus 150 extra gives 450. Saving the same extra year again gives 450.
+        rs.Fields("maturatoAz").Value = SommaMesi(rs, "Az") + TotaleAz
         rs.Fields("competenza2").Value = cbComp1.Text
 
         ' The residue and the status use the combined total, not just the extra year's amount.
@@ -734,10 +735,10 @@ COMP_EXTRA:
 
         strsql = "select * FROM fattprovpag WHERE numfat ='" & NumDoc2.Replace("\", "\\").Replace("'", "''") & "' AND datafat = '" & DateMySql(DataDoc2) & "' AND codman = '" & CodMan2.Replace("\", "\\").Replace("'", "''") & "'"
         rsF2.Open(strsql, Cn, 2, 3)
-        ' impazL can be Null on the summary row, and is then set to the extra total instead of
-        ' summed. Example: Null plus 150 gives 150; 300 plus 150 gives 450.
+        ' impazL takes the row's combined total, as maturatoAz; a Null impazL takes the extra
+        ' total. Example: 300 for the first year and 150 extra give 450; Null gives 150.
         If Not IsDBNull(rsF2.Fields("impazL").Value) Then
-            rsF2.Fields("impazL").Value = rsF2.Fields("impazL").Value + TotaleAz
+            rsF2.Fields("impazL").Value = Az
         Else
             rsF2.Fields("impazL").Value = TotaleAz
         End If
@@ -753,6 +754,19 @@ COMP_EXTRA:
 FINE:
         ' Shown after either path. An exception earlier stops the handler before this message.
         MsgBox("Salvataggio avvenuto con successo.", MsgBoxStyle.Information)
+        Finally
+            If rs.State <> 0 Then rs.Close()
+            If Cn.State <> 0 Then Cn.Close()
+        End Try
     End Sub
+
+    Private Function SommaMesi(rs As ADODB.Recordset, suffisso As String) As Double
+        Dim somma As Double = 0
+        For mese As Integer = 1 To 12
+            Dim valore As Object = rs.Fields(Format(mese, "00") & suffisso).Value
+            If Not IsDBNull(valore) Then somma += CDbl(valore)
+        Next
+        Return somma
+    End Function
 
 End Class

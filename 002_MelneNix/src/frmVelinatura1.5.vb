@@ -166,20 +166,20 @@ Partial Public Class frmVelinatura1
                 oXL.Cells(2, 15).Characters.Text = GridOrdini.Columns(15).HeaderCell.Value
                 If Label64.Visible = True Then
                     ' In this block the headers for sheet columns 34 to 45 come from grid columns
-                    ' 46 to 57, twelve to the right. Every other header, and every data cell in
-                    ' the loop below, uses the same index on both sides.
-                    oXL.Cells(2, 34).Characters.Text = GridOrdini.Columns(46).HeaderCell.Value
-                    oXL.Cells(2, 35).Characters.Text = GridOrdini.Columns(47).HeaderCell.Value
-                    oXL.Cells(2, 36).Characters.Text = GridOrdini.Columns(48).HeaderCell.Value
-                    oXL.Cells(2, 37).Characters.Text = GridOrdini.Columns(49).HeaderCell.Value
-                    oXL.Cells(2, 38).Characters.Text = GridOrdini.Columns(50).HeaderCell.Value
-                    oXL.Cells(2, 39).Characters.Text = GridOrdini.Columns(51).HeaderCell.Value
-                    oXL.Cells(2, 40).Characters.Text = GridOrdini.Columns(52).HeaderCell.Value
-                    oXL.Cells(2, 41).Characters.Text = GridOrdini.Columns(53).HeaderCell.Value
-                    oXL.Cells(2, 42).Characters.Text = GridOrdini.Columns(54).HeaderCell.Value
-                    oXL.Cells(2, 43).Characters.Text = GridOrdini.Columns(55).HeaderCell.Value
-                    oXL.Cells(2, 44).Characters.Text = GridOrdini.Columns(56).HeaderCell.Value
-                    oXL.Cells(2, 45).Characters.Text = GridOrdini.Columns(57).HeaderCell.Value
+                    ' 34 to 45. Every other header, and every data cell in the loop below, also
+                    ' uses the same index on both sides.
+                    oXL.Cells(2, 34).Characters.Text = GridOrdini.Columns(34).HeaderCell.Value
+                    oXL.Cells(2, 35).Characters.Text = GridOrdini.Columns(35).HeaderCell.Value
+                    oXL.Cells(2, 36).Characters.Text = GridOrdini.Columns(36).HeaderCell.Value
+                    oXL.Cells(2, 37).Characters.Text = GridOrdini.Columns(37).HeaderCell.Value
+                    oXL.Cells(2, 38).Characters.Text = GridOrdini.Columns(38).HeaderCell.Value
+                    oXL.Cells(2, 39).Characters.Text = GridOrdini.Columns(39).HeaderCell.Value
+                    oXL.Cells(2, 40).Characters.Text = GridOrdini.Columns(40).HeaderCell.Value
+                    oXL.Cells(2, 41).Characters.Text = GridOrdini.Columns(41).HeaderCell.Value
+                    oXL.Cells(2, 42).Characters.Text = GridOrdini.Columns(42).HeaderCell.Value
+                    oXL.Cells(2, 43).Characters.Text = GridOrdini.Columns(43).HeaderCell.Value
+                    oXL.Cells(2, 44).Characters.Text = GridOrdini.Columns(44).HeaderCell.Value
+                    oXL.Cells(2, 45).Characters.Text = GridOrdini.Columns(45).HeaderCell.Value
                 End If
             End If
 

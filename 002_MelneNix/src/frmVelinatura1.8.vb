@@ -176,21 +176,19 @@ Partial Public Class frmVelinatura1
             xlApp.Cells(2, 14).Characters.Text = GridOrdini.Columns.Item(14).HeaderCell.Value
             xlApp.Cells(2, 15).Characters.Text = GridOrdini.Columns.Item(15).HeaderCell.Value
             If Label64.Visible = False Then
-                ' Unlike every other header line, these are shifted: sheet column k takes the
-                ' header of grid column k + 12. For example, sheet 34 shows grid 46 and sheet 45
-                ' shows grid 57.
-                xlApp.Cells(2, 34).Characters.Text = GridOrdini.Columns.Item(46).HeaderCell.Value
-                xlApp.Cells(2, 35).Characters.Text = GridOrdini.Columns.Item(47).HeaderCell.Value
-                xlApp.Cells(2, 36).Characters.Text = GridOrdini.Columns.Item(48).HeaderCell.Value
-                xlApp.Cells(2, 37).Characters.Text = GridOrdini.Columns.Item(49).HeaderCell.Value
-                xlApp.Cells(2, 38).Characters.Text = GridOrdini.Columns.Item(50).HeaderCell.Value
-                xlApp.Cells(2, 39).Characters.Text = GridOrdini.Columns.Item(51).HeaderCell.Value
-                xlApp.Cells(2, 40).Characters.Text = GridOrdini.Columns.Item(52).HeaderCell.Value
-                xlApp.Cells(2, 41).Characters.Text = GridOrdini.Columns.Item(53).HeaderCell.Value
-                xlApp.Cells(2, 42).Characters.Text = GridOrdini.Columns.Item(54).HeaderCell.Value
-                xlApp.Cells(2, 43).Characters.Text = GridOrdini.Columns.Item(55).HeaderCell.Value
-                xlApp.Cells(2, 44).Characters.Text = GridOrdini.Columns.Item(56).HeaderCell.Value
-                xlApp.Cells(2, 45).Characters.Text = GridOrdini.Columns.Item(57).HeaderCell.Value
+                ' Like every other header line, sheet column k takes the header of grid column k.
+                xlApp.Cells(2, 34).Characters.Text = GridOrdini.Columns.Item(34).HeaderCell.Value
+                xlApp.Cells(2, 35).Characters.Text = GridOrdini.Columns.Item(35).HeaderCell.Value
+                xlApp.Cells(2, 36).Characters.Text = GridOrdini.Columns.Item(36).HeaderCell.Value
+                xlApp.Cells(2, 37).Characters.Text = GridOrdini.Columns.Item(37).HeaderCell.Value
+                xlApp.Cells(2, 38).Characters.Text = GridOrdini.Columns.Item(38).HeaderCell.Value
+                xlApp.Cells(2, 39).Characters.Text = GridOrdini.Columns.Item(39).HeaderCell.Value
+                xlApp.Cells(2, 40).Characters.Text = GridOrdini.Columns.Item(40).HeaderCell.Value
+                xlApp.Cells(2, 41).Characters.Text = GridOrdini.Columns.Item(41).HeaderCell.Value
+                xlApp.Cells(2, 42).Characters.Text = GridOrdini.Columns.Item(42).HeaderCell.Value
+                xlApp.Cells(2, 43).Characters.Text = GridOrdini.Columns.Item(43).HeaderCell.Value
+                xlApp.Cells(2, 44).Characters.Text = GridOrdini.Columns.Item(44).HeaderCell.Value
+                xlApp.Cells(2, 45).Characters.Text = GridOrdini.Columns.Item(45).HeaderCell.Value
 
             End If
         End If

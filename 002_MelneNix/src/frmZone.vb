@@ -28,9 +28,9 @@ Public Class frmZone
                 rc.MoveNext()
             Loop
             NB.Text = "Numero descizioni: " & GridSpedizioni.Rows.Count
-            rc.Close()
-            Cnn.Close()
         End If
+        rc.Close()
+        Cnn.Close()
     End Sub
     Private Sub cmdSalva_Click(sender As Object, e As EventArgs) Handles cmdSalva.Click
         If txtDescrizioneSped.Text = "" Then
@@ -97,6 +97,7 @@ Public Class frmZone
     End Sub
 
     Private Sub GridSpedizioni_DoubleClick(sender As Object, e As EventArgs) Handles GridSpedizioni.DoubleClick
+        If GridSpedizioni.SelectedCells.Count = 0 Then Exit Sub
         SvuotaCampiForm()
         txtIDSped.Text = GridSpedizioni.SelectedCells(0).Value.ToString
         Dim Cnn =

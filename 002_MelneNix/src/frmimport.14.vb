@@ -16,6 +16,7 @@ Partial Public Class frmImport
                 ' at the check after the import.
                 fermaImport = False
                 Button1.Enabled = False
+                Button10.Enabled = False
                 ' Only this screen title runs the import. Any other title goes straight to the
                 ' closing messages.
                 If Me.Text = "Importazione Fatture" Then
@@ -225,7 +226,7 @@ Partial Public Class frmImport
                                         listaFatture.Rows.Insert(0, New String() {listaFatture.Rows.Count + 1, rs.Fields("Numero").Value, CoseNuoveComeFatt, rs.Fields("PartitaIva").Value, Format(ImportoMerce, "#.00"), rs.Fields("Pagamento").Value, singleDati(2)})
                                         rs.UpdateBatch(3)
                                         NumFat = NumFat + 1
-                                        PB1.Value = PB1.Value + 1
+                                        PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                                         Label1.Text = PB1.Value
                                         NewFatt = True
                                     End If
@@ -247,6 +248,7 @@ Partial Public Class frmImport
                     rs.Fields("Campo7580").Value = Format(ImportoMerce, "#.00")
                     rs.Fields("Campo7584").Value = Format(ImportoMerce * IvaPercFat / 100, "#.00")
                     rs.Fields("Campo7588").Value = Format(ImportoMerce + ImportoMerce * IvaPercFat / 100, "#.00")
+                    rs.Fields("Campo7592").Value = Format(ImportoMerce, "#.00")
                     NewFatt = False
                     ImportoMerce = 0
                     rs.UpdateBatch(3)
@@ -255,11 +257,11 @@ Partial Public Class frmImport
                     sqlclie = "Sql7616"
                     rs1.Open(sqlclie, StrConnessione, 2, 3)
 
-                    ' The second pass has no length filter. It writes one line record for every
+                    ' The second pass skips the same short lines as the first. It writes one line record for every
                     ' row whose field 7 is not empty and that is not the marker row.
                     For Each LineReaded In Fields
 
-                        If LineReaded = "" Then
+                        If Len(LineReaded) < 10 Then
 
                         Else
                             Dim allDati As String = LineReaded
@@ -311,7 +313,7 @@ Partial Public Class frmImport
                                     ' before any line.
                                     rs1.Fields("Campo5068").Value = CercaIDFattura(NumFattura, CInt(txtIDMan.Text), DataFatt)
                                     rs1.UpdateBatch(3)
-                                    PB1.Value = PB1.Value + 1
+                                    PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                                     Label1.Text = PB1.Value
                                     Application.DoEvents()
                                 End If
@@ -319,6 +321,7 @@ Partial Public Class frmImport
                         End If
                     Next
 
+                    rs1.Close()
                     Cursor.Current = pointer
                     ' The count shown is the number of invoice headers, not the number of lines.
                     MsgBox("Msg19192" & NumFat & "Msg19196", MsgBoxStyle.Information)
@@ -340,6 +343,10 @@ Partial Public Class frmImport
                 Button1.Enabled = True
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Button1.Enabled = True
+                Cursor.Current = Cursors.Default
+            Finally
+                Button10.Enabled = True
             End Try
         End If
     End Sub

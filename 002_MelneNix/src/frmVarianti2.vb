@@ -557,6 +557,7 @@ Public Class frmVarianti2
                         FormPreventivo.txtPrzNetto.Text = 0
                         FormPreventivo.txtImporto.Text = 0
                     Else
+                        contatore = Nothing
                         Dim scont1 As Double = 0
                         Dim scont2 As Double = 0
                         Dim scont3 As Double = 0

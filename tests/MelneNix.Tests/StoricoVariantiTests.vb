@@ -32,6 +32,9 @@ Public Class StoricoVariantiTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ChiudiTutto()
+        ' A quote left unsaved has no totals, and the quote list shown on opening Preventivi stops at it.
+        Sql("delete from dettpreventivi where codman=@p0", codman)
+        Sql("delete from preventivi where codman=@p0", codman)
     End Sub
 
     ''' <summary>Commerciale › Ordini, new order on the principal and client.</summary>
@@ -98,13 +101,43 @@ Public Class StoricoVariantiTests
         v.GridTaglieColori.Rows(2).Cells(3).Value = "2"
         GetType(DataGridView).GetMethod("OnCellValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v.GridTaglieColori, {New DataGridViewCellEventArgs(3, 2)})
         Assert.Equal("5", v.NumA.Text)
+        f.txtSc3.Text = "5"
         Messaggi(Sub() v.cmdIns.PerformClick())
         Dim id = CInt(f.txtNumOrd.Text)
+        ' Only discount 3 set: every size row stores the same discount string.
+        Assert.Equal(1L, CLng(Valore("select count(distinct scontistica) from dettordini where idordine=@p0", id)))
         Assert.Equal(2, f.DettOrdine.Rows.Count)
         Assert.Equal("Maglia - Rosso - S", CStr(f.DettOrdine.Rows(0).Cells(2).Value))
         Assert.Equal(3.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and Descrizione like '%- S'", id)))
         Assert.Equal(CLng(Valore("select idt from taglie where idart=@p0 and destaglia='M'", idart)), CLng(Valore("select IDTaglia from dettordini where idordine=@p0 and Descrizione like '%- M'", id)))
         Assert.NotEqual(CStr(f.DettOrdine.Rows(0).Cells(0).Value), CStr(f.DettOrdine.Rows(1).Cells(0).Value))
+    End Sub
+
+    <Fact>
+    Public Sub Varianti_OmaggioNelPreventivo()
+        Sql("update mandanti set TC='SI' where codman=@p0", codman)
+        Dim idart = CInt(Valore("select idmag from listino where idman=@p0", codman))
+        Sql("insert into taglie (idart, destaglia) values (@p0, 'S'), (@p0, 'M')", idart)
+        Dim main = ApriProgramma("A")
+        Messaggi(Sub() main.PreventiviToolStripMenuItem.PerformClick())
+        Dim f = MelneNix.Module1.FormPreventivo
+        Messaggi(Sub()
+                     f.Button6.PerformClick()
+                     f.cbMandante.SelectedValue = CStr(codman)
+                     f.EasycbCliente.SelectedValue = CStr(codcli)
+                 End Sub)
+        f.txtCodArticolo.Text = "STO-V1"
+        Messaggi(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtCodArticolo, {New KeyPressEventArgs(Chr(13))}))
+        Dim v = Application.OpenForms.OfType(Of MelneNix.frmVarianti2)().Single()
+        f.optOmaggio.Checked = True
+        f.txtNoteR.Text = "Fiera"
+        v.GridTaglieColori.Rows(2).Cells(2).Value = "1"
+        v.GridTaglieColori.Rows(2).Cells(3).Value = "1"
+        GetType(DataGridView).GetMethod("OnCellValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v.GridTaglieColori, {New DataGridViewCellEventArgs(3, 2)})
+        Messaggi(Sub() v.cmdIns.PerformClick())
+        Dim id = CInt(f.txtNumOrd.Text)
+        ' Each size row of a gift stores the note with one prefix.
+        Assert.Equal(2L, CLng(Valore("select count(*) from dettpreventivi where idordine=@p0 and dettaglio='OMAGGIO - Fiera'", id)))
     End Sub
 
 End Class

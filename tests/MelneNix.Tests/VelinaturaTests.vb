@@ -198,6 +198,14 @@ Public Class VelinaturaTests
         Assert.Equal("30,00", f.TextBox2.Text)
         Assert.Equal("0,00", f.txtResiduo.Text)
         Assert.Equal("-6,00", f.txtResiduoAg1.Text)
+        'an extra year (10 in January), saved again after correcting it to 15: the total is the first year plus 15, once
+        f.TextBox1.Text = "10"
+        f.TextBox2.Text = ""
+        Messaggi(Sub() Alza(f.PictureBox2, "OnClick", EventArgs.Empty), DialogResult.Yes)
+        f.TextBox1.Text = "15"
+        Assert.Equal({"E' Competenza EXTRA?", "Salvataggio avvenuto con successo."}, Messaggi(Sub() Alza(f.PictureBox2, "OnClick", EventArgs.Empty), DialogResult.Yes))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag1 where numfat='VEL-7' and `01Az`=20 and `01Az2`=15 and maturatoAz=65 and computata='P'")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-7' and impazl=65 and impagl=30 and competenza2='2024'")))
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
         Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag1 where numfat='VEL-7'")))
         'and the document's statement row is back as before the save
@@ -235,10 +243,14 @@ Public Class VelinaturaTests
         Assert.Equal("", tot.Cells(8).Value)
         Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "MelneNix-Excel")
         Dim prima = Date.Now.AddSeconds(-1)
+        'only the sub-agent's headers chosen: sheet column 34 is headed as the grid column 34 it holds
+        f.CheckBox1.Checked = False
         f.Button3.PerformClick()
         Dim file = IO.Directory.GetFiles(cartella, "*.xlsx").Where(Function(x) IO.File.GetLastWriteTime(x) >= prima).Single()
         Dim xl As Object = Activator.CreateInstance(Type.GetType("Microsoft.Office.Interop.Excel.Application, Microsoft.Office.Interop.Excel"))
-        Assert.Equal(r9.Cells(9).Value, xl.Workbooks.Open(file).ActiveSheet.Cells(3 + tot.Index, 9).Value)
+        Dim foglio = xl.Workbooks.Open(file).ActiveSheet
+        Assert.Equal(r9.Cells(9).Value, foglio.Cells(3 + tot.Index, 9).Value)
+        Assert.Equal(f.GridOrdini.Columns(34).HeaderText, foglio.Cells(2, 34).Value)
         'choosing the second year shows the calendar of that year
         Assert.Equal({"ATTENZIONE ! - Nessun documento trovato."}, Messaggi(Sub() f.cbComp2.SelectedItem = "2022"))
         f.cbComp2.SelectedItem = "2023"

@@ -141,7 +141,7 @@ Partial Public Class frmImport
 
                 For Each testo In lista
 
-                    ' Lines shorter than 10 characters are skipped in the first pass only.
+                    ' Lines shorter than 10 characters are skipped in both passes.
                     If Len(testo) < 10 Then
                         Continue For
                     End If
@@ -285,6 +285,7 @@ Partial Public Class frmImport
                 totFattura = 0
                 totFattura = imponibileRiga + imponibileRiga * alqSpeseNonDich / 100
                 rsImportazione.Fields(ad.khz(7588)).Value = Format(totFattura, ad.khz(460))
+                rsImportazione.Fields(ad.khz(7592)).Value = Format(imponibileRiga, ad.khz(460))
 
                 alqIvaRiga = False
                 imponibileRiga = 0
@@ -296,11 +297,11 @@ Partial Public Class frmImport
                 sqlFT = ad.khz(7616)
                 rsFT.Open(sqlFT, t.kba, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-                ' The second pass writes one detail record for every non-empty row, including each
+                ' The second pass writes one detail record for every row of 10 or more characters, including each
                 ' row of a customer that already has a header.
                 For Each testo In lista
 
-                    If testo = "" Then
+                    If Len(testo) < 10 Then
                         Continue For
                     End If
 

@@ -205,6 +205,7 @@ Partial Public Class frmImport
                 RDett.Fields(_Module_Utility.Risorse.Testo(7580)).Value = Imponibile
                 RDett.Fields(_Module_Utility.Risorse.Testo(7584)).Value = (Imponibile * IvaTot / 100)
                 RDett.Fields(_Module_Utility.Risorse.Testo(7588)).Value = Imponibile + (Imponibile * IvaTot / 100)
+                RDett.Fields(_Module_Utility.Risorse.Testo(7592)).Value = Format(Imponibile, _Module_Utility.Risorse.Testo(460))
                 RecAperto = False
                 Imponibile = 0
                 RDett.UpdateBatch()

@@ -210,7 +210,7 @@ Partial Public Class frmImport
 
                         cnti = cnti + 1
 
-                        PB1.Value = PB1.Value + 1
+                        PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                         Label1.Text = PB1.Value
 
                         erroreT = True
@@ -306,7 +306,7 @@ Partial Public Class frmImport
                     rsVers.Fields(Res.Str(5068)).Value = Db.DocumentKey(cur_id, CInt(txtIDMan.Text), tp_doc)
 
                     rsVers.UpdateBatch(ADODB.AffectEnum.adAffectAll)
-                    PB1.Value = PB1.Value + 1
+                    PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                     Label1.Text = PB1.Value
                     Application.DoEvents()
 

@@ -176,6 +176,7 @@ Partial Public Class frmImport
                 myrec.Fields(ad.khz(7580)).Value = Format(sumImportoTotale, ad.khz(460))
                 myrec.Fields(ad.khz(7584)).Value = Format((sumImportoTotale * douPercIva / 100), ad.khz(460))
                 myrec.Fields(ad.khz(7588)).Value = Format((sumImportoTotale + sumImportoTotale * douPercIva / 100), ad.khz(460))
+                myrec.Fields(ad.khz(7592)).Value = Format(sumImportoTotale, ad.khz(460))
 
                 soloRigaDiVendita = False
                 sumImportoTotale = 0

@@ -262,10 +262,10 @@ Partial Public Class frmImport
 
                 strSQL1 = "SELECT * FROM Tab_FatturePer;"
                 rsScad.Open(strSQL1, StringaConnessione, 2, 3)
-                ' This second pass has no length filter, so every line with a non-empty first
-                ' field gets a detail row, even one that the invoice pass skipped.
+                ' This second pass skips the same short lines as the invoice pass, so every line
+                ' with a non-empty first field that the invoice pass read gets a detail row.
                 For Each linea In listaRighe
-                    If linea = "" Then
+                    If Len(linea) < 10 Then
                         Continue For
                     End If
 

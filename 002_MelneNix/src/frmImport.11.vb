@@ -182,7 +182,7 @@ Partial Public Class frmImport
                         RDett.UpdateBatch()
 
                         car = car + 1
-                        PB1.Value = PB1.Value + 1
+                        PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                         Label1.Text = PB1.Value
                         RecAperto = True
                     Else
@@ -267,7 +267,7 @@ Partial Public Class frmImport
                             RDett1.Fields(_Module_Utility.Risorse.Testo(5068)).Value = _Module_Utility.Dati.Progressivo(strIDCliente, txtIDMan.Text, myOldID)
                             RDett1.UpdateBatch()
 
-                            PB1.Value = PB1.Value + 1
+                            PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                             Label1.Text = PB1.Value
                             ' Prossimo record
                             Application.DoEvents()

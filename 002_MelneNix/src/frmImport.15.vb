@@ -153,7 +153,7 @@ Partial Public Class frmImport
                         myrec.UpdateBatch()
                         contaDocNonInseriti = contaDocNonInseriti + 1
 
-                        PB1.Value = PB1.Value + 1
+                        PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                         Label1.Text = PB1.Value
 
                         soloRigaDiVendita = True
@@ -237,7 +237,7 @@ Partial Public Class frmImport
                     myrec1.Fields(ad.khz(5068)).Value = t.kcy(posCur, CInt(txtIDMan.Text), strTotKTotAgeVero)
 
                     myrec1.UpdateBatch()
-                    PB1.Value = PB1.Value + 1
+                    PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                     Label1.Text = PB1.Value
                     Application.DoEvents()
                 Next

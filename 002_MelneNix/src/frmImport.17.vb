@@ -229,7 +229,7 @@ Partial Public Class frmImport
 
                         ccont = ccont + 1
 
-                        PB1.Value = PB1.Value + 1
+                        PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                         Label1.Text = PB1.Value
 
                         dich = True
@@ -351,7 +351,7 @@ Partial Public Class frmImport
                     rs2.Fields(AppCore.Texts.Read(19188)).Value = 0
                     rs2.UpdateBatch()
 
-                    PB1.Value = PB1.Value + 1
+                    PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
 
                     Label1.Text = PB1.Value
                     Application.DoEvents()

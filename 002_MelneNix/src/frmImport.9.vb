@@ -220,7 +220,7 @@ Partial Public Class frmImport
                             rs.UpdateBatch()
 
                             car = car + 1
-                            PB1.Value = PB1.Value + 1
+                            PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                             Label1.Text = PB1.Value
                             nuovocliente = True
                         Else

@@ -106,6 +106,18 @@ Public Class TabelleTests
         Assert.DoesNotContain("Prova Posta Prioritaria", Colonna(f.GridSpedizioni, 2))
     End Sub
 
+    'A double-click on the grid of an empty table opens nothing and does not fail.
+    <Fact>
+    Public Sub TabelleVuoteDoppioClic()
+        Sql("delete from tabspedi") : Sql("delete from tabzone") : Sql("delete from tablinea")
+        Dim main = ApriProgramma()
+        For Each voce In {main.SpedizioniToolStripMenuItem, main.ZoneToolStripMenuItem, main.StagioniLineeOrdiniToolStripMenuItem}
+            Messaggi(Sub() voce.PerformClick())
+            Dim g = Application.OpenForms.Cast(Of Form).Last(Function(x) x.MdiParent Is main).Controls.Find("GridSpedizioni", True)(0)
+            Messaggi(Sub() Evento(g, "DoubleClick", EventArgs.Empty))
+        Next
+    End Sub
+
     <Fact>
     Public Sub StagioniLineeNuovaModificaElimina()
         Sql("delete from tablinea where deslinea like 'Prova%'")
@@ -468,5 +480,9 @@ Public Class TabelleTests
         DoppioClic(f.GridTrasporti, 2, "Prova Rimessa diretta")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from tabpagamenti where despag='Prova Rimessa diretta'"))
+        'A search that finds nothing leaves nothing to open.
+        f.txtDescrizione.Text = "Prova Nessuno"
+        f.cmdCerca.PerformClick()
+        Assert.Equal({"Selezionare il pagamento da modificare !"}, Messaggi(Sub() Evento(f.GridTrasporti, "DoubleClick", EventArgs.Empty)))
     End Sub
 End Class

@@ -182,7 +182,7 @@ Partial Public Class frmImport
                         RDett.UpdateBatch()
 
                         car = car + 1
-                        PB1.Value = PB1.Value + 1
+                        PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                         Label1.Text = PB1.Value
                         RecAperto = True
                     Else
@@ -205,6 +205,7 @@ Partial Public Class frmImport
                 RDett.Fields(_Module_Utility.Risorse.Testo(7580)).Value = Imponibile
                 RDett.Fields(_Module_Utility.Risorse.Testo(7584)).Value = (Imponibile * IvaTot / 100)
                 RDett.Fields(_Module_Utility.Risorse.Testo(7588)).Value = Imponibile + (Imponibile * IvaTot / 100)
+                RDett.Fields(_Module_Utility.Risorse.Testo(7592)).Value = Format(Imponibile, _Module_Utility.Risorse.Testo(460))
                 RecAperto = False
                 Imponibile = 0
                 RDett.UpdateBatch()
@@ -266,7 +267,7 @@ Partial Public Class frmImport
                             RDett1.Fields(_Module_Utility.Risorse.Testo(5068)).Value = _Module_Utility.Dati.Progressivo(strIDCliente, txtIDMan.Text, myOldID)
                             RDett1.UpdateBatch()
 
-                            PB1.Value = PB1.Value + 1
+                            PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                             Label1.Text = PB1.Value
                             ' Prossimo record
                             Application.DoEvents()

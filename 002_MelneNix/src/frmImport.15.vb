@@ -153,7 +153,7 @@ Partial Public Class frmImport
                         myrec.UpdateBatch()
                         contaDocNonInseriti = contaDocNonInseriti + 1
 
-                        PB1.Value = PB1.Value + 1
+                        PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                         Label1.Text = PB1.Value
 
                         soloRigaDiVendita = True
@@ -176,6 +176,7 @@ Partial Public Class frmImport
                 myrec.Fields(ad.khz(7580)).Value = Format(sumImportoTotale, ad.khz(460))
                 myrec.Fields(ad.khz(7584)).Value = Format((sumImportoTotale * douPercIva / 100), ad.khz(460))
                 myrec.Fields(ad.khz(7588)).Value = Format((sumImportoTotale + sumImportoTotale * douPercIva / 100), ad.khz(460))
+                myrec.Fields(ad.khz(7592)).Value = Format(sumImportoTotale, ad.khz(460))
 
                 soloRigaDiVendita = False
                 sumImportoTotale = 0
@@ -236,7 +237,7 @@ Partial Public Class frmImport
                     myrec1.Fields(ad.khz(5068)).Value = t.kcy(posCur, CInt(txtIDMan.Text), strTotKTotAgeVero)
 
                     myrec1.UpdateBatch()
-                    PB1.Value = PB1.Value + 1
+                    PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                     Label1.Text = PB1.Value
                     Application.DoEvents()
                 Next

@@ -50,6 +50,17 @@ Public Class StoricoVariantiTests
         Return f
     End Function
 
+    ''' <summary>Types the size/colour article on the document and, in the grid that opens, the quantities of sizes S and M on its third row.</summary>
+    Private Function Varianti(codice As TextBox, s As String, m As String) As MelneNix.frmVarianti2
+        codice.Text = "STO-V1"
+        Messaggi(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(codice, {New KeyPressEventArgs(Chr(13))}))
+        Dim v = Application.OpenForms.OfType(Of MelneNix.frmVarianti2)().Single()
+        v.GridTaglieColori.Rows(2).Cells(2).Value = s
+        v.GridTaglieColori.Rows(2).Cells(3).Value = m
+        GetType(DataGridView).GetMethod("OnCellValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v.GridTaglieColori, {New DataGridViewCellEventArgs(3, 2)})
+        Return v
+    End Function
+
     <Fact>
     Public Sub Storico_ApplicaRigaAllOrdine()
         Dim f = NuovoOrdine()
@@ -91,15 +102,10 @@ Public Class StoricoVariantiTests
         Sql("insert into coloriture (idart, descolore) values (@p0, 'Rosso')", idart)
         Dim f = NuovoOrdine()
         Assert.True(f.cmdVarianti.Visible)
-        f.txtCodArticolo.Text = "STO-V1"
-        Messaggi(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtCodArticolo, {New KeyPressEventArgs(Chr(13))}))
-        Dim v = Application.OpenForms.OfType(Of MelneNix.frmVarianti2)().Single()
+        Dim v = Varianti(f.txtCodArticolo, "3", "2")
         Assert.Equal(4, v.GridTaglieColori.ColumnCount)
         Assert.Equal(3, v.GridTaglieColori.RowCount)
         Assert.Equal("Rosso", CStr(v.GridTaglieColori.Rows(2).Cells(1).Value))
-        v.GridTaglieColori.Rows(2).Cells(2).Value = "3"
-        v.GridTaglieColori.Rows(2).Cells(3).Value = "2"
-        GetType(DataGridView).GetMethod("OnCellValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v.GridTaglieColori, {New DataGridViewCellEventArgs(3, 2)})
         Assert.Equal("5", v.NumA.Text)
         f.txtSc3.Text = "5"
         Messaggi(Sub() v.cmdIns.PerformClick())
@@ -126,14 +132,9 @@ Public Class StoricoVariantiTests
                      f.cbMandante.SelectedValue = CStr(codman)
                      f.EasycbCliente.SelectedValue = CStr(codcli)
                  End Sub)
-        f.txtCodArticolo.Text = "STO-V1"
-        Messaggi(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtCodArticolo, {New KeyPressEventArgs(Chr(13))}))
-        Dim v = Application.OpenForms.OfType(Of MelneNix.frmVarianti2)().Single()
+        Dim v = Varianti(f.txtCodArticolo, "1", "1")
         f.optOmaggio.Checked = True
         f.txtNoteR.Text = "Fiera"
-        v.GridTaglieColori.Rows(2).Cells(2).Value = "1"
-        v.GridTaglieColori.Rows(2).Cells(3).Value = "1"
-        GetType(DataGridView).GetMethod("OnCellValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v.GridTaglieColori, {New DataGridViewCellEventArgs(3, 2)})
         Messaggi(Sub() v.cmdIns.PerformClick())
         Dim id = CInt(f.txtNumOrd.Text)
         ' Each size row of a gift stores the note with one prefix.

@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Text.RegularExpressions
 Imports EASendMail
 
-''' <summary>The mail part (001_EASendMail): a message sent through SmtpClient.SendMail reaches the SMTP sink.</summary>
+''' <summary>The mail part (EASendMail): a message sent through SmtpClient.SendMail reaches the SMTP sink.</summary>
 Public Class EASendMailTests
 
     <Fact>

@@ -162,7 +162,7 @@ Public Class FattureTests
     Public Sub Fatture_PdfFatturaElettronicaEMail()
         Dim dir = IO.Path.Combine(Application.StartupPath, "report")
         IO.Directory.CreateDirectory(dir)
-        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(FattureTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/Fattura.frx"), IO.Path.Combine(dir, "Fattura.frx"), True)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(FattureTests).Assembly.CodeBase).LocalPath), "../../../../../MelneNix/src/report/Fattura.frx"), IO.Path.Combine(dir, "Fattura.frx"), True)
         Dim f = ApriFatture()
         NuovaProvvigione(f, "1000")
         Messaggi(Sub() f.cmdCerca.PerformClick())

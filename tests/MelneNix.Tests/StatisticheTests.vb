@@ -85,7 +85,7 @@ Public Class StatisticheTests
     Private Shared Function Anteprima(stampa As Button, report As String) As String
         Dim dir = IO.Path.Combine(Application.StartupPath, "report")
         IO.Directory.CreateDirectory(dir)
-        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(StatisticheTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/" & report & ".frx"), IO.Path.Combine(dir, report & ".frx"), True)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(StatisticheTests).Assembly.CodeBase).LocalPath), "../../../../../MelneNix/src/report/" & report & ".frx"), IO.Path.Combine(dir, report & ".frx"), True)
         stampa.PerformClick()
         Return Application.OpenForms.Cast(Of Form).First(Function(x) x.Text = "Anteprima - " & report).Controls(0).Text
     End Function

@@ -155,7 +155,7 @@ Public Class VelinaturaTests
         Dim dir = IO.Path.Combine(Application.StartupPath, "report")
         IO.Directory.CreateDirectory(dir)
         For Each n In {"velinatura.frx", "velinaturaAg.frx"}
-            IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(VelinaturaTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report", n), IO.Path.Combine(dir, n), True)
+            IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(VelinaturaTests).Assembly.CodeBase).LocalPath), "../../../../../MelneNix/src/report", n), IO.Path.Combine(dir, n), True)
         Next
         Cerca(f, "VEL-6")
         f.cmdStampa.PerformClick()
@@ -289,7 +289,7 @@ Public Class VelinaturaTests
         Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-10' and impag=30")))
         Dim dir = IO.Path.Combine(Application.StartupPath, "report")
         IO.Directory.CreateDirectory(dir)
-        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(VelinaturaTests).Assembly.CodeBase).LocalPath), "../../../../../002_MelneNix/src/report/velinatura.frx"), IO.Path.Combine(dir, "velinatura.frx"), True)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(VelinaturaTests).Assembly.CodeBase).LocalPath), "../../../../../MelneNix/src/report/velinatura.frx"), IO.Path.Combine(dir, "velinatura.frx"), True)
         f.cmdStampa.PerformClick()
         Dim testo = Application.OpenForms.Cast(Of Form).First(Function(x) x.Text = "Anteprima - velinatura").Controls(0).Text
         Assert.Contains("FA | " & oggi & " | VEL-10 | Mandante Velinatura | Cliente Velinatura | 1.000,00 | 5,00 | 50,00", testo)

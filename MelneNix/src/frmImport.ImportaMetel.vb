@@ -14,9 +14,9 @@ Partial Public Class frmImport
     ''' </summary>
     Private Sub ImportaFile()
         Dim RS As ADODB.Recordset
-        Dim StringConn As String
-        Dim ParamentroT As String
-        Dim Provincia As String
+        Dim StrSQL As String
+        Dim CodiceArticolo As String
+        Dim Descrizione As String
         Dim cod As String
         Dim NumDocumento As Integer
         Dim ImportoDocumento As Double
@@ -30,9 +30,9 @@ Partial Public Class frmImport
             Try
                 cn = New ADODB.ConnectionClass
                 RS = New ADODB.RecordsetClass
-                StringConn = Nothing
-                ParamentroT = ""
-                Provincia = ""
+                StrSQL = Nothing
+                CodiceArticolo = ""
+                Descrizione = ""
                 cod = ""
                 NumDocumento = 1
                 ImportoDocumento = 0
@@ -81,25 +81,25 @@ Partial Public Class frmImport
                 Application.DoEvents()
                 ' Earlier rows for this client are deleted before any new row is written.
                 If CheckBox1.Checked Then
-                    StringConn = Stringhe.Testo(9808) & "?"
+                    StrSQL = Stringhe.Testo(9808) & "?"
                     Dim cmdCanc As ADODB.Command = New ADODB.CommandClass
                     cmdCanc.let_ActiveConnection(strConn)
-                    cmdCanc.CommandText = StringConn
+                    cmdCanc.CommandText = StrSQL
                     ' Size is kept at 1 or more so an empty client ID still gives a usable
                     ' parameter length.
                     cmdCanc.Parameters.Append(cmdCanc.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, txtIDMan.Text.Length), txtIDMan.Text))
                     cmdCanc.Execute()
                 End If
-                StringConn = Stringhe.Testo(9812)
-                RS.Open(StringConn, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                StrSQL = Stringhe.Testo(9812)
+                RS.Open(StrSQL, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 Do
                     stringa = incr.ReadLine()
                     If stringa IsNot Nothing Then
                         ' Mid is 1-based, so this takes characters 4 to 19. Short lines yield
                         ' shorter or empty strings instead of errors.
-                        ParamentroT = RTrim(Mid(stringa, 4, 16))
-                        Provincia = RTrim(Mid(stringa, 33, 43))
+                        CodiceArticolo = RTrim(Mid(stringa, 4, 16))
+                        Descrizione = RTrim(Mid(stringa, 33, 43))
                         CentroDiCosto = RTrim(Mid(stringa, 98, 9))
                         ImportoDocumento = CDbl(RTrim(Mid(stringa, 98, 9)) + CDbl(Stringhe.Testo(9816) + Mid(Mid(stringa, 98, 11), 10, 2)))
                         cod = RTrim(Mid(stringa, 129, 3))
@@ -113,17 +113,17 @@ Partial Public Class frmImport
                         End If
                         ' Lines with a blank code or description are skipped without writing a
                         ' row.
-                        If ParamentroT = "" Then
+                        If CodiceArticolo = "" Then
                             Continue Do
                         End If
-                        If Provincia = "" Then
+                        If Descrizione = "" Then
                             Continue Do
                         End If
 
                         RS.AddNew()
                         RS.Fields(Stringhe.Testo(9296)).Value = txtIDMan.Text
-                        RS.Fields(Stringhe.Testo(2084)).Value = ParamentroT
-                        RS.Fields(Stringhe.Testo(764)).Value = Provincia
+                        RS.Fields(Stringhe.Testo(2084)).Value = CodiceArticolo
+                        RS.Fields(Stringhe.Testo(764)).Value = Descrizione
                         RS.Fields(Stringhe.Testo(2000)).Value = cod
                         RS.Fields(Stringhe.Testo(2008)).Value = 1
                         RS.Fields(Stringhe.Testo(1980)).Value = ImportoDocumento

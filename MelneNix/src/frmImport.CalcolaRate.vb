@@ -12,7 +12,7 @@ Partial Public Class frmImport
         Dim ImportoRata, Imponibile, Iva As Double
         Dim TotRate, NumRig As Integer
 
-        Dim PrimoGiro, PRSolaIva, ElabAQuantiGGPR, AvanzaAnno0, AvanzaAnno1, MeseLungo0, FineMese0, Mese31PR, Mese30PR, FebbraioPR, FebbraioOltrePR, Giorno31Mese30PR, FebbraioFinePR, DopoPrima, UltimaRata0, ElabAQuantiGG, SecondaRata, TotaleTroppo, MeseCorto, FineMese1, Mese31, Febbraio, FebbraioOltre, Giorno31Mese30 As Boolean
+        Dim PRSolaIva As Boolean
 
         CMese = ""
         Giorno = ""
@@ -31,9 +31,7 @@ Partial Public Class frmImport
         ' divisor used for later amounts, not how many rows are written.
         For NumRig = 1 To Numrate
 
-            PrimoGiro = NumRig = 1
-
-            If PrimoGiro Then
+            If NumRig = 1 Then
 
                 PRSolaIva = IvaSuPR = "" Or IvaSuPR = ""
 
@@ -57,22 +55,18 @@ Partial Public Class frmImport
                     ImportoRata = Format(ImportoFattura / Numrate, "")
                 End If
 
-                ElabAQuantiGGPR = AQuantiGG <> 0
-
-                If ElabAQuantiGGPR Then
+                If AQuantiGG <> 0 Then
                     PrimaRata = AQuantiGG
                     ' Days are turned into months as days/30 and truncated. For example, month 11
                     ' with a 60-day delay gives 13, which becomes month 1 of the next year.
                     CMese = Int(Val(Val(MeseIniziale) + Val(PrimaRata) / 30))
-                    AvanzaAnno0 = CMese > 12
-                    If AvanzaAnno0 Then
+                    If CMese > 12 Then
                         CMese = Val(CMese) - 12
                         CAnno = CDbl(CAnno) + 1
                     End If
                 Else
                     CMese = Int(Val(Val(MeseIniziale) + Val(PrimaRata) / 30))
-                    AvanzaAnno1 = CMese > 12
-                    If AvanzaAnno1 Then
+                    If CMese > 12 Then
                         CMese = Val(CMese) - 12
                         CAnno = CDbl(CAnno) + 1
                     End If
@@ -82,26 +76,20 @@ Partial Public Class frmImport
                     CMese = "" & CMese
                 End If
 
-                MeseLungo0 = Len(CMese) > 2
-                If MeseLungo0 Then
+                If Len(CMese) > 2 Then
                     CMese = Int(CMese)
                 End If
 
-                FineMese0 = FineMese = "" Or FineMese = ""
-
-                If FineMese0 Then
-                    Mese31PR = CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = ""
-                    If Mese31PR Then
+                If FineMese = "" Or FineMese = "" Then
+                    If CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Then
                         Giorno = ""
                     End If
 
-                    Mese30PR = CMese = "" Or CMese = "" Or CMese = "" Or CMese = ""
-                    If Mese30PR Then
+                    If CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Then
                         Giorno = ""
                     End If
 
-                    FebbraioPR = CMese = ""
-                    If FebbraioPR Then
+                    If CMese = "" Then
                         Giorno = ""
                     End If
                 Else
@@ -109,18 +97,15 @@ Partial Public Class frmImport
                     ' adjusted only where the target month is shorter.
                     Giorno = Mid(DataDecorrenza, 1, 2)
 
-                    FebbraioOltrePR = (Giorno = "" Or Giorno = "" Or Giorno = "") And CMese = ""
-                    If FebbraioOltrePR Then
+                    If (Giorno = "" Or Giorno = "" Or Giorno = "") And CMese = "" Then
                         Giorno = ""
                     End If
 
-                    Giorno31Mese30PR = Giorno = "" And (CMese = "" Or CMese = "" Or CMese = "" Or CMese = "")
-                    If Giorno31Mese30PR Then
+                    If Giorno = "" And (CMese = "" Or CMese = "" Or CMese = "" Or CMese = "") Then
                         Giorno = ""
                     End If
 
-                    FebbraioFinePR = (Giorno = "" Or Giorno = "") And CMese = ""
-                    If FebbraioFinePR Then
+                    If (Giorno = "" Or Giorno = "") And CMese = "" Then
                         Giorno = ""
                     End If
                 End If
@@ -132,13 +117,9 @@ Partial Public Class frmImport
 
             End If
 
-            DopoPrima = NumRig > 1
+            If NumRig > 1 Then
 
-            If DopoPrima Then
-
-                UltimaRata0 = NumRig = If(PRSolaIva And AQuantiGG <> 0, Numrate + 1, Numrate)
-
-                If UltimaRata0 Then
+                If NumRig = If(PRSolaIva And AQuantiGG <> 0, Numrate + 1, Numrate) Then
                     ' The last instalment absorbs the rounding remainder so the instalments add up
                     ' to the total.
                     ImportoRata = UltimaRata1(ImportoFattura, ImportoFattura / Numrate, Numrate)
@@ -146,11 +127,8 @@ Partial Public Class frmImport
                     ImportoRata = ImportoFattura / Numrate
                 End If
 
-                ElabAQuantiGG = AQuantiGG <> 0
-
-                If ElabAQuantiGG Then
-                    SecondaRata = NumRig = 2
-                    If SecondaRata Then
+                If AQuantiGG <> 0 Then
+                    If NumRig = 2 Then
                         PrimaRata = AQuantiGG
                         CMese = Int(Val(Val(MeseIniziale) + Val(PrimaRata) / 30))
                         If CMese > 12 Then
@@ -165,14 +143,12 @@ Partial Public Class frmImport
                     CMese = CDbl(CMese) + Val(IntervalloRate) / 30
                 End If
 
-                TotaleTroppo = CMese > 12
-                If TotaleTroppo Then
+                If CMese > 12 Then
                     CMese = Val(CMese) - 12
                     CAnno = CDbl(CAnno) + 1
                 End If
 
-                MeseCorto = Len(CMese) = 1
-                If MeseCorto Then
+                If Len(CMese) = 1 Then
                     CMese = "" & CMese
                 End If
 
@@ -180,11 +156,8 @@ Partial Public Class frmImport
                     CMese = Int(CMese)
                 End If
 
-                FineMese1 = FineMese = "" Or FineMese = ""
-
-                If FineMese1 Then
-                    Mese31 = CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = ""
-                    If Mese31 Then
+                If FineMese = "" Or FineMese = "" Then
+                    If CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Or CMese = "" Then
                         Giorno = ""
                     End If
 
@@ -192,20 +165,17 @@ Partial Public Class frmImport
                         Giorno = ""
                     End If
 
-                    Febbraio = CMese = ""
-                    If Febbraio Then
+                    If CMese = "" Then
                         Giorno = ""
                     End If
                 Else
                     Giorno = Mid(DataDecorrenza, 1, 2)
 
-                    FebbraioOltre = (Giorno = "" Or Giorno = "" Or Giorno = "") And CMese = ""
-                    If FebbraioOltre Then
+                    If (Giorno = "" Or Giorno = "" Or Giorno = "") And CMese = "" Then
                         Giorno = ""
                     End If
 
-                    Giorno31Mese30 = Giorno = "" And (CMese = "" Or CMese = "" Or CMese = "" Or CMese = "")
-                    If Giorno31Mese30 Then
+                    If Giorno = "" And (CMese = "" Or CMese = "" Or CMese = "" Or CMese = "") Then
                         Giorno = ""
                     End If
 

@@ -183,8 +183,7 @@ Partial Public Class frmImport
     Private Sub cbMandante_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbMandante.SelectedValueChanged
         ' A negative index means no principal is selected. In that case the ID box is cleared
         ' rather than set from SelectedValue.
-        Dim flag As Boolean = cbMandante.SelectedIndex >= 0
-        If Not flag Then
+        If cbMandante.SelectedIndex < 0 Then
             Me.txtIDMan.Text = Nothing
         Else
             Me.txtIDMan.Text = Me.cbMandante.SelectedValue.ToString
@@ -197,8 +196,7 @@ Partial Public Class frmImport
     Private Sub cbCliente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbCliente.SelectedIndexChanged
         ' When nothing is selected, txtIDCli is left as it was, unlike the principal ID, which is
         ' cleared.
-        Dim flag As Boolean = cbCliente.SelectedIndex >= 0
-        If Not flag Then
+        If cbCliente.SelectedIndex < 0 Then
             Return
         End If
         Me.txtIDCli.Text = Me.cbCliente.SelectedValue.ToString

@@ -255,16 +255,12 @@ Partial Public Class frmImport
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        Dim Attivo As Boolean
-
         ' Clearing FileName stops the previous choice from being preselected.
         OpenFileDialog1.FileName = ""
 
-        ' Attivo is True when ChMetel is unchecked, which selects the Excel filter. When ChMetel
-        ' is checked, the CSV filter is used.
-        Attivo = ChMetel.Checked = False
-
-        If Attivo Then
+        ' An unchecked ChMetel selects the Excel filter. When ChMetel is checked, the CSV filter
+        ' is used.
+        If ChMetel.Checked = False Then
             OpenFileDialog1.Filter = "Excel Files|*.xls;*.xlsx"
         Else
             OpenFileDialog1.Filter = "Text Files (CSV)|*.csv"

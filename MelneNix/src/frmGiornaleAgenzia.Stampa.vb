@@ -143,8 +143,7 @@ Partial Public Class frmGiornaleAgenzia
         ' inside the quoted SQL string. MAX returns one row even when nothing matches, with a null
         ' scadenza.
         strSql = "SELECT Max(datasca) as scadenza FROM Partite WHERE NumFat = '" & Replace(Replace(numfat, "\", "\\"), "'", "''") & "' AND datafat = '" & Module1.DateMySql(datafat) & "' AND codman = " & codman & ""
-        ' 2 and 3 are the ADO values adOpenDynamic and adLockOptimistic.
-        Rec.Open(strSql, Conn, 2, 3)
+        Rec.Open(strSql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Not Rec.EOF Then
         End If
         Rec.Close()
@@ -163,7 +162,7 @@ Partial Public Class frmGiornaleAgenzia
         ' The document number is escaped the same way as in TrovaDataUltimaScadenza, and the date
         ' goes through the same DateMySql conversion.
         strSql = "select * from fattprovpag1 where numfat = '" & Replace(Replace(numdoc, "\", "\\"), "'", "''") & "' and datafat = '" & Module1.DateMySql(datadoc) & "' "
-        Rec.Open(strSql, Conn, 2, 3)
+        Rec.Open(strSql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim ImpoModf As Double = 0
         Dim ImpoModi As Double = 0
         Dim ImpoFrn As Double = 0

@@ -81,7 +81,7 @@ Public Class frmImportExcel
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         Dim conn As New MySqlConnection
-        Dim RSExcel As New ADODB.Connection
+        Dim ConnExcel As New ADODB.Connection
         Dim rsxls As New ADODB.Recordset
         Dim conn2 As New ADODB.Connection
         Dim rs2 As New ADODB.Recordset
@@ -134,14 +134,14 @@ Public Class frmImportExcel
 
             'Poi mi connetto al file excel e apro le connessioni che mi servono
 
-            Dim RecordEsiste As String = ""
+            Dim StrSQL As String = ""
 
-            RSExcel.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & OpenFileDialog1.FileName & ";Extended Properties=""Excel 8.0;HDR=Yes;"";"
-            RSExcel.Open()
+            ConnExcel.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & OpenFileDialog1.FileName & ";Extended Properties=""Excel 8.0;HDR=Yes;"";"
+            ConnExcel.Open()
 
             ' Sheet names taken from the schema can end in "$" or contain spaces, so they must
             ' stay inside brackets.
-            rsxls.Open("select count(*) from [" & ListBoxTabelle.Text & "]", RSExcel, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            rsxls.Open("select count(*) from [" & ListBoxTabelle.Text & "]", ConnExcel, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             ' The maximum equals the data row count. PB1 advances once per row, including skipped
             ' ones, so it ends exactly at Maximum.
             PB1.Maximum = rsxls.Fields(0).Value
@@ -155,7 +155,7 @@ Public Class frmImportExcel
 
             Application.DoEvents()
             If rsxls.State = 1 Then rsxls.Close()
-            rsxls.Open("select * from [" & ListBoxTabelle.Text & "]", RSExcel, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            rsxls.Open("select * from [" & ListBoxTabelle.Text & "]", ConnExcel, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
 
             conn2.ConnectionString = strConn
@@ -168,26 +168,26 @@ Public Class frmImportExcel
             If Ch1.Checked = True Then
                 '19/12/2016 elimino il listino della mandante selezionata
                 If txtIDCli.Text <> "" Then
-                    RecordEsiste = "delete from listinoprezzinetti where idman=" & txtIDMan.Text & " AND idcli=" & txtIDCli.Text & ""
-                    rs2.Open(RecordEsiste, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    StrSQL = "delete from listinoprezzinetti where idman=" & txtIDMan.Text & " AND idcli=" & txtIDCli.Text & ""
+                    rs2.Open(StrSQL, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 Else
-                    RecordEsiste = "delete from listino where idman=" & txtIDMan.Text
-                    rs2.Open(RecordEsiste, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    StrSQL = "delete from listino where idman=" & txtIDMan.Text
+                    rs2.Open(StrSQL, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 End If
             End If
 
             ' A filled txtIDCli switches the whole import to listinoprezzinetti for that client.
             ' An empty one works on the mandante's listino.
             If txtIDCli.Text <> "" Then
-                RecordEsiste = "select * from listinoprezzinetti where codart = ? AND idman = " & txtIDMan.Text & " AND idcli = " & txtIDCli.Text & ""
+                StrSQL = "select * from listinoprezzinetti where codart = ? AND idman = " & txtIDMan.Text & " AND idcli = " & txtIDCli.Text & ""
             Else
-                RecordEsiste = "select * from listino where codicearticolo = ? AND idman = " & txtIDMan.Text & ""
+                StrSQL = "select * from listino where codicearticolo = ? AND idman = " & txtIDMan.Text & ""
             End If
 
             Dim codiceEsiste As String = If(rsxls.EOF, "", Convert.ToString(rsxls.Fields(ComboCodice.Text).Value))
             Dim cmdEsiste As New ADODB.Command
             cmdEsiste.ActiveConnection = conn2
-            cmdEsiste.CommandText = RecordEsiste
+            cmdEsiste.CommandText = StrSQL
             ' The length is kept at least 1 so that an empty code still gives a varchar parameter
             ' a valid size.
             cmdEsiste.Parameters.Append(cmdEsiste.CreateParameter("codart", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(codiceEsiste)), codiceEsiste))
@@ -205,7 +205,7 @@ Public Class frmImportExcel
                 lblCaric.Visible = True
                 Dim testo As String
 
-                Dim item As MySqlCommand
+                Dim cmdInserisci As MySqlCommand
                 Dim affectedRows As Integer
                 Try
                     ' A price cell that cannot be read as a String, such as an empty cell returned
@@ -226,24 +226,24 @@ Public Class frmImportExcel
                         testo = "select listinoass from listino where codicearticolo=@codicearticolo and idman=@idman"
                     End If
 
-                    Dim insert As New MySqlCommand
+                    Dim cmdPrezzo As New MySqlCommand
                     If txtIDCli.Text <> "" Then
-                        insert.Parameters.AddWithValue("@codart", rsxls.Fields(ComboCodice.Text).Value)
-                        insert.Parameters.AddWithValue("@idcli", txtIDCli.Text)
+                        cmdPrezzo.Parameters.AddWithValue("@codart", rsxls.Fields(ComboCodice.Text).Value)
+                        cmdPrezzo.Parameters.AddWithValue("@idcli", txtIDCli.Text)
                     Else
-                        insert.Parameters.AddWithValue("@codicearticolo", rsxls.Fields(ComboCodice.Text).Value.ToString)
+                        cmdPrezzo.Parameters.AddWithValue("@codicearticolo", rsxls.Fields(ComboCodice.Text).Value.ToString)
                     End If
 
-                    insert.Parameters.AddWithValue("@idman", txtIDMan.Text)
-                    insert.CommandText = testo
-                    insert.Connection = conn
+                    cmdPrezzo.Parameters.AddWithValue("@idman", txtIDMan.Text)
+                    cmdPrezzo.CommandText = testo
+                    cmdPrezzo.Connection = conn
                     Dim num As Object
-                    num = insert.ExecuteScalar
+                    num = cmdPrezzo.ExecuteScalar
                     ' A missing row and a NULL stored price are treated alike. Both fall through
                     ' to the insert below, and only a price that differs is updated.
                     If Not IsDBNull(num) And Not IsNothing(num) Then
                         ' Se il record esiste
-                        insert.Parameters().Clear()
+                        cmdPrezzo.Parameters().Clear()
 
                         If num <> Convert.ToDouble(Replace(rsxls.Fields(ComboPrezzo.Text).Value, ".", ",")) Then
                             'Se il prezzo e' cambiato
@@ -251,18 +251,18 @@ Public Class frmImportExcel
                                 ' Here the comma goes the other way, "12,50" to "12.50", so MySQL
                                 ' receives a dot decimal. The same rule applies to the insert
                                 ' parameters below.
-                                insert.Parameters.AddWithValue("@prezzo", Replace(rsxls.Fields(ComboPrezzo.Text).Value, ",", "."))
-                                insert.Parameters.AddWithValue("@codart", rsxls.Fields(ComboCodice.Text).Value)
+                                cmdPrezzo.Parameters.AddWithValue("@prezzo", Replace(rsxls.Fields(ComboPrezzo.Text).Value, ",", "."))
+                                cmdPrezzo.Parameters.AddWithValue("@codart", rsxls.Fields(ComboCodice.Text).Value)
 
                                 testo = "update listinoprezzinetti set prezzo=@prezzo where codart = @codart and idman=" & txtIDMan.Text & " and idcli=" & txtIDCli.Text & ""
                             Else
-                                insert.Parameters.AddWithValue("@listinoass", Replace(rsxls.Fields(ComboPrezzo.Text).Value, ",", "."))
-                                insert.Parameters.AddWithValue("@codicearticolo", rsxls.Fields(ComboCodice.Text).Value.ToString)
+                                cmdPrezzo.Parameters.AddWithValue("@listinoass", Replace(rsxls.Fields(ComboPrezzo.Text).Value, ",", "."))
+                                cmdPrezzo.Parameters.AddWithValue("@codicearticolo", rsxls.Fields(ComboCodice.Text).Value.ToString)
 
                                 testo = "update listino set listinoass=@listinoass where codicearticolo = @codicearticolo and idman=" & txtIDMan.Text
                             End If
-                            insert.CommandText = testo
-                            insert.ExecuteNonQuery()
+                            cmdPrezzo.CommandText = testo
+                            cmdPrezzo.ExecuteNonQuery()
                             ' Only rows whose price changed are counted. An existing row with the
                             ' same price is neither added nor updated, and it is still skipped
                             ' through Prox.
@@ -291,32 +291,32 @@ Public Class frmImportExcel
                 End If
 
 
-                item = New MySqlCommand(testo, conn)
-                item.Parameters.AddWithValue("@idman", txtIDMan.Text)
-                item.Parameters.AddWithValue("@descrizione", rsxls.Fields(ComboDes.Text).Value)
+                cmdInserisci = New MySqlCommand(testo, conn)
+                cmdInserisci.Parameters.AddWithValue("@idman", txtIDMan.Text)
+                cmdInserisci.Parameters.AddWithValue("@descrizione", rsxls.Fields(ComboDes.Text).Value)
                 If txtIDCli.Text <> "" Then
-                    item.Parameters.AddWithValue("@codart", rsxls.Fields(ComboCodice.Text).Value)
-                    item.Parameters.AddWithValue("@prezzo", Replace(rsxls.Fields(ComboPrezzo.Text).Value, ",", "."))
-                    item.Parameters.AddWithValue("@idcli", txtIDCli.Text)
+                    cmdInserisci.Parameters.AddWithValue("@codart", rsxls.Fields(ComboCodice.Text).Value)
+                    cmdInserisci.Parameters.AddWithValue("@prezzo", Replace(rsxls.Fields(ComboPrezzo.Text).Value, ",", "."))
+                    cmdInserisci.Parameters.AddWithValue("@idcli", txtIDCli.Text)
                 Else
-                    item.Parameters.AddWithValue("@codicearticolo", rsxls.Fields(ComboCodice.Text).Value)
-                    item.Parameters.AddWithValue("@listinoass", Replace(rsxls.Fields(ComboPrezzo.Text).Value, ",", "."))
+                    cmdInserisci.Parameters.AddWithValue("@codicearticolo", rsxls.Fields(ComboCodice.Text).Value)
+                    cmdInserisci.Parameters.AddWithValue("@listinoass", Replace(rsxls.Fields(ComboPrezzo.Text).Value, ",", "."))
                     ' The second price is used only for the mandante listino. A non-numeric cell
                     ' or no mapping stores 0.
                     If ComboPrezzo1.SelectedIndex >= 0 Then
                         If IsNumeric(rsxls.Fields(ComboPrezzo1.Text).Value) Then
-                            item.Parameters.AddWithValue("@listinoriv", rsxls.Fields(ComboPrezzo1.Text).Value)
+                            cmdInserisci.Parameters.AddWithValue("@listinoriv", rsxls.Fields(ComboPrezzo1.Text).Value)
                         Else
-                            item.Parameters.AddWithValue("@listinoriv", 0)
+                            cmdInserisci.Parameters.AddWithValue("@listinoriv", 0)
                         End If
                     Else
-                        item.Parameters.AddWithValue("@listinoriv", 0)
+                        cmdInserisci.Parameters.AddWithValue("@listinoriv", 0)
                     End If
                     ' Without a family column, an empty string is stored, not NULL.
                     If ComboFam.SelectedIndex >= 0 Then
-                        item.Parameters.AddWithValue("@famiglia", rsxls.Fields(ComboFam.Text).Value)
+                        cmdInserisci.Parameters.AddWithValue("@famiglia", rsxls.Fields(ComboFam.Text).Value)
                     Else
-                        item.Parameters.AddWithValue("@famiglia", "")
+                        cmdInserisci.Parameters.AddWithValue("@famiglia", "")
                     End If
                 End If
 
@@ -324,50 +324,50 @@ Public Class frmImportExcel
                 If ComboCart.SelectedIndex >= 0 Then
                     Try
                         If IsNumeric(rsxls.Fields(ComboCart.Text).Value) Then
-                            item.Parameters.AddWithValue("@quantita", rsxls.Fields(ComboCart.Text).Value)
+                            cmdInserisci.Parameters.AddWithValue("@quantita", rsxls.Fields(ComboCart.Text).Value)
                         Else
-                            item.Parameters.AddWithValue("@quantita", 1)
+                            cmdInserisci.Parameters.AddWithValue("@quantita", 1)
                         End If
                     Catch ex As Exception
-                        item.Parameters.AddWithValue("@quantita", 1)
+                        cmdInserisci.Parameters.AddWithValue("@quantita", 1)
                     End Try
                 Else
-                    item.Parameters.AddWithValue("@quantita", 1)
+                    cmdInserisci.Parameters.AddWithValue("@quantita", 1)
                 End If
 
                 If txtIDCli.Text <> "" Then
                     If ComboUnità.SelectedIndex >= 0 AndAlso Not IsDBNull(rsxls.Fields(ComboUnità.Text).Value) Then
                         ' An empty unit cell is stored as "PZ".
                         If rsxls.Fields(ComboUnità.Text).Value <> "" Then
-                            item.Parameters.AddWithValue("@unitadimisura", rsxls.Fields(ComboUnità.Text).Value)
+                            cmdInserisci.Parameters.AddWithValue("@unitadimisura", rsxls.Fields(ComboUnità.Text).Value)
                         Else
-                            item.Parameters.AddWithValue("@unitadimisura", "PZ")
+                            cmdInserisci.Parameters.AddWithValue("@unitadimisura", "PZ")
                         End If
                     Else
-                        item.Parameters.AddWithValue("@unitadimisura", "PZ")
+                        cmdInserisci.Parameters.AddWithValue("@unitadimisura", "PZ")
                     End If
                 Else
                     If ComboUnità.SelectedIndex >= 0 AndAlso Not IsDBNull(rsxls.Fields(ComboUnità.Text).Value) Then
                         If rsxls.Fields(ComboUnità.Text).Value <> "" Then
-                            item.Parameters.AddWithValue("@unitadimisura", rsxls.Fields(ComboUnità.Text).Value)
+                            cmdInserisci.Parameters.AddWithValue("@unitadimisura", rsxls.Fields(ComboUnità.Text).Value)
                         Else
-                            item.Parameters.AddWithValue("@unitadimisura", "PZ")
+                            cmdInserisci.Parameters.AddWithValue("@unitadimisura", "PZ")
                         End If
                     Else
-                        item.Parameters.AddWithValue("@unitadimisura", "PZ")
+                        cmdInserisci.Parameters.AddWithValue("@unitadimisura", "PZ")
                     End If
                     If CheckBox2.Checked = True Then
-                        item.Parameters.AddWithValue("@datalistino2", "1")
+                        cmdInserisci.Parameters.AddWithValue("@datalistino2", "1")
                     End If
                     If CheckBox2.Checked = False Then
-                        item.Parameters.AddWithValue("@datalistino2", "0")
+                        cmdInserisci.Parameters.AddWithValue("@datalistino2", "0")
                     End If
                 End If
                 ' The VAT rate is passed as the text typed in txtPercIva. The form starts it at
                 ' 22.
-                item.Parameters.AddWithValue("@perciva", txtPercIva.Text)
+                cmdInserisci.Parameters.AddWithValue("@perciva", txtPercIva.Text)
 
-                affectedRows = item.ExecuteNonQuery()
+                affectedRows = cmdInserisci.ExecuteNonQuery()
                 aggiunte += 1
 Prox:
                 PB1.Value = PB1.Value + 1
@@ -398,7 +398,7 @@ Prox:
             BtnOK.Visible = True
             btnAnnulla.Visible = False
 
-            If RSExcel.State = 1 Then RSExcel.Close()
+            If ConnExcel.State = 1 Then ConnExcel.Close()
             If conn.State = ConnectionState.Open Then conn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -410,7 +410,7 @@ Prox:
             If rs2.State = 1 Then rs2.Close()
             If rsxls.State = 1 Then rsxls.Close()
             If conn2.State = 1 Then conn2.Close()
-            If RSExcel.State = 1 Then RSExcel.Close()
+            If ConnExcel.State = 1 Then ConnExcel.Close()
             If conn.State = ConnectionState.Open Then conn.Close()
         End Try
     End Sub

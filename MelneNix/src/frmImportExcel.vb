@@ -48,8 +48,7 @@ Public Class frmImportExcel
         txtFile.Text = OpenFileDialog1.FileName
         ' HDR=YES makes the first sheet row the column names. The mapping combos therefore show
         ' header text, and that row is not counted as data.
-        Dim strNameExcel As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & txtFile.Text & ";Extended Properties=""Excel 12.0 Xml;HDR=YES"";"
-        Dim cnnOLEDB As New System.Data.OleDb.OleDbConnection(strNameExcel)
+        Dim cnnOLEDB As New System.Data.OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & txtFile.Text & ";Extended Properties=""Excel 12.0 Xml;HDR=YES"";")
         Dim dtb As DataTable
         cnnOLEDB.Open()
         dtb = cnnOLEDB.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables, Nothing)
@@ -129,8 +128,7 @@ Public Class frmImportExcel
             Label1.Text = 0
 
             'Prima di tutto mi connetto al DB
-            Dim stringa As String = strConnMySQL
-            conn.ConnectionString = stringa
+            conn.ConnectionString = strConnMySQL
 
             'Poi mi connetto al file excel e apro le connessioni che mi servono
 
@@ -154,7 +152,7 @@ Public Class frmImportExcel
             BtnOK.Enabled = False
 
             Application.DoEvents()
-            If rsxls.State = 1 Then rsxls.Close()
+            If rsxls.State = ADODB.ObjectStateEnum.adStateOpen Then rsxls.Close()
             rsxls.Open("select * from [" & ListBoxTabelle.Text & "]", ConnExcel, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
 
@@ -398,7 +396,7 @@ Prox:
             BtnOK.Visible = True
             btnAnnulla.Visible = False
 
-            If ConnExcel.State = 1 Then ConnExcel.Close()
+            If ConnExcel.State = ADODB.ObjectStateEnum.adStateOpen Then ConnExcel.Close()
             If conn.State = ConnectionState.Open Then conn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -407,10 +405,10 @@ Prox:
             BtnOK.Visible = True
             btnAnnulla.Visible = False
         Finally
-            If rs2.State = 1 Then rs2.Close()
-            If rsxls.State = 1 Then rsxls.Close()
-            If conn2.State = 1 Then conn2.Close()
-            If ConnExcel.State = 1 Then ConnExcel.Close()
+            If rs2.State = ADODB.ObjectStateEnum.adStateOpen Then rs2.Close()
+            If rsxls.State = ADODB.ObjectStateEnum.adStateOpen Then rsxls.Close()
+            If conn2.State = ADODB.ObjectStateEnum.adStateOpen Then conn2.Close()
+            If ConnExcel.State = ADODB.ObjectStateEnum.adStateOpen Then ConnExcel.Close()
             If conn.State = ConnectionState.Open Then conn.Close()
         End Try
     End Sub

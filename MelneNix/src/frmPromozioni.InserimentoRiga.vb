@@ -10,7 +10,7 @@ Imports System.Net.Mail
 Partial Public Class frmPromozioni
     Inherits System.Windows.Forms.Form
 
-    Private Sub CaricaArticolo(XXX As String)
+    Private Sub CaricaArticolo(CodiceArticolo As String)
         DataGridView1.Rows.Clear()
         DataGridView1.Visible = False
         ButtonChiudiGrid.Visible = False
@@ -43,7 +43,7 @@ Partial Public Class frmPromozioni
             sql = sql & " WHERE listino.idman = " & txtIDMan.Text & condizionexL & " order by listino.codicearticolo limit 100"
 
             cmd2 = New MySqlCommand(sql, cn)
-            If txtCodArticolo.Text <> "" Then cmd2.Parameters.AddWithValue("@codicearticolo", XXX)
+            If txtCodArticolo.Text <> "" Then cmd2.Parameters.AddWithValue("@codicearticolo", CodiceArticolo)
 
             Dim ds As MySql.Data.MySqlClient.MySqlDataReader = cmd2.ExecuteReader
             Dim Prezzo2 As Double
@@ -143,9 +143,9 @@ Partial Public Class frmPromozioni
             rs1.Open(cmd1, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
             If Not rs1.EOF Then
-                Dim xxx As MsgBoxResult
-                xxx = MsgBox("ATTENZIONE - Esiste PREZZO NETTO per l'articolo scelto. " & vbNewLine & vbNewLine & Format(rs1.Fields("prezzo").Value, "N" & frmtDec) & vbNewLine & vbNewLine & "Vuoi applicarlo ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
-                If xxx = MsgBoxResult.Yes Then
+                Dim risposta As MsgBoxResult
+                risposta = MsgBox("ATTENZIONE - Esiste PREZZO NETTO per l'articolo scelto. " & vbNewLine & vbNewLine & Format(rs1.Fields("prezzo").Value, "N" & frmtDec) & vbNewLine & vbNewLine & "Vuoi applicarlo ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+                If risposta = MsgBoxResult.Yes Then
                     txtCodArticolo.Tag = "" & rs1.Fields("codart").Value.ToString
                     txtCodArticolo.Text = "" & rs1.Fields("codart").Value.ToString
                     txtDesArticolo.Text = "" & rs1.Fields("descrizione").Value.ToString
@@ -289,16 +289,16 @@ Partial Public Class frmPromozioni
                 End If
             Next
             If tr Then
-                Dim xxx As MsgBoxResult
-                xxx = MsgBox("L'articolo è già presente nell'ordine" & vbNewLine & vbNewLine & "Vuoi sommare la quantità (SI)" & vbNewLine & vbNewLine & "oppure aggiungere una nuova riga (NO) ?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
+                Dim risposta As MsgBoxResult
+                risposta = MsgBox("L'articolo è già presente nell'ordine" & vbNewLine & vbNewLine & "Vuoi sommare la quantità (SI)" & vbNewLine & vbNewLine & "oppure aggiungere una nuova riga (NO) ?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
                 ' Answering No skips the numbering block through UP. The connection has to be
                 ' opened here too, because cn1.Close runs at the end on every path that reaches
                 ' UP.
-                If xxx = MsgBoxResult.No Then
+                If risposta = MsgBoxResult.No Then
                     cn1.ConnectionString = strConn
                     cn1.Open()
                     GoTo UP
-                ElseIf xxx = MsgBoxResult.Yes Then
+                ElseIf risposta = MsgBoxResult.Yes Then
                     ' The new quantity is added to column 6, e.g. 3 + 2 = 5; column 7 is the price.
                     DettOrdine.CurrentRow.Cells(6).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(6).Value) + Convert.ToDouble(txtQnt.Text)
 
@@ -307,7 +307,7 @@ Partial Public Class frmPromozioni
                     txtDesArticolo.Text = Nothing
                     txtCodArticolo.Focus()
                     Exit Sub
-                ElseIf xxx = MsgBoxResult.Cancel Then
+                ElseIf risposta = MsgBoxResult.Cancel Then
                     Exit Sub
                 End If
             End If

@@ -55,14 +55,14 @@ Partial Public Class frmPromozioni
             ' is only the supplier, and the fields end up with the last of the first 100 articles
             ' by code.
             Do While ds.Read()
-                txtCodArticolo.Text = ds.GetString("codicearticolo").ToString
-                txtDesArticolo.Text = ds.GetString("Descrizione").ToString
-                cbUM.Text = ds.GetString("unitadimisura").ToString
+                txtCodArticolo.Text = ds.GetString("codicearticolo")
+                txtDesArticolo.Text = ds.GetString("Descrizione")
+                cbUM.Text = ds.GetString("unitadimisura")
                 ' Price list 1 is the default. Values 1 to 4 select the price column, and any
                 ' other value leaves the price at 0.
                 If cbListino.Text = "" Then cbListino.Text = 1
-                txtMolt.Text = ds.GetString("moltiplicatore").ToString
-                txtCF.Text = ds.GetString("Quantita").ToString
+                txtMolt.Text = ds.GetString("moltiplicatore")
+                txtCF.Text = ds.GetString("Quantita")
                 txtQnt.Text = 1
 
                 If cbListino.Text = 1 Then Prezzo2 = CDbl(ds.GetDouble("listinoass").ToString)
@@ -73,9 +73,9 @@ Partial Public Class frmPromozioni
                 txtPrezzo.Text = Format(Prezzo2, "N" & frmtDec)
 
 
-                txtPercIva.Text = ds.GetString("PercIva").ToString
+                txtPercIva.Text = ds.GetString("PercIva")
                 ' A zero here clears CheckConfezione. This method never sets it back to checked.
-                If CDbl(ds.GetString("datalistino2").ToString) = 0 Then CheckConfezione.Checked = False
+                If CDbl(ds.GetString("datalistino2")) = 0 Then CheckConfezione.Checked = False
             Loop
             ds.Close()
             cn.Close()

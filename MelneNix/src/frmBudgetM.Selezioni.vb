@@ -41,7 +41,7 @@ Partial Class frmBudgetM
     ''' Each selection list is bound and then set to no selection, with its code box emptied, so the
     ''' form opens with no principal, customer or agent chosen.
     ''' </summary>
-    Private Sub frmBudget_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmBudgetM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = frmMain.Icon
         txtData.Text = CStr(Today)
         ' The budget year defaults to the year of the date set just above, so this line must stay

@@ -11,7 +11,7 @@ Public Class frmDashboard
     ''' Only the orders tab is filled at start-up. The invoice grids stay empty until the FATTURE
     ''' tab is selected.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmDashboard_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.BackgroundImageLayout = ImageLayout.Center
         ' setto le date
         txtData1.Value = CDate("01" & "/01/" & Now.Year)

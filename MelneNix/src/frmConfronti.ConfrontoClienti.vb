@@ -131,12 +131,12 @@ Partial Public Class frmConfronti
 
             ' Enables sql_big_selects for this session so MySQL runs the multi-join query even
             ' past max_join_size. It must go through the same connection before the report query.
-            Rs_Mand.Open("SET session sql_big_selects=1;", conn, 2, 3)
+            Rs_Mand.Open("SET session sql_big_selects=1;", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' This sorted list of all company names fixes the row order of the grid. Customers are
             ' matched to the period tables by name, not code. Documents whose customer code has no
             ' clienti row carry a null name and are never shown.
-            Rs_Mand.Open("Select ragsoc from clienti order by ragsoc", conn, 2, 3)
+            Rs_Mand.Open("Select ragsoc from clienti order by ragsoc", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Do While Not Rs_Mand.EOF = True
                 TabRiep01.Rows.Add(Rs_Mand.Fields(0).Value)
 
@@ -162,7 +162,7 @@ Partial Public Class frmConfronti
             SqlOrd01 = SqlOrd01 & "GROUP BY ordini.codcli order by clienti.RAGSOC;"
 
 
-            Rs_Mand.Open("SET session sql_big_selects=1;", conn, 2, 3)
+            Rs_Mand.Open("SET session sql_big_selects=1;", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ApriRecordset(Rs_Mand, conn, SqlOrd01, wParam1)
 
             Dim wPercSconto As String
@@ -233,7 +233,7 @@ Partial Public Class frmConfronti
             SqlOrd01 = SqlOrd01 & "WHERE 1 " & wQuery & " "
             SqlOrd01 = SqlOrd01 & "GROUP BY ordini.codcli order by clienti.RAGSOC;"
 
-            mrs_riporto.Open("Set session sql_big_selects=1;", conn, 2, 3)
+            mrs_riporto.Open("Set session sql_big_selects=1;", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ApriRecordset(mrs_riporto, conn, SqlOrd01, wParam)
 
@@ -290,9 +290,9 @@ Partial Public Class frmConfronti
             conn.ConnectionString = strConn
             conn.Open()
 
-            Rs_Mand.Open("SET session sql_big_selects=1;", conn, 2, 3)
+            Rs_Mand.Open("SET session sql_big_selects=1;", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-            Rs_Mand.Open("Select ragsoc from clienti order by ragsoc", conn, 2, 3)
+            Rs_Mand.Open("Select ragsoc from clienti order by ragsoc", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Do While Not Rs_Mand.EOF = True
                 TabRiep01.Rows.Add(Rs_Mand.Fields(0).Value)
                 Rs_Mand.MoveNext()
@@ -681,6 +681,6 @@ Partial Public Class frmConfronti
         Next
         ' The connection comes from the command, so the source-connection argument is left
         ' missing. 2 and 3 are the ADO dynamic cursor and optimistic lock values.
-        rs.Open(cmd, Type.Missing, 2, 3)
+        rs.Open(cmd, Type.Missing, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
     End Sub
 End Class

@@ -27,13 +27,13 @@ Public Class frmDashboard
     ''' </summary>
     Public Sub CaricaDati()
 
-        Dim result1 As New ADODB.Connection, Connection As String
+        Dim conn As New ADODB.Connection, Connection As String
         Dim rs As New ADODB.Recordset
         Dim strsql1 As String
         Connection = strConn
         ' Apro connessione e recordset
-        result1.ConnectionString = strConn
-        result1.Open()
+        conn.ConnectionString = strConn
+        conn.Open()
 
         ' carico i valori FILTRI
         Dim filtro As String = ""
@@ -52,47 +52,47 @@ Public Class frmDashboard
         Try
             ' Carico le Label
             strsql1 = "select count(*) from clienti"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label3.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from mandanti"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label4.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from agenti"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label5.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from ordini"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label7.Text = rs.Fields(0).Value
             rs.Close()
             'ORDINI/FATTURE
             strsql1 = "select count(*) from fatture"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label9.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from listino"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label11.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from preventivi"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label13.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from incassi"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label15.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from fattprov"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label17.Text = rs.Fields(0).Value
             rs.Close()
 
@@ -102,7 +102,7 @@ Public Class frmDashboard
             ' "WHERE 1" keeps the query valid whether filtro2 is empty or starts with " and ".
             strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY ordini.codcli  "
             strsql1 = strsql1 & "ORDER BY ImpOrdini desc LIMIT 10;"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' Only the first row is tested. If the top client has no matching clienti row, the
             ' LEFT JOIN gives a null ragsoc and the whole grid is left empty.
@@ -123,7 +123,7 @@ Public Class frmDashboard
             strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY ordini.codman  "
             strsql1 = strsql1 & "ORDER BY ImpOrdini desc LIMIT 10;"
 
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' Here the test is on the first sum, not the name. A principal with no mandanti row
             ' still shows up, with a blank name.
@@ -143,7 +143,7 @@ Public Class frmDashboard
             strsql1 = strsql1 & "Left Join mandanti On dettordini.codman = mandanti.codman "
             strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY dettordini.codman, dettordini.CodArt  "
             strsql1 = strsql1 & "ORDER BY sum(dettordini.totale) desc LIMIT 10;"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Unlike the two grids above, this one has no first-row check, and every returned row
             ' is shown.
             While Not rs.EOF
@@ -163,7 +163,7 @@ Public Class frmDashboard
         ' This runs after the Try, so the label is hidden and the connection closed even when a
         ' query fails.
         lblCaric.Visible = False
-        result1.Close()
+        conn.Close()
     End Sub
 
     ''' <summary>
@@ -172,13 +172,13 @@ Public Class frmDashboard
     ''' </summary>
     Public Sub CaricaDatiF()
 
-        Dim result1 As New ADODB.Connection, Connection As String
+        Dim conn As New ADODB.Connection, Connection As String
         Dim rs As New ADODB.Recordset
         Dim strsql1 As String
         Connection = strConn
         ' Apro connessione e recordset
-        result1.ConnectionString = strConn
-        result1.Open()
+        conn.ConnectionString = strConn
+        conn.Open()
 
         ' carico i valori FILTRI
         Dim filtro As String = ""
@@ -197,47 +197,47 @@ Public Class frmDashboard
         Try
             ' Carico le Label
             strsql1 = "select count(*) from clienti"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label3.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from mandanti"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label4.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from agenti"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label5.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from ordini"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label7.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from fatture"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label9.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from listino"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label11.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from preventivi"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label13.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from incassi"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label15.Text = rs.Fields(0).Value
             rs.Close()
 
             strsql1 = "select count(*) from fattprov"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Label17.Text = rs.Fields(0).Value
             rs.Close()
 
@@ -246,7 +246,7 @@ Public Class frmDashboard
             strsql1 = "Select sum(fatture.F_Imponibile) As ImpOrdini, fatture.F_codcli, clienti.ragsoc FROM fatture LEFT JOIN clienti On fatture.F_codcli = clienti.codcli "
             strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY fatture.F_codcli  "
             strsql1 = strsql1 & "ORDER BY ImpOrdini desc LIMIT 10;"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If Not rs.EOF AndAlso rs.Fields(2).Value.ToString <> "" Then
                 While Not rs.EOF
@@ -262,7 +262,7 @@ Public Class frmDashboard
             strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY fatture.F_codman  "
             strsql1 = strsql1 & "ORDER BY ImpOrdini desc LIMIT 10;"
 
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If Not rs.EOF AndAlso rs.Fields(0).Value.ToString <> "" Then
                 While Not rs.EOF
@@ -278,7 +278,7 @@ Public Class frmDashboard
             strsql1 = strsql1 & "Left Join mandanti On dettfatture.DF_codman = mandanti.codman "
             strsql1 = strsql1 & "WHERE 1 " & filtro2 & " GROUP BY dettfatture.DF_codman, dettfatture.DF_CodArt  "
             strsql1 = strsql1 & "ORDER BY sum(dettfatture.DF_totale) desc LIMIT 10;"
-            rs.Open(strsql1, result1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(strsql1, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             While Not rs.EOF
                 GridTopArtF.Rows.Insert(GridTopArtF.Rows.Count, New String() {GridTopArtF.Rows.Count + 1, rs.Fields(0).Value.ToString & " - " & rs.Fields(1).Value.ToString, Format(rs.Fields(2).Value, "N2"), rs.Fields(3).Value.ToString})
                 rs.MoveNext()
@@ -292,7 +292,7 @@ Public Class frmDashboard
 
 
         lblCaric.Visible = False
-        result1.Close()
+        conn.Close()
     End Sub
 
     ''' <summary>

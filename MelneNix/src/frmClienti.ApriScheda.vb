@@ -8,7 +8,7 @@ Partial Public Class frmClienti
     Inherits System.Windows.Forms.Form
 
 
-    Public Sub ApriScheda(ByVal XXX As Integer)
+    Public Sub ApriScheda(ByVal IDCliente As Integer)
         Dim sSQL As String
 
         ' The connection and query run before the Try, so an open or query failure goes to the
@@ -17,7 +17,7 @@ Partial Public Class frmClienti
         Dim rsT As New ADODB.Recordset
         Cnn.ConnectionString = strConn
         Cnn.Open()
-        sSQL = "select * from clienti where codcli =" & XXX
+        sSQL = "select * from clienti where codcli =" & IDCliente
         rsT.Open(sSQL, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Try

@@ -202,7 +202,7 @@ Partial Public Class frmMandanti
     ''' Loads one mandanti row by id into the record panel and switches from the list to that panel.
     ''' The fields are emptied first, so a missing id leaves them blank.
     ''' </summary>
-    Public Sub ApriScheda(ByVal XXX As Integer)
+    Public Sub ApriScheda(ByVal IDMandante As Integer)
 
         SvuotaCampiFormMandanti()
 
@@ -217,7 +217,7 @@ Partial Public Class frmMandanti
         cn.ConnectionString = strConn
         cn.Open()
 
-        sql = "select * from mandanti where id =" & XXX
+        sql = "select * from mandanti where id =" & IDMandante
 
         rs.Open(sql, cn, 2, 3)
 
@@ -376,8 +376,8 @@ Partial Public Class frmMandanti
 
         ' These checks use the requested id, so an id with no row simply finds nothing for
         ' either of them.
-        EsistonoTrasporti(XXX)
-        EsisteListino(XXX)
+        EsistonoTrasporti(IDMandante)
+        EsisteListino(IDMandante)
 
         Mandante.Visible = True
         Mandante.BringToFront()
@@ -458,7 +458,7 @@ Partial Public Class frmMandanti
     ''' Colours Button3 green when listino has at least one row for this idman and light grey
     ''' otherwise, then returns the same flag.
     ''' </summary>
-    Private Function EsisteListino(ByVal IDCliente As Integer) As Boolean
+    Private Function EsisteListino(ByVal IDMandante As Integer) As Boolean
 
         Dim _Esiste As Boolean = True
 
@@ -472,7 +472,7 @@ Partial Public Class frmMandanti
         cn.ConnectionString = strConn
         cn.Open()
 
-        sql = "select * from listino where idman =" & IDCliente
+        sql = "select * from listino where idman =" & IDMandante
 
         rs.Open(sql, cn, 2, 3)
 
@@ -500,7 +500,7 @@ Partial Public Class frmMandanti
     ''' Colours the Trasporti button green when tabtrasporti has at least one row for this idman and
     ''' light grey otherwise, then returns the same flag.
     ''' </summary>
-    Private Function EsistonoTrasporti(ByVal IDCliente As Integer) As Boolean
+    Private Function EsistonoTrasporti(ByVal IDMandante As Integer) As Boolean
 
         Dim _Esiste As Boolean = True
 
@@ -518,7 +518,7 @@ Partial Public Class frmMandanti
         cn.ConnectionString = strConn
         cn.Open()
 
-        sql = "select * from tabtrasporti where idman =" & IDCliente & " ORDER BY vettore"
+        sql = "select * from tabtrasporti where idman =" & IDMandante & " ORDER BY vettore"
 
         rs.Open(sql, cn, 2, 3)
 

@@ -90,10 +90,10 @@ Partial Public Class frmMandanti
         ' "where 1" is true in MySQL, so every filter above can begin with " and" whatever the
         ' filter combination. Example: ParIva 123 and province MI give "where 1  and ParIva like
         ' '%123%' and provin like '%MI' order by RagSoc".
-        Dim sqlcliente As String = "select * from mandanti where 1 " & StringaRiceca & " order by RagSoc"
+        Dim sqlmandanti As String = "select * from mandanti where 1 " & StringaRiceca & " order by RagSoc"
 
         ' The values 2 and 3 are ADODB's adOpenDynamic cursor and adLockOptimistic lock.
-        rs.Open(sqlcliente, cn, 2, 3)
+        rs.Open(sqlmandanti, cn, 2, 3)
 
         If rs.EOF Then
 

@@ -92,8 +92,7 @@ Partial Public Class frmMandanti
         ' '%123%' and provin like '%MI' order by RagSoc".
         Dim sqlmandanti As String = "select * from mandanti where 1 " & StringaRiceca & " order by RagSoc"
 
-        ' The values 2 and 3 are ADODB's adOpenDynamic cursor and adLockOptimistic lock.
-        rs.Open(sqlmandanti, cn, 2, 3)
+        rs.Open(sqlmandanti, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If rs.EOF Then
 
@@ -219,7 +218,7 @@ Partial Public Class frmMandanti
 
         sql = "select * from mandanti where id =" & IDMandante
 
-        rs.Open(sql, cn, 2, 3)
+        rs.Open(sql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Not rs.EOF Then
 
@@ -474,7 +473,7 @@ Partial Public Class frmMandanti
 
         sql = "select * from listino where idman =" & IDMandante
 
-        rs.Open(sql, cn, 2, 3)
+        rs.Open(sql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If rs.EOF Then
             _Esiste = False
@@ -520,7 +519,7 @@ Partial Public Class frmMandanti
 
         sql = "select * from tabtrasporti where idman =" & IDMandante & " ORDER BY vettore"
 
-        rs.Open(sql, cn, 2, 3)
+        rs.Open(sql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If rs.EOF Then
             _Esiste = False
@@ -677,7 +676,7 @@ Partial Public Class frmMandanti
         Dim cn As New ADODB.Connection
         Dim rs As New ADODB.Recordset
         cn.Open(strConn)
-        rs.Open(ComandoSql(cn, "select * from mandanti where codman = ?", CInt(Val(txtIDMandante.Text))), , 2, 3)
+        rs.Open(ComandoSql(cn, "select * from mandanti where codman = ?", CInt(Val(txtIDMandante.Text))), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF Then
             rs.AddNew()
         End If

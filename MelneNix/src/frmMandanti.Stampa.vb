@@ -111,9 +111,8 @@ Partial Public Class frmMandanti
         Catch ex As Exception
             'carico da DB Mysql
             sql = "select * from agenzia"
-            ' Cursor type 2 is adOpenDynamic and lock type 3 is adLockOptimistic. This leaves rs
-            ' open, so it is closed before the same query is reopened below.
-            rs.Open(sql, cn, 2, 3)
+            ' This leaves rs open, so it is closed before the same query is reopened below.
+            rs.Open(sql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Dim nomeagenzia As FastReport.TextObject = report1.FindObject("text87")
             nomeagenzia.Visible = True
             nomeagenzia.Text = rs.Fields(0).Value
@@ -124,7 +123,7 @@ Partial Public Class frmMandanti
 
         ' Only the first row of agency is read. The table is expected to hold at least one row.
         sql = "select * from agenzia"
-        rs.Open(sql, cn, 2, 3)
+        rs.Open(sql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Dim codiceage As FastReport.TextObject = report1.FindObject("text8")
         codiceage.Visible = True
         codiceage.Text = rs.Fields(0).Value.ToString
@@ -205,7 +204,7 @@ Partial Public Class frmMandanti
             ' The code is passed as a parameter, not concatenated into the SQL. It is expected to
             ' match an existing principal, because callers check only that the box is not blank.
             obj.Parameters.Append(obj.CreateParameter("codman", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, txtIDMandante.Text))
-            rs.Open(obj, , 2, 3)
+            rs.Open(obj, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Dim codmandante As FastReport.TextObject = report1.FindObject("text1")
             codmandante.Visible = True
             codmandante.Text = rs.Fields("codman").Value.ToString

@@ -72,7 +72,7 @@ Public Class frmVarianti
             SQLQuery = SQLQuery & "WHERE 1 " & sWhere & " "
 
             Comando.CommandText = SQLQuery
-            rs.Open(Comando, , 2, 3)
+            rs.Open(Comando, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.EOF Then
                 MsgBox("ATTENZIONE ! - La Tabella Archivio Colori è vuota", MsgBoxStyle.Information)
             Else
@@ -189,9 +189,8 @@ Public Class frmVarianti
         End If
 
         sSQL = "select * from taglie"
-        ' 2 and 3 are adOpenDynamic and adLockOptimistic, which let AddNew and UpdateBatch write
-        ' through this recordset.
-        rs.Open(sSQL, Cn, 2, 3)
+        ' The dynamic cursor and optimistic lock let AddNew and UpdateBatch write through this recordset.
+        rs.Open(sSQL, Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         For j As Integer = i To Me.GridTaglie.RowCount - 1
 
@@ -206,9 +205,8 @@ Public Class frmVarianti
                 rs("costoagg").Value = Me.GridTaglie.Rows(j).Cells(2).Value
             End If
 
-            ' Each new row is committed on its own (3 is adAffectAll), so a failure midway leaves
-            ' the earlier rows stored.
-            rs.UpdateBatch(3)
+            ' Each new row is committed on its own, so a failure midway leaves the earlier rows stored.
+            rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
 
         Next
         rs.Close()
@@ -221,13 +219,13 @@ Public Class frmVarianti
             ' gets a colour row.
             If msg <> vbNo Then
                 sSQL = "select * from coloriture"
-                rs.Open(sSQL, Cn, 2, 3)
+                rs.Open(sSQL, Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 rs.AddNew()
                 rs("idart").Value = txtIDArt.Text
                 rs("descolore").Value = "-"
                 rs("costoagg").Value = 0
-                rs.UpdateBatch(3)
+                rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
                 rs.Close()
                 Cn.Close()
             End If
@@ -235,7 +233,7 @@ Public Class frmVarianti
 
         Else
             sSQL = "select * from coloriture"
-            rs.Open(sSQL, Cn, 2, 3)
+            rs.Open(sSQL, Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             For y As Integer = ii To Me.GridColori.RowCount - 1
 
@@ -250,7 +248,7 @@ Public Class frmVarianti
                 End If
 
 
-                rs.UpdateBatch(3)
+                rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
 
             Next
             rs.Close()

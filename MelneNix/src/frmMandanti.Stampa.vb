@@ -30,8 +30,7 @@ Partial Public Class frmMandanti
             MsgBox("ATTENZIONE !!! - Devi selezionare la Mandante.", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Dim tipodoc As String = "stampa"
-        PreparoDoc(tipodoc)
+        PreparoDoc("stampa")
     End Sub
 
     ''' <summary>
@@ -42,8 +41,7 @@ Partial Public Class frmMandanti
             MsgBox("ATTENZIONE !!! - Devi selezionare la Mandante.", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Dim tipodoc As String = "pdf"
-        PreparoDoc(tipodoc)
+        PreparoDoc("pdf")
 
     End Sub
 
@@ -332,8 +330,7 @@ Partial Public Class frmMandanti
             End If
 
             Dim sedeoper As FastReport.TextObject = report1.FindObject("text168")
-            Dim proveni = rs.Fields("sedeoperativa").Value
-            If IsDBNull(proveni) Then
+            If IsDBNull(rs.Fields("sedeoperativa").Value) Then
                 sedeoper.Text = ""
             Else
                 sedeoper.Visible = True
@@ -378,7 +375,7 @@ Partial Public Class frmMandanti
 
             If MsgBox("PDF Generato" & vbNewLine & "Aprire la cartella ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ' Starting a folder path opens it in the shell's file browser.
-                Dim p As Process = Process.Start(pathPDF)
+                Process.Start(pathPDF)
             End If
         End If
 
@@ -390,7 +387,6 @@ Partial Public Class frmMandanti
     ''' The blank sheet needs no selected principal, so there is no ID check.
     ''' </summary>
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
-        Dim tipodoc As String = "stampavuota"
-        PreparoDoc(tipodoc)
+        PreparoDoc("stampavuota")
     End Sub
 End Class

@@ -152,9 +152,7 @@ point_1:
 
             If txtEmail.Text <> "" Then Smtp.To = New AddressCollection(txtEmail.Text)
             Smtp.Subject = "Cliente n." & txtIDCliente.Text
-            Dim TestoMail As String = "di seguito i dati di accesso alla web app a Lei dedicata: " + vbNewLine + "Utente: " & txtUsername.Text & vbNewLine & "Password: " & txtPassword.Text + vbNewLine + vbNewLine + "Distinti saluti" + vbNewLine + NomeTitolare
-
-            Smtp.TextBody = TestoMail
+            Smtp.TextBody = "di seguito i dati di accesso alla web app a Lei dedicata: " + vbNewLine + "Utente: " & txtUsername.Text & vbNewLine & "Password: " & txtPassword.Text + vbNewLine + vbNewLine + "Distinti saluti" + vbNewLine + NomeTitolare
 
 
             Dim oServer As SmtpServer = New SmtpServer(GetSetting(Application.ProductName, "PEC", "Server"))

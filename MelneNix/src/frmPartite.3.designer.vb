@@ -1,4 +1,0 @@
-Partial Class frmPartite
-    Inherits System.Windows.Forms.Form
-
-End Class

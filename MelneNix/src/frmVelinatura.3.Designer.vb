@@ -1,4 +1,0 @@
-Partial Class frmVelinatura
-    Inherits System.Windows.Forms.Form
-
-End Class

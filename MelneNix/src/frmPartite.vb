@@ -25,9 +25,9 @@ Partial Public Class frmPartite
         ' The commission lists get their own copies because combos bound to the same DataTable
         ' share one position through the form's BindingContext. Picking a principal in cbMan would
         ' otherwise also move cbMandante.
-        TA1 = TabellaClienti.Copy
+        TC1 = TabellaClienti.Copy
         TM1 = TabellaMandanti.Copy
-        TC1 = TabellaAgenti.Copy
+        TA1 = TabellaAgenti.Copy
         cbMandante.DataSource = TabellaMandanti
         cbMandante.DisplayMember = "RagSoc"
         cbMandante.ValueMember = "codman"
@@ -54,13 +54,13 @@ Partial Public Class frmPartite
         txtIDPag.Text = Nothing
 
         ' provvigione
-        cbAge.DataSource = TC1
+        cbAge.DataSource = TA1
         cbAge.DisplayMember = "RagSoc"
         cbAge.ValueMember = "codage"
         cbAge.SelectedIndex = -1
         txtIDAge1.Text = ""
 
-        cbCli.DataSource = TA1
+        cbCli.DataSource = TC1
         cbCli.DisplayMember = "RagSoc"
         cbCli.ValueMember = "id"
         cbCli.SelectedIndex = -1

@@ -161,26 +161,26 @@ Partial Public Class frmPartite
 
             End If
 
-            Dim Mau As Integer
-            ' Mau is 24, so the total is on row 25, the greeting on row 31 and the signature line
+            Dim riga_piede As Integer
+            ' riga_piede is 24, so the total is on row 25, the greeting on row 31 and the signature line
             ' on row 33. The font change below covers rows 18 to 48, columns 1 to 10.
-            Mau = riga_inizio + 24
-            excelApp.Cells(Mau + 1, 6).Characters.Text = "TOTALE INCASSATO : "
+            riga_piede = riga_inizio + 24
+            excelApp.Cells(riga_piede + 1, 6).Characters.Text = "TOTALE INCASSATO : "
             ' With an empty grid the amount stays 0 and the total reads 0.00.
-            excelApp.Cells(Mau + 1, 10).Characters.Text = Format(CDbl(iDImpExp), "N2")
-            excelApp.Cells(Mau + 1, 6).Characters.Font.Bold = True
-            excelApp.Cells(Mau + 1, 10).Characters.Font.Bold = True
-            excelApp.Cells(Mau + 1, 6).Characters.Font.Italic = True
-            excelApp.Cells(Mau + 1, 10).Characters.Font.Italic = True
+            excelApp.Cells(riga_piede + 1, 10).Characters.Text = Format(CDbl(iDImpExp), "N2")
+            excelApp.Cells(riga_piede + 1, 6).Characters.Font.Bold = True
+            excelApp.Cells(riga_piede + 1, 10).Characters.Font.Bold = True
+            excelApp.Cells(riga_piede + 1, 6).Characters.Font.Italic = True
+            excelApp.Cells(riga_piede + 1, 10).Characters.Font.Italic = True
 
-            excelApp.Cells(riga_massimo + Mau + 7, 6).Characters.Text = "               Distinti Saluti "
+            excelApp.Cells(riga_massimo + riga_piede + 7, 6).Characters.Text = "               Distinti Saluti "
 
-            excelApp.Cells(riga_massimo + Mau + 9, 6).Characters.Text = "______________________________"
-            excelApp.Cells(riga_massimo + Mau + 7, 6).Characters.Font.Italic = True
-            excelApp.Cells(riga_massimo + Mau + 7, 10).Characters.Font.Italic = True
+            excelApp.Cells(riga_massimo + riga_piede + 9, 6).Characters.Text = "______________________________"
+            excelApp.Cells(riga_massimo + riga_piede + 7, 6).Characters.Font.Italic = True
+            excelApp.Cells(riga_massimo + riga_piede + 7, 10).Characters.Font.Italic = True
 
 
-            excelApp.Range(excelApp.Cells(18, 1), excelApp.Cells(riga_massimo + Mau + 24, 10)).Font.Size = 8
+            excelApp.Range(excelApp.Cells(18, 1), excelApp.Cells(riga_massimo + riga_piede + 24, 10)).Font.Size = 8
 
             ' The connection is open only when the header was read from the database.
             If cn.State = ObjectStateEnum.adStateOpen Then cn.Close()

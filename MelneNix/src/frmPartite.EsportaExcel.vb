@@ -154,7 +154,7 @@ Partial Public Class frmPartite
                 Double.TryParse(txtImpMov.Text, iDImpExp)
                 ' N2 gives two decimals with group separators, for example 1234.5 becomes
                 ' "1,234.50" under an English culture.
-                excelApp.Cells(riga_inizio + 22, 10).Characters.Text = Format(CDbl(iDImpExp), "N2")
+                excelApp.Cells(riga_inizio + 22, 10).Characters.Text = Format(iDImpExp, "N2")
 
                 excelApp.Range(excelApp.Cells(riga_inizio + 22, 1), excelApp.Cells(riga_inizio + 21, 1)).Font.Bold = False
                 excelApp.Cells(riga_inizio + 22, 1).Cells.Font.Size = 8
@@ -167,7 +167,7 @@ Partial Public Class frmPartite
             riga_piede = riga_inizio + 24
             excelApp.Cells(riga_piede + 1, 6).Characters.Text = "TOTALE INCASSATO : "
             ' With an empty grid the amount stays 0 and the total reads 0.00.
-            excelApp.Cells(riga_piede + 1, 10).Characters.Text = Format(CDbl(iDImpExp), "N2")
+            excelApp.Cells(riga_piede + 1, 10).Characters.Text = Format(iDImpExp, "N2")
             excelApp.Cells(riga_piede + 1, 6).Characters.Font.Bold = True
             excelApp.Cells(riga_piede + 1, 10).Characters.Font.Bold = True
             excelApp.Cells(riga_piede + 1, 6).Characters.Font.Italic = True

@@ -457,7 +457,7 @@ Partial Public Class frmIncassi
     ''' Inserts an attachment row not yet tied to a payment (idincasso 0) and shows its new id at
     ''' the top of the list.
     ''' </summary>
-    Private Sub Aggiungi(XXX As String)
+    Private Sub Aggiungi(NomeAllegato As String)
 
         Dim cn As ADODB.Connection
         Dim rs As ADODB.Recordset
@@ -475,7 +475,7 @@ Partial Public Class frmIncassi
 
         Try
             rs.AddNew()
-            rs.Fields("allegato").Value = XXX
+            rs.Fields("allegato").Value = NomeAllegato
             rs.Fields("path").Value = txtFile.Text
             rs.Fields("idincasso").Value = 0
             ' 3 is adAffectAll.
@@ -487,7 +487,7 @@ Partial Public Class frmIncassi
             rs.Open(vsql, cn, 2, 3)
             LastId = rs.Fields(0).Value
 
-            DataGridView1.Rows.Insert(0, {CStr(LastId), XXX})
+            DataGridView1.Rows.Insert(0, {CStr(LastId), NomeAllegato})
 
             cn.Close()
 

@@ -329,7 +329,7 @@ Partial Public Class frmIncassi
         cmd.Parameters.Append(cmd.CreateParameter("datafat", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, DateMySql(DataFatt)))
 
         ' 2 and 3 are adOpenDynamic and adLockOptimistic.
-        rs.Open(cmd, , 2, 3)
+        rs.Open(cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         ' Only the first matching row is read. When none matches, the boxes keep whatever they
         ' held before.
@@ -471,20 +471,19 @@ Partial Public Class frmIncassi
         cn.Open()
 
         vsql = "select * from allegati"
-        rs.Open(vsql, cn, 2, 3)
+        rs.Open(vsql, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         Try
             rs.AddNew()
             rs.Fields("allegato").Value = NomeAllegato
             rs.Fields("path").Value = txtFile.Text
             rs.Fields("idincasso").Value = 0
-            ' 3 is adAffectAll.
-            rs.UpdateBatch(3)
+            rs.UpdateBatch(AffectEnum.adAffectAll)
             rs.Close()
 
             ' QUA DEVO LEGGERE L'ULTIMO ID AUTOINCREMENTALE CREATO
             vsql = "Select LAST_INSERT_ID()"
-            rs.Open(vsql, cn, 2, 3)
+            rs.Open(vsql, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             LastId = rs.Fields(0).Value
 
             DataGridView1.Rows.Insert(0, {CStr(LastId), NomeAllegato})
@@ -633,7 +632,7 @@ Partial Public Class frmIncassi
             txtIDRiga.Text = ""
             TrovaNumeroUltimoIncasso()
             txtAnnoInc.Text = Year(CDate(txtDataInc.Text))
-            rs.Open("select * from incassi where 0", Cn, 2, 3)
+            rs.Open("select * from incassi where 0", Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             rs.AddNew()
         Else
             rs.Open(ComandoSql(Cn, "select * from incassi where numinc = ? and annoinc = ?", txtNumeroInc.Text, txtAnnoInc.Text), , 2, 3)
@@ -654,7 +653,7 @@ Partial Public Class frmIncassi
         ' Payment lines not yet stored (id empty or 0).
         For Each r As DataGridViewRow In DettIncasso.Rows
             If r.Cells(0).Value & "" = "" Or r.Cells(0).Value & "" = "0" Then
-                rs.Open("select * from dettincassia where 0", Cn, 2, 3)
+                rs.Open("select * from dettincassia where 0", Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 rs.AddNew()
                 rs!numinc = txtNumeroInc.Text
                 rs!annoinc = txtAnnoInc.Text
@@ -667,7 +666,7 @@ Partial Public Class frmIncassi
                 rs.UpdateBatch()
                 rs.Close()
                 If r.Cells(1).Value = "A" Then
-                    rs.Open("select * from assegni where 0", Cn, 2, 3)
+                    rs.Open("select * from assegni where 0", Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     rs.AddNew()
                     rs!numincasso = txtNumeroInc.Text
                     rs!numass = r.Cells(5).Value
@@ -688,7 +687,7 @@ Partial Public Class frmIncassi
                 rs.Open(ComandoSql(Cn, "select * from partite where idriga = ?", r.Cells(0).Value), , 2, 3)
                 Dim CodPag = rs.Fields("codpag").Value
                 rs.Close()
-                rs.Open("select * from partite where 0", Cn, 2, 3)
+                rs.Open("select * from partite where 0", Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 rs.AddNew()
                 rs!numfat = r.Cells(2).Value
                 rs!codman = txtIDMan.Text
@@ -712,7 +711,7 @@ Partial Public Class frmIncassi
                 Dim IDRigaPartita = rs.Fields("idriga").Value
                 rs.Close()
 
-                rs.Open("select * from dettincassip where 0", Cn, 2, 3)
+                rs.Open("select * from dettincassip where 0", Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 rs.AddNew()
                 rs!numinc = txtNumeroInc.Text
                 rs!annoinc = txtAnnoInc.Text

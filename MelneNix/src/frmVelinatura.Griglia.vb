@@ -34,7 +34,7 @@ Partial Public Class frmVelinatura
             Exit Sub
         End If
         If r Is Nothing OrElse r.Cells(1).Value & "" = "" Then
-            MsgBox("Selezionare la riga", 48)
+            MsgBox("Selezionare la riga", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         Dim cn As New ADODB.Connection
@@ -71,7 +71,7 @@ Partial Public Class frmVelinatura
 
     Friend Shared Function EliminaRiga(ByVal idriga As String, ByVal grid As DataGridView) As Boolean
         If idriga = "" Then
-            MsgBox("Selezionare la riga", 48)
+            MsgBox("Selezionare la riga", MsgBoxStyle.Exclamation)
             Return False
         End If
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", vbQuestion + vbYesNo) = vbNo Then Return False
@@ -92,7 +92,7 @@ Partial Public Class frmVelinatura
     ''' <summary>Duplica R.: a copy of the selected fattprovpag row; the list is then searched again.</summary>
     Private Sub cmdDuplica_Click(sender As Object, e As EventArgs) Handles cmdDuplica.Click
         If txtIDRiga.Text = "" Then
-            MsgBox("Selezionare la riga", 48)
+            MsgBox("Selezionare la riga", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         Dim cn As New ADODB.Connection

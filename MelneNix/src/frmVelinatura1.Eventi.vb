@@ -107,7 +107,7 @@ Partial Public Class frmVelinatura1
     ''' <summary>Elimina: deletes the month split of the open document and puts its fattprovpag row back.</summary>
     Private Sub cmdElimina_Click(sender As Object, e As EventArgs) Handles cmdElimina.Click
         If txtIDRiga.Text = "" Then
-            MsgBox("Selezionare la riga", 48)
+            MsgBox("Selezionare la riga", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If MsgBox("Sei Sicuro di cancellare la riga selezionata ?", vbQuestion + vbYesNo) = vbNo Then Exit Sub

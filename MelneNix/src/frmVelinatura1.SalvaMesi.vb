@@ -85,7 +85,7 @@ Partial Public Class frmVelinatura1
 
         ' 2 and 3 are the ADODB values adOpenDynamic and adLockOptimistic. The recordset must be
         ' updatable because fields are written and then sent with UpdateBatch.
-        rs.Open(strsql, Cn, 2, 3)
+        rs.Open(strsql, Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If txtIDRiga.Text <> "" Then
             ' The extra-year question is asked only for an existing row that already has a year.
@@ -546,7 +546,7 @@ Partial Public Class frmVelinatura1
         ' not from the grid. Backslashes are doubled before quotes, so the literal stays closed
         ' where backslash is an escape character.
         strsql = "select * FROM fattprovpag WHERE numfat ='" & NumDoc.Replace("\", "\\").Replace("'", "''") & "' AND datafat = '" & DateMySql(DataDoc) & "' AND codman = '" & CodMan.Replace("\", "\\").Replace("'", "''") & "'"
-        rsF.Open(strsql, Cn, 2, 3)
+        rsF.Open(strsql, Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' On a normal save the invoice totals are overwritten with this entry's three totals.
         rsF.Fields("impazL").Value = TotaleAz
@@ -734,7 +734,7 @@ COMP_EXTRA:
         Dim rsF2 As New ADODB.Recordset
 
         strsql = "select * FROM fattprovpag WHERE numfat ='" & NumDoc2.Replace("\", "\\").Replace("'", "''") & "' AND datafat = '" & DateMySql(DataDoc2) & "' AND codman = '" & CodMan2.Replace("\", "\\").Replace("'", "''") & "'"
-        rsF2.Open(strsql, Cn, 2, 3)
+        rsF2.Open(strsql, Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' impazL takes the row's combined total, as maturatoAz; a Null impazL takes the extra
         ' total. Example: 300 for the first year and 150 extra give 450; Null gives 150.
         If Not IsDBNull(rsF2.Fields("impazL").Value) Then

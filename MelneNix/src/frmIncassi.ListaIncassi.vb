@@ -460,7 +460,7 @@ Partial Public Class frmIncassi
 
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles cmdPartite.Click
+    Private Sub CmdPartite_Click(sender As Object, e As EventArgs) Handles cmdPartite.Click
         CaricaListaPartiteAperte()
         CheckBox1.Checked = False
         txtImportoDoc.Text = ""

@@ -12,7 +12,7 @@ Partial Public Class frmPartite
     ''' template. Otherwise the grid is copied row by row into a new workbook as a ledger, which is
     ''' saved in a folder for the year.
     ''' </summary>
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles cmdExcel.Click
+    Private Sub cmdExcel_Click(sender As Object, e As EventArgs) Handles cmdExcel.Click
 
 
         Dim strSQL As String = Nothing

@@ -9,7 +9,7 @@ Partial Public Class frmVelinatura1
     ''' principal is chosen. It then updates the count and total labels. Choosing the second year
     ''' (cbComp2) runs it again on that year.
     ''' </summary>
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles cmdMesi.Click, cbComp2.SelectedIndexChanged
+    Private Sub cmdMesi_Click(sender As System.Object, e As System.EventArgs) Handles cmdMesi.Click, cbComp2.SelectedIndexChanged
         Dim mycn As New ADODB.Connection
         Dim rs As New ADODB.Recordset
         Dim strSQL As String = ""

@@ -40,9 +40,9 @@ Partial Public Class frmFatture
         AdoConn.ConnectionString = strConn
         AdoConn.Open()
         sSql = "SELECT SUM(TotEna),DataCom FROM FattProv WHERE CodMan = ? and DataCom = ? GROUP By DataCom;"
-        ' 2 and 3 are adOpenDynamic and adLockOptimistic, the cursor and lock types used for every
-        ' query in this form.
-        AdoRs.Open(ComandoSql(AdoConn, sSql, CodMan, Competenza), , 2, 3)
+        ' adOpenDynamic and adLockOptimistic are the cursor and lock types used for every query in
+        ' this form.
+        AdoRs.Open(ComandoSql(AdoConn, sSql, CodMan, Competenza), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         ' No invoices for this agent and competence year gives a total of 0.
         If AdoRs.EOF Then TotEnasarco = 0
         If Not AdoRs.EOF Then
@@ -55,7 +55,7 @@ Partial Public Class frmFatture
             AdoConn.Open()
             sSql = Nothing
             sSql = "SELECT SUM(TotEna),DataCom FROM FattProv WHERE CodMan = ? and DataCom = ? GROUP By DataCom;"
-            AdoRs.Open(ComandoSql(AdoConn, sSql, CodMan, Competenza), , 2, 3)
+            AdoRs.Open(ComandoSql(AdoConn, sSql, CodMan, Competenza), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If Not AdoRs.EOF Then
                 TotEnasarcoAnno = AdoRs.Fields(0).Value
             End If
@@ -80,7 +80,7 @@ Partial Public Class frmFatture
         sSql = "SELECT * FROM configurazione " &
                "WHERE AnnoRif = ? "
         If Anno = "" Then Anno = cbCompetenza.Text
-        AdoRs.Open(ComandoSql(AdoConn, sSql, Anno), , 2, 3)
+        AdoRs.Open(ComandoSql(AdoConn, sSql, Anno), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Not AdoRs.EOF Then
             txtPercIva.Text = Format(AdoRs.Fields("PercIva").Value, "##,#0.00")
             txtPercRit.Text = Format(AdoRs.Fields("PercRit").Value, "##,#0.00")
@@ -126,7 +126,7 @@ Partial Public Class frmFatture
         End If
         sSql = "SELECT * FROM configurazione " &
                "WHERE AnnoRif = ? "
-        AdoRs.Open(ComandoSql(AdoConn, sSql, Anno), , 2, 3)
+        AdoRs.Open(ComandoSql(AdoConn, sSql, Anno), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Not AdoRs.EOF Then
             txtPIva.Text = Format(AdoRs.Fields("PercIva").Value, "##,#0.00")
             txtPRit.Text = Format(AdoRs.Fields("PercRit").Value, "##,#0.00")
@@ -150,7 +150,7 @@ Partial Public Class frmFatture
         AdoConn.Open()
         sSql = "SELECT * FROM configurazione " &
                "WHERE AnnoRif = ? "
-        AdoRs.Open(ComandoSql(AdoConn, sSql, Anno), , 2, 3)
+        AdoRs.Open(ComandoSql(AdoConn, sSql, Anno), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Not AdoRs.EOF Then
             ' Formatting rounds to two decimals before converting back, e.g. 1234.567 becomes
             ' 1234.57.
@@ -269,7 +269,7 @@ Partial Public Class frmFatture
         ' Then it creates the header to get an IDFat for the line.
         If txtIDFat.Text = "" Then
             sSql = "select * from fattprov where numfat=? and datacom=? and datafat=?"
-            AdoRs.Open(ComandoSql(AdoConn, sSql, txtNumero.Text, cbCompetenza.Text, DateMySql(txtData.Value)), , 2, 3)
+            AdoRs.Open(ComandoSql(AdoConn, sSql, txtNumero.Text, cbCompetenza.Text, DateMySql(txtData.Value)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If Not AdoRs.EOF Then
                 MsgBox("Numero fattura già presente in archivio", vbCritical)
                 ' On a duplicate, nothing is saved and the entered line stays in the fields.
@@ -278,11 +278,11 @@ Partial Public Class frmFatture
             End If
             AdoRs.Close()
             sSql = "insert into fattprov (numfat,datacom,datafat) values (?, ?, ?)"
-            AdoRs.Open(ComandoSql(AdoConn, sSql, txtNumero.Text, cbCompetenza.Text, DateMySql(txtData.Value)), , 2, 3)
+            AdoRs.Open(ComandoSql(AdoConn, sSql, txtNumero.Text, cbCompetenza.Text, DateMySql(txtData.Value)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             ' LAST_INSERT_ID is tracked per connection, so it must run on the same AdoConn
             ' straight after the insert to return this header's ID.
             sSql = "Select LAST_INSERT_ID()"
-            AdoRs.Open(sSql, AdoConn, 2, 3)
+            AdoRs.Open(sSql, AdoConn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             txtIDFat.Text = AdoRs.Fields(0).Value
             AdoRs.Close()
             txtNumero.Enabled = False
@@ -290,10 +290,10 @@ Partial Public Class frmFatture
         ' With a row ID, the existing line is updated. Otherwise a new line is appended.
         If txtIDRiga.Text <> "" Then
             sSql = "select * from dettfattprov where idriga=?"
-            AdoRs.Open(ComandoSql(AdoConn, sSql, txtIDRiga.Text), , 2, 3)
+            AdoRs.Open(ComandoSql(AdoConn, sSql, txtIDRiga.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Else
             sSql = "select * from dettfattprov"
-            AdoRs.Open(sSql, AdoConn, 2, 3)
+            AdoRs.Open(sSql, AdoConn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             AdoRs.AddNew()
         End If
         AdoRs.Fields("idfat").Value = txtIDFat.Text
@@ -314,7 +314,7 @@ Partial Public Class frmFatture
             ' insert on this connection.
             sSql = "Select LAST_INSERT_ID()"
             'CARICARE GRID
-            AdoRs.Open(sSql, AdoConn, 2, 3)
+            AdoRs.Open(sSql, AdoConn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             IDRiga = AdoRs.Fields(0).Value
         Else
             IDRiga = txtIDRiga.Text
@@ -335,13 +335,13 @@ Partial Public Class frmFatture
         CalcolaTotali()
 
         sSql = "SELECT * FROM fattprov WHERE IDFat = ?"
-        ' State 1 is adStateOpen. The recordset may still be open from the ID read above, and Open
-        ' fails on an open recordset.
-        If AdoRs.State = 1 Then
+        ' The recordset may still be open from the ID read above, and Open fails on an open
+        ' recordset.
+        If AdoRs.State = ObjectStateEnum.adStateOpen Then
             AdoRs.Close()
         End If
         ' The header is rewritten after every line, so stored totals follow each insertion.
-        AdoRs.Open(ComandoSql(AdoConn, sSql, txtIDFat.Text), , 2, 3)
+        AdoRs.Open(ComandoSql(AdoConn, sSql, txtIDFat.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If txtIDFat.Text = "" Then
             AdoRs.AddNew()
         End If

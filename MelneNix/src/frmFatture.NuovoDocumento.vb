@@ -158,12 +158,12 @@ Partial Public Class frmFatture
         ' Every call first deletes fattprov rows whose tipodoc is NULL, so computing a number also
         ' removes those rows before the maximum is read.
         xSQL = "DELETE FROM fattprov WHERE ISNULL(tipodoc) "
-        xRs.Open(xSQL, xCOnnection, 2, 3)
+        xRs.Open(xSQL, xCOnnection, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' The number is the yearly maximum plus one. For example, a maximum of "12" for the year
         ' gives "13".
         xSQL = "SELECT  Max((numfat)) FROM fattprov WHERE year(datafat)= '" & Val(Anno) & "'"
-        xRs.Open(xSQL, xCOnnection, 2, 3)
+        xRs.Open(xSQL, xCOnnection, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Err.Number <> 0 Then
             Dim ex As Exception = Err.GetException()
             xCOnnection.Close()
@@ -210,7 +210,7 @@ Partial Public Class frmFatture
 
         ' Delivery notes keep their own yearly sequence in the ddt table, separate from fattprov.
         xSQL = "SELECT  Max((numfat)) FROM ddt WHERE year(datafat)= '" & Val(Anno) & "'"
-        xRs.Open(xSQL, xCOnnection, 2, 3)
+        xRs.Open(xSQL, xCOnnection, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Err.Number <> 0 Then
             Dim ex As Exception = Err.GetException()
             xCOnnection.Close()

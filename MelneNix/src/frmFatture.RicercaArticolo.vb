@@ -141,9 +141,9 @@ Partial Public Class frmFatture
 
         Dim popola As Boolean = False
         Dim NSelez As Integer = -1
-        ' Key value 120 is Keys.F9. It opens the article list filtered on the current principal
-        ' and marks this form as the caller.
-        If e.KeyValue = 120 Then
+        ' F9 opens the article list filtered on the current principal and marks this form as the
+        ' caller.
+        If e.KeyValue = Keys.F9 Then
             frmArticoli.MdiParent = frmMain
             frmArticoli.Show()
             frmArticoli.cbMan.Text = cbMandante.Text
@@ -226,7 +226,7 @@ Partial Public Class frmFatture
             ' example, "AB" is sent as "AB%", three characters, with size 4.
             If txtCodArticolo.Text <> "" Then cmdArticoli.Parameters.Append(cmdArticoli.CreateParameter("codicearticolo", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(txtCodArticolo.Text) + 2, txtCodArticolo.Text & "%"))
             If txtDesArticolo.Text <> "" Then cmdArticoli.Parameters.Append(cmdArticoli.CreateParameter("descrizione", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(txtDesArticolo.Text) + 2, txtDesArticolo.Text & "%"))
-            objRecordset.Open(cmdArticoli, , 2, 3)
+            objRecordset.Open(cmdArticoli, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             Application.DoEvents()
 
             Do While Not objRecordset.EOF
@@ -339,7 +339,7 @@ Partial Public Class frmFatture
         objConnection.ConnectionString = strConn
         objConnection.Open()
         sSQL = "select * from destinazioni where destinazioni.codcli =" & IDCliente & " ORDER BY Nominativo"
-        objRecordset.Open(sSQL, objConnection, 2, 3)
+        objRecordset.Open(sSQL, objConnection, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If objRecordset.EOF Then EsistonoDestinazioni = False
         If EsistonoDestinazioni = True Then

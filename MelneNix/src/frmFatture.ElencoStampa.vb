@@ -14,7 +14,7 @@ Partial Public Class frmFatture
         Dim db As Connection = New Connection
         Dim TotImp As Double, TotIva As Double, TotEna As Double, TotRit As Double, TotFat As Double
         Dim RagSo As String
-        Dim mmm As String = ""
+        Dim Filtri As String = ""
         Dim valori As New List(Of Object)
         Dim sSQL As String
 
@@ -22,23 +22,23 @@ Partial Public Class frmFatture
         Cursor.Current = Cursors.WaitCursor
         db.Open(strConn)
 
-        If optProvvigioni.Checked = True Then mmm = " and fattprov.causale = 'PROVVIG'"
-        If optVendite.Checked = True Then mmm = " and fattprov.causale = 'VENDITA'"
-        If cbMandanteR.Text <> "" Then mmm = mmm & " and fattprov.codman = ?" : valori.Add(cbMandanteR.SelectedValue)
-        If cbClienteR.Text <> "" Then mmm = mmm & " and fattprov.codcli = ?" : valori.Add(cbClienteR.SelectedValue)
-        If cbAgenteR.Text <> "" Then mmm = mmm & " and fattprov.codage = ?" : valori.Add(cbAgenteR.SelectedValue)
-        If txtNumeroR.Text <> "" Then mmm = mmm & " and fattprov.numfat = ?" : valori.Add(Val(txtNumeroR.Text))
-        If cbCompetenzaR.Text <> "" Then mmm = mmm & " and fattprov.datacom = ?" : valori.Add(cbCompetenzaR.Text)
-        If cbTipoR.Text <> "" Then mmm = mmm & " and fattprov.causale = ?" : valori.Add(cbTipoR.Text)
+        If optProvvigioni.Checked = True Then Filtri = " and fattprov.causale = 'PROVVIG'"
+        If optVendite.Checked = True Then Filtri = " and fattprov.causale = 'VENDITA'"
+        If cbMandanteR.Text <> "" Then Filtri = Filtri & " and fattprov.codman = ?" : valori.Add(cbMandanteR.SelectedValue)
+        If cbClienteR.Text <> "" Then Filtri = Filtri & " and fattprov.codcli = ?" : valori.Add(cbClienteR.SelectedValue)
+        If cbAgenteR.Text <> "" Then Filtri = Filtri & " and fattprov.codage = ?" : valori.Add(cbAgenteR.SelectedValue)
+        If txtNumeroR.Text <> "" Then Filtri = Filtri & " and fattprov.numfat = ?" : valori.Add(Val(txtNumeroR.Text))
+        If cbCompetenzaR.Text <> "" Then Filtri = Filtri & " and fattprov.datacom = ?" : valori.Add(cbCompetenzaR.Text)
+        If cbTipoR.Text <> "" Then Filtri = Filtri & " and fattprov.causale = ?" : valori.Add(cbTipoR.Text)
         If txtData1R.Text <> "" Then
-            mmm = mmm & " And fattprov.datafat between ? and ?" : valori.Add(DateMySql(txtData1R.Text)) : valori.Add(DateMySql(txtData2R.Text))
+            Filtri = Filtri & " And fattprov.datafat between ? and ?" : valori.Add(DateMySql(txtData1R.Text)) : valori.Add(DateMySql(txtData2R.Text))
         End If
 
         sSQL = "SELECT fattprov.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC "
         sSQL = sSQL & "FROM fattprov "
         sSQL = sSQL & "LEFT JOIN mandanti ON fattprov.codman = mandanti.codman "
         sSQL = sSQL & "LEFT JOIN clienti ON fattprov.codcli = clienti.codcli "
-        sSQL = sSQL & "WHERE idfat >0 " & mmm & " "
+        sSQL = sSQL & "WHERE idfat >0 " & Filtri & " "
         sSQL = sSQL & "ORDER BY numfat DESC "
 
         elenco.Open(ComandoSql(db, sSQL, valori.ToArray()), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)

@@ -332,7 +332,7 @@ Partial Public Class frmFatture
         Dim TotRit As Double
         Dim TotFat As Double
         Dim RagSo As String
-        Dim mmm As String = ""
+        Dim Filtri As String = ""
         Dim sSQL As String
 
         ' Saves the current cursor so it can be restored once the grid is filled.
@@ -344,26 +344,26 @@ Partial Public Class frmFatture
         ' Each filter is added only when its box has text. Id filters use SelectedValue and text
         ' filters pass through TestoSql.
         If cbMandanteR.Text <> "" Then
-            mmm = " and ddt.codman = " & cbMandanteR.SelectedValue & ""
+            Filtri = " and ddt.codman = " & cbMandanteR.SelectedValue & ""
         End If
         If cbClienteR.Text <> "" Then
-            mmm = mmm & " and ddt.codcli = " & cbClienteR.SelectedValue & ""
+            Filtri = Filtri & " and ddt.codcli = " & cbClienteR.SelectedValue & ""
         End If
         If cbAgenteR.Text <> "" Then
-            mmm = mmm & " and ddt.codage = " & cbAgenteR.SelectedValue & ""
+            Filtri = Filtri & " and ddt.codage = " & cbAgenteR.SelectedValue & ""
         End If
         If txtNumeroR.Text <> "" Then
-            mmm = mmm & " and ddt.numfat = " & Val(txtNumeroR.Text) & ""
+            Filtri = Filtri & " and ddt.numfat = " & Val(txtNumeroR.Text) & ""
         End If
         If cbCompetenzaR.Text <> "" Then
-            mmm = mmm & " and ddt.datacom = '" & TestoSql(cbCompetenzaR.Text) & "'"
+            Filtri = Filtri & " and ddt.datacom = '" & TestoSql(cbCompetenzaR.Text) & "'"
         End If
         If cbTipoR.Text <> "" Then
-            mmm = mmm & " and ddt.causale = '" & TestoSql(cbTipoR.Text) & "'"
+            Filtri = Filtri & " and ddt.causale = '" & TestoSql(cbTipoR.Text) & "'"
         End If
         If txtData1R.Text <> "" Then
             ' BETWEEN includes both ends, so notes dated on either picker's date are listed.
-            mmm = mmm & " And ddt.datafat between '" & DateMySql(txtData1R.Text) & "' and '" & DateMySql(txtData2R.Text) & "'"
+            Filtri = Filtri & " And ddt.datafat between '" & DateMySql(txtData1R.Text) & "' and '" & DateMySql(txtData2R.Text) & "'"
         End If
 
         sSQL = "SELECT ddt.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC "
@@ -371,7 +371,7 @@ Partial Public Class frmFatture
         sSQL = sSQL & "LEFT JOIN mandanti ON ddt.codman = mandanti.codman "
         sSQL = sSQL & "LEFT JOIN clienti ON ddt.codcli = clienti.codcli "
         ' The always-true "idfat >0" lets every optional filter start with " and".
-        sSQL = sSQL & "WHERE idfat >0 " & mmm & " "
+        sSQL = sSQL & "WHERE idfat >0 " & Filtri & " "
         sSQL = sSQL & "ORDER BY numfat DESC "
 
         elenco.Open(sSQL, db, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)

@@ -285,14 +285,14 @@ Partial Public Class frmFatture
         Dim PerA As Double
         Dim PerE As Double
         Dim ImpEna As Double
-        Dim TotImponibile As Double
+        Dim ValTotEna As Double
         Dim ValTotRit As Double
         Dim ValPerFC As Double
         Dim ImpPerFC As Double
         Dim ValTot As Double
 
         Dim Ritenuta As Double
-        Dim TRit As Double
+        Dim MaxEnasarco As Double
         Dim PRit As Integer
         Dim Div As Integer
 
@@ -320,7 +320,7 @@ Partial Public Class frmFatture
 
         PerE = CDbl(txtPEna.Text)
         ImpEna = ValImp * PerE / 100
-        TRit = CDbl(Label18.Text)
+        MaxEnasarco = CDbl(Label18.Text)
 
         ValPerFC = CDbl(txtValEnasarco.Text)
 
@@ -328,14 +328,14 @@ Partial Public Class frmFatture
         ' not go past the ceiling in Label18. Example: imponibile 1000 at 8% gives 80. With 950
         ' accrued and a ceiling of 1000, the sum is 1030, so only 50 is charged. Hitting the
         ' ceiling exactly leaves ImpEna unchanged.
-        If ImpEna + ValPerFC < TRit Then
+        If ImpEna + ValPerFC < MaxEnasarco Then
             ValEna = ImpEna
         End If
 
-        If ImpEna + ValPerFC > TRit Then
-            ImpEna = TRit - ValPerFC
+        If ImpEna + ValPerFC > MaxEnasarco Then
+            ImpEna = MaxEnasarco - ValPerFC
             If ImpEna = 0 Then
-                ValEna = TRit
+                ValEna = MaxEnasarco
             End If
             If ImpEna > 0 Then
                 ValEna = ImpEna
@@ -345,7 +345,7 @@ Partial Public Class frmFatture
 
         ' The shown contribution and the total both use ImpEna after capping; past the ceiling
         ' (negative remainder) nothing more is charged, as in cmdIns.
-        TotImponibile = Math.Max(ImpEna, 0)
+        ValTotEna = Math.Max(ImpEna, 0)
 
         '----Per RITENUTA
         PRit = 0
@@ -382,13 +382,13 @@ Partial Public Class frmFatture
         ValTot = ValImp + ValIva
         ' Net due is imponibile + VAT - withholding - contribution. Example: 1000 + 220 - 115 - 50
         ' = 1055.
-        ValTot = ValTot - ValTotRit - TotImponibile
+        ValTot = ValTot - ValTotRit - ValTotEna
 
 
         txtTotImponibile.Text = Format(ValImp, "##,#0.00")
         txtTotIva.Text = Format(ValIva, "##,#0.00")
         txtTotIvato.Text = Format(ValIvato, "##,#0.00")
-        txtTotEna.Text = Format(TotImponibile, "##,#0.00")
+        txtTotEna.Text = Format(ValTotEna, "##,#0.00")
         txtTotRit.Text = Format(ValTotRit, "##,#0.00")
         txtTotTotale.Text = Format(ValTot, "##,#0.00")
 

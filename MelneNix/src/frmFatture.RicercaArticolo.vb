@@ -403,9 +403,7 @@ Partial Public Class frmFatture
 
                 ' Setting banca to 'S' marks the invoice as paid. Nothing on this screen sets it
                 ' back.
-                Dim updatestring = "update fattprov Set banca='S' where idfat=" & IdFattura
-
-                objConnection.Execute(updatestring)
+                objConnection.Execute("update fattprov Set banca='S' where idfat=" & IdFattura)
 
                 MsgBox("OK - Riga aggiornata.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
 

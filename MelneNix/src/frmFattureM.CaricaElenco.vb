@@ -267,7 +267,7 @@ Partial Public Class frmFattureM
             ' An empty result still goes through the code below, so the count and totals are reset
             ' to zero.
             If .EOF = True Then
-                MsgBox("ATTENZIONE - Nessun documento trovato!", 0 + 64)
+                MsgBox("ATTENZIONE - Nessun documento trovato!", vbOKOnly + MsgBoxStyle.Information)
             End If
 
             Do While .EOF = False

@@ -517,10 +517,9 @@ Partial Public Class frmFattureM
 
         If differenza <> 0 Then
             mess = MsgBox("ATTENZIONE !!! - Il Totale del Documento non coincide con il totale delle Rate per € " & differenza & vbCrLf & vbCrLf & "Vuoi cambiare il Totale del documento ?", vbQuestion + vbYesNo)
-            ' 6 is the value of MsgBoxResult.Yes. Answering Yes makes the rate sum the document
-            ' total and rebuilds the instalments from it; an empty instalment count is treated as
-            ' 1.
-            If mess = 6 Then
+            ' Answering Yes makes the rate sum the document total and rebuilds the instalments from
+            ' it; an empty instalment count is treated as 1.
+            If mess = vbYes Then
                 txtTotTotale.Text = Label60.Text
 
                 If txtNumR.Text = "" Then

@@ -213,7 +213,7 @@ Partial Public Class frmFattureM
     Private Sub txtCodArticolo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCodArticolo.KeyPress
         ' On Enter with no suggestions, a search runs. Otherwise the last selected suggestion is
         ' loaded and focus moves to the quantity field.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = True
             Dim p As Integer
 

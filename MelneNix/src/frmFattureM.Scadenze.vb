@@ -15,7 +15,7 @@ Partial Public Class frmFattureM
         cn.Open()
         MySql = "select * from fattprovpag"
         ' Dynamic cursor with optimistic locking, so AddNew and UpdateBatch can append the row.
-        rs.Open(MySql, cn, 2, 3)
+        rs.Open(MySql, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         rs.AddNew()
         rs.Fields("NumFat").Value = NumFat
         rs.Fields("tipo").Value = Trim(tipodoc)
@@ -62,7 +62,7 @@ Partial Public Class frmFattureM
         CN.Open()
         If txtIDPag.Text = "" Then Exit Sub
         Mysql = "select * from tabpagamenti where codpag =" & IDPag
-        RSPag.Open(Mysql, CN, 2, 3)
+        RSPag.Open(Mysql, CN, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Not RSPag.EOF Then
             If Not IsDBNull(RSPag.Fields("despag").Value) Then txtDescrizione.Text = RSPag.Fields("despag").Value
             If Not IsDBNull(RSPag.Fields("codpag").Value) Then txtCod.Text = RSPag.Fields("codpag").Value

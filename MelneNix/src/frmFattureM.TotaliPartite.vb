@@ -50,8 +50,7 @@ Partial Public Class frmFattureM
             ' string, so quotes in txtNumOrd cannot change the query.
             CmdDett.Parameters.Append(CmdDett.CreateParameter("idfat", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, txtNumOrd.Text))
 
-            ' 2 and 3 are the ADO values adOpenDynamic and adLockOptimistic.
-            RsDett.Open(CmdDett, , 2, 3)
+            RsDett.Open(CmdDett, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             ' With no discount entered, totals are rebuilt from the lines. Once a discount exists,
             ' the already discounted totals in the boxes are kept so the discount is not undone.
             If txtSconto.Text = "" Then
@@ -145,7 +144,7 @@ Partial Public Class frmFattureM
         CmdDett.ActiveConnection = Cn
         CmdDett.CommandText = sqld
         CmdDett.Parameters.Append(CmdDett.CreateParameter("idfat", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, txtNumOrd.Text))
-        RsDett.Open(CmdDett, , 2, 3)
+        RsDett.Open(CmdDett, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         ' An invoice with no stored lines leaves every box unchanged. Otherwise the line values
         ' themselves are not read, and the current box values are used.
@@ -312,7 +311,7 @@ Partial Public Class frmFattureM
         Cn.Open()
 
         cmd = "select * from partite"
-        RecLetture.Open(cmd, Cn, 2, 3)
+        RecLetture.Open(cmd, Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         RecLetture.AddNew()
 
@@ -372,7 +371,7 @@ Partial Public Class frmFattureM
         Cn.Open()
 
         cmd = "select * from partite"
-        RecLetture.Open(cmd, Cn, 2, 3)
+        RecLetture.Open(cmd, Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         For i As Integer = 0 To Numrate - 1
             RecLetture.AddNew()
@@ -430,7 +429,7 @@ Partial Public Class frmFattureM
         Cn.Open()
 
         cmd = "select * from partite"
-        RecLetture.Open(cmd, Cn, 2, 3)
+        RecLetture.Open(cmd, Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         For i As Integer = 0 To Numrate - 1
             RecLetture.AddNew()

@@ -57,7 +57,7 @@ Partial Public Class frmFattureM
         rhsc.Fields("df_codart").Value = txtCodArticolo.Text
 
 
-        rhsc.Fields("df_Descrizione").Value = txtDesArticolo.Text.ToString
+        rhsc.Fields("df_Descrizione").Value = txtDesArticolo.Text
 
         rhsc.Fields("df_um").Value = cbUM.Text
         rhsc.Fields("df_Conf").Value = txtCF.Text

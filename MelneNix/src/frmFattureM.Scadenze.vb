@@ -185,7 +185,7 @@ Partial Public Class frmFattureM
     Private Sub CalcolaScadenze()
         If cbPagamento.SelectedIndex < 0 Then Exit Sub
         ' Blank ID alerts the user, while no selection in the combo returns silently.
-        If txtIDPag.Text.ToString = "" Then
+        If txtIDPag.Text = "" Then
             MsgBox("Selezionare la modalità di pagamento", MsgBoxStyle.Critical)
             Exit Sub
         Else

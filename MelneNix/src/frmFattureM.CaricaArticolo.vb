@@ -6,12 +6,12 @@ Partial Public Class frmFattureM
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Loads the article with code XXX for the manufacturer in txtIDMan into the detail fields. It
-    ''' then fills discounts and commissions according to the opt1/opt2 and opt4/opt5 pairing. When
+    ''' Loads the article with code CodiceArticolo for the manufacturer in txtIDMan into the detail
+    ''' fields. It then fills discounts and commissions according to the opt1/opt2 and opt4/opt5 pairing. When
     ''' both code and description are empty, or the manufacturer is not numeric, it only clears the
     ''' fields and hides the grid.
     ''' </summary>
-    Private Sub CaricaArticolo(XXX As String)
+    Private Sub CaricaArticolo(CodiceArticolo As String)
 
         svuotacampidettaglioScontiProvv()
 
@@ -110,9 +110,9 @@ Partial Public Class frmFattureM
             SqlMySQL = SqlMySQL & " WHERE  listino.idman = " & txtIDMan.Text & ncX & " order by listino.codicearticolo limit 100"
 
             CmdMySQL = New MySqlCommand(SqlMySQL, ConnectionMySQL)
-            ' The filter compares against the argument XXX, not the text box. The parameter is
-            ' added even when ncX holds no placeholder.
-            CmdMySQL.Parameters.AddWithValue("@codicearticolo", XXX)
+            ' The filter compares against the argument CodiceArticolo, not the text box. The
+            ' parameter is added even when ncX holds no placeholder.
+            CmdMySQL.Parameters.AddWithValue("@codicearticolo", CodiceArticolo)
 
             '*****************************************
             Dim myReaderMySQLx As MySqlDataReader
@@ -219,7 +219,7 @@ Partial Public Class frmFattureM
                 SqlMySQL = SqlMySQL & " WHERE  listino.idman = " & txtIDMan.Text & ncX & " order by listino.codicearticolo limit 100"
 
                 CmdMySQL = New MySqlCommand(SqlMySQL, ConnectionMySQL)
-                CmdMySQL.Parameters.AddWithValue("@codicearticolo", XXX)
+                CmdMySQL.Parameters.AddWithValue("@codicearticolo", CodiceArticolo)
 
                 '*****************************************
                 Dim myReaderMySQLa As MySqlDataReader
@@ -373,7 +373,7 @@ Partial Public Class frmFattureM
                 SqlMySQL = SqlMySQL & " WHERE  listino.idman = " & txtIDMan.Text & ncX & " order by listino.codicearticolo limit 100"
 
                 CmdMySQL = New MySqlCommand(SqlMySQL, ConnectionMySQL)
-                CmdMySQL.Parameters.AddWithValue("@codicearticolo", XXX)
+                CmdMySQL.Parameters.AddWithValue("@codicearticolo", CodiceArticolo)
 
                 '*****************************************
                 Dim myReaderMySQLa As MySqlDataReader
@@ -538,7 +538,7 @@ Partial Public Class frmFattureM
                 SqlMySQL = SqlMySQL & " WHERE  listino.idman = " & txtIDMan.Text & ncX & " order by listino.codicearticolo limit 100"
 
                 CmdMySQL = New MySqlCommand(SqlMySQL, ConnectionMySQL)
-                CmdMySQL.Parameters.AddWithValue("@codicearticolo", XXX)
+                CmdMySQL.Parameters.AddWithValue("@codicearticolo", CodiceArticolo)
 
                 '*****************************************
                 Dim myReaderMySQLa As MySqlDataReader

@@ -169,17 +169,17 @@ Partial Public Class frmFattureM
 
     Private Sub Trasporti_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Trasporti.Click
 
-        Dim gh As frmTrasporti
-        gh = New frmTrasporti()
-        gh.Show()
-        gh.Provenienza = "F"
-        gh.Documento = Me
-        gh.BringToFront()
-        gh.cbMandante.Text = cbMandante.Text
-        gh.txtIDMandante.Text = txtIDMan.Text
-        gh.CaricaElencoTrasporti(0)
-        gh.cmdApplica.Enabled = True
-        gh.GroupBox3.Visible = True
+        Dim frmTras As frmTrasporti
+        frmTras = New frmTrasporti()
+        frmTras.Show()
+        frmTras.Provenienza = "F"
+        frmTras.Documento = Me
+        frmTras.BringToFront()
+        frmTras.cbMandante.Text = cbMandante.Text
+        frmTras.txtIDMandante.Text = txtIDMan.Text
+        frmTras.CaricaElencoTrasporti(0)
+        frmTras.cmdApplica.Enabled = True
+        frmTras.GroupBox3.Visible = True
         ' ImponibileOrdine is updated only when a taxable total is shown; otherwise it keeps its
         ' previous value.
         If txtTotImponibile.Text <> "" Then

@@ -11,8 +11,7 @@ Public Class frmAllegatiClienti
         OpenFileDialog1.ShowDialog()
 
         ' FileName was reset before ShowDialog, so an empty name means the dialog was cancelled.
-        Dim vuoto As Boolean = (OpenFileDialog1.FileName = "")
-        If vuoto = True Then Exit Sub
+        If OpenFileDialog1.FileName = "" Then Exit Sub
         For Each nomefile As String In OpenFileDialog1.FileNames
             InviaFile(nomefile)
         Next
@@ -27,16 +26,13 @@ Public Class frmAllegatiClienti
         For Each nomefile As String In FileList
             txtFile.Text = nomefile
             ' The extension comparison is case-sensitive, so only a lowercase ".pdf" passes.
-            Dim ispdf As Boolean = (Path.GetExtension(nomefile) = ".pdf")
-            If ispdf = True Then
+            If Path.GetExtension(nomefile) = ".pdf" Then
                 '--------------------
                 'istruzioni solo per file .pdf
                 '---------------------
                 Dim fi As New IO.FileInfo(nomefile)
-                Dim dimensione As Long = fi.Length
                 ' The limit is in bytes: 200000 passes and 200001 is refused.
-                Dim troppogrande As Boolean = (dimensione > 200000)
-                If troppogrande = True Then
+                If fi.Length > 200000 Then
                     MsgBox("Il file supera la dimensione massima consentita", MsgBoxStyle.Exclamation)
                     ' Exit Sub drops the rest of a multi-file drop. A file that is not a PDF only
                     ' shows a message, and the loop goes on.
@@ -78,11 +74,7 @@ Public Class frmAllegatiClienti
     End Sub
 
     Private Sub GroupBox1_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles GroupBox1.DragEnter, txtFile.DragEnter
-        Dim flag As Boolean
-
-        flag = e.Data.GetDataPresent(DataFormats.FileDrop)
-
-        If flag = True Then
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Without the Copy effect the drop is refused. Data that is not a file list leaves the
             ' effect at None.
             e.Effect = DragDropEffects.Copy
@@ -117,12 +109,10 @@ Public Class frmAllegatiClienti
             ftpStream = ftpResponse.GetResponseStream()
             sr = New System.IO.StreamReader(ftpStream)
             Dim str As String
-            Dim blank As Boolean
             Do While sr.EndOfStream = False
                 str = sr.ReadLine
                 'test campo vuoto
-                blank = (str = "")
-                If blank = False Then
+                If str <> "" Then
                     ' Servers list the names with or without the folder; only the file name is kept.
                     ' Inserting at row 0 shows the server order reversed.
                     DataGridView1.Rows.Insert(0, {Path.GetFileName(str)})

@@ -46,17 +46,17 @@ Public Class frmAllegatiClienti
 
     End Sub
 
-    Private Sub InviaFile(ByVal e As String)
+    Private Sub InviaFile(ByVal nomefile As String)
         Try
             ' With IDCliente 12 and file C:\doc\a.pdf, the remote path ends in /12/a.pdf.
             ' Backslashes are turned into slashes before the URI is built.
-            Dim fullpath As String = PathFtpAllegati & "/" & IDCliente & "/" & Path.GetFileName(e)
+            Dim fullpath As String = PathFtpAllegati & "/" & IDCliente & "/" & Path.GetFileName(nomefile)
             'Create ftp Request
             Dim ftp As FtpWebRequest = CType(WebRequest.Create("ftp://" & Replace(fullpath, "\", "/")), FtpWebRequest)
             ftp.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
             ftp.Method = WebRequestMethods.Ftp.UploadFile
             'readAllBytes contiene tutto il contenuto del file
-            Dim fileArray As Byte() = File.ReadAllBytes(e)
+            Dim fileArray As Byte() = File.ReadAllBytes(nomefile)
             ' Create new stream and write the bytes 
             Dim s As Stream = ftp.GetRequestStream()
             s.Write(fileArray, 0, fileArray.Length)
@@ -66,7 +66,7 @@ Public Class frmAllegatiClienti
             MsgBox("file inserito correttamente", MsgBoxStyle.Question)
             ' The row is added only after the whole upload succeeded, so on any failure the list
             ' is unchanged.
-            DataGridView1.Rows.Insert(0, {Path.GetFileName(Replace(e, "\", "/"))})
+            DataGridView1.Rows.Insert(0, {Path.GetFileName(Replace(nomefile, "\", "/"))})
 
         Catch ex As Exception
             MsgBox("Errore durante l'invio del file", MsgBoxStyle.Exclamation)
@@ -84,7 +84,7 @@ Public Class frmAllegatiClienti
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAllegatiClienti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The FTP host and folder of the files come from the program's settings.
         If PathFtpAllegati = "" Then PathFtpAllegati = My.Settings.PathFtpAllegati
         GroupBox1.AllowDrop = True
@@ -146,7 +146,7 @@ Public Class frmAllegatiClienti
     ''' "Cancella": deletes the selected attachment on the server and then removes it from the
     ''' list, after the user confirms.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim Risposta As MsgBoxResult
 
         ' Rows(0) is checked here, not the selected row. When the list is empty only the new-row
@@ -193,7 +193,7 @@ Public Class frmAllegatiClienti
     End Sub
 
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' "Esci" closes the window.
         Me.Close()
     End Sub

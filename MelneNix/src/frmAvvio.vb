@@ -431,7 +431,7 @@ Public Class frmAvvio
         Cm.Close()
         Cn.Close()
     End Sub
-    Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub frmAvvio_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
 
     End Sub
     ''' <summary>

@@ -192,7 +192,7 @@ Public Class FrmCanaliDistributivi
         ADOcn.Close()
     End Sub
 
-    Private Sub frmCategorieClienti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCanaliDistributivi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '/////////////////////////////////////////////////////////////////////////////////////////////////////////
         '                MEMORIZZA TUTTI I COMPONENTI PER EVENTI 
 

@@ -1,6 +1,6 @@
 Public Class frmStagioniLinee
 
-    Private Sub frmSpedizioni_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmStagioniLinee_Load(sender As Object, e As EventArgs) Handles Me.Load
         AggiungiEventoFocus(Me)
         CaricaElencoStagioni()
 

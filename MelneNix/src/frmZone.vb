@@ -1,6 +1,6 @@
 Imports ADODB
 Public Class frmZone
-    Private Sub frmSpedizioni_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmZone_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AggiungiEventoFocus(Me)
         CaricaElencoZone()
     End Sub

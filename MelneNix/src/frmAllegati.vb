@@ -31,9 +31,8 @@ Public Class frmAllegati
         cn.ConnectionString = strConn
         cn.Open()
         strSQL = "select * from allegati"
-        ' 2 and 3 are the ADO values adOpenDynamic and adLockOptimistic, which let the recordset
-        ' take AddNew.
-        rs.Open(strSQL, cn, 2, 3)
+        ' A dynamic cursor with optimistic locking lets the recordset take AddNew.
+        rs.Open(strSQL, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Try
             rs.AddNew()
             ' An empty date leaves the data column unset, so the database supplies its value.
@@ -48,7 +47,7 @@ Public Class frmAllegati
             ' LAST_INSERT_ID is kept per connection in MySQL, so it must be read on cn before it
             ' is closed.
             strSQL = "Select LAST_INSERT_ID()"
-            rs.Open(strSQL, cn, 2, 3)
+            rs.Open(strSQL, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Dim idx As Integer = rs(0).Value
             DataGridView1.Rows.Insert(0, New String() {idx, XXX})
             cn.Close()
@@ -115,7 +114,7 @@ Public Class frmAllegati
         ' WHERE 1 lets conditions in Ricerca be appended as " AND ..."; with Ricerca empty, every
         ' row is loaded.
         strSQL = "SELECT * FROM allegati WHERE 1 " & Ricerca & " ORDER BY data"
-        rs2.Open(strSQL, cn, 2, 3)
+        rs2.Open(strSQL, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If rs2.EOF Then
             MsgBox("Nessuna corrispondenza trovata in archivio.", vbInformation)

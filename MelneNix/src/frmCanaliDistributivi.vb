@@ -47,9 +47,9 @@ Public Class FrmCanaliDistributivi
         Else
             SQLt = "select * from canalidistributivi where idcan =" & CLng(txtIDCat.Text)
         End If
-        ' Opens a dynamic cursor with optimistic locking (2, 3) so the recordset can be edited and
+        ' Opens a dynamic cursor with optimistic locking so the recordset can be edited and
         ' take AddNew.
-        rsTemp.Open(SQLt, ADOcn, 2, 3)
+        rsTemp.Open(SQLt, ADOcn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If txtIDCat.Text = "0" Then
             rsTemp.AddNew()
@@ -64,7 +64,7 @@ Public Class FrmCanaliDistributivi
             ' LAST_INSERT_ID is tracked per connection, so it has to run on ADOcn before that
             ' connection is closed.
             SQLt = "Select LAST_INSERT_ID()"
-            rsTemp.Open(SQLt, ADOcn, 2, 3)
+            rsTemp.Open(SQLt, ADOcn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             txtIDCat.Text = rsTemp.Fields(0).Value
             rsTemp.Close()
         End If
@@ -99,7 +99,7 @@ Public Class FrmCanaliDistributivi
 
             SQL = "SELECT * FROM canalidistributivi order by canale DESC"
 
-            RS.Open(SQL, ADOcn, 2, 3)
+            RS.Open(SQL, ADOcn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If RS.EOF Then
                 MsgBox("ATTENZIONE - Nessun canale distributivo trovato!", MsgBoxStyle.Information)
             End If
@@ -180,7 +180,7 @@ Public Class FrmCanaliDistributivi
         ADOcn.Open()
 
         SQL = "select * from canalidistributivi where idcan =" & IDRiga
-        RS.Open(SQL, ADOcn, 2, 3)
+        RS.Open(SQL, ADOcn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' When no row matches, both fields keep their previous values.
         If Not RS.EOF Then

@@ -18,7 +18,7 @@ Public Class frmProprieta
             Dim strWhere As String = ""
             strSQL = "select * from tabproprieta order by descrizione"
 
-            rs.Open(strSQL, conn, 2, 3)
+            rs.Open(strSQL, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Do While Not rs.EOF
                 ' Fields are read by position, so the table's first column must be the ID and its
@@ -55,7 +55,7 @@ Public Class frmProprieta
             Dim strWhere As String = ""
             strSQL = "select * from tabvocibilancio order by descrizione"
 
-            rs.Open(strSQL, conn, 2, 3)
+            rs.Open(strSQL, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Do While Not rs.EOF
                 TabellaProprieta.Rows.Add(rs.Fields(0).Value, rs.Fields(1).Value)
@@ -88,7 +88,7 @@ Public Class frmProprieta
             Dim strWhere As String = ""
             strSQL = "select * from tabfornitori order by descrizione"
 
-            rs.Open(strSQL, conn, 2, 3)
+            rs.Open(strSQL, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Do While Not rs.EOF
                 TabellaProprieta.Rows.Add(rs.Fields(0).Value, rs.Fields(1).Value)
@@ -160,9 +160,8 @@ Public Class frmProprieta
             End If
         End If
         cn.BeginTrans()
-        ' Cursor type 2 and lock type 3 give a dynamic, optimistically locked recordset, which
-        ' AddNew and UpdateBatch need.
-        rs1.Open(stringaSql1, cn, 2, 3)
+        ' A dynamic, optimistically locked recordset is what AddNew and UpdateBatch need.
+        rs1.Open(stringaSql1, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If txtID.Text = "0" Or txtID.Text = "" Then
             rs1.AddNew()
         End If
@@ -221,7 +220,7 @@ Public Class frmProprieta
         Dim strsql As String
 
         strsql = "select * from tabproprieta where 1 order by descrizione desc"
-        rs.Open(strsql, conn, 2, 3)
+        rs.Open(strsql, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' On an empty table only the warning is shown. The grid stays cleared and the count label
         ' keeps its previous text.
@@ -252,7 +251,7 @@ Public Class frmProprieta
         Dim strsql As String
 
         strsql = "select * from tabvocibilancio where 1 order by descrizione desc"
-        rs.Open(strsql, conn, 2, 3)
+        rs.Open(strsql, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If rs.EOF Then
             MsgBox("ATTENZIONE ! - Tabella Voci di Bilancio vuota", vbCritical)
@@ -279,7 +278,7 @@ Public Class frmProprieta
         Dim strsql As String
 
         strsql = "select * from tabfornitori where 1 order by descrizione desc"
-        rs.Open(strsql, conn, 2, 3)
+        rs.Open(strsql, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If rs.EOF Then
             MsgBox("ATTENZIONE ! - Tabella Fornitori vuota", vbCritical)

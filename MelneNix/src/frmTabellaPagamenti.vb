@@ -16,9 +16,8 @@ Public Class frmTabellaPagamenti
         cn.Open()
 
         RFC = "SELECT * FROM tabpagamenti ORDER BY DesPag desc"
-        ' 2 and 3 are the ADO values for a dynamic cursor and optimistic locking, which are needed
-        ' to edit the rows.
-        rs.Open(RFC, cn, 2, 3)
+        ' A dynamic cursor and optimistic locking are needed to edit the rows.
+        rs.Open(RFC, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         GridTrasporti.Rows.Clear()
 
@@ -73,7 +72,7 @@ Public Class frmTabellaPagamenti
         Dim rfc As String = "select * from tabpagamenti where 1 " & condizionericerca & " order by despag desc"
         CMD.CommandText = rfc
 
-        RS.Open(CMD, , 2, 3)
+        RS.Open(CMD, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Do While RS.EOF = False
 
@@ -126,7 +125,7 @@ Public Class frmTabellaPagamenti
         CN.Open()
 
         rfc = "select * from tabpagamenti where idriga =" & CLng(Me.txtIDRiga.Text)
-        rs.Open(rfc, CN, 2, 3)
+        rs.Open(rfc, CN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
         If rs.EOF = False Then
@@ -298,7 +297,7 @@ Public Class frmTabellaPagamenti
             vb = "select * from tabpagamenti where idriga =" & CLng(Me.txtIDRiga.Text)
         End If
 
-        rs.Open(vb, cn, 2, 3)
+        rs.Open(vb, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Me.txtIDRiga.Text = "0" Then rs.AddNew()
 
@@ -373,7 +372,7 @@ Public Class frmTabellaPagamenti
         If txtIDRiga.Text = 0 Then
 
             vb = "Select LAST_INSERT_ID()"
-            rs.Open(vb, cn, 2, 3)
+            rs.Open(vb, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             txtIDRiga.Text = rs.Fields(0).Value
             txtCod.Text = rs.Fields(0).Value
@@ -382,7 +381,7 @@ Public Class frmTabellaPagamenti
 
             vb = "select * from tabpagamenti where idriga =" & CLng(txtIDRiga.Text)
 
-            rs.Open(vb, cn, 2, 3)
+            rs.Open(vb, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
             rs.Fields("codpag").Value = txtCod.Text

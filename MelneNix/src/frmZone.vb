@@ -14,9 +14,8 @@ Public Class frmZone
         GridSpedizioni.Rows.Clear()
         Cnn.Open(strConn)
         sSQL = "select * from tabzone where 1 order by deszon desc"
-        ' 2 and 3 are the ADODB constants adOpenDynamic and adLockOptimistic, so the recordset can
-        ' be edited and saved back.
-        rc.Open(sSQL, Cnn, 2, 3)
+        ' A dynamic cursor with optimistic locking lets the recordset be edited and saved back.
+        rc.Open(sSQL, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rc.EOF Then
             MsgBox("ATTENZIONE ! - Tabella Zone vuota", MsgBoxStyle.Critical)
         Else
@@ -53,7 +52,7 @@ Public Class frmZone
                 ' CLng throws on non-numeric text, so only a number is ever put into the SQL.
                 sSQL = "select * from tabzone where codzon =" & CLng(txtIDSped.Text)
             End If
-            rc.Open(sSQL, Cnn, 2, 3)
+            rc.Open(sSQL, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If txtIDSped.Text = "0" Then
                 ' Only a new zone gets a fresh row. Otherwise the row fetched by codzon is
                 ' overwritten in place.
@@ -68,7 +67,7 @@ Public Class frmZone
                 ' LAST_INSERT_ID() is tracked per connection, so it has to run on the same Cnn as
                 ' the insert, before that connection is closed.
                 sSQL = "Select LAST_INSERT_ID()"
-                rc.Open(sSQL, Cnn, 2, 3)
+                rc.Open(sSQL, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 txtIDSped.Text = rc.Fields(0).Value
                 rc.Close()
             End If
@@ -111,7 +110,7 @@ Public Class frmZone
         Cnn.Open()
 
         sSQL = "select * from tabzone where codzon =" & CLng(txtIDSped.Text)
-        rc.Open(sSQL, Cnn, 2, 3)
+        rc.Open(sSQL, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If rc.EOF = False Then
             If IsDBNull(rc.Fields("deszon").Value) = False Then

@@ -19,10 +19,10 @@ Public Class frmAllegati
         Next
     End Sub
     ''' <summary>
-    ''' Inserts one allegati row for the file named XXX, then puts the new id and name at the top of
+    ''' Inserts one allegati row for the file named nomefile, then puts the new id and name at the top of
     ''' DataGridView1.
     ''' </summary>
-    Private Sub Aggiungi(XXX As String)
+    Private Sub Aggiungi(nomefile As String)
         Dim strSQL As String
         Dim rs As Recordset
         Dim cn As Connection
@@ -39,7 +39,7 @@ Public Class frmAllegati
             If txtData.Text <> "" Then
                 rs!data = txtData.Text
             End If
-            rs!allegato = XXX
+            rs!allegato = nomefile
             rs!path = txtFile.Text
             rs!idincasso = 0
             rs.UpdateBatch()
@@ -49,7 +49,7 @@ Public Class frmAllegati
             strSQL = "Select LAST_INSERT_ID()"
             rs.Open(strSQL, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Dim idx As Integer = rs(0).Value
-            DataGridView1.Rows.Insert(0, New String() {idx, XXX})
+            DataGridView1.Rows.Insert(0, New String() {idx, nomefile})
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message, 48)

@@ -121,11 +121,11 @@ Public Class frmSpedizioni
 
     End Sub
 
-    Public Sub ApriScheda(ByVal XXX As Integer)
+    Public Sub ApriScheda(ByVal IDSped As Integer)
 
         SvuotaCampiForm()
 
-        txtIDSped.Text = XXX
+        txtIDSped.Text = IDSped
 
         Dim conn As New ADODB.Connection
         Dim rs As New ADODB.Recordset

@@ -197,13 +197,13 @@ Public Class frmTabellaPagamenti
     End Sub
 
 
-    Public Sub ApriScheda(XXX As Integer)
+    Public Sub ApriScheda(IDRiga As Integer)
 
         ' SvuotaCampiForm clears txtIDRiga, so it must run before the id is set. VisualizzaDati
         ' reads the id from txtIDRiga, not from its argument.
         SvuotaCampiForm()
-        Me.txtIDRiga.Text = XXX
-        VisualizzaDati(XXX)
+        Me.txtIDRiga.Text = IDRiga
+        VisualizzaDati(IDRiga)
 
         Me.cmdModifica.Enabled = True
         Me.cmdElimina.Enabled = True

@@ -29,17 +29,17 @@ Public Class frmVariazioni
         cbMandante2.ValueMember = "codman"
         cbMandante2.SelectedIndex = -1
 
-        Dim X As New ADODB.Connection
-        Dim Y As New ADODB.Recordset
+        Dim Cn As New ADODB.Connection
+        Dim Rs As New ADODB.Recordset
         Dim Z As New ADODB.Recordset
-        X.ConnectionString = strConn
-        X.Open()
+        Cn.ConnectionString = strConn
+        Cn.Open()
         ' The list offers every table of the connected database by name. These names are later put
         ' straight into DELETE and ALTER statements.
-        Y.Open("show tables", X, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        While Not Y.EOF
-            ListBox1.Items.Add(Y.Fields(0).Value)
-            Y.MoveNext()
+        Rs.Open("show tables", Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        While Not Rs.EOF
+            ListBox1.Items.Add(Rs.Fields(0).Value)
+            Rs.MoveNext()
         End While
         ' aggiungo il gestore di eventi
         AddHandler TextBox3.KeyPress, AddressOf FiltraNumeri.OnlyNumbersAndComma

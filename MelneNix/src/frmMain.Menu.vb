@@ -679,13 +679,12 @@ Partial Public Class frmMain
         Cursor = Cursors.WaitCursor
         Dim psi As New ProcessStartInfo
         Dim prc As New Process
-        Dim aa As String = Environment.UserName
         With psi
             .UseShellExecute = True
             ' The path is built from the current user name, giving
             ' C:\Users\<name>\Downloads\Supremo.exe. It resolves only for profiles stored under
             ' C:\Users.
-            .FileName = "C:\Users\" & aa & "\Downloads\Supremo.exe"
+            .FileName = "C:\Users\" & Environment.UserName & "\Downloads\Supremo.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Verb = "runas"
         End With
@@ -701,10 +700,9 @@ Partial Public Class frmMain
         Cursor = Cursors.WaitCursor
         Dim psi As New ProcessStartInfo
         Dim prc As New Process
-        Dim aa As String = Environment.UserName
         With psi
             .UseShellExecute = True
-            .FileName = "C:\Users\" & aa & "\\Downloads\TeamViewerQS.exe"
+            .FileName = "C:\Users\" & Environment.UserName & "\\Downloads\TeamViewerQS.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Verb = "runas"
         End With

@@ -6,7 +6,7 @@ Imports FastReport
 Partial Public Class frmOrdine
     Inherits System.Windows.Forms.Form
 
-    Public Sub CaricaArticolo(ByVal XXX As String)
+    Public Sub CaricaArticolo(ByVal CodiceArticolo As String)
 
 
         ' se non ho già cliccato su DataGrid allora chiudo il groupbox e ridisegno il datagrid
@@ -23,7 +23,7 @@ Partial Public Class frmOrdine
             Dim comando As MySqlCommand = connessione.CreateCommand
             Dim testosql As String
             Dim testsql2 As String = ""
-            Dim rs As New ADODB.Connection
+            Dim cn As New ADODB.Connection
             Dim rs2 As New ADODB.Recordset
             Dim testo As String = ""
 
@@ -33,7 +33,7 @@ Partial Public Class frmOrdine
             Try
 
             If txtCodArticolo.Text <> "" Then
-                testsql2 = testsql2 & " and listino.codicearticolo ='" & Replace(Replace(XXX, "\", "\\"), "'", "''") & "'"
+                testsql2 = testsql2 & " and listino.codicearticolo ='" & Replace(Replace(CodiceArticolo, "\", "\\"), "'", "''") & "'"
             End If
 
 
@@ -112,13 +112,13 @@ Partial Public Class frmOrdine
             If opt2.Checked And opt4.Checked Then
 
 
-                rs.Open(strConn)
+                cn.Open(strConn)
 
 
                 testo = "SELECT * FROM mand_cli"
                 testo = testo & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
 
-                rs2.Open(testo, rs, 2, 3)
+                rs2.Open(testo, cn, 2, 3)
 
                 If rs2.EOF = False Then
 
@@ -166,7 +166,7 @@ Partial Public Class frmOrdine
 
                 testosql = testosql & " WHERE  listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(testosql, rs, 2, 3)
+                rs2.Open(testosql, cn, 2, 3)
                 If rs2.EOF = False Then
                     System.Windows.Forms.Application.DoEvents()
 
@@ -194,12 +194,12 @@ Partial Public Class frmOrdine
 
             If opt2.Checked And opt5.Checked Then
 
-                rs.Open(strConn)
+                cn.Open(strConn)
                 testo = "SELECT *"
                 testo = testo & " FROM mand_cli"
                 testo = testo & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
 
-                rs2.Open(testo, rs, 2, 3)
+                rs2.Open(testo, cn, 2, 3)
 
                 If rs2.EOF = False Then
 
@@ -266,14 +266,14 @@ Partial Public Class frmOrdine
             End If
 
             If opt1.Checked And opt4.Checked Then
-                rs.Open(strConn)
+                cn.Open(strConn)
                 testosql = "SELECT *"
                 testosql = testosql & " FROM listino"
 
 
                 testosql = testosql & " WHERE  listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(testosql, rs, 2, 3)
+                rs2.Open(testosql, cn, 2, 3)
                 lblCaric.Visible = True
                 System.Windows.Forms.Application.DoEvents()
                 If rs2.EOF = False Then
@@ -301,12 +301,12 @@ Partial Public Class frmOrdine
             End If
             If opt1.Checked And opt5.Checked Then
 
-                rs.Open(strConn)
+                cn.Open(strConn)
                 testo = "SELECT *"
                 testo = testo & " FROM mand_cli"
                 testo = testo & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
 
-                rs2.Open(testo, rs, 2, 3)
+                rs2.Open(testo, cn, 2, 3)
 
                 If rs2.EOF = False Then
 
@@ -332,7 +332,7 @@ Partial Public Class frmOrdine
             End If
             If opt3.Checked = True And opt6.Checked = True Then
 
-                rs.Open(strConn)
+                cn.Open(strConn)
 
                 If txtFamiglia.Text <> "" Then
                     testosql = "SELECT * FROM famiglie"
@@ -343,7 +343,7 @@ Partial Public Class frmOrdine
                     testosql = testosql & " WHERE  idman = " & txtIDMan.Text & " AND idcli = " & Val(txtIDCli.Text) & ""
 
                 End If
-                rs2.Open(testosql, rs, 2, 3)
+                rs2.Open(testosql, cn, 2, 3)
                 System.Windows.Forms.Application.DoEvents()
                 If rs2.EOF = False Then
 
@@ -366,7 +366,7 @@ Partial Public Class frmOrdine
 
             If opt3.Checked = True And opt5.Checked = True Then
 
-                rs.Open(strConn)
+                cn.Open(strConn)
 
                 If txtFamiglia.Text <> "" Then
                     testosql = "SELECT * FROM famiglie"
@@ -377,7 +377,7 @@ Partial Public Class frmOrdine
                     testosql = testosql & " WHERE  idman = " & txtIDMan.Text & " AND idcli = " & Val(txtIDCli.Text) & ""
 
                 End If
-                rs2.Open(testosql, rs, 2, 3)
+                rs2.Open(testosql, cn, 2, 3)
                 System.Windows.Forms.Application.DoEvents()
                 If rs2.EOF = False Then
 
@@ -394,7 +394,7 @@ Partial Public Class frmOrdine
                 testo = testo & " FROM mand_cli"
                 testo = testo & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
 
-                rs2.Open(testo, rs, 2, 3)
+                rs2.Open(testo, cn, 2, 3)
 
                 If rs2.EOF = False Then
 
@@ -419,7 +419,7 @@ Partial Public Class frmOrdine
 
             End If
             If opt3.Checked And opt4.Checked Then
-                rs.Open(strConn)
+                cn.Open(strConn)
 
                 If txtFamiglia.Text <> "" Then
                     testosql = "SELECT * FROM famiglie"
@@ -430,7 +430,7 @@ Partial Public Class frmOrdine
                     testosql = testosql & " WHERE  idman = " & txtIDMan.Text & " AND idcli = " & Val(txtIDCli.Text) & ""
 
                 End If
-                rs2.Open(testosql, rs, 2, 3)
+                rs2.Open(testosql, cn, 2, 3)
                 System.Windows.Forms.Application.DoEvents()
                 If rs2.EOF = False Then
 
@@ -448,7 +448,7 @@ Partial Public Class frmOrdine
 
                 testosql = testosql & " WHERE  listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(testosql, rs, 2, 3)
+                rs2.Open(testosql, cn, 2, 3)
                 If rs2.EOF = False Then
                     System.Windows.Forms.Application.DoEvents()
                     If IsDBNull(rs2.Fields.Item("soglia").Value) = False Then
@@ -472,7 +472,7 @@ Partial Public Class frmOrdine
 
             End If
 
-            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+            If cn.State = ADODB.ObjectStateEnum.adStateOpen Then cn.Close()
 
             EsistonoPezzature(txtCodArticolo.Text, txtIDMan.Text)
             System.Windows.Forms.Application.DoEvents()

@@ -50,9 +50,9 @@ Partial Public Class frmOrdine
             System.Windows.Forms.Application.DoEvents()
             While reader.Read()
 
-                txtCodArticolo.Text = reader.GetString("codicearticolo").ToString
-                txtDesArticolo.Text = reader.GetString("Descrizione").ToString
-                cbUM.Text = reader.GetString("unitadimisura").ToString
+                txtCodArticolo.Text = reader.GetString("codicearticolo")
+                txtDesArticolo.Text = reader.GetString("Descrizione")
+                cbUM.Text = reader.GetString("unitadimisura")
                 If Not IsDBNull(reader.Item("imposta")) Then
                     txtImposta.Text = Format(reader.Item("imposta"), "N2")
                 Else
@@ -64,10 +64,10 @@ Partial Public Class frmOrdine
                 End If
 
 
-                txtMolt.Text = reader.GetString("moltiplicatore").ToString
-                txtCF.Text = reader.GetString("Quantita").ToString
+                txtMolt.Text = reader.GetString("moltiplicatore")
+                txtCF.Text = reader.GetString("Quantita")
                 txtQnt.Text = 1
-                txtFamiglia.Text = CType(reader.Item("famiglia"), Object).ToString
+                txtFamiglia.Text = reader.Item("famiglia").ToString
 
 
                 If CDbl(cbListino.Text) = 1 Then
@@ -87,9 +87,9 @@ Partial Public Class frmOrdine
                 System.Windows.Forms.Application.DoEvents()
 
                 frmtDec = NumeroDecimali(txtIDMan.Text)
-                txtPrezzo.Text = Format(CDbl(provdblist), "N" & frmtDec)
+                txtPrezzo.Text = Format(provdblist, "N" & frmtDec)
 
-                txtPercIva.Text = reader.GetString("PercIva").ToString
+                txtPercIva.Text = reader.GetString("PercIva")
                 If IsDBNull(reader.Item("datalistino2")) Then
                     CheckConfezione.Checked = True
                 Else

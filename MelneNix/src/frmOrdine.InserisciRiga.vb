@@ -199,7 +199,7 @@ jump:
         rsDett.Fields("codman").Value = txtIDMan.Text
         rsDett.Fields("codcli").Value = txtIDCli.Text
         rsDett.Fields("codart").Value = txtCodArticolo.Text
-        rsDett.Fields("Descrizione").Value = txtDesArticolo.Text.ToString
+        rsDett.Fields("Descrizione").Value = txtDesArticolo.Text
         rsDett.Fields("um").Value = Trim(cbUM.Text)
         rsDett.Fields("Conf").Value = txtCF.Text
         rsDett.Fields("Qnt").Value = txtQnt.Text

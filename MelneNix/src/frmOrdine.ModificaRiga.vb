@@ -292,7 +292,7 @@ Partial Public Class frmOrdine
         rsT.Open(stringa, cnn, 2, 3)
 
         rsT("codart").Value = txtCodArticolo.Text
-        rsT("Descrizione").Value = txtDesArticolo.Text.ToString
+        rsT("Descrizione").Value = txtDesArticolo.Text
         rsT("um").Value = cbUM.Text 'um
         rsT("moltiplicatore").Value = txtMolt.Text 'non inserito in lista dagli altri punti di aggiornamento
         rsT("Conf").Value = txtCF.Text 'ok

@@ -118,7 +118,7 @@ Partial Public Class frmOrdine
                 testo = "SELECT * FROM mand_cli"
                 testo = testo & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
 
-                rs2.Open(testo, cn, 2, 3)
+                rs2.Open(testo, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If rs2.EOF = False Then
 
@@ -166,7 +166,7 @@ Partial Public Class frmOrdine
 
                 testosql = testosql & " WHERE  listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(testosql, cn, 2, 3)
+                rs2.Open(testosql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs2.EOF = False Then
                     System.Windows.Forms.Application.DoEvents()
 
@@ -199,7 +199,7 @@ Partial Public Class frmOrdine
                 testo = testo & " FROM mand_cli"
                 testo = testo & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
 
-                rs2.Open(testo, cn, 2, 3)
+                rs2.Open(testo, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If rs2.EOF = False Then
 
@@ -273,7 +273,7 @@ Partial Public Class frmOrdine
 
                 testosql = testosql & " WHERE  listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(testosql, cn, 2, 3)
+                rs2.Open(testosql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 lblCaric.Visible = True
                 System.Windows.Forms.Application.DoEvents()
                 If rs2.EOF = False Then
@@ -306,7 +306,7 @@ Partial Public Class frmOrdine
                 testo = testo & " FROM mand_cli"
                 testo = testo & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
 
-                rs2.Open(testo, cn, 2, 3)
+                rs2.Open(testo, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If rs2.EOF = False Then
 
@@ -343,7 +343,7 @@ Partial Public Class frmOrdine
                     testosql = testosql & " WHERE  idman = " & txtIDMan.Text & " AND idcli = " & Val(txtIDCli.Text) & ""
 
                 End If
-                rs2.Open(testosql, cn, 2, 3)
+                rs2.Open(testosql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 System.Windows.Forms.Application.DoEvents()
                 If rs2.EOF = False Then
 
@@ -377,7 +377,7 @@ Partial Public Class frmOrdine
                     testosql = testosql & " WHERE  idman = " & txtIDMan.Text & " AND idcli = " & Val(txtIDCli.Text) & ""
 
                 End If
-                rs2.Open(testosql, cn, 2, 3)
+                rs2.Open(testosql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 System.Windows.Forms.Application.DoEvents()
                 If rs2.EOF = False Then
 
@@ -394,7 +394,7 @@ Partial Public Class frmOrdine
                 testo = testo & " FROM mand_cli"
                 testo = testo & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
 
-                rs2.Open(testo, cn, 2, 3)
+                rs2.Open(testo, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If rs2.EOF = False Then
 
@@ -430,7 +430,7 @@ Partial Public Class frmOrdine
                     testosql = testosql & " WHERE  idman = " & txtIDMan.Text & " AND idcli = " & Val(txtIDCli.Text) & ""
 
                 End If
-                rs2.Open(testosql, cn, 2, 3)
+                rs2.Open(testosql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 System.Windows.Forms.Application.DoEvents()
                 If rs2.EOF = False Then
 
@@ -448,7 +448,7 @@ Partial Public Class frmOrdine
 
                 testosql = testosql & " WHERE  listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(testosql, cn, 2, 3)
+                rs2.Open(testosql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs2.EOF = False Then
                     System.Windows.Forms.Application.DoEvents()
                     If IsDBNull(rs2.Fields.Item("soglia").Value) = False Then

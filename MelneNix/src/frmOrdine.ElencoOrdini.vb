@@ -214,7 +214,7 @@ Partial Public Class frmOrdine
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
         ' A principal with sizes and colours (mandanti.TC = "SI") takes its lines through frmVarianti2: Tag "V".
-        Rs.Open(ComandoSql(Cn, "select TC from mandanti where codman = ?", CInt(txtIDMan.Text)), , 2, 3)
+        Rs.Open(ComandoSql(Cn, "select TC from mandanti where codman = ?", CInt(txtIDMan.Text)), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         txtIDMan.Tag = If(Not Rs.EOF AndAlso Rs.Fields(0).Value & "" = "SI", "V", "")
         Rs.Close()
         cmdVarianti.Visible = (txtIDMan.Tag = "V")
@@ -309,7 +309,7 @@ Partial Public Class frmOrdine
         conn.ConnectionString = strConn
         conn.Open()
         conn.BeginTrans()
-        rs1.Open("select * from listino", conn, 2, 3)
+        rs1.Open("select * from listino", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rs1.AddNew()
         rs1.Fields("idman").Value = txtIDMan.Text
         rs1.Fields("codicearticolo").Value = txtCodArticolo.Text

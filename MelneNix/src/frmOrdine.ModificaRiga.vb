@@ -276,8 +276,7 @@ Partial Public Class frmOrdine
     End Function
     ''' <summary>
     ''' Writes the edited line back to dettordini by its idriga, then copies the recalculated order
-    ''' totals into ordini. Cursor type 2 and lock type 3 are the ADO dynamic cursor and optimistic
-    ''' lock, which the field updates need.
+    ''' totals into ordini. The field updates need the ADO dynamic cursor and optimistic lock.
     ''' </summary>
     Private Sub ModificaRigaSelezionata()
         Dim scnt As String = Nothing
@@ -289,7 +288,7 @@ Partial Public Class frmOrdine
         cnn.ConnectionString = strConn
         cnn.Open()
         stringa = "select * from dettordini where idriga=" & CLng(txtIDRiga.Text)
-        rsT.Open(stringa, cnn, 2, 3)
+        rsT.Open(stringa, cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         rsT("codart").Value = txtCodArticolo.Text
         rsT("Descrizione").Value = txtDesArticolo.Text
@@ -427,7 +426,7 @@ Partial Public Class frmOrdine
 
         'HO PRESO QUESTE RIGHE DALLA SUB CalcolaTotale- (2.08.2010)
         qery = "select * from ordini where idordine =" & CLng(txtNumOrd.Text)
-        rs.Open(qery, cnn, 2, 3)
+        rs.Open(qery, cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rs("imponibile").Value = txtTotImponibile.Text
         rs("iva").Value = txtTotIva.Text
         rs("totaleord").Value = txtTotTotale.Text

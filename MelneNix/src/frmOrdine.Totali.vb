@@ -116,7 +116,7 @@ Partial Public Class frmOrdine
             Cmd.CommandText = strSQL
             Cmd.Parameters.Append(Cmd.CreateParameter("idordine", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, txtNumOrd.Text))
             '
-            Rs.Open(Cmd, , 2, 3)
+            Rs.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             '
             While Not Rs.EOF
                 '

@@ -249,12 +249,12 @@ Partial Public Class frmLista
                     End If
                     Dim rsOT1 As New ADODB.Recordset
                     ' These first-quarter bounds are set before the mode branch. The invoice
-                    ' branch below reuses data1i, data2i, rsOT1, strSQL1 and tratrattarsi1 from
+                    ' branch below reuses data1i, data2i, rsOT1, strSQL1 and totaleT1 from
                     ' here.
                     data1i = "01/01/" & Year(data1)
                     data2i = "31/03/" & Year(data2)
                     Dim strSQL1 As String = ""
-                    Dim tratrattarsi1 As Double = 0
+                    Dim totaleT1 As Double = 0
                     If RadioButton1.Checked = True Then
                         strSQL1 = "Select target.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA, SUM(ordini.imponibile) as totaleordiniT "
                         strSQL1 = strSQL1 & "From target Left Join mandanti ON target.codman = mandanti.codman "
@@ -272,14 +272,14 @@ Partial Public Class frmLista
                         ' A quarter with no matching orders yields a NULL sum and leaves the
                         ' actual at 0. The percentage then shows -100% when that quarter's target
                         ' is positive.
-                        If Not IsDBNull(rsOT1.Fields("totaleordiniT").Value) Then tratrattarsi1 = rsOT1.Fields("totaleordiniT").Value
+                        If Not IsDBNull(rsOT1.Fields("totaleordiniT").Value) Then totaleT1 = rsOT1.Fields("totaleordiniT").Value
                         rsOT1.Close()
 
                         Dim rsOT2 As New ADODB.Recordset
                         data1i = "01/04/" & Year(data1)
                         data2i = "30/06/" & Year(data2)
                         Dim strSQL2 As String = ""
-                        Dim tratrattarsi2 As Double = 0
+                        Dim totaleT2 As Double = 0
                         strSQL2 = "Select target.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA, SUM(ordini.imponibile) as totaleordiniT "
                         strSQL2 = strSQL2 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                         strSQL2 = strSQL2 & "Left Join clienti ON target.codcli = clienti.codcli "
@@ -291,13 +291,13 @@ Partial Public Class frmLista
                         If FormAttivo = "Clienti" Then strSQL2 = strSQL2 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
                         If rsOT2.State = 1 Then rsOT2.Close()
                         rsOT2.Open(strSQL2, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                        If Not IsDBNull(rsOT2.Fields("totaleordiniT").Value) Then tratrattarsi2 = rsOT2.Fields("totaleordiniT").Value
+                        If Not IsDBNull(rsOT2.Fields("totaleordiniT").Value) Then totaleT2 = rsOT2.Fields("totaleordiniT").Value
                         rsOT2.Close()
                         Dim rsOT3 As New ADODB.Recordset
                         data1i = "01/07/" & Year(data1)
                         data2i = "30/09/" & Year(data2)
                         Dim strSQL3 As String = ""
-                        Dim tratrattarsi3 As Double = 0
+                        Dim totaleT3 As Double = 0
                         strSQL3 = "Select target.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA, SUM(ordini.imponibile) as totaleordiniT "
                         strSQL3 = strSQL3 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                         strSQL3 = strSQL3 & "Left Join clienti ON target.codcli = clienti.codcli "
@@ -310,16 +310,16 @@ Partial Public Class frmLista
                         If rsOT3.State = 1 Then rsOT3.Close()
                         rsOT3.Open(strSQL3, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT3.Fields("totaleordiniT").Value) Then
-                            tratrattarsi3 = rsOT3.Fields("totaleordiniT").Value.ToString
+                            totaleT3 = rsOT3.Fields("totaleordiniT").Value.ToString
                         Else
-                            tratrattarsi3 = 0
+                            totaleT3 = 0
                         End If
                         rsOT3.Close()
                         Dim rsOT4 As New ADODB.Recordset
                         data1i = "01/10/" & Year(data1)
                         data2i = "31/12/" & Year(data2)
                         Dim strSQL4 As String = ""
-                        Dim tratrattarsi4 As Double = 0
+                        Dim totaleT4 As Double = 0
                         strSQL4 = "Select target.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA, SUM(ordini.imponibile) as totaleordiniT "
                         strSQL4 = strSQL4 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                         strSQL4 = strSQL4 & "Left Join clienti ON target.codcli = clienti.codcli "
@@ -332,9 +332,9 @@ Partial Public Class frmLista
                         If rsOT4.State = 1 Then rsOT4.Close()
                         rsOT4.Open(strSQL4, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT4.Fields("totaleordiniT").Value) Then
-                            tratrattarsi4 = rsOT4.Fields("totaleordiniT").Value.ToString
+                            totaleT4 = rsOT4.Fields("totaleordiniT").Value.ToString
                         Else
-                            tratrattarsi4 = 0
+                            totaleT4 = 0
                         End If
                         rsOT4.Close()
                         Dim percordif As Double = 0
@@ -346,19 +346,19 @@ Partial Public Class frmLista
                             ' 10,000 and actual 12,500 give ((12,500 / 10,000) - 1) * 100 = 25,
                             ' shown as "25%". CInt uses banker's rounding, so 2.5 becomes 2 and
                             ' 3.5 becomes 4.
-                            percordif = ((tratrattarsi1 / totori1) - 1) * 100
+                            percordif = ((totaleT1 / totori1) - 1) * 100
                             perori1 = CInt(percordif) & "%"
                         End If
                         If ictotor > 0 And totori2 > 0 Then
-                            percordif = ((tratrattarsi2 / totori2) - 1) * 100
+                            percordif = ((totaleT2 / totori2) - 1) * 100
                             perori2 = CInt(percordif) & "%"
                         End If
                         If ictotor > 0 And totori3 > 0 Then
-                            percordif = ((tratrattarsi3 / totori3) - 1) * 100
+                            percordif = ((totaleT3 / totori3) - 1) * 100
                             perori3 = CInt(percordif) & "%"
                         End If
                         If ictotor > 0 And totori4 > 0 Then
-                            percordif = ((tratrattarsi4 / totori4) - 1) * 100
+                            percordif = ((totaleT4 / totori4) - 1) * 100
                             perori4 = CInt(percordif) & "%"
                         End If
                         If ictotor > 0 And totoo > 0 Then
@@ -385,15 +385,15 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields(8).Value, "N2"),
                                                 Format(rs2.Fields(14).Value, "N"),
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
-                                                Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
+                                                Format(totaleT1 - rs2.Fields(5).Value, "N2"),
                                                 perori1, "", "", "", "", "", "",
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
                                                 totord,
-                                                Format(tratrattarsi1, "N2"),
-                                                Format(tratrattarsi2, "N2"),
-                                                Format(tratrattarsi3, "N2"),
-                                                Format(tratrattarsi4, "N2"))
+                                                Format(totaleT1, "N2"),
+                                                Format(totaleT2, "N2"),
+                                                Format(totaleT3, "N2"),
+                                                Format(totaleT4, "N2"))
                         End If
                         If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = False And CheckBox4.Checked = False Then
                             DataGridBudgetO.Rows.Add(rs2.Fields("ragsocM").Value.ToString,
@@ -406,17 +406,17 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields(8).Value, "N2"),
                                                 Format(rs2.Fields(14).Value, "N"),
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
-                                                Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
+                                                Format(totaleT1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - totori2, "N2"),
+                                                Format(totaleT2 - totori2, "N2"),
                                                 perori2, "", "", "", "",
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
                                                 totord,
-                                                Format(tratrattarsi1, "N2"),
-                                                Format(tratrattarsi2, "N2"),
-                                                Format(tratrattarsi3, "N2"),
-                                                Format(tratrattarsi4, "N2"))
+                                                Format(totaleT1, "N2"),
+                                                Format(totaleT2, "N2"),
+                                                Format(totaleT3, "N2"),
+                                                Format(totaleT4, "N2"))
                         End If
                         If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = True And CheckBox4.Checked = False Then
                             DataGridBudgetO.Rows.Add(rs2.Fields("ragsocM").Value.ToString,
@@ -429,20 +429,20 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields(8).Value, "N2"),
                                                 Format(rs2.Fields(14).Value, "N"),
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
-                                                Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
+                                                Format(totaleT1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - totori2, "N2"),
+                                                Format(totaleT2 - totori2, "N2"),
                                                 perori2,
-                                                Format(tratrattarsi3 - totori3, "N2"),
+                                                Format(totaleT3 - totori3, "N2"),
                                                 perori3,
                                                 "", "",
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
                                                 totord,
-                                                Format(tratrattarsi1, "N2"),
-                                                Format(tratrattarsi2, "N2"),
-                                                Format(tratrattarsi3, "N2"),
-                                                Format(tratrattarsi4, "N2"))
+                                                Format(totaleT1, "N2"),
+                                                Format(totaleT2, "N2"),
+                                                Format(totaleT3, "N2"),
+                                                Format(totaleT4, "N2"))
                         End If
                         If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = True And CheckBox4.Checked = True Then
                             DataGridBudgetO.Rows.Add(rs2.Fields("ragsocM").Value.ToString,
@@ -455,21 +455,21 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields(8).Value, "N2"),
                                                 Format(rs2.Fields(14).Value, "N"),
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
-                                                Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
+                                                Format(totaleT1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - totori2, "N2"),
+                                                Format(totaleT2 - totori2, "N2"),
                                                 perori2,
-                                                Format(tratrattarsi3 - totori3, "N2"),
+                                                Format(totaleT3 - totori3, "N2"),
                                                 perori3,
-                                                Format(tratrattarsi4 - totori4, "N2"),
+                                                Format(totaleT4 - totori4, "N2"),
                                                 perori4,
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
                                                 totord,
-                                                Format(tratrattarsi1, "N2"),
-                                                Format(tratrattarsi2, "N2"),
-                                                Format(tratrattarsi3, "N2"),
-                                                Format(tratrattarsi4, "N2"))
+                                                Format(totaleT1, "N2"),
+                                                Format(totaleT2, "N2"),
+                                                Format(totaleT3, "N2"),
+                                                Format(totaleT4, "N2"))
                         End If
                     End If
                     ' Same steps as the order branch, but summing fatture.F_imponibile and
@@ -488,14 +488,14 @@ Partial Public Class frmLista
                         If FormAttivo = "Clienti" Then strSQL1 = strSQL1 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
                         If rsOT1.State = 1 Then rsOT1.Close()
                         rsOT1.Open(strSQL1, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                        If Not IsDBNull(rsOT1.Fields("totaleordiniT").Value) Then tratrattarsi1 = rsOT1.Fields("totaleordiniT").Value
+                        If Not IsDBNull(rsOT1.Fields("totaleordiniT").Value) Then totaleT1 = rsOT1.Fields("totaleordiniT").Value
                         rsOT1.Close()
 
                         Dim rsOT2 As New ADODB.Recordset
                         data1i = "01/04/" & Year(data1)
                         data2i = "30/06/" & Year(data2)
                         Dim strSQL2 As String = ""
-                        Dim tratrattarsi2 As Double = 0
+                        Dim totaleT2 As Double = 0
                         strSQL2 = "Select target.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA, SUM(fatture.F_imponibile) as totaleordiniT "
                         strSQL2 = strSQL2 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                         strSQL2 = strSQL2 & "Left Join clienti ON target.codcli = clienti.codcli "
@@ -507,13 +507,13 @@ Partial Public Class frmLista
                         If FormAttivo = "Clienti" Then strSQL2 = strSQL2 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
                         If rsOT2.State = 1 Then rsOT2.Close()
                         rsOT2.Open(strSQL2, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                        If Not IsDBNull(rsOT2.Fields("totaleordiniT").Value) Then tratrattarsi2 = rsOT2.Fields("totaleordiniT").Value
+                        If Not IsDBNull(rsOT2.Fields("totaleordiniT").Value) Then totaleT2 = rsOT2.Fields("totaleordiniT").Value
                         rsOT2.Close()
                         Dim rsOT3 As New ADODB.Recordset
                         data1i = "01/07/" & Year(data1)
                         data2i = "30/09/" & Year(data2)
                         Dim strSQL3 As String = ""
-                        Dim tratrattarsi3 As Double = 0
+                        Dim totaleT3 As Double = 0
                         strSQL3 = "Select target.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA, SUM(fatture.F_imponibile) as totaleordiniT "
                         strSQL3 = strSQL3 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                         strSQL3 = strSQL3 & "Left Join clienti ON target.codcli = clienti.codcli "
@@ -526,16 +526,16 @@ Partial Public Class frmLista
                         If rsOT3.State = 1 Then rsOT3.Close()
                         rsOT3.Open(strSQL3, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT3.Fields("totaleordiniT").Value) Then
-                            tratrattarsi3 = rsOT3.Fields("totaleordiniT").Value.ToString
+                            totaleT3 = rsOT3.Fields("totaleordiniT").Value.ToString
                         Else
-                            tratrattarsi3 = 0
+                            totaleT3 = 0
                         End If
                         rsOT3.Close()
                         Dim rsOT4 As New ADODB.Recordset
                         data1i = "01/10/" & Year(data1)
                         data2i = "31/12/" & Year(data2)
                         Dim strSQL4 As String = ""
-                        Dim tratrattarsi4 As Double = 0
+                        Dim totaleT4 As Double = 0
                         strSQL4 = "Select target.*, mandanti.ragsoc as ragsocM, clienti.ragsoc as ragsocC, agenti.ragsoc as ragsocA, SUM(fatture.F_imponibile) as totaleordiniT "
                         strSQL4 = strSQL4 & "From target Left Join mandanti ON target.codman = mandanti.codman "
                         strSQL4 = strSQL4 & "Left Join clienti ON target.codcli = clienti.codcli "
@@ -548,27 +548,27 @@ Partial Public Class frmLista
                         If rsOT4.State = 1 Then rsOT4.Close()
                         rsOT4.Open(strSQL4, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT4.Fields("totaleordiniT").Value) Then
-                            tratrattarsi4 = rsOT4.Fields("totaleordiniT").Value.ToString
+                            totaleT4 = rsOT4.Fields("totaleordiniT").Value.ToString
                         Else
-                            tratrattarsi4 = 0
+                            totaleT4 = 0
                         End If
                         rsOT4.Close()
 
                         Dim percordif As Double = 0
                         If ictotor > 0 Then
-                            percordif = ((tratrattarsi1 / totori1) - 1) * 100
+                            percordif = ((totaleT1 / totori1) - 1) * 100
                             perori1 = CInt(percordif) & "%"
                         End If
                         If ictotor > 0 And totori2 > 0 Then
-                            percordif = ((tratrattarsi2 / totori2) - 1) * 100
+                            percordif = ((totaleT2 / totori2) - 1) * 100
                             perori2 = CInt(percordif) & "%"
                         End If
                         If ictotor > 0 And totori3 > 0 Then
-                            percordif = ((tratrattarsi3 / totori3) - 1) * 100
+                            percordif = ((totaleT3 / totori3) - 1) * 100
                             perori3 = CInt(percordif) & "%"
                         End If
                         If ictotor > 0 And totori4 > 0 Then
-                            percordif = ((tratrattarsi4 / totori4) - 1) * 100
+                            percordif = ((totaleT4 / totori4) - 1) * 100
                             perori4 = CInt(percordif) & "%"
                         End If
                         If ictotor > 0 And totoo > 0 Then
@@ -586,15 +586,15 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields(8).Value, "N2"),
                                                 Format(rs2.Fields(14).Value, "N"),
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
-                                                Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
+                                                Format(totaleT1 - rs2.Fields(5).Value, "N2"),
                                                 perori1, "", "", "", "", "", "",
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
                                                 totord,
-                                                Format(tratrattarsi1, "N2"),
-                                                Format(tratrattarsi2, "N2"),
-                                                Format(tratrattarsi3, "N2"),
-                                                Format(tratrattarsi4, "N2"))
+                                                Format(totaleT1, "N2"),
+                                                Format(totaleT2, "N2"),
+                                                Format(totaleT3, "N2"),
+                                                Format(totaleT4, "N2"))
                         End If
                         If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = False And CheckBox4.Checked = False Then
                             DataGridBudgetO.Rows.Add(rs2.Fields("ragsocM").Value.ToString,
@@ -607,17 +607,17 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields(8).Value, "N2"),
                                                 Format(rs2.Fields(14).Value, "N"),
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
-                                                Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
+                                                Format(totaleT1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - totori2, "N2"),
+                                                Format(totaleT2 - totori2, "N2"),
                                                 perori2, "", "", "", "",
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
                                                 totord,
-                                                Format(tratrattarsi1, "N2"),
-                                                Format(tratrattarsi2, "N2"),
-                                                Format(tratrattarsi3, "N2"),
-                                                Format(tratrattarsi4, "N2"))
+                                                Format(totaleT1, "N2"),
+                                                Format(totaleT2, "N2"),
+                                                Format(totaleT3, "N2"),
+                                                Format(totaleT4, "N2"))
                         End If
                         If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = True And CheckBox4.Checked = False Then
                             DataGridBudgetO.Rows.Add(rs2.Fields("ragsocM").Value.ToString,
@@ -630,20 +630,20 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields(8).Value, "N2"),
                                                 Format(rs2.Fields(14).Value, "N"),
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
-                                                Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
+                                                Format(totaleT1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - totori2, "N2"),
+                                                Format(totaleT2 - totori2, "N2"),
                                                 perori2,
-                                                Format(tratrattarsi3 - totori3, "N2"),
+                                                Format(totaleT3 - totori3, "N2"),
                                                 perori3,
                                                 "", "",
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
                                                 totord,
-                                                Format(tratrattarsi1, "N2"),
-                                                Format(tratrattarsi2, "N2"),
-                                                Format(tratrattarsi3, "N2"),
-                                                Format(tratrattarsi4, "N2"))
+                                                Format(totaleT1, "N2"),
+                                                Format(totaleT2, "N2"),
+                                                Format(totaleT3, "N2"),
+                                                Format(totaleT4, "N2"))
                         End If
                         If CheckBox1.Checked = True And CheckBox2.Checked = True And CheckBox3.Checked = True And CheckBox4.Checked = True Then
                             DataGridBudgetO.Rows.Add(rs2.Fields("ragsocM").Value.ToString,
@@ -656,21 +656,21 @@ Partial Public Class frmLista
                                                 Format(rs2.Fields(8).Value, "N2"),
                                                 Format(rs2.Fields(14).Value, "N"),
                                                 Format(rs2.Fields("totaleordini").Value, "N"),
-                                                Format(tratrattarsi1 - rs2.Fields(5).Value, "N2"),
+                                                Format(totaleT1 - rs2.Fields(5).Value, "N2"),
                                                 perori1,
-                                                Format(tratrattarsi2 - totori2, "N2"),
+                                                Format(totaleT2 - totori2, "N2"),
                                                 perori2,
-                                                Format(tratrattarsi3 - totori3, "N2"),
+                                                Format(totaleT3 - totori3, "N2"),
                                                 perori3,
-                                                Format(tratrattarsi4 - totori4, "N2"),
+                                                Format(totaleT4 - totori4, "N2"),
                                                 perori4,
                                                 Format(totoo, "N2"),
                                                 Format(totoo - ictotor, "N2"),
                                                 totord,
-                                                Format(tratrattarsi1, "N2"),
-                                                Format(tratrattarsi2, "N2"),
-                                                Format(tratrattarsi3, "N2"),
-                                                Format(tratrattarsi4, "N2"))
+                                                Format(totaleT1, "N2"),
+                                                Format(totaleT2, "N2"),
+                                                Format(totaleT3, "N2"),
+                                                Format(totaleT4, "N2"))
                         End If
                     End If
                     ' This is the row just added. It sets only that row's height.

@@ -156,8 +156,8 @@ Partial Public Class frmLista
                 Label1.Text = "BUDGET su Ordinato e Fatturato"
                 strSQLTotale = strSQLTotale & "ORDER BY data,idriga desc, mandanti.ragsoc "
                 ' rs2 is reused for every principal, so it is closed first if it is still open
-                ' from the previous pass (State 1 is adStateOpen).
-                If rs2.State = 1 Then rs2.Close()
+                ' from the previous pass.
+                If rs2.State = ADODB.ObjectStateEnum.adStateOpen Then rs2.Close()
                 rs2.Open(strSQLTotale, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' Read from the single aggregate row right after opening. In customer mode, the
                 ' name is not checked for NULL here.
@@ -267,7 +267,7 @@ Partial Public Class frmLista
                         strSQL1 = strSQL1 & "WHERE idriga > 0 AND ordini.dataord between '" & DateMySql(data1i) & "' AND '" & DateMySql(data2i) & "'"
                         If FormAttivo = "Agenti" Then strSQL1 = strSQL1 & "And target.codage = " & IDCliente & "" & " And target.codman = " & rsman.Fields(1).Value & " AND target.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                         If FormAttivo = "Clienti" Then strSQL1 = strSQL1 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
-                        If rsOT1.State = 1 Then rsOT1.Close()
+                        If rsOT1.State = ADODB.ObjectStateEnum.adStateOpen Then rsOT1.Close()
                         rsOT1.Open(strSQL1, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         ' A quarter with no matching orders yields a NULL sum and leaves the
                         ' actual at 0. The percentage then shows -100% when that quarter's target
@@ -289,7 +289,7 @@ Partial Public Class frmLista
                         strSQL2 = strSQL2 & "WHERE idriga > 0 AND ordini.dataord between '" & DateMySql(data1i) & "' AND '" & DateMySql(data2i) & "'"
                         If FormAttivo = "Agenti" Then strSQL2 = strSQL2 & "And target.codage = " & IDCliente & "" & " And target.codman = " & rsman.Fields(1).Value & " AND target.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                         If FormAttivo = "Clienti" Then strSQL2 = strSQL2 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
-                        If rsOT2.State = 1 Then rsOT2.Close()
+                        If rsOT2.State = ADODB.ObjectStateEnum.adStateOpen Then rsOT2.Close()
                         rsOT2.Open(strSQL2, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT2.Fields("totaleordiniT").Value) Then totaleT2 = rsOT2.Fields("totaleordiniT").Value
                         rsOT2.Close()
@@ -307,7 +307,7 @@ Partial Public Class frmLista
                         strSQL3 = strSQL3 & "WHERE idriga > 0 AND ordini.dataord between '" & DateMySql(data1i) & "' AND '" & DateMySql(data2i) & "'"
                         If FormAttivo = "Agenti" Then strSQL3 = strSQL3 & "And target.codage = " & IDCliente & "" & " And target.codman = " & rsman.Fields(1).Value & " AND target.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                         If FormAttivo = "Clienti" Then strSQL3 = strSQL3 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
-                        If rsOT3.State = 1 Then rsOT3.Close()
+                        If rsOT3.State = ADODB.ObjectStateEnum.adStateOpen Then rsOT3.Close()
                         rsOT3.Open(strSQL3, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT3.Fields("totaleordiniT").Value) Then
                             totaleT3 = rsOT3.Fields("totaleordiniT").Value.ToString
@@ -329,7 +329,7 @@ Partial Public Class frmLista
                         strSQL4 = strSQL4 & "WHERE idriga > 0 AND ordini.dataord between '" & DateMySql(data1i) & "' AND '" & DateMySql(data2i) & "'"
                         If FormAttivo = "Agenti" Then strSQL4 = strSQL4 & "And target.codage = " & IDCliente & "" & " And target.codman = " & rsman.Fields(1).Value & "  AND target.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                         If FormAttivo = "Clienti" Then strSQL4 = strSQL4 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
-                        If rsOT4.State = 1 Then rsOT4.Close()
+                        If rsOT4.State = ADODB.ObjectStateEnum.adStateOpen Then rsOT4.Close()
                         rsOT4.Open(strSQL4, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT4.Fields("totaleordiniT").Value) Then
                             totaleT4 = rsOT4.Fields("totaleordiniT").Value.ToString
@@ -486,7 +486,7 @@ Partial Public Class frmLista
                         strSQL1 = strSQL1 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data1i) & "' AND '" & DateMySql(data2i) & "'"
                         If FormAttivo = "Agenti" Then strSQL1 = strSQL1 & "And target.codage = " & IDCliente & "" & " And target.codman = " & rsman.Fields(1).Value & " AND target.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                         If FormAttivo = "Clienti" Then strSQL1 = strSQL1 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
-                        If rsOT1.State = 1 Then rsOT1.Close()
+                        If rsOT1.State = ADODB.ObjectStateEnum.adStateOpen Then rsOT1.Close()
                         rsOT1.Open(strSQL1, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT1.Fields("totaleordiniT").Value) Then totaleT1 = rsOT1.Fields("totaleordiniT").Value
                         rsOT1.Close()
@@ -505,7 +505,7 @@ Partial Public Class frmLista
                         strSQL2 = strSQL2 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data1i) & "' AND '" & DateMySql(data2i) & "'"
                         If FormAttivo = "Agenti" Then strSQL2 = strSQL2 & "And target.codage = " & IDCliente & "" & " And target.codman = " & rsman.Fields(1).Value & " AND target.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                         If FormAttivo = "Clienti" Then strSQL2 = strSQL2 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
-                        If rsOT2.State = 1 Then rsOT2.Close()
+                        If rsOT2.State = ADODB.ObjectStateEnum.adStateOpen Then rsOT2.Close()
                         rsOT2.Open(strSQL2, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT2.Fields("totaleordiniT").Value) Then totaleT2 = rsOT2.Fields("totaleordiniT").Value
                         rsOT2.Close()
@@ -523,7 +523,7 @@ Partial Public Class frmLista
                         strSQL3 = strSQL3 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data1i) & "' AND '" & DateMySql(data2i) & "'"
                         If FormAttivo = "Agenti" Then strSQL3 = strSQL3 & "And target.codage = " & IDCliente & "" & " And target.codman = " & rsman.Fields(1).Value & " AND target.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                         If FormAttivo = "Clienti" Then strSQL3 = strSQL3 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
-                        If rsOT3.State = 1 Then rsOT3.Close()
+                        If rsOT3.State = ADODB.ObjectStateEnum.adStateOpen Then rsOT3.Close()
                         rsOT3.Open(strSQL3, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT3.Fields("totaleordiniT").Value) Then
                             totaleT3 = rsOT3.Fields("totaleordiniT").Value.ToString
@@ -545,7 +545,7 @@ Partial Public Class frmLista
                         strSQL4 = strSQL4 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(data1i) & "' AND '" & DateMySql(data2i) & "'"
                         If FormAttivo = "Agenti" Then strSQL4 = strSQL4 & "And target.codage = " & IDCliente & "" & " And target.codman = " & rsman.Fields(1).Value & "  AND target.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                         If FormAttivo = "Clienti" Then strSQL4 = strSQL4 & "And target.codcli = " & IDCliente & " And target.codman = " & rsman.Fields(1).Value & " ORDER BY data, idriga desc, mandanti.ragsoc"
-                        If rsOT4.State = 1 Then rsOT4.Close()
+                        If rsOT4.State = ADODB.ObjectStateEnum.adStateOpen Then rsOT4.Close()
                         rsOT4.Open(strSQL4, cn2, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not IsDBNull(rsOT4.Fields("totaleordiniT").Value) Then
                             totaleT4 = rsOT4.Fields("totaleordiniT").Value.ToString
@@ -766,9 +766,9 @@ Partial Public Class frmLista
 ' Reached both at the normal end and through every GoTo. Only the objects still open are closed.
 Chiudi:
             Finally
-            If rsman.State = 1 Then rsman.Close()
-            If rs2.State = 1 Then rs2.Close()
-            If cn2.State = 1 Then cn2.Close()
+            If rsman.State = ADODB.ObjectStateEnum.adStateOpen Then rsman.Close()
+            If rs2.State = ADODB.ObjectStateEnum.adStateOpen Then rs2.Close()
+            If cn2.State = ADODB.ObjectStateEnum.adStateOpen Then cn2.Close()
             End Try
         End If
 

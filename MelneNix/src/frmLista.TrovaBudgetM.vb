@@ -113,8 +113,7 @@ Partial Public Class frmLista
         End If
 
         Label1.Text = "BUDGET su Ordinato e Fatturato"
-        ' State 1 is adStateOpen.
-        If rs.State = 1 Then rs.Close()
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
         rs.Open(sSQL, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         Label2.Text = "MANDANTE : " & TrovaNomedaID("mandanti", CInt(ID))
@@ -215,7 +214,7 @@ Partial Public Class frmLista
                 cTarget0T1 = cTarget0T1 & "WHERE idriga > 0 AND ordini.dataord between '" & DateMySql(datadalPeriodo0Q1) & "' AND '" & DateMySql(dataalPeriodo0Q1) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T1 = cTarget0T1 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If rs000.State = 1 Then rs000.Close()
+                If rs000.State = ADODB.ObjectStateEnum.adStateOpen Then rs000.Close()
                 rs000.Open(cTarget0T1, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 ' The aggregate always yields one row, so the field exists. Null means no orders
                 ' in the quarter and becomes 0.
@@ -239,7 +238,7 @@ Partial Public Class frmLista
                 cTarget0T2 = cTarget0T2 & "WHERE idriga > 0 And ordini.dataord between '" & DateMySql(datadalPeriodo0Q2) & "' AND '" & DateMySql(dataalPeriodo0Q2) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T2 = cTarget0T2 & "And ISNULL(target.CodCli) And ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If rs00.State = 1 Then rs00.Close()
+                If rs00.State = ADODB.ObjectStateEnum.adStateOpen Then rs00.Close()
                 rs00.Open(cTarget0T2, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not IsDBNull(rs00("totaleordiniT").Value) Then
                     T2 = rs00("totaleordiniT").Value
@@ -261,7 +260,7 @@ Partial Public Class frmLista
                 cTarget0T3 = cTarget0T3 & "WHERE idriga > 0 AND ordini.dataord between '" & DateMySql(datadalPeriodo0Q3) & "' AND '" & DateMySql(dataalPeriodo0Q3) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T3 = cTarget0T3 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If rs01.State = 1 Then rs01.Close()
+                If rs01.State = ADODB.ObjectStateEnum.adStateOpen Then rs01.Close()
                 rs01.Open(cTarget0T3, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not IsDBNull(rs01("totaleordiniT").Value) Then
                     T3 = rs01("totaleordiniT").Value.ToString()
@@ -284,7 +283,7 @@ Partial Public Class frmLista
                 cTarget0T4 = cTarget0T4 & "WHERE idriga > 0 AND ordini.dataord between '" & DateMySql(datadalPeriodo0Q4) & "' AND '" & DateMySql(dataalPeriodo0Q4) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T4 = cTarget0T4 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If rs02.State = 1 Then rs02.Close()
+                If rs02.State = ADODB.ObjectStateEnum.adStateOpen Then rs02.Close()
                 rs02.Open(cTarget0T4, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not IsDBNull(rs02("totaleordiniT").Value) Then
                     T4 = rs02("totaleordiniT").Value.ToString()
@@ -366,7 +365,7 @@ Partial Public Class frmLista
                 cTarget0T1 = cTarget0T1 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q1) & "' AND '" & DateMySql(dataalPeriodo0Q1) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T1 = cTarget0T1 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If rs000.State = 1 Then rs000.Close()
+                If rs000.State = ADODB.ObjectStateEnum.adStateOpen Then rs000.Close()
                 rs000.Open(cTarget0T1, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not IsDBNull(rs000("totaleordiniT").Value) Then
                     T1 = rs000("totaleordiniT").Value
@@ -388,7 +387,7 @@ Partial Public Class frmLista
                 cTarget0T2 = cTarget0T2 & "WHERE idriga > 0 And fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q2) & "' AND '" & DateMySql(dataalPeriodo0Q2) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T2 = cTarget0T2 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If rs00.State = 1 Then rs00.Close()
+                If rs00.State = ADODB.ObjectStateEnum.adStateOpen Then rs00.Close()
                 rs00.Open(cTarget0T2, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not IsDBNull(rs00("totaleordiniT").Value) Then
                     T2 = rs00("totaleordiniT").Value
@@ -410,7 +409,7 @@ Partial Public Class frmLista
                 cTarget0T3 = cTarget0T3 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q3) & "' AND '" & DateMySql(dataalPeriodo0Q3) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T3 = cTarget0T3 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If rs01.State = 1 Then rs01.Close()
+                If rs01.State = ADODB.ObjectStateEnum.adStateOpen Then rs01.Close()
                 rs01.Open(cTarget0T3, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not IsDBNull(rs01("totaleordiniT").Value) Then
                     T3 = rs01("totaleordiniT").Value.ToString()
@@ -432,7 +431,7 @@ Partial Public Class frmLista
                 cTarget0T4 = cTarget0T4 & "WHERE idriga > 0 AND fatture.F_datafat between '" & DateMySql(datadalPeriodo0Q4) & "' AND '" & DateMySql(dataalPeriodo0Q4) & "' AND target.Competenza = '" & sCompetenza & "' "
                 cTarget0T4 = cTarget0T4 & "AND ISNULL(target.CodCli) AND ISNULL(target.CodAge) And target.codman = " & sIDMan & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If rs02.State = 1 Then rs02.Close()
+                If rs02.State = ADODB.ObjectStateEnum.adStateOpen Then rs02.Close()
                 rs02.Open(cTarget0T4, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not IsDBNull(rs02("totaleordiniT").Value) Then
                     T4 = rs02("totaleordiniT").Value.ToString()

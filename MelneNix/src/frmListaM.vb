@@ -139,7 +139,7 @@ Partial Public Class frmLista
 
         MySQLL = MySQLL & "ORDER BY data,idriga desc, mandanti.ragsoc "
 
-        If tbTarget.State = 1 Then tbTarget.Close()
+        If tbTarget.State = ADODB.ObjectStateEnum.adStateOpen Then tbTarget.Close()
         tbTarget.Open(MySQLL, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' The monthly targets start at 0 and are overwritten by the positional reads below.
@@ -236,7 +236,7 @@ Partial Public Class frmLista
                 ' the client code in it.
                 If Formattivo = "Clienti" Then MySQLtca0 = MySQLtca0 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca0.State = 1 Then tbOrdinestca0.Close()
+                If tbOrdinestca0.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca0.Close()
                 tbOrdinestca0.Open(MySQLtca0, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' A month without orders sums to NULL and is shown as 0.00.
                 If IsDBNull(tbOrdinestca0.Fields("totaleordiniT").Value) = False Then importotot0 = tbOrdinestca0.Fields("totaleordiniT").Value Else importotot0 = 0
@@ -264,7 +264,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca = MySQLtca & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca = MySQLtca & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca.State = 1 Then tbOrdinestca.Close()
+                If tbOrdinestca.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca.Close()
                 tbOrdinestca.Open(MySQLtca, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca.Fields("totaleordiniT").Value) = False Then importotot = tbOrdinestca.Fields("totaleordiniT").Value Else importotot = 0
                 tbOrdinestca.Close()
@@ -288,7 +288,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca1 = MySQLtca1 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca1 = MySQLtca1 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca1.State = 1 Then tbOrdinestca1.Close()
+                If tbOrdinestca1.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca1.Close()
                 tbOrdinestca1.Open(MySQLtca1, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca1.Fields("totaleordiniT").Value) = False Then importotot1 = tbOrdinestca1.Fields("totaleordiniT").Value.ToString Else importotot1 = 0
                 tbOrdinestca1.Close()
@@ -313,7 +313,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca2 = MySQLtca2 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca2 = MySQLtca2 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca2.State = 1 Then tbOrdinestca2.Close()
+                If tbOrdinestca2.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca2.Close()
                 tbOrdinestca2.Open(MySQLtca2, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca2.Fields("totaleordiniT").Value) = False Then importotot2 = tbOrdinestca2.Fields("totaleordiniT").Value.ToString Else importotot2 = 0
                 tbOrdinestca2.Close()
@@ -337,7 +337,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca3 = MySQLtca3 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca3 = MySQLtca3 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca3.State = 1 Then tbOrdinestca2.Close()
+                If tbOrdinestca3.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca2.Close()
                 tbOrdinestca3.Open(MySQLtca3, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca3.Fields("totaleordiniT").Value) = False Then importotot3 = tbOrdinestca3.Fields("totaleordiniT").Value.ToString Else importotot3 = 0
                 tbOrdinestca3.Close()
@@ -362,7 +362,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca4 = MySQLtca4 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca4 = MySQLtca4 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca4.State = 1 Then tbOrdinestca4.Close()
+                If tbOrdinestca4.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca4.Close()
                 tbOrdinestca4.Open(MySQLtca4, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca4.Fields("totaleordiniT").Value) = False Then importotot4 = tbOrdinestca4.Fields("totaleordiniT").Value.ToString Else importotot4 = 0
                 tbOrdinestca4.Close()
@@ -386,7 +386,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca5 = MySQLtca5 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca5 = MySQLtca5 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca5.State = 1 Then tbOrdinestca5.Close()
+                If tbOrdinestca5.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca5.Close()
                 tbOrdinestca5.Open(MySQLtca5, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca5.Fields("totaleordiniT").Value) = False Then importotot5 = tbOrdinestca5.Fields("totaleordiniT").Value.ToString Else importotot5 = 0
                 tbOrdinestca5.Close()
@@ -410,7 +410,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca6 = MySQLtca6 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca6 = MySQLtca6 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca6.State = 1 Then tbOrdinestca6.Close()
+                If tbOrdinestca6.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca6.Close()
                 tbOrdinestca6.Open(MySQLtca6, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca6.Fields("totaleordiniT").Value) = False Then importotot6 = tbOrdinestca6.Fields("totaleordiniT").Value.ToString Else importotot6 = 0
                 tbOrdinestca6.Close()
@@ -435,7 +435,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca7 = MySQLtca7 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca7 = MySQLtca7 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca7.State = 1 Then tbOrdinestca7.Close()
+                If tbOrdinestca7.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca7.Close()
                 tbOrdinestca7.Open(MySQLtca7, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca7.Fields("totaleordiniT").Value) = False Then importotot7 = tbOrdinestca7.Fields("totaleordiniT").Value.ToString Else importotot7 = 0
                 tbOrdinestca7.Close()
@@ -459,7 +459,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca8 = MySQLtca8 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca8 = MySQLtca8 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca8.State = 1 Then tbOrdinestca8.Close()
+                If tbOrdinestca8.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca8.Close()
                 tbOrdinestca8.Open(MySQLtca8, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca8.Fields("totaleordiniT").Value) = False Then importotot8 = tbOrdinestca8.Fields("totaleordiniT").Value.ToString Else importotot8 = 0
                 tbOrdinestca8.Close()
@@ -484,7 +484,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca9 = MySQLtca9 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca9 = MySQLtca9 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca9.State = 1 Then tbOrdinestca9.Close()
+                If tbOrdinestca9.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca9.Close()
                 tbOrdinestca9.Open(MySQLtca9, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca9.Fields("totaleordiniT").Value) = False Then importotot9 = tbOrdinestca9.Fields("totaleordiniT").Value.ToString Else importotot9 = 0
                 tbOrdinestca9.Close()
@@ -509,7 +509,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca10 = MySQLtca10 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca10 = MySQLtca10 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca10.State = 1 Then tbOrdinestca10.Close()
+                If tbOrdinestca10.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca10.Close()
                 tbOrdinestca10.Open(MySQLtca10, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca10.Fields("totaleordiniT").Value) = False Then importotot10 = tbOrdinestca10.Fields("totaleordiniT").Value.ToString Else importotot10 = 0
                 tbOrdinestca10.Close()
@@ -745,7 +745,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca0 = MySQLtca0 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca0 = MySQLtca0 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca0.State = 1 Then tbOrdinestca0.Close()
+                If tbOrdinestca0.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca0.Close()
                 tbOrdinestca0.Open(MySQLtca0, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' An empty invoice month sums to NULL and is shown as 0.00.
                 If IsDBNull(tbOrdinestca0.Fields("totaleordiniT").Value) = False Then importotot0 = tbOrdinestca0.Fields("totaleordiniT").Value Else importotot0 = 0
@@ -770,7 +770,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca = MySQLtca & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca = MySQLtca & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca.State = 1 Then tbOrdinestca.Close()
+                If tbOrdinestca.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca.Close()
                 tbOrdinestca.Open(MySQLtca, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca.Fields("totaleordiniT").Value) = False Then importotot = tbOrdinestca.Fields("totaleordiniT").Value Else importotot = 0
                 tbOrdinestca.Close()
@@ -795,7 +795,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca1 = MySQLtca1 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca1 = MySQLtca1 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca1.State = 1 Then tbOrdinestca1.Close()
+                If tbOrdinestca1.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca1.Close()
                 tbOrdinestca1.Open(MySQLtca1, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca1.Fields("totaleordiniT").Value) = False Then importotot1 = tbOrdinestca1.Fields("totaleordiniT").Value.ToString Else importotot1 = 0
                 tbOrdinestca1.Close()
@@ -819,7 +819,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca2 = MySQLtca2 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca2 = MySQLtca2 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca2.State = 1 Then tbOrdinestca2.Close()
+                If tbOrdinestca2.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca2.Close()
                 tbOrdinestca2.Open(MySQLtca2, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca2.Fields("totaleordiniT").Value) = False Then importotot2 = tbOrdinestca2.Fields("totaleordiniT").Value.ToString Else importotot2 = 0
                 tbOrdinestca2.Close()
@@ -843,7 +843,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca3 = MySQLtca3 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca3 = MySQLtca3 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca3.State = 1 Then tbOrdinestca2.Close()
+                If tbOrdinestca3.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca2.Close()
                 tbOrdinestca3.Open(MySQLtca3, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca3.Fields("totaleordiniT").Value) = False Then importotot3 = tbOrdinestca3.Fields("totaleordiniT").Value.ToString Else importotot3 = 0
                 tbOrdinestca3.Close()
@@ -867,7 +867,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca4 = MySQLtca4 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca4 = MySQLtca4 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca4.State = 1 Then tbOrdinestca4.Close()
+                If tbOrdinestca4.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca4.Close()
                 tbOrdinestca4.Open(MySQLtca4, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca4.Fields("totaleordiniT").Value) = False Then importotot4 = tbOrdinestca4.Fields("totaleordiniT").Value.ToString Else importotot4 = 0
                 tbOrdinestca4.Close()
@@ -891,7 +891,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca5 = MySQLtca5 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca5 = MySQLtca5 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca5.State = 1 Then tbOrdinestca5.Close()
+                If tbOrdinestca5.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca5.Close()
                 tbOrdinestca5.Open(MySQLtca5, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca5.Fields("totaleordiniT").Value) = False Then importotot5 = tbOrdinestca5.Fields("totaleordiniT").Value.ToString Else importotot5 = 0
                 tbOrdinestca5.Close()
@@ -915,7 +915,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca6 = MySQLtca6 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca6 = MySQLtca6 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca6.State = 1 Then tbOrdinestca6.Close()
+                If tbOrdinestca6.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca6.Close()
                 tbOrdinestca6.Open(MySQLtca6, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca6.Fields("totaleordiniT").Value) = False Then importotot6 = tbOrdinestca6.Fields("totaleordiniT").Value.ToString Else importotot6 = 0
                 tbOrdinestca6.Close()
@@ -940,7 +940,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca7 = MySQLtca7 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca7 = MySQLtca7 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca7.State = 1 Then tbOrdinestca7.Close()
+                If tbOrdinestca7.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca7.Close()
                 tbOrdinestca7.Open(MySQLtca7, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca7.Fields("totaleordiniT").Value) = False Then importotot7 = tbOrdinestca7.Fields("totaleordiniT").Value.ToString Else importotot7 = 0
                 tbOrdinestca7.Close()
@@ -964,7 +964,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca8 = MySQLtca8 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca8 = MySQLtca8 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca8.State = 1 Then tbOrdinestca8.Close()
+                If tbOrdinestca8.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca8.Close()
                 tbOrdinestca8.Open(MySQLtca8, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca8.Fields("totaleordiniT").Value) = False Then importotot8 = tbOrdinestca8.Fields("totaleordiniT").Value.ToString Else importotot8 = 0
                 tbOrdinestca8.Close()
@@ -989,7 +989,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca9 = MySQLtca9 & "And targetm.codage = " & IDAgente & " And targetm.codman = " & IDMandante & "  AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca9 = MySQLtca9 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca9.State = 1 Then tbOrdinestca9.Close()
+                If tbOrdinestca9.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca9.Close()
                 tbOrdinestca9.Open(MySQLtca9, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca9.Fields("totaleordiniT").Value) = False Then importotot9 = tbOrdinestca9.Fields("totaleordiniT").Value.ToString Else importotot9 = 0
                 tbOrdinestca9.Close()
@@ -1014,7 +1014,7 @@ Partial Public Class frmLista
                 If Formattivo = "Agenti" Then MySQLtca10 = MySQLtca10 & "And targetm.codage = " & IDAgente & " AND targetm.codman = " & IDMandante & " AND targetm.codcli IS NULL ORDER BY data, idriga desc, mandanti.ragsoc"
                 If Formattivo = "Clienti" Then MySQLtca10 = MySQLtca10 & "And targetm.codcli = " & IDAgente & " And targetm.codman = " & IDMandante & " ORDER BY data, idriga desc, mandanti.ragsoc"
 
-                If tbOrdinestca10.State = 1 Then tbOrdinestca10.Close()
+                If tbOrdinestca10.State = ADODB.ObjectStateEnum.adStateOpen Then tbOrdinestca10.Close()
                 tbOrdinestca10.Open(MySQLtca10, Db1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If IsDBNull(tbOrdinestca10.Fields("totaleordiniT").Value) = False Then importotot10 = tbOrdinestca10.Fields("totaleordiniT").Value.ToString Else importotot10 = 0
                 tbOrdinestca10.Close()
@@ -1204,10 +1204,10 @@ Partial Public Class frmLista
         Finally
         ' This is reached after the no-match message as well, so the main recordset is released on
         ' both paths.
-        If tbTarget.State = 1 Then tbTarget.Close()
+        If tbTarget.State = ADODB.ObjectStateEnum.adStateOpen Then tbTarget.Close()
 
         ' The shared connection closes last, after every recordset that used it has been closed.
-        If Db1.State = 1 Then Db1.Close()
+        If Db1.State = ADODB.ObjectStateEnum.adStateOpen Then Db1.Close()
         End Try
 
     End Sub

@@ -297,7 +297,7 @@ Partial Public Class frmEvasionePiu
         Dim FineMese, ivaprim As String
         Dim NumGIva As Integer
 
-        If txtIDPag.Text.ToString = "" Then
+        If txtIDPag.Text = "" Then
             MsgBox("Selezionare la modalità di pagamento", MsgBoxStyle.Critical)
             Exit Sub
         Else

@@ -54,8 +54,8 @@ Partial Public Class frmEvasionePiu
     End Sub
 
     Private Sub txtNumOrd1_KeyUp(sender As Object, e As KeyEventArgs) Handles txtNumOrd1.KeyUp
-        ' KeyValue 120 is Keys.F9, so F9 in this box loads the open orders.
-        If e.KeyValue = 120 Then
+        ' F9 in this box loads the open orders.
+        If e.KeyValue = Keys.F9 Then
             ' Only the customer's text is checked; the principal and customer ids are passed as
             ' CInt of the selected values.
             If cbCliente.Text <> "" Then

@@ -22,7 +22,7 @@ Partial Public Class frmEvasionePiu
         ' Each parameter is sized to the length of its value.
         ObjCmd.Parameters.Append(ObjCmd.CreateParameter("codman", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(IDMandante), IDMandante))
         ObjCmd.Parameters.Append(ObjCmd.CreateParameter("codcli", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(IDCliente), IDCliente))
-        ObjRs.Open(ObjCmd, , 2, 3)
+        ObjRs.Open(ObjCmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' When no mand_cli row matches, the agent and payment fields keep whatever they held
         ' before.
         If ObjRs.EOF = False Then
@@ -372,7 +372,7 @@ Partial Public Class frmEvasionePiu
         If txtIDPag.Text = "" Then Exit Sub
         'Trova Tipo di pagamento
         strSql = "select * from tabpagamenti where codpag =" & IDPag
-        ObjRs.Open(strSql, ObjCn, 2, 3)
+        ObjRs.Open(strSql, ObjCn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If ObjRs.EOF = False Then
             If IsDBNull(ObjRs!despag.Value) = False Then
                 txtDescrizione.Text = ObjRs!despag

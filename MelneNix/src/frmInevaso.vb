@@ -111,9 +111,8 @@ Public Class frmInevaso
 
             ' sql_big_selects is a session variable, so it is set on this same connection before
             ' the join. Without it, MySQL can refuse a join it estimates above max_join_size.
-            ' Cursor 2 and lock 3 are the ADO dynamic cursor and optimistic lock.
-            RsOrdini.Open("SET session sql_big_selects=1;", Cnn, 2, 3)
-            RsOrdini.Open(StringaSql, Cnn, 2, 3)
+            RsOrdini.Open("SET session sql_big_selects=1;", Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            RsOrdini.Open(StringaSql, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If RsOrdini.EOF Then
                 MsgBox("ATTENZIONE ! - Nessun ordine trovato.", vbInformation)
@@ -129,12 +128,12 @@ Public Class frmInevaso
 
                 ' An ADO recordset must be closed before it is opened again, and Rs is reused for
                 ' every order.
-                If Rs.State = 1 Then Rs.Close()
+                If Rs.State = ADODB.ObjectStateEnum.adStateOpen Then Rs.Close()
                 ' Only lines whose NR differs from fatturato count as unfulfilled, and each adds
                 ' its whole Totale, not just the uninvoiced share. A line of 10 pieces with 4
                 ' invoiced and Totale 100.00 adds 100.00.
                 StringaSql = "select * from dettordini where idordine=" & RsOrdini.Fields("idordine").Value & " AND NR <> fatturato"
-                Rs.Open(StringaSql, Cnn, 2, 3)
+                Rs.Open(StringaSql, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 While Rs.EOF = False
                     Importo = Importo + Rs.Fields("Totale").Value
                     Rs.MoveNext()
@@ -192,9 +191,9 @@ Public Class frmInevaso
             lblCaric1.Visible = False
             Application.DoEvents()
         Catch ex As Exception
-            If Rs.State = 1 Then Rs.Close()
-            If RsOrdini.State = 1 Then RsOrdini.Close()
-            If Cnn.State = 1 Then Cnn.Close()
+            If Rs.State = ADODB.ObjectStateEnum.adStateOpen Then Rs.Close()
+            If RsOrdini.State = ADODB.ObjectStateEnum.adStateOpen Then RsOrdini.Close()
+            If Cnn.State = ADODB.ObjectStateEnum.adStateOpen Then Cnn.Close()
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             lblCaric1.Visible = False
             MsgBox(ex.Message, vbExclamation)
@@ -343,8 +342,8 @@ Public Class frmInevaso
         StringaSql = StringaSql & "LEFT JOIN destinazioni ON ordini.iddest = destinazioni.idriga "
         StringaSql = StringaSql & "WHERE idordine>0 " & Criteri & " AND (evaso = 0 or evaso = 2)  ORDER BY ordini.idordine DESC"
 
-        RsDett.Open("SET session sql_big_selects=1;", Cnn, 2, 3)
-        RsDett.Open(StringaSql, Cnn, 2, 3)
+        RsDett.Open("SET session sql_big_selects=1;", Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        RsDett.Open(StringaSql, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' Creo una tabella separata
         Dim tab As New DataTable
@@ -361,7 +360,7 @@ Public Class frmInevaso
         RsDett.Close()
         NB.Text = "N° : " & tab.Rows.Count - 1
 
-        Rs1.Open(StringaSql, Cnn, 2, 3)
+        Rs1.Open(StringaSql, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' The For bound is read once when the loop starts, so rows added to tab inside the loop do
         ' not lengthen it. Rs1 repeats the first pass's query and advances one order per
@@ -376,8 +375,8 @@ Public Class frmInevaso
             StringaSql = StringaSql & "LEFT JOIN destinazioni ON ordini.iddest = destinazioni.idriga "
             StringaSql = StringaSql & "WHERE idordine>0 AND ordini.idordine= " & Rs1.Fields("idordine").Value
 
-            RsDett.Open("SET session sql_big_selects=1;", Cnn, 2, 3)
-            RsDett.Open(StringaSql, Cnn, 2, 3)
+            RsDett.Open("SET session sql_big_selects=1;", Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            RsDett.Open(StringaSql, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Dim NomeCli As String = ""
             Dim NRTotale As Double = 0
@@ -401,19 +400,19 @@ Public Class frmInevaso
                 ImponibileOrdine = 0
             End If
 
-            If Rs.State = 1 Then Rs.Close()
+            If Rs.State = ADODB.ObjectStateEnum.adStateOpen Then Rs.Close()
 
             StringaSql = "select * from dettordini where idordine=" & Rs1.Fields("idordine").Value & " AND NR <> fatturato"
-            Rs.Open(StringaSql, Cnn, 2, 3)
+            Rs.Open(StringaSql, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             While Rs.EOF = False
                 NRTotale = NRTotale + Rs.Fields("Totale").Value
                 Rs.MoveNext()
             End While
 
-            If Rs.State = 1 Then Rs.Close()
+            If Rs.State = ADODB.ObjectStateEnum.adStateOpen Then Rs.Close()
 
             StringaSql = "select * from dettordini where idordine=" & Rs1.Fields("idordine").Value & " AND ImpFatturato<>0"
-            Rs.Open(StringaSql, Cnn, 2, 3)
+            Rs.Open(StringaSql, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             While Rs.EOF = False
                 NRFatturato = NRFatturato + Rs.Fields("ImpFatturato").Value
                 Rs.MoveNext()
@@ -451,7 +450,7 @@ Public Class frmInevaso
 
             StringaSql = "select * from dettordini where idordine=" & Rs1.Fields("idordine").Value & " AND NR <> fatturato"
 
-            RsDett.Open(StringaSql, Cnn, 2, 3)
+            RsDett.Open(StringaSql, Cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             While RsDett.EOF = False
 
 
@@ -510,10 +509,10 @@ Public Class frmInevaso
         lblTot3.Visible = True
 
         Finally
-            If Rs.State = 1 Then Rs.Close()
-            If RsDett.State = 1 Then RsDett.Close()
-            If Rs1.State = 1 Then Rs1.Close()
-            If Cnn.State = 1 Then Cnn.Close()
+            If Rs.State = ADODB.ObjectStateEnum.adStateOpen Then Rs.Close()
+            If RsDett.State = ADODB.ObjectStateEnum.adStateOpen Then RsDett.Close()
+            If Rs1.State = ADODB.ObjectStateEnum.adStateOpen Then Rs1.Close()
+            If Cnn.State = ADODB.ObjectStateEnum.adStateOpen Then Cnn.Close()
             System.Windows.Forms.Cursor.Current = Old1
             lblCaric.Visible = False
         End Try

@@ -136,7 +136,7 @@ InserisciRiga:
         RsArt.Fields("codman").Value = txtIDMan.Text
         RsArt.Fields("codcli").Value = txtIDCli.Text
         RsArt.Fields("codart").Value = txtCodArticolo.Text
-        RsArt.Fields("Descrizione").Value = txtDesArticolo.Text.ToString
+        RsArt.Fields("Descrizione").Value = txtDesArticolo.Text
         RsArt.Fields("um").Value = cbUM.Text
         RsArt.Fields("Conf").Value = txtCF.Text
         RsArt.Fields("Qnt").Value = txtQnt.Text

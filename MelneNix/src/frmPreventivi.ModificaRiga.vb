@@ -269,7 +269,7 @@ Partial Public Class frmPreventivi
         recDett.Open(txtSql, conn, 2, 3)
 
         recDett.Fields("codart").Value = txtCodArticolo.Text
-        recDett.Fields("Descrizione").Value = txtDesArticolo.Text.ToString
+        recDett.Fields("Descrizione").Value = txtDesArticolo.Text
         recDett.Fields("um").Value = cbUM.Text
         recDett.Fields("moltiplicatore").Value = txtMolt.Text
         recDett.Fields("Conf").Value = txtCF.Text

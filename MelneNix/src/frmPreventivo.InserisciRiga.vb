@@ -289,7 +289,7 @@ ControlloTrovatoNO:
 
     RecDett.Fields("codcli").Value = txtIDCli.Text
     RecDett.Fields("codart").Value = txtCodArticolo.Text
-    RecDett.Fields("Descrizione").Value = txtDesArticolo.Text.ToString
+    RecDett.Fields("Descrizione").Value = txtDesArticolo.Text
     RecDett.Fields("um").Value = Trim(cbUM.Text)
 
     RecDett.Fields("Conf").Value = txtCF.Text

@@ -169,7 +169,7 @@ Partial Public Class frmPreventivo
         ' writes throw.
         rs1.Open(SS, cn, 2, 3)
         rs1.Fields.Item("codart").Value = txtCodArticolo.Text
-        rs1.Fields.Item("Descrizione").Value = txtDesArticolo.Text.ToString
+        rs1.Fields.Item("Descrizione").Value = txtDesArticolo.Text
         rs1.Fields.Item("um").Value = cbUM.Text
         rs1.Fields.Item("moltiplicatore").Value = txtMolt.Text
         rs1.Fields.Item("Conf").Value = txtCF.Text

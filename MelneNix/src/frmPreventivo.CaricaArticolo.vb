@@ -116,7 +116,7 @@ Partial Public Class frmPreventivo
                 ' codcli = 0.
                 stringa3 = stringa3 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
                 ' In ADODB, 2 is adOpenDynamic and 3 is adLockOptimistic.
-                rs2.Open(stringa3, conn1, 2, 3)
+                rs2.Open(stringa3, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rs2.EOF Then
                     ' The column set is Sc_<list>_01 to _05. A list outside "1" to "4" leaves the
                     ' discount fields as they were before this method.
@@ -158,7 +158,7 @@ Partial Public Class frmPreventivo
                 strSQL = "SELECT listino.IDMag, listino.CodiceArticolo, listino.Descrizione, listino.`ListinoASS`, listino.`ListinoRIV`, listino.`ListinoCLI`, listino.`Quantita`, listino.Soglia, listino.IDpos, listino.IDcat, listino.Var1, listino.Var2, listino.Var3, listino.Var4, listino.`Singola unita misura`, listino.`Codice Barre`, listino.IDFam, listino.Costo, listino.IDprov, listino.IDMan, listino.ScontoArticolo1, listino.ScontoArticolo2, listino.ScontoArticolo3, listino.ScontoArticolo4, listino.ScontoArticolo5, listino.`Unitadimisura`, listino.Confezione, listino.IDNote, listino.Pezzatura, listino.`Pezzatura unica`, listino.AccettaSconto, listino.IDMis, listino.IDPez, listino.`NoteArticolo`, listino.IDColoriture, listino.`Prezzo banco`, listino.`Prezzo installatore`, listino.`Coloritura unica`, listino.`Tipo confezione`, listino.IDschel, listino.`Blocca sconto`, listino.IDLin, listino.Bloccastampa, listino.PercIva, listino.SubDescrizione, listino.Imposta, listino.DataListino1, listino.DataListino2"
                 strSQL = strSQL & " FROM listino"
                 strSQL = strSQL & " WHERE  listino.idman = " & txtIDMan.Text & ADDWHERE & " order by listino.codicearticolo limit 100"
-                rs2.Open(strSQL, conn1, 2, 3)
+                rs2.Open(strSQL, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rs2.EOF Then
                     Application.DoEvents()
 
@@ -193,7 +193,7 @@ Partial Public Class frmPreventivo
                 stringa3 = "SELECT *"
                 stringa3 = stringa3 & " FROM mand_cli"
                 stringa3 = stringa3 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
-                rs2.Open(stringa3, conn1, 2, 3)
+                rs2.Open(stringa3, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rs2.EOF Then
                     If cbListino.Text = "1" Then
                         txtSc1.Text = rs2.Fields("Sc_1_01").Value
@@ -255,7 +255,7 @@ Partial Public Class frmPreventivo
                 strSQL = "SELECT *"
                 strSQL = strSQL & " FROM listino"
                 strSQL = strSQL & " WHERE  listino.idman = " & txtIDMan.Text & ADDWHERE & " order by listino.codicearticolo limit 100"
-                rs2.Open(strSQL, conn1, 2, 3)
+                rs2.Open(strSQL, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 lblCaric.Visible = True
                 Application.DoEvents()
                 If Not rs2.EOF Then
@@ -289,7 +289,7 @@ Partial Public Class frmPreventivo
                 stringa3 = "SELECT *"
                 stringa3 = stringa3 & " FROM mand_cli"
                 stringa3 = stringa3 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
-                rs2.Open(stringa3, conn1, 2, 3)
+                rs2.Open(stringa3, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rs2.EOF Then
                     ' A NULL in these three columns is shown as 0, as in the other client
                     ' branches.
@@ -324,7 +324,7 @@ Partial Public Class frmPreventivo
                     strSQL = "SELECT * FROM famiglie"
                     strSQL = strSQL & " WHERE  idman = " & txtIDMan.Text & " AND idcli = " & Val(txtIDCli.Text) & ""
                 End If
-                rs2.Open(strSQL, conn1, 2, 3)
+                rs2.Open(strSQL, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 Application.DoEvents()
                 If Not rs2.EOF Then
                     txtSc1.Text = rs2.Fields("sconto1").Value
@@ -350,7 +350,7 @@ Partial Public Class frmPreventivo
                     strSQL = "SELECT * FROM famiglie"
                     strSQL = strSQL & " WHERE  idman = " & txtIDMan.Text & " AND idcli = " & Val(txtIDCli.Text) & ""
                 End If
-                rs2.Open(strSQL, conn1, 2, 3)
+                rs2.Open(strSQL, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 Application.DoEvents()
                 If Not rs2.EOF Then
                     txtSc1.Text = rs2.Fields("sconto1").Value
@@ -364,7 +364,7 @@ Partial Public Class frmPreventivo
                 stringa3 = "SELECT *"
                 stringa3 = stringa3 & " FROM mand_cli"
                 stringa3 = stringa3 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
-                rs2.Open(stringa3, conn1, 2, 3)
+                rs2.Open(stringa3, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rs2.EOF Then
                     If Not IsDBNull(rs2.Fields("clipercaz").Value) Then
                         txtPercAz.Text = rs2.Fields("clipercaz").Value
@@ -396,7 +396,7 @@ Partial Public Class frmPreventivo
                     strSQL = "SELECT * FROM famiglie"
                     strSQL = strSQL & " WHERE  idman = " & txtIDMan.Text & " AND idcli = " & Val(txtIDCli.Text) & ""
                 End If
-                rs2.Open(strSQL, conn1, 2, 3)
+                rs2.Open(strSQL, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 Application.DoEvents()
                 If Not rs2.EOF Then
                     txtSc1.Text = rs2.Fields("sconto1").Value
@@ -411,7 +411,7 @@ Partial Public Class frmPreventivo
                 strSQL = strSQL & " FROM listino"
                 strSQL = strSQL & " WHERE  listino.idman = " & txtIDMan.Text & ADDWHERE & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(strSQL, conn1, 2, 3)
+                rs2.Open(strSQL, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rs2.EOF Then
                     Application.DoEvents()
 

@@ -118,7 +118,7 @@ Partial Public Class frmPreventivo
         conn.ConnectionString = strConn
         conn.Open()
         conn.BeginTrans()
-        rs1.Open("select * from listino", conn, 2, 3)
+        rs1.Open("select * from listino", conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         rs1.AddNew()
         rs1.Fields("idman").Value = txtIDMan.Text
         rs1.Fields("codicearticolo").Value = txtCodArticolo.Text
@@ -146,13 +146,13 @@ Partial Public Class frmPreventivo
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
         ' A principal with sizes and colours (mandanti.TC = "SI") takes its lines through frmVarianti2: Tag "V".
-        Rs.Open(ComandoSql(Cn, "select TC from mandanti where codman = ?", CInt(IDMandante)), , 2, 3)
+        Rs.Open(ComandoSql(Cn, "select TC from mandanti where codman = ?", CInt(IDMandante)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         txtIDMan.Tag = If(Not Rs.EOF AndAlso Rs.Fields(0).Value & "" = "SI", "V", "")
         Rs.Close()
         cmdVarianti.Visible = (txtIDMan.Tag = "V")
         cmdIns.Visible = Not cmdVarianti.Visible
         cmdVarianti.Location = New Point(1103, 71)
-        Rs.Open(ComandoSql(Cn, "select * from mand_cli where codman = ? AND codcli = ?", IDMandante, IDCliente), , 2, 3)
+        Rs.Open(ComandoSql(Cn, "select * from mand_cli where codman = ? AND codcli = ?", IDMandante, IDCliente), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Rs.EOF = False Then
             txtIDAge.Text = Rs.Fields("codage").Value & ""
             cbAgente.Text = TrovaNomedaID("agenti", txtIDAge.Text)
@@ -170,7 +170,7 @@ Partial Public Class frmPreventivo
         Dim Cn As New ADODB.Connection
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
-        Rs.Open(ComandoSql(Cn, "select * from listinoprezzinetti where idcli = ? and idman = ?", IDCliente, IDMandante), , 2, 3)
+        Rs.Open(ComandoSql(Cn, "select * from listinoprezzinetti where idcli = ? and idman = ?", IDCliente, IDMandante), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         EsistonoPrezziNetti = Not Rs.EOF
         cmdPrezziNetti.BackColor = If(EsistonoPrezziNetti, Color.GreenYellow, Color.LightGray)
         Rs.Close()
@@ -182,7 +182,7 @@ Partial Public Class frmPreventivo
         Dim Cn As New ADODB.Connection
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
-        Rs.Open(ComandoSql(Cn, "select * from listinoparticolare where idcli = ?", IDCliente), , 2, 3)
+        Rs.Open(ComandoSql(Cn, "select * from listinoparticolare where idcli = ?", IDCliente), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         EsistonoPrezziParticolari = Not Rs.EOF
         CmdPrezziParticolari.BackColor = If(EsistonoPrezziParticolari, Color.GreenYellow, Color.LightGray)
         Rs.Close()
@@ -196,11 +196,11 @@ Partial Public Class frmPreventivo
         Salta = False
         cn1.Open(strConn)
         frmtDec = NumeroDecimali(CodMan)
-        rs1.Open(ComandoSql(cn1, "SELECT * FROM listinoprezzinetti WHERE IDMan = ? AND IDCli = ? AND CodArt = ?", CodMan, CodCli, CodArt), , 2, 3)
+        rs1.Open(ComandoSql(cn1, "SELECT * FROM listinoprezzinetti WHERE IDMan = ? AND IDCli = ? AND CodArt = ?", CodMan, CodCli, CodArt), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim trovato As Boolean = Not rs1.EOF
         If Not trovato Then
             rs1.Close()
-            rs1.Open(ComandoSql(cn1, "SELECT * FROM listinoprezzinetti WHERE IDMan = ? AND CodArt = ? AND idcli IS NULL", CodMan, CodArt), , 2, 3)
+            rs1.Open(ComandoSql(cn1, "SELECT * FROM listinoprezzinetti WHERE IDMan = ? AND CodArt = ? AND idcli IS NULL", CodMan, CodArt), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If Not rs1.EOF Then
                 trovato = MsgBox("ATTENZIONE - Esiste PREZZO NETTO per l'articolo scelto. " & vbNewLine & vbNewLine & Format(rs1.Fields("prezzo").Value, "N" & frmtDec) & vbNewLine & vbNewLine & "Vuoi applicarlo ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes
             End If
@@ -236,7 +236,7 @@ Partial Public Class frmPreventivo
         Dim Cn As New ADODB.Connection
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
-        Rs.Open(ComandoSql(Cn, "select stato from preventivi where idordine = ?", IDOrdine), , 2, 3)
+        Rs.Open(ComandoSql(Cn, "select stato from preventivi where idordine = ?", IDOrdine), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         EsitoStatoOrdine = If(Rs.EOF, "", Rs.Fields(0).Value & "")
         Rs.Close()
         Cn.Close()
@@ -473,7 +473,7 @@ Partial Public Class frmPreventivo
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
         Rs.Open(ComandoSql(Cn, "select idmag, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva from listino where idman = ? and codicearticolo like ? and descrizione like ? order by codicearticolo limit 100",
-                           CInt(txtIDMan.Text), txtCodArticolo.Text & "%", "%" & txtDesArticolo.Text & "%"), , 2, 3)
+                           CInt(txtIDMan.Text), txtCodArticolo.Text & "%", "%" & txtDesArticolo.Text & "%"), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         DataGridView1.Rows.Clear()
         While Not Rs.EOF
             DataGridView1.Rows.Add(Rs.Fields(0).Value.ToString, Rs.Fields(1).Value & "", Rs.Fields(2).Value & "", Rs.Fields(3).Value & "", Rs.Fields(4).Value & "", Rs.Fields(5).Value & "", Format(Rs.Fields(6).Value, "N" & frmtDec), Rs.Fields(7).Value & "")

@@ -167,7 +167,7 @@ Partial Public Class frmPreventivo
         ' CursorType 2 and LockType 3 open a dynamic recordset with optimistic locking, and
         ' UpdateBatch(3) below writes all pending changes. If no row matches idriga, the field
         ' writes throw.
-        rs1.Open(SS, cn, 2, 3)
+        rs1.Open(SS, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         rs1.Fields.Item("codart").Value = txtCodArticolo.Text
         rs1.Fields.Item("Descrizione").Value = txtDesArticolo.Text
         rs1.Fields.Item("um").Value = cbUM.Text
@@ -309,7 +309,7 @@ Partial Public Class frmPreventivo
 
         ' The quote header stores the order-level totals. Any blank total field is stored as 0.
         SQL = "select * from preventivi where idordine =" & CLng(txtNumOrd.Text)
-        rs.Open(SQL, cn, 2, 3)
+        rs.Open(SQL, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         rs.Fields.Item("imponibile").Value = txtTotImponibile.Text
         rs.Fields.Item("iva").Value = txtTotIva.Text
@@ -419,7 +419,7 @@ Partial Public Class frmPreventivo
         Try
             '-----> TotImpon
             sSQL1 = "select prznetto as tot1, nr as tot2, perciva as tot3, totale as tot from dettpreventivi where idordine = " & CLng(txtNumOrd.Text)
-            rs.Open(sSQL1, cn, 2, 3)
+            rs.Open(sSQL1, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             ' Rows with a null net price are skipped. Each line's VAT is its total times its rate,
             ' for example 100 × 22 / 100 = 22.
             While rs.EOF = False

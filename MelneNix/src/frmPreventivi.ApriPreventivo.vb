@@ -62,7 +62,7 @@ Partial Public Class frmPreventivi
         Conn0.Open()
         'CARICO DATI TESTATA ORDINE
         S1 = "select * from preventivi where idordine=" & CInt(GridListaOrdini.SelectedCells(9).Value)
-        Tabella0.Open(S1, Conn0, 2, 3)
+        Tabella0.Open(S1, Conn0, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Dim NumOrdine As Integer
         Dim CodMan1 As Integer
         IDOrd = Tabella0.Fields("IDOrdine").Value
@@ -166,12 +166,12 @@ Partial Public Class frmPreventivi
 
         S1 = "select * from dettpreventivi where idordine=" & CInt(GridListaOrdini.SelectedCells(9).Value)
 
-        Tabella0.Open(S1, Conn0, 2, 3)
+        Tabella0.Open(S1, Conn0, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If Tabella0.EOF Then
             Tabella0.Close()
             S1 = "select * from dettPreventivi where numord=" & NumOrdine & " and codman=" & CodMan1
-            Tabella0.Open(S1, Conn0, 2, 3)
+            Tabella0.Open(S1, Conn0, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         End If
 

@@ -77,7 +77,7 @@ Partial Public Class frmPreventivi
                 sqlString = sqlString & " FROM listino"
                 sqlString = sqlString & " WHERE  listino.idman = " & txtIDMan.Text & Condizione & " order by listino.codicearticolo limit 100"
 
-                rs1.Open(sqlString, conn, 2, 3)
+                rs1.Open(sqlString, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 lblCaric.Visible = True
                 Application.DoEvents()
 
@@ -107,7 +107,7 @@ Partial Public Class frmPreventivi
                 SqlString2 = "SELECT *"
                 SqlString2 = SqlString2 & " FROM mand_cli"
                 SqlString2 = SqlString2 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
-                rs1.Open(SqlString2, conn, 2, 3)
+                rs1.Open(SqlString2, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not rs1.EOF Then
                     If cbListino.Text = "1" Then
                         txtSc1.Text = rs1.Fields("Sc_1_01").Value
@@ -146,7 +146,7 @@ Partial Public Class frmPreventivi
                 SqlString2 = "SELECT *"
                 SqlString2 = SqlString2 & " FROM mand_cli"
                 SqlString2 = SqlString2 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
-                rs1.Open(SqlString2, conn, 2, 3)
+                rs1.Open(SqlString2, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not rs1.EOF Then
                     If cbListino.Text = "1" Then
                         txtSc1.Text = rs1.Fields("Sc_1_01").Value
@@ -204,7 +204,7 @@ Partial Public Class frmPreventivi
                 SqlString2 = "SELECT *"
                 SqlString2 = SqlString2 & " FROM mand_cli"
                 SqlString2 = SqlString2 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
-                rs1.Open(SqlString2, conn, 2, 3)
+                rs1.Open(SqlString2, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not rs1.EOF Then
                     txtPercAz.Text = rs1.Fields("clipercaz").Value
                     txtPercAg.Text = rs1.Fields("clipercag").Value
@@ -231,7 +231,7 @@ Partial Public Class frmPreventivi
         sqlString = "select * from listino"
 
         conn.BeginTrans()
-        rs1.Open(sqlString, conn, 2, 3)
+        rs1.Open(sqlString, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         rs1.AddNew()
         rs1.Fields("idman").Value = txtIDMan.Text
@@ -285,7 +285,7 @@ Partial Public Class frmPreventivi
         conn.Open()
 
         SqlString = "select moltiplicatore from mand_cli where codcli =" & IDCliente & " AND codman =" & IDMandante & ""
-        rs1.Open(SqlString, conn, 2, 3)
+        rs1.Open(SqlString, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If Not IsDBNull(rs1.Fields("moltiplicatore").Value) Then
 
@@ -369,7 +369,7 @@ Partial Public Class frmPreventivi
         conn.Open()
 
         sqlString = "SELECT max(numOrd) FROM ordini WHERE codman=" & IDMand & " and year(dataord)=" & Now.Year
-        rs1.Open(sqlString, conn, 2, 3)
+        rs1.Open(sqlString, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If Not IsDBNull(rs1.Fields(0).Value) Then
             TrovaNumeroOrdine = rs1.Fields(0).Value
@@ -398,7 +398,7 @@ Partial Public Class frmPreventivi
         conn.Open()
 
         sqlString = "select * from preventivi where idordine=" & GridListaOrdini.SelectedCells(9).Value
-        rs1.Open(sqlString, conn, 2, 3)
+        rs1.Open(sqlString, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         rs1.Fields("evaso").Value = 0
 

@@ -123,7 +123,7 @@ Partial Public Class frmPreventivi
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
         Rs.Open(ComandoSql(Cn, "select idmag, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva from listino where idman = ? and codicearticolo like ? and descrizione like ? order by codicearticolo limit 100",
-                           CInt(txtIDMan.Text), txtCodArticolo.Text & "%", "%" & txtDesArticolo.Text & "%"), , 2, 3)
+                           CInt(txtIDMan.Text), txtCodArticolo.Text & "%", "%" & txtDesArticolo.Text & "%"), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         DataGridView1.Rows.Clear()
         While Not Rs.EOF
             DataGridView1.Rows.Add(Rs.Fields(0).Value.ToString, Rs.Fields(1).Value & "", Rs.Fields(2).Value & "", Rs.Fields(3).Value & "", Rs.Fields(4).Value & "", Rs.Fields(5).Value & "", Format(Rs.Fields(6).Value, "N2"), Rs.Fields(7).Value & "")
@@ -148,7 +148,7 @@ Partial Public Class frmPreventivi
         Dim Cn As New ADODB.Connection
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
-        Rs.Open(ComandoSql(Cn, "select * from mand_cli where codman = ? AND codcli = ?", IDMandante, IDCliente), , 2, 3)
+        Rs.Open(ComandoSql(Cn, "select * from mand_cli where codman = ? AND codcli = ?", IDMandante, IDCliente), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If Rs.EOF = False Then
             txtIDAge.Text = Rs.Fields("codage").Value & ""
             cbAgente.Text = TrovaNomedaID("agenti", txtIDAge.Text)
@@ -165,7 +165,7 @@ Partial Public Class frmPreventivi
         Dim Cn As New ADODB.Connection
         Dim Rs As New ADODB.Recordset
         Cn.Open(strConn)
-        Rs.Open(ComandoSql(Cn, "select * from listinoprezzinetti where idcli = ? and idman = ?", IDCliente, IDMandante), , 2, 3)
+        Rs.Open(ComandoSql(Cn, "select * from listinoprezzinetti where idcli = ? and idman = ?", IDCliente, IDMandante), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         EsistonoPrezziNetti = Not Rs.EOF
         cmdPrezziNetti.BackColor = If(EsistonoPrezziNetti, Color.GreenYellow, Color.LightGray)
         Rs.Close()

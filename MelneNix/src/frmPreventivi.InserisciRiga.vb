@@ -63,7 +63,7 @@ Partial Public Class frmPreventivi
                 Conn.Open()
                 ' The stored line is found by the idriga kept in cell 0.
                 Sql = "update dettPreventivi set Qnt =" & CDbl(DettOrdine.CurrentRow.Cells(6).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Conf =" & CDbl(DettOrdine.CurrentRow.Cells(5).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " , Nr =" & CDbl(DettOrdine.CurrentRow.Cells(7).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where idriga=" & CLng(DettOrdine.CurrentRow.Cells(0).Value)
-                RsArt.Open(Sql, Conn, 2, 3)
+                RsArt.Open(Sql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 Conn.Close()
 
                 svuotacampidettaglio()
@@ -94,7 +94,7 @@ InserisciRiga:
             ' Numbers run per principal and per year of the order date, so the first quote of a
             ' year gets max + 1, or 1 when there are none.
             Sql = "SELECT max(numOrd) FROM preventivi WHERE codman=" & CLng(txtIDMan.Text) & " AND year(dataord) = " & Year(txtDataOrd.Text)
-            Rs.Open(Sql, Conn, 2, 3)
+            Rs.Open(Sql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If IsDBNull(Rs.Fields(0).Value) Then
                 txtNumOrdMand.Text = 1
             Else
@@ -102,12 +102,12 @@ InserisciRiga:
             End If
             Rs.Close()
             Sql = "INSERT INTO preventivi (codman,numOrd) VALUES (" & CLng(txtIDMan.Text) & "," & CLng(txtNumOrdMand.Text) & ")"
-            Rs.Open(Sql, Conn, 2, 3)
+            Rs.Open(Sql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
             ' LAST_INSERT_ID is per connection, so it has to run on this same connection right
             ' after the insert.
             Sql = "Select LAST_INSERT_ID()"
-            Rs.Open(Sql, Conn, 2, 3)
+            Rs.Open(Sql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             txtNumOrd.Text = Rs.Fields(0).Value
             Rs.Close()
             If txtNumOrd.Text = "" Then
@@ -127,7 +127,7 @@ InserisciRiga:
             SqlArt = "select * from dettPreventivi where idriga=" & CLng(txtIDRiga.Text)
         End If
         Conn.BeginTrans()
-        RsArt.Open(SqlArt, Conn, 2, 3)
+        RsArt.Open(SqlArt, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If txtIDRiga.Text = 0 Then
             RsArt.AddNew()
         End If
@@ -231,7 +231,7 @@ InserisciRiga:
         RsArt.Close()
         ' The new idriga comes from the same connection and becomes column 0 of the grid row.
         Sql = "Select LAST_INSERT_ID()"
-        RsArt.Open(Sql, Conn, 2, 3)
+        RsArt.Open(Sql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         txtIDRiga.Text = RsArt.Fields(0).Value
         RsArt.Close()
         ' The array order has to follow the grid's column order.
@@ -385,7 +385,7 @@ InserisciRiga:
             Conn.Open()
             ' The header row has to exist already; it is created when the first line is added.
             Sql = "select * from preventivi where idordine=" & CLng(txtNumOrd.Text)
-            Rs.Open(Sql, Conn, 2, 3)
+            Rs.Open(Sql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             Rs.Fields("NumOrd").Value = txtNumOrdMand.Text
             Rs.Fields("codman").Value = txtIDMan.Text
             If txtDataOrd.Text <> "" Then Rs.Fields("DataOrd").Value = DateMySql(txtDataOrd.Text)

@@ -266,7 +266,7 @@ Partial Public Class frmPreventivi
         txtSql = "select * from dettPreventivi where idriga=" & CLng(Val(txtIDRiga.Text))
         ' Cursor type 2 and lock type 3 are ADO's dynamic cursor and optimistic locking. The
         ' selected row must exist, because the code writes its fields without checking EOF.
-        recDett.Open(txtSql, conn, 2, 3)
+        recDett.Open(txtSql, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         recDett.Fields("codart").Value = txtCodArticolo.Text
         recDett.Fields("Descrizione").Value = txtDesArticolo.Text
@@ -402,7 +402,7 @@ Partial Public Class frmPreventivi
         ' The header row for txtNumOrd must exist. Empty total fields are stored as 0 rather than
         ' as empty text.
         txtSql = "select * from preventivi where idordine =" & CLng(Val(txtNumOrd.Text))
-        rec2.Open(txtSql, conn, 2, 3)
+        rec2.Open(txtSql, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         rec2.Fields("imponibile").Value = txtTotImponibile.Text
         rec2.Fields("iva").Value = txtTotIva.Text
@@ -514,7 +514,7 @@ Partial Public Class frmPreventivi
         ' The aliases tie the loop to column order: 0 net price, 1 Nr, 2 VAT percent.
         txtSql = "select prznetto as tot1, nr as tot2, perciva as tot3 from dettPreventivi where idordine = " & CLng(Val(txtNumOrd.Text))
 
-        recTMP.Open(txtSql, conn, 2, 3)
+        recTMP.Open(txtSql, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         While Not recTMP.EOF
             ' A row with a null net price is skipped entirely; its Nr is not counted either.

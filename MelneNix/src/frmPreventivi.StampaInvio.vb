@@ -66,7 +66,7 @@ Partial Public Class frmPreventivi
             stringasql = "select * from agenzia"
             ' 2 and 3 are adOpenDynamic and adLockOptimistic. The agency name is taken from the
             ' first column of the first row.
-            rs.Open(stringasql, connessione, 2, 3)
+            rs.Open(stringasql, connessione, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If CheckMoltiplicatore.Checked = False Then
                 Dim p3 As FastReport.TextObject = DirectCast(report.FindObject("text87"), FastReport.TextObject)
                 p3.Visible = True
@@ -441,7 +441,7 @@ Partial Public Class frmPreventivi
             '*-------------------------------------
             stringasql = "select * from tabtrasporti where idman =" & IDMandante & " ORDER BY vettore"
 
-            rs.Open(stringasql, connessione, 2, 3)
+            rs.Open(stringasql, connessione, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If rs.EOF = True Then
                 EsistonoSpeseTrasporti = False
@@ -489,7 +489,7 @@ Partial Public Class frmPreventivi
             '*-------------------------------------
             stringasql = "select * from destinazioni where destinazioni.codcli =" & IDCliente & " ORDER BY Nominativo"
 
-            rs.Open(stringasql, connessione, 2, 3)
+            rs.Open(stringasql, connessione, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If rs.EOF = True Then
                 EsistonoDestinazioni = False
@@ -545,7 +545,7 @@ Partial Public Class frmPreventivi
 
             ' When the source is a Command, the connection argument must be left out; the command
             ' already carries its connection.
-            rs.Open(cmd, Type.Missing, 2, 3)
+            rs.Open(cmd, Type.Missing, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If rs.EOF = True Then
                 EsistonoPezzature = False

@@ -54,16 +54,16 @@ Partial Public Class frmPreventivo
             Application.DoEvents()
             ' Each row overwrites every field, so only the last row read stays on screen.
             Do While rs.Read
-                txtCodArticolo.Text = rs.GetString("codicearticolo").ToString
-                txtDesArticolo.Text = rs.GetString("Descrizione").ToString
-                cbUM.Text = rs.GetString("unitadimisura").ToString
+                txtCodArticolo.Text = rs.GetString("codicearticolo")
+                txtDesArticolo.Text = rs.GetString("Descrizione")
+                cbUM.Text = rs.GetString("unitadimisura")
                 ' The price list defaults to 1 before the price is chosen, so a blank list still
                 ' yields the first price column.
                 If cbListino.Text = "" Then
                     cbListino.Text = 1
                 End If
-                txtMolt.Text = rs.GetString("moltiplicatore").ToString
-                txtCF.Text = rs.GetString("Quantita").ToString
+                txtMolt.Text = rs.GetString("moltiplicatore")
+                txtCF.Text = rs.GetString("Quantita")
                 ' Quantity restarts at 1 and amount at 0 for each loaded article.
                 txtQnt.Text = 1
                 txtFamiglia.Text = rs("famiglia").ToString
@@ -89,9 +89,9 @@ Partial Public Class frmPreventivo
                 txtPrezzo.Text = Format(prezzo, "N" & frmtDec)
 
 
-                txtPercIva.Text = rs.GetString("PercIva").ToString
+                txtPercIva.Text = rs.GetString("PercIva")
                 ' A stored "0" clears the check; any other value sets it.
-                If rs.GetString("datalistino2").ToString = 0 Then
+                If rs.GetString("datalistino2") = 0 Then
                     CheckConfezione.Checked = False
                 Else
                     CheckConfezione.Checked = True

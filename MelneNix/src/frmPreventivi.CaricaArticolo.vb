@@ -49,11 +49,11 @@ Partial Public Class frmPreventivi
             Application.DoEvents()
 
             While Reader.Read
-                txtDesArticolo.Text = Reader.GetString("Descrizione").ToString
-                cbUM.Text = Reader.GetString("unitadimisura").ToString
-                txtMolt.Text = Reader.GetString("moltiplicatore").ToString
-                txtCF.Text = Reader.GetString("Quantita").ToString
-                txtQnt.Text = Reader.GetString("Quantita").ToString
+                txtDesArticolo.Text = Reader.GetString("Descrizione")
+                cbUM.Text = Reader.GetString("unitadimisura")
+                txtMolt.Text = Reader.GetString("moltiplicatore")
+                txtCF.Text = Reader.GetString("Quantita")
+                txtQnt.Text = Reader.GetString("Quantita")
 
                 If cbListino.Text = 1 Then ValoreLetto = CDbl(Reader.GetDouble("listinoass").ToString)
                 If cbListino.Text = 2 Then ValoreLetto = CDbl(Reader.GetDouble("listinoriv").ToString)
@@ -61,8 +61,8 @@ Partial Public Class frmPreventivi
                 If cbListino.Text = 4 Then ValoreLetto = CDbl(Reader.GetDouble("listinopub").ToString)
 
                 txtPrezzo.Text = Format((ValoreLetto), "N" & frmtDec)
-                txtPercIva.Text = Reader.GetString("PercIva").ToString
-                If CDbl(Reader.GetString("datalistino2").ToString) = 0 Then
+                txtPercIva.Text = Reader.GetString("PercIva")
+                If CDbl(Reader.GetString("datalistino2")) = 0 Then
                     CheckConfezione.Checked = False
                 End If
 

@@ -3,7 +3,7 @@ Partial Public Class frmPreventivo
     Inherits System.Windows.Forms.Form
 
 #Region "Carico Articolo in scheda"
-    Public Sub CaricaArticolo(XXX As String)
+    Public Sub CaricaArticolo(CodiceArticolo As String)
         ' This runs before any field is filled, so whatever it resets stays that way unless a
         ' branch below sets it.
         svuotacampidettaglioScontiProvv()
@@ -37,7 +37,7 @@ Partial Public Class frmPreventivo
             If txtCodArticolo.Text <> "" Then
                 ' Backslashes and single quotes in the code are doubled before being placed in the
                 ' MySQL literal. The filter uses the parameter, not the text box.
-                ADDWHERE = ADDWHERE & " and listino.codicearticolo ='" & Replace(Replace(XXX, "\", "\\"), "'", "''") & "'"
+                ADDWHERE = ADDWHERE & " and listino.codicearticolo ='" & Replace(Replace(CodiceArticolo, "\", "\\"), "'", "''") & "'"
             End If
 
             strSQL = "SELECT *"

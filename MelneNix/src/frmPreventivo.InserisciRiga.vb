@@ -106,15 +106,15 @@ Partial Public Class frmPreventivo
                 ' For a free-gift line the duplicate question is skipped, and the line is always
                 ' added as a new row.
                 If optOmaggio.Checked = False Then
-                    Dim intt As MsgBoxResult = MsgBox("L'articolo è già presente nell'ordine" & vbCrLf & vbCrLf & "Vuoi sommare la quantità (SI)" & vbCrLf & vbCrLf & "oppure aggiungere una nuova riga (NO) ?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question + MsgBoxStyle.OkCancel)
-                    If intt = MsgBoxResult.No Then
+                    Dim Risposta As MsgBoxResult = MsgBox("L'articolo è già presente nell'ordine" & vbCrLf & vbCrLf & "Vuoi sommare la quantità (SI)" & vbCrLf & vbCrLf & "oppure aggiungere una nuova riga (NO) ?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question + MsgBoxStyle.OkCancel)
+                    If Risposta = MsgBoxResult.No Then
                         ' The jump skips the Open further down, so the connection is opened here.
                         ' It also skips new-article insertion, the edit branch and quote
                         ' numbering.
                         Cn.ConnectionString = strConn
                         Cn.Open()
                         GoTo ControlloTrovatoNO
-                    ElseIf intt = MsgBoxResult.Yes Then
+                    ElseIf Risposta = MsgBoxResult.Yes Then
 
 
                         ' Grid cells are read by position in the order used by Rows.Insert below:
@@ -167,7 +167,7 @@ Partial Public Class frmPreventivo
                         txtCodArticolo.Focus()
                         CalcolaTotaliOrdine()
                         Exit Sub
-                    ElseIf intt = MsgBoxResult.Cancel Then
+                    ElseIf Risposta = MsgBoxResult.Cancel Then
                         Exit Sub
                     End If
                 End If

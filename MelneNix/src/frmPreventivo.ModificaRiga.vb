@@ -154,7 +154,7 @@ Partial Public Class frmPreventivo
         Return n
     End Function
     Private Sub ModificaRigaSelezionata()
-        Dim AAA As String = Nothing
+        Dim ScontoTot As String = Nothing
         Dim SQL As String = Nothing
         Dim SS As String = Nothing
         Dim rs As New Recordset
@@ -207,7 +207,7 @@ Partial Public Class frmPreventivo
         rs1.Fields.Item("dettaglio").Value = txtNoteR.Text
         ' Free and stock-discount lines are saved with no VAT, price, total or discount chain.
         If optOmaggio.Checked = True Or optScontoM.Checked = True Then
-            AAA = Nothing
+            ScontoTot = Nothing
             txtPercIva.Text = 0
             txtPrezzo.Text = 0
             txtImporto.Text = 0
@@ -215,15 +215,15 @@ Partial Public Class frmPreventivo
             ' The chain stops at the first zero field, so 10, 5, 0, 3 gives "10+5" and the 3 is
             ' dropped. A blank discount field throws when it is compared with 0.
             If txtSc1.Text <> 0 Then
-                AAA = txtSc1.Text
+                ScontoTot = txtSc1.Text
                 If txtSc2.Text <> 0 Then
-                    AAA = txtSc1.Text & "+" & txtSc2.Text
+                    ScontoTot = txtSc1.Text & "+" & txtSc2.Text
                     If txtSc3.Text <> 0 Then
-                        AAA = AAA & "+" & txtSc3.Text
+                        ScontoTot = ScontoTot & "+" & txtSc3.Text
                         If txtSc4.Text <> 0 Then
-                            AAA = AAA & "+" & txtSc4.Text
+                            ScontoTot = ScontoTot & "+" & txtSc4.Text
                             If txtSc5.Text <> 0 Then
-                                AAA = AAA & "+" & txtSc5.Text
+                                ScontoTot = ScontoTot & "+" & txtSc5.Text
                             End If
                         End If
                     End If
@@ -231,12 +231,12 @@ Partial Public Class frmPreventivo
             End If
         End If
         ' An empty chain is stored as 0. This includes free and stock-discount lines.
-        If AAA = "" Then
-            AAA = 0
+        If ScontoTot = "" Then
+            ScontoTot = 0
         End If
         rs1.Fields.Item("PercIva").Value = txtPercIva.Text
         rs1.Fields.Item("PrzListino").Value = txtPrezzo.Text
-        rs1.Fields.Item("scontistica").Value = AAA
+        rs1.Fields.Item("scontistica").Value = ScontoTot
         rs1.Fields.Item("totale").Value = txtImporto.Text
 
 
@@ -291,7 +291,7 @@ Partial Public Class frmPreventivo
         DettOrdine.CurrentRow.Cells(7).Value = txtNR.Text
         DettOrdine.CurrentRow.Cells(8).Value = txtPrezzo.Text
         DettOrdine.CurrentRow.Cells(9).Value = txtPercIva.Text
-        DettOrdine.CurrentRow.Cells(10).Value = AAA
+        DettOrdine.CurrentRow.Cells(10).Value = ScontoTot
         DettOrdine.CurrentRow.Cells(11).Value = Format(PrezzoNetto, "N" & frmtDec)
         DettOrdine.CurrentRow.Cells(12).Value = txtImporto.Text
         DettOrdine.CurrentRow.Cells(13).Value = txtNoteR.Text

@@ -14,7 +14,7 @@ Imports SD = System.Drawing.Color
 Partial Public Class frmPreventivi
     Inherits System.Windows.Forms.Form
 
-    Private Sub CaricaArticolo(XXX As String)
+    Private Sub CaricaArticolo(CodiceArticolo As String)
         svuotacampidettaglioScontiProvv()
         DataGridView1.Rows.Clear()
         DataGridView1.Visible = False
@@ -36,7 +36,7 @@ Partial Public Class frmPreventivi
             Dim Reader As MySqlDataReader
 
             If txtCodArticolo.Text <> "" Then
-                Condizione = Condizione & " and listino.codicearticolo ='" & Strings.Replace(Strings.Replace(XXX, "\", "\\"), "'", "''") & "'"
+                Condizione = Condizione & " and listino.codicearticolo ='" & Strings.Replace(Strings.Replace(CodiceArticolo, "\", "\\"), "'", "''") & "'"
             End If
 
             sqlString = "SELECT listino.IDMag, listino.CodiceArticolo, listino.Descrizione, listino.`ListinoASS`, listino.`ListinoRIV`, listino.`ListinoCLI`, listino.`Quantita`, listino.Soglia, listino.IDpos, listino.IDcat, listino.Var1, listino.Var2, listino.Var3, listino.Var4, listino.`Singola unita misura`, listino.`Codice Barre`, listino.IDFam, listino.Costo, listino.IDprov, listino.IDMan, listino.ScontoArticolo1, listino.ScontoArticolo2, listino.ScontoArticolo3, listino.ScontoArticolo4, listino.ScontoArticolo5, listino.`Unitadimisura`, listino.Confezione, listino.IDNote, listino.Pezzatura, listino.`Pezzatura unica`, listino.AccettaSconto, listino.IDMis, listino.IDPez, listino.`NoteArticolo`, listino.IDColoriture, listino.`Prezzo banco`, listino.`Prezzo installatore`, listino.`Coloritura unica`, listino.`Tipo confezione`, listino.IDschel, listino.`Blocca sconto`, listino.IDLin, listino.Bloccastampa, listino.PercIva, listino.SubDescrizione, listino.Imposta, listino.DataListino1, listino.DataListino2, listino.moltiplicatore"
@@ -304,7 +304,7 @@ Partial Public Class frmPreventivi
     End Function
 
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles cmdTrasforma.Click
-        Dim X As frmOrdine
+        Dim NuovoOrdine As frmOrdine
         Dim RV As MsgBoxResult
 
         RV = MsgBox("Vuoi trasformare questo Preventivo in Ordine ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
@@ -313,37 +313,37 @@ Partial Public Class frmPreventivi
             txtNum.Visible = True
             txtNum.Text = TrovaNumeroOrdine(txtIDMan.Text) + 1
 
-            X = New frmOrdine
-            X.MdiParent = frmMain
-            X.Show()
-            X.Top = 250
+            NuovoOrdine = New frmOrdine
+            NuovoOrdine.MdiParent = frmMain
+            NuovoOrdine.Show()
+            NuovoOrdine.Top = 250
 
-            X.txtNumOrdMand.Text = txtNum.Text
-            X.txtIDMan.Text = txtIDMan.Text
-            X.txtDataOrd.Text = Today
-            X.cbMandante.Text = cbMandante.Text
+            NuovoOrdine.txtNumOrdMand.Text = txtNum.Text
+            NuovoOrdine.txtIDMan.Text = txtIDMan.Text
+            NuovoOrdine.txtDataOrd.Text = Today
+            NuovoOrdine.cbMandante.Text = cbMandante.Text
 
-            X.txtIDCli.Text = txtIDCli.Text
-            X.EasycbCliente.Text = cbCliente.Text
-            X.txtIDAge.Text = txtIDAge.Text
-            X.cbAgente.Text = cbAgente.Text
-            X.txtIDPag.Text = txtIDPag.Text
-            X.cbPagamento.Text = cbPagamento.Text
-            X.txtIDSped.Text = txtIDSped.Text
-            X.cbSpedizione.Text = cbSpedizione.Text
+            NuovoOrdine.txtIDCli.Text = txtIDCli.Text
+            NuovoOrdine.EasycbCliente.Text = cbCliente.Text
+            NuovoOrdine.txtIDAge.Text = txtIDAge.Text
+            NuovoOrdine.cbAgente.Text = cbAgente.Text
+            NuovoOrdine.txtIDPag.Text = txtIDPag.Text
+            NuovoOrdine.cbPagamento.Text = cbPagamento.Text
+            NuovoOrdine.txtIDSped.Text = txtIDSped.Text
+            NuovoOrdine.cbSpedizione.Text = cbSpedizione.Text
 
-            X.txtTotImponibile.Text = txtTotImponibile.Text
-            X.txtTotIva.Text = txtTotIva.Text
-            X.txtTotTotale.Text = txtTotTotale.Text
-            X.txtTotNr.Text = txtTotNr.Text
+            NuovoOrdine.txtTotImponibile.Text = txtTotImponibile.Text
+            NuovoOrdine.txtTotIva.Text = txtTotIva.Text
+            NuovoOrdine.txtTotTotale.Text = txtTotTotale.Text
+            NuovoOrdine.txtTotNr.Text = txtTotNr.Text
 
-            X.txtTotImposte.Text = txtTotImposte.Text
-            X.txtTotTrasporto.Text = txtTotTrasporto.Text
-            X.txtIvaTrasp.Text = txtIvaTrasp.Text
-            X.txtTotSconto.Text = txtTotSconto.Text
-            X.txtPercSc.Text = txtPercSc.Text
-            X.txtRifCli.Text = "Rif. Preventivo n. " & txtNumOrd.Text & " del " & txtDataOrd.Text
-            X.txtNoteOrd.Text = txtNoteOrd.Text
+            NuovoOrdine.txtTotImposte.Text = txtTotImposte.Text
+            NuovoOrdine.txtTotTrasporto.Text = txtTotTrasporto.Text
+            NuovoOrdine.txtIvaTrasp.Text = txtIvaTrasp.Text
+            NuovoOrdine.txtTotSconto.Text = txtTotSconto.Text
+            NuovoOrdine.txtPercSc.Text = txtPercSc.Text
+            NuovoOrdine.txtRifCli.Text = "Rif. Preventivo n. " & txtNumOrd.Text & " del " & txtDataOrd.Text
+            NuovoOrdine.txtNoteOrd.Text = txtNoteOrd.Text
             ' frmOrdine, the order form, has no box for the quote id: the reference above names the quote.
 
             For Each row As DataGridViewRow In DettOrdine.Rows
@@ -351,7 +351,7 @@ Partial Public Class frmPreventivi
                 For i As Integer = 0 To row.Cells.Count - 1
                     newRow.Cells(i).Value = row.Cells(i).Value
                 Next
-                X.DettOrdine.Rows.Add(newRow)
+                NuovoOrdine.DettOrdine.Rows.Add(newRow)
             Next
 
         End If

@@ -232,17 +232,17 @@ Partial Public Class frmPreventivi
     ''' Counts occurrences of car in stringa with 1-based Mid. An empty string returns 0.
     ''' </summary>
     Public Function ContaSegniPiu(ByVal stringa As String, ByVal car As String) As Integer
-        Dim xi, df As Integer
-        xi = 1
-        df = Len(stringa)
-        Dim eu As Integer
-        While xi <= df
-            If Mid(stringa, xi, 1) = car Then
-                eu = eu + 1
+        Dim k, Lung As Integer
+        k = 1
+        Lung = Len(stringa)
+        Dim n As Integer
+        While k <= Lung
+            If Mid(stringa, k, 1) = car Then
+                n = n + 1
             End If
-            xi = xi + 1
+            k = k + 1
         End While
-        Return eu
+        Return n
 
     End Function
 
@@ -449,12 +449,12 @@ Partial Public Class frmPreventivi
     ''' then the totals are rebuilt from what remains.
     ''' </summary>
     Private Sub CancellaRigaSelezionata()
-        Dim kl As MsgBoxResult
+        Dim Risposta As MsgBoxResult
         If txtIDRiga.Text = "" Then
             MsgBox("Selezionare con doppio click la riga da cancellare", MsgBoxStyle.Critical)
         Else
-            kl = MsgBox("Sei sicuro di cancellare la riga selezionata ?  ", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
-            If kl = MsgBoxResult.No Then Exit Sub
+            Risposta = MsgBox("Sei sicuro di cancellare la riga selezionata ?  ", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
+            If Risposta = MsgBoxResult.No Then Exit Sub
 
             Dim txtSql As String
             txtSql = ""

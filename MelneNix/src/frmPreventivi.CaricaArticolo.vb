@@ -303,7 +303,7 @@ Partial Public Class frmPreventivi
         conn.Close()
     End Function
 
-    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles cmdTrasforma.Click
+    Private Sub cmdTrasforma_Click(sender As Object, e As EventArgs) Handles cmdTrasforma.Click
         Dim NuovoOrdine As frmOrdine
         Dim RV As MsgBoxResult
 
@@ -381,7 +381,7 @@ Partial Public Class frmPreventivi
         MsgBox("Per aggiornare manualmente lo stato di un preventivo, selezionalo e poi fai doppio click sull'icona dello stato che vuoi applicare.", vbInformation)
     End Sub
 
-    Private Sub PictureBox6_MouseHover(sender As Object, e As EventArgs) Handles PictureBox3.MouseHover
+    Private Sub PictureBox3_MouseHover(sender As Object, e As EventArgs) Handles PictureBox3.MouseHover
         Dim tt As New ToolTip()
         tt.ShowAlways = True
         tt.SetToolTip(PictureBox3, "Per aggiornare manualmente lo stato di un preventivo" & _

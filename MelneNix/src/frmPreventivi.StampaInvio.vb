@@ -7,7 +7,7 @@ Imports System.Net
 Partial Public Class frmPreventivi
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles cmdPDF.Click
+    Private Sub cmdPDF_Click(sender As System.Object, e As System.EventArgs) Handles cmdPDF.Click
         Dim lunghezza As Long
 
         'MODIFICA 18/09/2021
@@ -226,7 +226,7 @@ Partial Public Class frmPreventivi
         'trova il file esistente
         PathPDF = Application.StartupPath & "\Preventivi-" & Year(CDate(txtDataOrd.Text)) & "\" _
                   & "Preventivo-" & txtNumOrd.Text & "-" & Mid(Me.cbMandante.Text, 1, 10) & "-" & Mid(Me.cbCliente.Text, 1, 10) & ".pdf"
-        ' The path must match the one written by Button7_Click. If the order number, date,
+        ' The path must match the one written by cmdPDF_Click. If the order number, date,
         ' principal or customer has changed since the export, the name differs and sending stops
         ' here.
         If Not File.Exists(PathPDF) Then

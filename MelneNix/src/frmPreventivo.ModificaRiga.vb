@@ -471,11 +471,8 @@ Partial Public Class frmPreventivo
     End Sub
     Private Sub cmdPDF_Click(sender As Object, e As EventArgs) Handles cmdPDF.Click
 
-        Dim kR As Boolean
-        Dim estensione As String
         ' The export stops when Salva returns False.
-        kR = Salva(True)
-        If kR = False Then
+        If Salva(True) = False Then
             Exit Sub
         End If
         Dim idordine As Integer = txtNumOrd.Text
@@ -486,8 +483,7 @@ Partial Public Class frmPreventivo
         If stato <> "inviat" Then
             AggiornaStatoOrdine(idordine, "pdf")
         End If
-        estensione = "pdf"
-        PreparoDoc(estensione)
+        PreparoDoc("pdf")
     End Sub
 
 End Class

@@ -20,8 +20,7 @@ Partial Public Class frmPreventivo
             'decido di NON cambiare lo stato in questo caso
             If EsitoStatoOrdine(NumOrd) <> "inviat" Then AggiornaStatoOrdine(NumOrd, "pdf")
 
-            Dim strDestinazione As String = "pdf"
-            PreparoDoc(strDestinazione)
+            PreparoDoc("pdf")
 
         End If
 
@@ -252,8 +251,7 @@ Partial Public Class frmPreventivo
         ' The print runs only after a successful save.
         If Salva(True) = True Then
             Dim NumOrd As Integer = txtNumOrd.Text
-            Dim strDestinazione As String = "stampa"
-            PreparoDoc(strDestinazione)
+            PreparoDoc("stampa")
 
         End If
     End Sub
@@ -268,8 +266,7 @@ Partial Public Class frmPreventivo
 
             If res = MsgBoxResult.Yes Then
 
-                Dim strDestinazione As String = "email"
-                PreparoDoc(strDestinazione)
+                PreparoDoc("email")
                 cmdInvia_Click()
 
             Else

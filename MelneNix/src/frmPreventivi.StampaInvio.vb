@@ -145,7 +145,7 @@ Partial Public Class frmPreventivi
         Dim response As MsgBoxResult = MsgBox("PDF Generato" & vbCrLf & "Aprire la cartella ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If response = MsgBoxResult.Yes Then
             ' Process.Start on a folder path opens that folder.
-            Dim adProcess As Process = Process.Start(PdfDirectory)
+            Process.Start(PdfDirectory)
         End If
     End Sub
 

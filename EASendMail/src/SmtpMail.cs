@@ -1,5 +1,5 @@
 // The public mail classes that MelneNix calls (SmtpMail, SmtpServer, SmtpClient, ...), written for
-// MelneNix from its callers (frmClienti.7, frmPreventivi.6, frmPreventivo.5). They send for real
+// MelneNix from its callers (frmClienti.Credenziali, frmPreventivi.StampaInvio, frmPreventivo.InvioEmail). They send for real
 // over SMTP through System.Net.Mail.
 using System;
 using System.Collections.Generic;

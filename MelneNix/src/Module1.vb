@@ -218,7 +218,7 @@ Public Module Module1
     End Sub
 End Module
 
-' The text layer that frmImport.2.vb (Metel import, ImportaFile) calls. Its texts are hidden
+' The text layer that frmImport.ImportaMetel.vb (Metel import, ImportaFile) calls. Its texts are hidden
 ' behind numeric ids and none is decoded here: Testo gives "" and Attivo False, so the import stays off.
 Public Module Stringhe
     Public Function Attivo(ByVal id As Integer) As Boolean

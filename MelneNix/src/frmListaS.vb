@@ -3,7 +3,7 @@ Imports ADODB
 ''' <summary>
 ''' A client's budget by steps (targets): for each principal of the client's targets of the year, the four steps
 ''' against what the client ordered (RadioButton1, ordini.imponibile by dataord) or was invoiced (RadioButton2,
-''' fatture.F_imponibile by F_datafat) in the year, with the gap as in frmListaM's month grid: ((actual / step) - 1)
+''' fatture.F_imponibile by F_datafat) in the year, with the gap as in frmLista's month grid (frmLista.GrigliaMesi.vb): ((actual / step) - 1)
 ''' * 100, "0" when either is not positive.
 ''' </summary>
 Public Class frmListaS

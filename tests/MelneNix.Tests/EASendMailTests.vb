@@ -38,7 +38,7 @@ Public Class EASendMailTests
                 Dim allegato = Path.Combine(Path.GetTempPath(), "Preventivo-7-Rossi.pdf")
                 File.WriteAllText(allegato, "%PDF-1.4 prova")
 
-                ' As frmPreventivo.5 does, with the "PEC" settings pointing at the sink.
+                ' As frmPreventivo.InvioEmail does, with the "PEC" settings pointing at the sink.
                 Dim oMail As New SmtpMail("TryIt")
                 oMail.Reset()
                 oMail.From = New MailAddress("agenzia@example.it")

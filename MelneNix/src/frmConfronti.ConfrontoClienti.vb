@@ -680,7 +680,7 @@ Partial Public Class frmConfronti
             cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(1, testo.Length), testo))
         Next
         ' The connection comes from the command, so the source-connection argument is left
-        ' missing. 2 and 3 are the ADO dynamic cursor and optimistic lock values.
+        ' missing.
         rs.Open(cmd, Type.Missing, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
     End Sub
 End Class

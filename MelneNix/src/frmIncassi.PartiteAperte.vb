@@ -171,7 +171,7 @@ Partial Public Class frmIncassi
                 ImportoAccontoDocumento = 0
             End If
 
-            If rs1.State = 1 Then rs1.Close()
+            If rs1.State = ADODB.ObjectStateEnum.adStateOpen Then rs1.Close()
 
             DataGridView1.Rows.Insert(DataGridView1.RowCount, rs.Fields("idriga").Value.ToString, rs.Fields("tipodoc").Value.ToString, rs.Fields("numfat").Value.ToString, Mid(rs.Fields("datafat").Value.ToString, 1, 10), Format(ImportoDocumento, "N2"), Format(rs.Fields("spese").Value, "N2"), Format(rs.Fields("acconti").Value, "N2"), CStr(rs.Fields("attivo").Value))
 
@@ -209,7 +209,7 @@ Partial Public Class frmIncassi
 
             rs.Open(Sql, Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
-            If rs1.State = 1 Then rs1.Close()
+            If rs1.State = ADODB.ObjectStateEnum.adStateOpen Then rs1.Close()
 
             ' COUNT(*) with the same filter gives NRec, the number of rows of this document that
             ' the loop below walks in rs.

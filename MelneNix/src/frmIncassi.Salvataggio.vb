@@ -328,7 +328,6 @@ Partial Public Class frmIncassi
         ' that format.
         cmd.Parameters.Append(cmd.CreateParameter("datafat", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, DateMySql(DataFatt)))
 
-        ' 2 and 3 are adOpenDynamic and adLockOptimistic.
         rs.Open(cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         ' Only the first matching row is read. When none matches, the boxes keep whatever they
@@ -635,7 +634,7 @@ Partial Public Class frmIncassi
             rs.Open("select * from incassi where 0", Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             rs.AddNew()
         Else
-            rs.Open(ComandoSql(Cn, "select * from incassi where numinc = ? and annoinc = ?", txtNumeroInc.Text, txtAnnoInc.Text), , 2, 3)
+            rs.Open(ComandoSql(Cn, "select * from incassi where numinc = ? and annoinc = ?", txtNumeroInc.Text, txtAnnoInc.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End If
         For Each r As DataGridViewRow In DettIncasso.Rows
             Totale = Totale + CDbl(r.Cells(3).Value)
@@ -684,7 +683,7 @@ Partial Public Class frmIncassi
                 Dim Attivo As String = If(r.Cells(6).Value & "" <> "", "A", "P")
                 Dim Valore As Double = Math.Abs(CDbl(If(Attivo = "A", r.Cells(6).Value, r.Cells(5).Value)))
                 Dim Saldo As Double = If(r.Cells(8).Value & "" = "", 0, Math.Abs(CDbl(r.Cells(8).Value)))
-                rs.Open(ComandoSql(Cn, "select * from partite where idriga = ?", r.Cells(0).Value), , 2, 3)
+                rs.Open(ComandoSql(Cn, "select * from partite where idriga = ?", r.Cells(0).Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 Dim CodPag = rs.Fields("codpag").Value
                 rs.Close()
                 rs.Open("select * from partite where 0", Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)

@@ -264,8 +264,7 @@ Partial Public Class frmPreventivi
 
 
         txtSql = "select * from dettPreventivi where idriga=" & CLng(Val(txtIDRiga.Text))
-        ' Cursor type 2 and lock type 3 are ADO's dynamic cursor and optimistic locking. The
-        ' selected row must exist, because the code writes its fields without checking EOF.
+        ' The selected row must exist, because the code writes its fields without checking EOF.
         recDett.Open(txtSql, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         recDett.Fields("codart").Value = txtCodArticolo.Text

@@ -64,8 +64,7 @@ Partial Public Class frmPreventivi
             pg.FillColor = Color.White
         Catch ex As System.Exception 'il logo non esiste
             stringasql = "select * from agenzia"
-            ' 2 and 3 are adOpenDynamic and adLockOptimistic. The agency name is taken from the
-            ' first column of the first row.
+            ' The agency name is taken from the first column of the first row.
             rs.Open(stringasql, connessione, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If CheckMoltiplicatore.Checked = False Then
                 Dim p3 As FastReport.TextObject = DirectCast(report.FindObject("text87"), FastReport.TextObject)

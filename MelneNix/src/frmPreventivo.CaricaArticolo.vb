@@ -115,7 +115,6 @@ Partial Public Class frmPreventivo
                 ' Val gives 0 for an empty or non-numeric client, so the lookup then matches
                 ' codcli = 0.
                 stringa3 = stringa3 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
-                ' In ADODB, 2 is adOpenDynamic and 3 is adLockOptimistic.
                 rs2.Open(stringa3, conn1, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not rs2.EOF Then
                     ' The column set is Sc_<list>_01 to _05. A list outside "1" to "4" leaves the

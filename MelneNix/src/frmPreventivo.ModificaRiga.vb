@@ -164,8 +164,8 @@ Partial Public Class frmPreventivo
         cn.Open()
         '-----> Faccio subito l'update della tabella dettaglio
         SS = "select * from dettpreventivi where idriga=" & CLng(txtIDRiga.Text)
-        ' CursorType 2 and LockType 3 open a dynamic recordset with optimistic locking, and
-        ' UpdateBatch(3) below writes all pending changes. If no row matches idriga, the field
+        ' The recordset opens dynamic with optimistic locking, and
+        ' UpdateBatch below writes all pending changes. If no row matches idriga, the field
         ' writes throw.
         rs1.Open(SS, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         rs1.Fields.Item("codart").Value = txtCodArticolo.Text
@@ -273,7 +273,7 @@ Partial Public Class frmPreventivo
         End If
 
         '------> Confermo le modifiche
-        rs1.UpdateBatch(3)
+        rs1.UpdateBatch(ADODB.AffectEnum.adAffectAll)
 
         '-----> Rilascio Conn 2
         rs1.Close()
@@ -341,7 +341,7 @@ Partial Public Class frmPreventivo
         End If
 
 
-        rs.UpdateBatch(3)
+        rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
         rs.Close()
         txtIDRiga.Text = ""
         svuotacampidettaglio()

@@ -71,8 +71,8 @@ Public Class frmSpedizioni
         rs.Fields("IDsped").Value = txtIDSped.Text
         rs.Fields("dessped").Value = txtDescrizioneSped.Text
 
-        ' 3 is adAffectAll, which sends every pending change in the recordset.
-        rs.UpdateBatch(3)
+        ' UpdateBatch sends every pending change in the recordset.
+        rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
 
         rs.Close()
 

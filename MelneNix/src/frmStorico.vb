@@ -456,7 +456,7 @@ Public Class frmStorico
         ' the order. Insert(0) puts the rows in reverse query order.
         FormOrdine.DettOrdine.Rows.Clear()
         rs2 = "select * from dettordini where idordine=" & NumeroSql(FormOrdine.txtNumOrd.Text)
-        If rd.State = 1 Then rd.Close()
+        If rd.State = ADODB.ObjectStateEnum.adStateOpen Then rd.Close()
 
         rd.Open(rs2, adoConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
@@ -913,7 +913,7 @@ Public Class frmStorico
             ' including Famiglia in the last cell.
             FormOrdine.DettOrdine.Rows.Clear()
             rs2 = "select * from dettordini where idordine=" & NumeroSql(FormOrdine.txtNumOrd.Text)
-            If rd.State = 1 Then rd.Close()
+            If rd.State = ADODB.ObjectStateEnum.adStateOpen Then rd.Close()
 
             rd.Open(rs2, adoConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
@@ -1207,7 +1207,7 @@ Public Class frmStorico
 
             FormPreventivo.DettOrdine.Rows.Clear()
             rs2 = "select * from dettpreventivi where idordine=" & NumeroSql(FormPreventivo.txtNumOrd.Text)
-            If rd.State = 1 Then rd.Close()
+            If rd.State = ADODB.ObjectStateEnum.adStateOpen Then rd.Close()
 
             rd.Open(rs2, adoConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 

@@ -363,7 +363,7 @@ Public Class frmTabellaPagamenti
         End If
 
         ' 3 sends every pending change in the recordset.
-        rs.UpdateBatch(3)
+        rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
         rs.Close()
 
         ' A new row has its idriga only after the insert. LAST_INSERT_ID is per connection in
@@ -386,7 +386,7 @@ Public Class frmTabellaPagamenti
 
             rs.Fields("codpag").Value = txtCod.Text
 
-            rs.UpdateBatch(3)
+            rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
             rs.Close()
 
             ' The code is the same number as the id, so both columns show idriga.

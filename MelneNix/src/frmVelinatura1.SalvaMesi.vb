@@ -83,8 +83,7 @@ Partial Public Class frmVelinatura1
             strsql = "SELECT * FROM fattprovpag1 WHERE 0"
         End If
 
-        ' 2 and 3 are the ADODB values adOpenDynamic and adLockOptimistic. The recordset must be
-        ' updatable because fields are written and then sent with UpdateBatch.
+        ' The recordset must be updatable because fields are written and then sent with UpdateBatch.
         rs.Open(strsql, Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If txtIDRiga.Text <> "" Then

@@ -362,7 +362,7 @@ Partial Public Class frmClienti
         Return Result
     End Function
 
-    Private Sub Button13_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridOperatori.DoubleClick
+    Private Sub GridOperatori_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridOperatori.DoubleClick
         ' An empty first selected cell reloads the customer list instead of opening a record.
         If GridOperatori.SelectedCells(0).Value.ToString = "" Then
             CaricaClienti()

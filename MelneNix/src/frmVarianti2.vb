@@ -14,7 +14,7 @@ Public Class frmVarianti2
     Dim FiltraNumeri As New CKeyFilterPunto
     Dim frmtDec As Integer
 
-    Private Sub frmVarianti_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub frmVarianti2_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         AggiungiEventoFocus(Me)
     End Sub
 

@@ -6,7 +6,7 @@ Imports MelneNix.Module1C
 Partial Public Class frmVelinatura1
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmVelinatura_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmVelinatura1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         Label2.Visible = False

@@ -11,8 +11,7 @@ Public Class frmAllegatiClienti
         OpenFileDialog1.ShowDialog()
 
         ' FileName was reset before ShowDialog, so an empty name means the dialog was cancelled.
-        Dim vuoto As Boolean = (OpenFileDialog1.FileName = "")
-        If vuoto = True Then Exit Sub
+        If OpenFileDialog1.FileName = "" Then Exit Sub
         For Each nomefile As String In OpenFileDialog1.FileNames
             InviaFile(nomefile)
         Next
@@ -27,16 +26,13 @@ Public Class frmAllegatiClienti
         For Each nomefile As String In FileList
             txtFile.Text = nomefile
             ' The extension comparison is case-sensitive, so only a lowercase ".pdf" passes.
-            Dim ispdf As Boolean = (Path.GetExtension(nomefile) = ".pdf")
-            If ispdf = True Then
+            If Path.GetExtension(nomefile) = ".pdf" Then
                 '--------------------
                 'istruzioni solo per file .pdf
                 '---------------------
                 Dim fi As New IO.FileInfo(nomefile)
-                Dim dimensione As Long = fi.Length
                 ' The limit is in bytes: 200000 passes and 200001 is refused.
-                Dim troppogrande As Boolean = (dimensione > 200000)
-                If troppogrande = True Then
+                If fi.Length > 200000 Then
                     MsgBox("Il file supera la dimensione massima consentita", MsgBoxStyle.Exclamation)
                     ' Exit Sub drops the rest of a multi-file drop. A file that is not a PDF only
                     ' shows a message, and the loop goes on.
@@ -50,17 +46,17 @@ Public Class frmAllegatiClienti
 
     End Sub
 
-    Private Sub InviaFile(ByVal e As String)
+    Private Sub InviaFile(ByVal nomefile As String)
         Try
             ' With IDCliente 12 and file C:\doc\a.pdf, the remote path ends in /12/a.pdf.
             ' Backslashes are turned into slashes before the URI is built.
-            Dim fullpath As String = PathFtpAllegati & "/" & IDCliente & "/" & Path.GetFileName(e)
+            Dim fullpath As String = PathFtpAllegati & "/" & IDCliente & "/" & Path.GetFileName(nomefile)
             'Create ftp Request
             Dim ftp As FtpWebRequest = CType(WebRequest.Create("ftp://" & Replace(fullpath, "\", "/")), FtpWebRequest)
             ftp.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
             ftp.Method = WebRequestMethods.Ftp.UploadFile
             'readAllBytes contiene tutto il contenuto del file
-            Dim fileArray As Byte() = File.ReadAllBytes(e)
+            Dim fileArray As Byte() = File.ReadAllBytes(nomefile)
             ' Create new stream and write the bytes 
             Dim s As Stream = ftp.GetRequestStream()
             s.Write(fileArray, 0, fileArray.Length)
@@ -70,7 +66,7 @@ Public Class frmAllegatiClienti
             MsgBox("file inserito correttamente", MsgBoxStyle.Question)
             ' The row is added only after the whole upload succeeded, so on any failure the list
             ' is unchanged.
-            DataGridView1.Rows.Insert(0, {Path.GetFileName(Replace(e, "\", "/"))})
+            DataGridView1.Rows.Insert(0, {Path.GetFileName(Replace(nomefile, "\", "/"))})
 
         Catch ex As Exception
             MsgBox("Errore durante l'invio del file", MsgBoxStyle.Exclamation)
@@ -78,11 +74,7 @@ Public Class frmAllegatiClienti
     End Sub
 
     Private Sub GroupBox1_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles GroupBox1.DragEnter, txtFile.DragEnter
-        Dim flag As Boolean
-
-        flag = e.Data.GetDataPresent(DataFormats.FileDrop)
-
-        If flag = True Then
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Without the Copy effect the drop is refused. Data that is not a file list leaves the
             ' effect at None.
             e.Effect = DragDropEffects.Copy
@@ -92,7 +84,7 @@ Public Class frmAllegatiClienti
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAllegatiClienti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The FTP host and folder of the files come from the program's settings.
         If PathFtpAllegati = "" Then PathFtpAllegati = My.Settings.PathFtpAllegati
         GroupBox1.AllowDrop = True
@@ -117,12 +109,10 @@ Public Class frmAllegatiClienti
             ftpStream = ftpResponse.GetResponseStream()
             sr = New System.IO.StreamReader(ftpStream)
             Dim str As String
-            Dim blank As Boolean
             Do While sr.EndOfStream = False
                 str = sr.ReadLine
                 'test campo vuoto
-                blank = (str = "")
-                If blank = False Then
+                If str <> "" Then
                     ' Servers list the names with or without the folder; only the file name is kept.
                     ' Inserting at row 0 shows the server order reversed.
                     DataGridView1.Rows.Insert(0, {Path.GetFileName(str)})
@@ -156,7 +146,7 @@ Public Class frmAllegatiClienti
     ''' "Cancella": deletes the selected attachment on the server and then removes it from the
     ''' list, after the user confirms.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim Risposta As MsgBoxResult
 
         ' Rows(0) is checked here, not the selected row. When the list is empty only the new-row
@@ -203,7 +193,7 @@ Public Class frmAllegatiClienti
     End Sub
 
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' "Esci" closes the window.
         Me.Close()
     End Sub

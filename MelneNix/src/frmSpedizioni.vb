@@ -71,8 +71,8 @@ Public Class frmSpedizioni
         rs.Fields("IDsped").Value = txtIDSped.Text
         rs.Fields("dessped").Value = txtDescrizioneSped.Text
 
-        ' 3 is adAffectAll, which sends every pending change in the recordset.
-        rs.UpdateBatch(3)
+        ' UpdateBatch sends every pending change in the recordset.
+        rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
 
         rs.Close()
 
@@ -121,11 +121,11 @@ Public Class frmSpedizioni
 
     End Sub
 
-    Public Sub ApriScheda(ByVal XXX As Integer)
+    Public Sub ApriScheda(ByVal IDSped As Integer)
 
         SvuotaCampiForm()
 
-        txtIDSped.Text = XXX
+        txtIDSped.Text = IDSped
 
         Dim conn As New ADODB.Connection
         Dim rs As New ADODB.Recordset

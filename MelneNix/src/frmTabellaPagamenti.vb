@@ -16,9 +16,8 @@ Public Class frmTabellaPagamenti
         cn.Open()
 
         RFC = "SELECT * FROM tabpagamenti ORDER BY DesPag desc"
-        ' 2 and 3 are the ADO values for a dynamic cursor and optimistic locking, which are needed
-        ' to edit the rows.
-        rs.Open(RFC, cn, 2, 3)
+        ' A dynamic cursor and optimistic locking are needed to edit the rows.
+        rs.Open(RFC, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         GridTrasporti.Rows.Clear()
 
@@ -73,7 +72,7 @@ Public Class frmTabellaPagamenti
         Dim rfc As String = "select * from tabpagamenti where 1 " & condizionericerca & " order by despag desc"
         CMD.CommandText = rfc
 
-        RS.Open(CMD, , 2, 3)
+        RS.Open(CMD, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Do While RS.EOF = False
 
@@ -126,7 +125,7 @@ Public Class frmTabellaPagamenti
         CN.Open()
 
         rfc = "select * from tabpagamenti where idriga =" & CLng(Me.txtIDRiga.Text)
-        rs.Open(rfc, CN, 2, 3)
+        rs.Open(rfc, CN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
         If rs.EOF = False Then
@@ -198,13 +197,13 @@ Public Class frmTabellaPagamenti
     End Sub
 
 
-    Public Sub ApriScheda(XXX As Integer)
+    Public Sub ApriScheda(IDRiga As Integer)
 
         ' SvuotaCampiForm clears txtIDRiga, so it must run before the id is set. VisualizzaDati
         ' reads the id from txtIDRiga, not from its argument.
         SvuotaCampiForm()
-        Me.txtIDRiga.Text = XXX
-        VisualizzaDati(XXX)
+        Me.txtIDRiga.Text = IDRiga
+        VisualizzaDati(IDRiga)
 
         Me.cmdModifica.Enabled = True
         Me.cmdElimina.Enabled = True
@@ -298,7 +297,7 @@ Public Class frmTabellaPagamenti
             vb = "select * from tabpagamenti where idriga =" & CLng(Me.txtIDRiga.Text)
         End If
 
-        rs.Open(vb, cn, 2, 3)
+        rs.Open(vb, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Me.txtIDRiga.Text = "0" Then rs.AddNew()
 
@@ -364,7 +363,7 @@ Public Class frmTabellaPagamenti
         End If
 
         ' 3 sends every pending change in the recordset.
-        rs.UpdateBatch(3)
+        rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
         rs.Close()
 
         ' A new row has its idriga only after the insert. LAST_INSERT_ID is per connection in
@@ -373,7 +372,7 @@ Public Class frmTabellaPagamenti
         If txtIDRiga.Text = 0 Then
 
             vb = "Select LAST_INSERT_ID()"
-            rs.Open(vb, cn, 2, 3)
+            rs.Open(vb, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             txtIDRiga.Text = rs.Fields(0).Value
             txtCod.Text = rs.Fields(0).Value
@@ -382,12 +381,12 @@ Public Class frmTabellaPagamenti
 
             vb = "select * from tabpagamenti where idriga =" & CLng(txtIDRiga.Text)
 
-            rs.Open(vb, cn, 2, 3)
+            rs.Open(vb, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
             rs.Fields("codpag").Value = txtCod.Text
 
-            rs.UpdateBatch(3)
+            rs.UpdateBatch(ADODB.AffectEnum.adAffectAll)
             rs.Close()
 
             ' The code is the same number as the id, so both columns show idriga.

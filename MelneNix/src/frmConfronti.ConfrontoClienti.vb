@@ -679,8 +679,7 @@ Partial Public Class frmConfronti
             ' which an empty value would otherwise produce.
             cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(1, testo.Length), testo))
         Next
-        ' The connection comes from the command, so the source-connection argument is left
-        ' missing.
+        ' The connection comes from the command, so the source-connection argument is left missing.
         rs.Open(cmd, Type.Missing, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
     End Sub
 End Class

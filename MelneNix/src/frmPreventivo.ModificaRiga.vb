@@ -164,9 +164,8 @@ Partial Public Class frmPreventivo
         cn.Open()
         '-----> Faccio subito l'update della tabella dettaglio
         SS = "select * from dettpreventivi where idriga=" & CLng(txtIDRiga.Text)
-        ' The recordset opens dynamic with optimistic locking, and
-        ' UpdateBatch below writes all pending changes. If no row matches idriga, the field
-        ' writes throw.
+        ' The recordset opens dynamic with optimistic locking, and UpdateBatch below writes all
+        ' pending changes. If no row matches idriga, the field writes throw.
         rs1.Open(SS, cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         rs1.Fields.Item("codart").Value = txtCodArticolo.Text
         rs1.Fields.Item("Descrizione").Value = txtDesArticolo.Text

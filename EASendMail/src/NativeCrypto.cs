@@ -377,12 +377,12 @@ namespace EASendMail
         [StructLayout(LayoutKind.Sequential)]
         public struct BitBlob
         {
+            public uint DataLength;
+            public IntPtr DataPointer;
             /// <summary>
             /// Number of unused low-order bits in the last byte of the bit string.
             /// </summary>
             public Int32 UnusedBits;
-            public IntPtr DataPointer;
-            public uint DataLength;
         }
 
         [StructLayout(LayoutKind.Sequential)]

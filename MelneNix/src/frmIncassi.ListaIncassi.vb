@@ -215,10 +215,9 @@ Partial Public Class frmIncassi
             cbAgente.Text = TrovaNomedaID("agenti", txtIDAge.Text)
 
 
-            rs.Close()
-
-
         End If
+
+        rs.Close()
 
 
         DettIncasso.Rows.Clear()

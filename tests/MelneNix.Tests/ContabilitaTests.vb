@@ -267,6 +267,20 @@ Public Class ContabilitaTests
     End Sub
 
     <Fact>
+    Public Sub IncassoSenzaMandanteSiApre()
+        'A collection on record without a principal opens with its lines.
+        Sql("insert into incassi (numinc, annoinc, codcli, datainc, totinc) values (9901, 2025, @p0, '2025-03-20', 25)", CodCli)
+        Sql("insert into dettincassia (numinc, annoinc, tipomo, numas, valor) values (9901, 2025, 'C', 'Contanti', 25)")
+        Dim f = Apri(Of MelneNix.frmIncassi)(Function(m) m.IncassiToolStripMenuItem)
+        Incassi.Add(f)
+        f.cmdCerca.PerformClick()
+        Seleziona(f.GridIncassi, Riga(f.GridIncassi, 1, "9901"), 1)
+        Evento(f.GridIncassi, "DoubleClick", EventArgs.Empty)
+        Assert.Equal("Contanti", f.DettIncasso.Rows(0).Cells(2).Value)
+        Assert.Equal("25,00", f.lblTotaleIncasso.Text)
+    End Sub
+
+    <Fact>
     Public Sub IncassoParzialeLasciaApertoIlResiduo()
         Dim doc = Partita("CON-I2", 100)
         Dim f = NuovoIncasso("60,00")

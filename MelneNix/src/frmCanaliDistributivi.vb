@@ -137,6 +137,11 @@ Public Class FrmCanaliDistributivi
         Dim Stringadel As String = ""
         Dim Risposta As MsgBoxResult
 
+        If txtIDCat.Text = "" Then
+            MsgBox("Selezionare la riga", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
         'CANCELL/RIGA DAL DB
 
         Risposta = MsgBox("Sei Sicuro di cancellare la riga selezionata ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)

@@ -156,6 +156,8 @@ Public Class TabelleTests
         DoppioClic(f.GridOperatori, 1, "Prova Grande Distribuzione")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from canalidistributivi where canale like 'Prova%'"))
+        'Elimina again, with no row opened: it asks for a row.
+        Assert.Equal({"Selezionare la riga"}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
     End Sub
 
     <Theory>

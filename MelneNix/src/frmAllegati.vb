@@ -142,9 +142,9 @@ Public Class frmAllegati
 
 
         If e.ColumnIndex = 3 Then
-            Dim myPath As Double = DataGridView2.SelectedCells(3).Value
+            Dim myPath As String = DataGridView2.Rows(e.RowIndex).Cells(3).Value
             Dim retval As Integer
-            retval = Shell("DataGridView2.SelectedCells(3).Value", AppWinStyle.MinimizedFocus)
+            System.Diagnostics.Process.Start(myPath)
 
 
         End If

@@ -152,7 +152,7 @@ Public Class frmAllegati
 
     Private Sub DataGridView2_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView2.DoubleClick
         Me.cmdElimina.Enabled = True
-        txtIDRiga.Text = DataGridView2.SelectedCells(0).Value
+        txtIDRiga.Text = DataGridView2.CurrentRow.Cells(0).Value
 
     End Sub
 

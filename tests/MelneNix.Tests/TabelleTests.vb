@@ -294,6 +294,11 @@ Public Class TabelleTests
         DoppioClic(f.DataGridView2, 2, "prova_vecchio.pdf")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from allegati where allegato='prova_vecchio.pdf'"))
+        'Double-click on a file's name (the cell alone is selected): Elimina deletes that file's row.
+        f.DataGridView2.CurrentCell = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(2).Value) = "prova_dialogo.jpg").Cells(2)
+        Evento(f.DataGridView2, "DoubleClick", EventArgs.Empty)
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from allegati where allegato='prova_dialogo.jpg'"))
     End Sub
 
     <Fact>

@@ -106,6 +106,7 @@ Public Class frmBanche
         Dim sSQL As String = ""
         Dim rec As New ADODB.Recordset
         Dim db As New ADODB.Connection
+        If GridBanche.SelectedCells.Count = 0 Then Exit Sub
         SvuotaCampiForm()
         ' The cell value goes through CLng below, so it must be a numeric codban.
         Me.txtCod.Text = GridBanche.SelectedCells(0).Value.ToString

@@ -169,6 +169,7 @@ Public Class FrmCanaliDistributivi
 
 
     Private Sub GridOperatori_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridOperatori.DoubleClick
+        If GridOperatori.SelectedCells.Count = 0 Then Exit Sub
         ' Only the ID is taken from the grid; the name is read again from the database.
         txtIDCat.Text = GridOperatori.SelectedCells(0).Value.ToString()
         VisualizzaDati(CInt(txtIDCat.Text))

@@ -110,10 +110,12 @@ Public Class TabelleTests
     <Fact>
     Public Sub TabelleVuoteDoppioClic()
         Sql("delete from tabspedi") : Sql("delete from tabzone") : Sql("delete from tablinea")
+        Sql("delete from canalidistributivi") : Sql("delete from tabbanche")
         Dim main = ApriProgramma()
-        For Each voce In {main.SpedizioniToolStripMenuItem, main.ZoneToolStripMenuItem, main.StagioniLineeOrdiniToolStripMenuItem}
-            Messaggi(Sub() voce.PerformClick())
-            Dim g = Application.OpenForms.Cast(Of Form).Last(Function(x) x.MdiParent Is main).Controls.Find("GridSpedizioni", True)(0)
+        For Each v In {(main.SpedizioniToolStripMenuItem, "GridSpedizioni"), (main.ZoneToolStripMenuItem, "GridSpedizioni"), (main.StagioniLineeOrdiniToolStripMenuItem, "GridSpedizioni"),
+                       (main.CanaleDistributivoToolStripMenuItem, "GridOperatori"), (main.BancheToolStripMenuItem, "GridBanche")}
+            Messaggi(Sub() v.Item1.PerformClick())
+            Dim g = Application.OpenForms.Cast(Of Form).Last(Function(x) x.MdiParent Is main).Controls.Find(v.Item2, True)(0)
             Messaggi(Sub() Evento(g, "DoubleClick", EventArgs.Empty))
         Next
     End Sub

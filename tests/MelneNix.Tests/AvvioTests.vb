@@ -41,6 +41,8 @@ Public Class AvvioTests
         Sql("insert into clienti (RagSoc) values ('Test Avvio Cliente')")
         Sql("insert into mandanti (RagSoc) values ('Test Avvio Mandante')")
         Sql("insert into tablinea (deslinea) select 'Test Avvio Linea' from dual where not exists (select 1 from tablinea where deslinea='Test Avvio Linea')")
+        Sql("delete from listino where codicearticolo='TEST-AVVIO'")
+        Sql("insert into listino (codicearticolo, idman) values ('TEST-AVVIO', 99999)")
 
         Dim main = ApriProgramma("O")
         Assert.True(main.Visible)
@@ -49,6 +51,9 @@ Public Class AvvioTests
         Assert.Contains(MelneNix.Module1.TabellaClienti.Rows.Cast(Of DataRow), Function(r) r("RagSoc") = "Test Avvio Cliente")
         Assert.Contains(MelneNix.Module1.TabellaMandanti.Rows.Cast(Of DataRow), Function(r) r("RagSoc") = "Test Avvio Mandante")
         Assert.Contains(MelneNix.Module1.TabellaStagioni.Rows.Cast(Of DataRow), Function(r) r("deslinea") = "Test Avvio Linea")
+        'The price list row keeps its own article id and its principal.
+        Dim art = MelneNix.Module1.TabellaListino.Select("codicearticolo='TEST-AVVIO'").Single()
+        Assert.Equal({CInt(Valore("select idmag from listino where codicearticolo='TEST-AVVIO'")), 99999}, {CInt(art("idmag")), CInt(art("idman"))})
         ChiudiTutto()
 
         main = ApriProgramma("A")

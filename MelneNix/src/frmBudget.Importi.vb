@@ -21,10 +21,7 @@ Partial Public Class frmBudget
         txtImportoF5.Text = txtImporto5.Text
     End Sub
     Private Sub txtImporto6_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImporto6.LostFocus
-        Dim importo As Double = 0
-        If (txtImporto6.Text <> "") Then importo = CDbl(txtImporto6.Text)
-        TOTALE += importo
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF6.Text = txtImporto6.Text
     End Sub
     ''' <summary>

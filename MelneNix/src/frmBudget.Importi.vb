@@ -4,18 +4,11 @@ Partial Public Class frmBudget
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Adds the field's current value to TOTALE, shows the new total, then mirrors the raw text
-    ''' into the matching final field.
+    ''' Shows the total of all six planned fields, then mirrors the raw text into the matching
+    ''' final field.
     ''' </summary>
     Private Sub txtImporto5_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImporto5.LostFocus
-        Dim importo As Double = 0
-        ' An empty field counts as 0. CDbl parses with the current culture, so under an Italian
-        ' culture "1.234,50" gives 1234.5. Non-numeric text raises an InvalidCastException.
-        If (txtImporto5.Text <> "") Then importo = CDbl(txtImporto5.Text)
-        TOTALE += importo
-        ' "N2" shows two decimals with group separators in the current culture, e.g. 1234.5
-        ' becomes "1,234.50" under en-US.
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         ' The text is copied as typed, not the parsed value, so the final field keeps the user's
         ' own formatting.
         txtImportoF5.Text = txtImporto5.Text
@@ -25,44 +18,26 @@ Partial Public Class frmBudget
         txtImportoF6.Text = txtImporto6.Text
     End Sub
     ''' <summary>
-    ''' Final-column handlers only update TOTALEF and txtTotF; they copy nothing back to the planned
-    ''' fields.
+    ''' Final-column handlers only show the total of all six final fields in txtTotF; they copy
+    ''' nothing back to the planned fields.
     ''' </summary>
     Private Sub txtImporto1F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImportoF1.LostFocus
-        Dim importo As Double = 0
-        If (txtImportoF1.Text <> "") Then importo = CDbl(txtImportoF1.Text)
-        TOTALEF += importo
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox4_Click(sender, e)
     End Sub
     Private Sub txtImportof2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImportoF2.LostFocus
-        Dim importo As Double = 0
-        If (txtImportoF2.Text <> "") Then importo = CDbl(txtImportoF2.Text)
-        TOTALEF += importo
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox4_Click(sender, e)
     End Sub
     Private Sub txtImportof3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImportoF3.LostFocus
-        Dim importo As Double = 0
-        If (txtImportoF3.Text <> "") Then importo = CDbl(txtImportoF3.Text)
-        TOTALEF += importo
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox4_Click(sender, e)
     End Sub
     Private Sub txtImportoF4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImportoF4.LostFocus
-        Dim importo As Double = 0
-        If (txtImportoF4.Text <> "") Then importo = CDbl(txtImportoF4.Text)
-        TOTALEF += importo
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox4_Click(sender, e)
     End Sub
     Private Sub txtImportof5_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImportoF5.LostFocus
-        Dim importo As Double = 0
-        If (txtImportoF5.Text <> "") Then importo = CDbl(txtImportoF5.Text)
-        TOTALEF += importo
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox4_Click(sender, e)
     End Sub
     Private Sub txtImportof6_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImportoF6.LostFocus
-        Dim importo As Double = 0
-        If (txtImportoF6.Text <> "") Then importo = CDbl(txtImportoF6.Text)
-        TOTALEF += importo
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox4_Click(sender, e)
     End Sub
     ''' <summary>
     ''' Recomputes the planned total from all six fields without reading or changing TOTALE.
@@ -338,31 +313,19 @@ Partial Public Class frmBudget
     End Sub
 
     Private Sub txtImporto1_LostFocus(sender As Object, e As EventArgs) Handles txtImporto1.LostFocus
-        Dim importo As Double = 0
-        If (txtImporto1.Text <> "") Then importo = CDbl(txtImporto1.Text)
-        TOTALE += importo
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF1.Text = txtImporto1.Text
     End Sub
     Private Sub txtImporto2_LostFocus(sender As Object, e As EventArgs) Handles txtImporto2.LostFocus
-        Dim importo As Double = 0
-        If (txtImporto2.Text <> "") Then importo = CDbl(txtImporto2.Text)
-        TOTALE += importo
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF2.Text = txtImporto2.Text
     End Sub
     Private Sub txtImporto3_LostFocus(sender As Object, e As EventArgs) Handles txtImporto3.LostFocus
-        Dim importo As Double = 0
-        If (txtImporto3.Text <> "") Then importo = CDbl(txtImporto3.Text)
-        TOTALE += importo
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF3.Text = txtImporto3.Text
     End Sub
     Private Sub txtImporto4_LostFocus(sender As Object, e As EventArgs) Handles txtImporto4.LostFocus
-        Dim importo As Double = 0
-        If (txtImporto4.Text <> "") Then importo = CDbl(txtImporto4.Text)
-        TOTALE += importo
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF4.Text = txtImporto4.Text
     End Sub
 

@@ -119,10 +119,18 @@ Public Class BudgetTests
         f.txtImporto4.Text = "50" : Evento(f.txtImporto4, "LostFocus")
         Assert.Equal("150,00", f.txtTotO.Text)
         Assert.Equal("50", f.txtImportoF4.Text)
-        'the zero button restarts the running total
+        'a box left again, or changed, counts its amount once in the total; in the final column too
+        Evento(f.txtImporto1, "LostFocus")
+        f.txtImporto6.Text = "30" : Evento(f.txtImporto6, "LostFocus") : Evento(f.txtImporto6, "LostFocus")
+        f.txtImporto4.Text = "60" : Evento(f.txtImporto4, "LostFocus")
+        Assert.Equal("190,00", f.txtTotO.Text)
+        Evento(f.txtImportoF4, "LostFocus") : Evento(f.txtImportoF4, "LostFocus")
+        Assert.Equal("190,00", f.txtTotF.Text)
+        'the zero button empties the total; the next box left shows the sum of the boxes again
         Evento(f.PictureBox2, "Click")
+        Assert.Equal("0", f.txtTotO.Text)
         f.txtImporto5.Text = "30" : Evento(f.txtImporto5, "LostFocus")
-        Assert.Equal("30,00", f.txtTotO.Text)
+        Assert.Equal("220,00", f.txtTotO.Text)
         'the number check formats amounts and refuses text
         f.txtImportoF6.Text = "12,5"
         Evento(f.txtImportoF6, "Validating", New System.ComponentModel.CancelEventArgs())

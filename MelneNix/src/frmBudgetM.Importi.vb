@@ -4,12 +4,7 @@ Partial Public Class frmBudgetM
     Inherits System.Windows.Forms.Form
 
     Private Sub txtImporto6_LostFocus(sender As Object, e As EventArgs) Handles txtImporto6.LostFocus
-        Dim xIMP6 As Double = 0.0
-        ' An empty field counts as 0. Any other text goes through CDbl, which throws on text that
-        ' is not a number in the current culture.
-        If txtImporto6.Text <> "" Then xIMP6 = CDbl(txtImporto6.Text)
-        TOTALE = TOTALE + xIMP6
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         ' The invoicing month receives the order text exactly as typed, not reformatted. This code
         ' assignment raises no LostFocus on txtImportoF6, so TOTALEF does not include the copied
         ' value until that field itself loses focus or PictureBox7 recomputes.
@@ -17,136 +12,81 @@ Partial Public Class frmBudgetM
     End Sub
 
     Private Sub txtImporto7_LostFocus(sender As Object, e As EventArgs) Handles txtImporto7.LostFocus
-        Dim xIMP7 As Double = 0.0
-        If txtImporto7.Text <> "" Then xIMP7 = CDbl(txtImporto7.Text)
-        TOTALE = TOTALE + xIMP7
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF7.Text = txtImporto7.Text
     End Sub
 
     Private Sub txtImporto8_LostFocus(sender As Object, e As EventArgs) Handles txtImporto8.LostFocus
-        Dim xIMP8 As Double = 0.0
-        If txtImporto8.Text <> "" Then xIMP8 = CDbl(txtImporto8.Text)
-        TOTALE = TOTALE + xIMP8
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF8.Text = txtImporto8.Text
     End Sub
 
     Private Sub txtImporto9_LostFocus(sender As Object, e As EventArgs) Handles txtImporto9.LostFocus
-        Dim xIMP9 As Double = 0.0
-        If txtImporto9.Text <> "" Then xIMP9 = CDbl(txtImporto9.Text)
-        TOTALE = TOTALE + xIMP9
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF9.Text = txtImporto9.Text
     End Sub
 
     Private Sub txtImporto10_LostFocus(sender As Object, e As EventArgs) Handles txtImporto10.LostFocus
-        Dim xIMP10 As Double = 0.0
-        If txtImporto10.Text <> "" Then xIMP10 = CDbl(txtImporto10.Text)
-        TOTALE = TOTALE + xIMP10
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF10.Text = txtImporto10.Text
     End Sub
 
     Private Sub txtImporto11_LostFocus(sender As Object, e As EventArgs) Handles txtImporto11.LostFocus
-        Dim xIMP11 As Double = 0.0
-        If txtImporto11.Text <> "" Then xIMP11 = CDbl(txtImporto11.Text)
-        TOTALE = TOTALE + xIMP11
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF11.Text = txtImporto11.Text
     End Sub
 
     Private Sub txtImporto12_LostFocus(sender As Object, e As EventArgs) Handles txtImporto12.LostFocus
-        Dim xIMP12 As Double = 0.0
-        If txtImporto12.Text <> "" Then xIMP12 = CDbl(txtImporto12.Text)
-        TOTALE = TOTALE + xIMP12
-        txtTotO.Text = Format(TOTALE, "N2")
+        PictureBox1_Click(sender, e)
         txtImportoF12.Text = txtImporto12.Text
     End Sub
     Private Sub txtImporto1F_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF1.LostFocus
-        Dim xIMP1 As Double = 0.0
-        ' An empty field counts as 0 here too. This handler only updates the invoicing total and
-        ' copies nothing back to the order side.
-        If txtImportoF1.Text <> "" Then xIMP1 = CDbl(txtImportoF1.Text)
-        TOTALEF = TOTALEF + xIMP1
-        txtTotF.Text = Format(TOTALEF, "N2")
+        ' This handler only updates the invoicing total and copies nothing back to the order side.
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof2_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF2.LostFocus
-        Dim xIMP2 As Double = 0.0
-        If txtImportoF2.Text <> "" Then xIMP2 = CDbl(txtImportoF2.Text)
-        TOTALEF = TOTALEF + xIMP2
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof3_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF3.LostFocus
-        Dim xIMP3 As Double = 0.0
-        If txtImportoF3.Text <> "" Then xIMP3 = CDbl(txtImportoF3.Text)
-        TOTALEF = TOTALEF + xIMP3
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportoF4_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF4.LostFocus
-        Dim xIMP4 As Double = 0.0
-        If txtImportoF4.Text <> "" Then xIMP4 = CDbl(txtImportoF4.Text)
-        TOTALEF = TOTALEF + xIMP4
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof5_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF5.LostFocus
-        Dim xIMP5 As Double = 0.0
-        If txtImportoF5.Text <> "" Then xIMP5 = CDbl(txtImportoF5.Text)
-        TOTALEF = TOTALEF + xIMP5
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof6_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF6.LostFocus
-        Dim xIMP6 As Double = 0.0
-        If txtImportoF6.Text <> "" Then xIMP6 = CDbl(txtImportoF6.Text)
-        TOTALEF = TOTALEF + xIMP6
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof7_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF7.LostFocus
-        Dim xIMP7 As Double = 0.0
-        If txtImportoF7.Text <> "" Then xIMP7 = CDbl(txtImportoF7.Text)
-        TOTALEF = TOTALEF + xIMP7
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof8_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF8.LostFocus
-        Dim xIMP8 As Double = 0.0
-        If txtImportoF8.Text <> "" Then xIMP8 = CDbl(txtImportoF8.Text)
-        TOTALEF = TOTALEF + xIMP8
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof9_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF9.LostFocus
-        Dim xIMP9 As Double = 0.0
-        If txtImportoF9.Text <> "" Then xIMP9 = CDbl(txtImportoF9.Text)
-        TOTALEF = TOTALEF + xIMP9
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof10_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF10.LostFocus
-        Dim xIMP10 As Double = 0.0
-        If txtImportoF10.Text <> "" Then xIMP10 = CDbl(txtImportoF10.Text)
-        TOTALEF = TOTALEF + xIMP10
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof11_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF11.LostFocus
-        Dim xIMP11 As Double = 0.0
-        If txtImportoF11.Text <> "" Then xIMP11 = CDbl(txtImportoF11.Text)
-        TOTALEF = TOTALEF + xIMP11
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub txtImportof12_LostFocus(sender As Object, e As EventArgs) Handles txtImportoF12.LostFocus
-        Dim xIMP12 As Double = 0.0
-        If txtImportoF12.Text <> "" Then xIMP12 = CDbl(txtImportoF12.Text)
-        TOTALEF = TOTALEF + xIMP12
-        txtTotF.Text = Format(TOTALEF, "N2")
+        PictureBox7_Click(sender, e)
     End Sub
 
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
@@ -177,8 +117,7 @@ Partial Public Class frmBudgetM
         If txtImporto12.Text <> "" Then xIMP12 = CDbl(txtImporto12.Text)
         txtTotO.Text = Format(xTotO, "N2")
         ' Recomputes from scratch over all twelve order fields, with empty ones as 0. Only the
-        ' display changes: TOTALE keeps its running value, so the next order LostFocus adds to
-        ' that value rather than to this sum.
+        ' display changes; the order months' LostFocus shows the total through here.
         xTotO = xIMP1 + xIMP2 + xIMP3 + xIMP4 + xIMP5 + xIMP6 + xIMP7 + xIMP8 + xIMP9 + xIMP10 + xIMP11 + xIMP12
         txtTotO.Text = Format(xTotO, "N2")
     End Sub
@@ -246,8 +185,8 @@ Partial Public Class frmBudgetM
         txtImportoF10.Text = ""
         txtImportoF11.Text = ""
         txtImportoF12.Text = ""
-        ' TOTALEF keeps its value here, so txtTotF shows 0 while the next invoicing LostFocus adds
-        ' to the old running sum.
+        ' TOTALEF keeps its value here, and txtTotF shows 0 until the next invoicing LostFocus
+        ' sums the months again.
         txtTotF.Text = 0
     End Sub
 
@@ -447,22 +386,22 @@ Partial Public Class frmBudgetM
         If txtImportoF11.Text <> "" Then xIMP11 = CDbl(txtImportoF11.Text)
         If txtImportoF12.Text <> "" Then xIMP12 = CDbl(txtImportoF12.Text)
         txtTotF.Text = Format(xTotF, "N2")
-        ' This stores the sum in TOTALEF as well as showing it, so later LostFocus additions start
-        ' from the recomputed figure.
+        ' This stores the sum in TOTALEF as well as showing it; the invoicing months' LostFocus
+        ' shows the total through here.
         TOTALEF = xIMP1 + xIMP2 + xIMP3 + xIMP4 + xIMP5 + xIMP6 + xIMP7 + xIMP8 + xIMP9 + xIMP10 + xIMP11 + xIMP12
         txtTotF.Text = Format(TOTALEF, "N2")
     End Sub
 
     Private Sub PictureBox4_Click_2(sender As Object, e As EventArgs) Handles PictureBox4.Click
-        ' Resets only the total, not the month fields. The next order LostFocus starts again from
-        ' 0 and adds just the field being left.
+        ' Resets only the total, not the month fields. The next order LostFocus shows the sum of
+        ' the months again.
         txtTotO.Text = 0
         TOTALE = 0
     End Sub
 
     Private Sub PictureBox8_Click(sender As Object, e As EventArgs) Handles PictureBox8.Click
-        ' Resets only the invoicing total: the months stay as they are and TOTALEF restarts from
-        ' 0.
+        ' Resets only the invoicing total: the months stay as they are, and the next invoicing
+        ' LostFocus shows their sum again.
         txtTotF.Text = 0
         TOTALEF = 0
     End Sub

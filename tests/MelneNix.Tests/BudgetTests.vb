@@ -194,6 +194,11 @@ Public Class BudgetTests
         f.txtImporto7.Text = "160"
         Evento(f.PictureBox1, "Click")
         Assert.Equal("1.260,00", f.txtTotO.Text)
+        'a month left twice counts once in the total, on the invoicing side too
+        f.txtImporto8.Text = "150" : Evento(f.txtImporto8, "LostFocus") : Evento(f.txtImporto8, "LostFocus")
+        Assert.Equal("1.310,00", f.txtTotO.Text)
+        Evento(f.txtImportoF8, "LostFocus") : Evento(f.txtImportoF8, "LostFocus")
+        Assert.Equal("150,00", f.txtTotF.Text)
         f.txtPerc7.Text = "5" : Evento(f.txtPerc7, "LostFocus")
         Assert.Equal("5", f.txtPercF7.Text)
         'a letter typed in a month: leaving the box gives the message, empties it and the program goes on

@@ -500,7 +500,7 @@ Partial Public Class frmConfronti
                 End If
 
                 'ESISTE IL CLIENTE SIA NEL PRIMO CHE NEL SECONDO PERIODO
-                If TrovaOrd01.Count > 0 And TrovaOrd02.Count > 0 Then
+                If TrovaOrd01.Count > 0 And TrovaOrd02.Count > 0 And CliImporto01 <> 0 Then
                     ' Example: 1000 in period 1 and 1250 in period 2 give (1250 / 1000 - 1) * 100
                     ' = 25. Going from 1000 to 800 gives -20.
                     PercDiScosta = (CliImporto02 / CliImporto01 - 1) * 100
@@ -608,7 +608,7 @@ Partial Public Class frmConfronti
                     End If
 
                     'ESISTE IL CLIENTE SIA NEL PRIMO CHE NEL SECONDO PERIODO
-                    If TrovaOrd01.Count > 0 And TrovaOrd02.Count > 0 Then
+                    If TrovaOrd01.Count > 0 And TrovaOrd02.Count > 0 And CliImporto01 <> 0 Then
                         PercDiScosta = (CliImporto02 / CliImporto01 - 1) * 100
                     End If
 

@@ -288,13 +288,22 @@ Public Class StatisticheTests
     <Fact>
     Public Sub ConfrontiPerClienteConCategoriaEScontistica()
         Sql("update mand_cli set SC_1_01 = 10, SC_1_02 = 5, SC_1_03 = 0 where codman = @p0", codman)
+        'another client: orders of period 1 totalling zero, invoices of zero in both periods
+        Dim altro = CInt(Valore("select codcli from clienti where RagSoc='Altro Cliente Statistiche'"))
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, CodAge, Imponibile) values (91303, @p0, @p1, @p2, @p3, 0), (91304, @p4, @p1, @p2, @p3, 1000)", New Date(anno - 1, 5, 10), codman, altro, codage, New Date(anno, 5, 10))
+        Sql("insert into fatture (F_TipoDoc, F_NumFat, F_DataFat, F_CodMan, F_CodCli, F_CodAge, F_Imponibile) values ('FA', 'STAT-3', @p0, @p1, @p2, @p3, 0), ('FA', 'STAT-4', @p4, @p1, @p2, @p3, 0)", New Date(anno - 1, 5, 10), codman, altro, codage, New Date(anno, 5, 10))
         Dim f = ApriConfronti()
+        Dim variazione = Function() CStr(f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(1).Value) = "Altro Cliente Statistiche").Cells(6).Value)
         Periodi(f)
         f.Button5.PerformClick()
         Dim r = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(1).Value) = "Cliente Statistiche")
         Assert.Equal("6.000.000,00", r.Cells(2).Value)
         Assert.Equal("9.000.000,00", r.Cells(4).Value)
         Assert.Contains("10", CStr(r.Cells("Scontistica").Value))
+        Assert.Equal("0%", variazione())
+        f.optFatture.Checked = True
+        f.Button5.PerformClick()
+        Assert.Equal("0%", variazione())
     End Sub
 
     <Fact>

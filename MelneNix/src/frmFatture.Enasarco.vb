@@ -254,7 +254,7 @@ Partial Public Class frmFatture
         If TotEnasarco + ValEnasarco > MaxEnasarcoANNO Then
             TotEnasarco = MaxEnasarcoANNO - ValEnasarco
             If TotEnasarco = 0 Then
-                ImportoENA = MaxEnasarcoANNO
+                ImportoENA = 0
             End If
             If TotEnasarco > 0 Then
                 ImportoENA = TotEnasarco

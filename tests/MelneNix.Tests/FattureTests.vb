@@ -78,13 +78,16 @@ Public Class FattureTests
         Assert.Equal(220D, CDec(Valore("select d.Iva from dettfattprov d join fattprov f on f.idfat=d.idfat where f.codman=@p0", CodMan)))
     End Sub
 
-    <Fact>
-    Public Sub Fatture_EnasarcoFermoAlMassimale()
-        Sql("insert into fattprov (numfat, datacom, datafat, tipodoc, causale, codman, TotEna) values (9002, @p0, curdate(), 'FA', 'PROVVIG', @p1, 4950)", CStr(Now.Year), CodMan)
+    <Theory>
+    <InlineData(4950, 50)>
+    <InlineData(5000, 0)>
+    Public Sub Fatture_EnasarcoFermoAlMassimale(giaAddebitato As Integer, atteso As Integer)
+        Sql("insert into fattprov (numfat, datacom, datafat, tipodoc, causale, codman, TotEna) values (9002, @p0, curdate(), 'FA', 'PROVVIG', @p1, @p2)", CStr(Now.Year), CodMan, giaAddebitato)
         Dim f = ApriFatture()
         NuovaProvvigione(f, "1000")
-        ' Only the 50 left under the 5000 ceiling is charged.
-        Assert.Equal(50D, CDec(Valore("select TotEna from fattprov where numfat=9001 and codman=@p0", CodMan)))
+        ' Only what is left under the 5000 ceiling is charged, on the invoice and on its line.
+        Assert.Equal(CDec(atteso), CDec(Valore("select TotEna from fattprov where numfat=9001 and codman=@p0", CodMan)))
+        Assert.Equal(CDec(atteso), CDec(Valore("select d.Enasarco from dettfattprov d join fattprov f on f.idfat=d.idfat where f.numfat=9001 and f.codman=@p0", CodMan)))
     End Sub
 
     <Fact>

@@ -248,7 +248,7 @@ Partial Public Class frmFatture
         ' charged and a 3050 maximum, 3080 exceeds the cap, so only the remaining 50 is charged.
         ' If the amount already charged is above the maximum, the remainder is negative and
         ' ImportoENA stays 0.
-        If TotEnasarco + ValEnasarco < MaxEnasarcoANNO Then
+        If TotEnasarco + ValEnasarco <= MaxEnasarcoANNO Then
             ImportoENA = TotEnasarco
         End If
         If TotEnasarco + ValEnasarco > MaxEnasarcoANNO Then

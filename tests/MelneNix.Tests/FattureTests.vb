@@ -81,6 +81,7 @@ Public Class FattureTests
     <Theory>
     <InlineData(4950, 50)>
     <InlineData(5000, 0)>
+    <InlineData(4920, 80)>
     Public Sub Fatture_EnasarcoFermoAlMassimale(giaAddebitato As Integer, atteso As Integer)
         Sql("insert into fattprov (numfat, datacom, datafat, tipodoc, causale, codman, TotEna) values (9002, @p0, curdate(), 'FA', 'PROVVIG', @p1, @p2)", CStr(Now.Year), CodMan, giaAddebitato)
         Dim f = ApriFatture()

@@ -303,6 +303,26 @@ Public Class PreventiviTests
         Assert.Equal("Dado", f.txtDesArticolo.Text)
     End Sub
 
+    ''' <summary>The older quote window (frmPreventivi, no menu entry): a quote with no lines yet reopened from its
+    ''' list, and an article called up on price list 4.</summary>
+    <Fact>
+    Public Sub VecchiaFinestraArticoloDelListino4()
+        Sql("update listino set listinopub=14 where idman=@p0", codman)
+        Sql("insert into preventivi (codman, numOrd, dataord, codcli, codage, codpag, imponibile, iva, totaleord) values (@p0, 1, curdate(), @p1, @p2, @p3, 0, 0, 0)", codman, codcli, codage, codpag)
+        Dim id = CInt(Valore("select max(idordine) from preventivi where codman=@p0", codman))
+        Dim f As New MelneNix.frmPreventivi With {.MdiParent = ApriProgramma("A")}
+        f.Show()
+        f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id).Cells(1)
+        Evento(f.GridListaOrdini, "DoubleClick")
+        f.cmdModificaOrdine.PerformClick()
+        f.cbListino.Text = "4"
+        f.txtCodArticolo.Text = "PRE-ART"
+        'Enter finds it, Enter again takes it
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        Assert.Equal("14,00", f.txtPrezzo.Text)
+    End Sub
+
     <Fact>
     Public Sub XlsNonAbilitato()
         Dim f = Apri()

@@ -108,20 +108,26 @@ Partial Public Class frmVelinatura1
             adoCn.ConnectionString = strConn
             adoCn.Open()
 
-            If ComputateAll.Checked = True Then
+            ' The rows of the chosen option: not computed, partly, fully, or both P and T.
+            Dim StatoComputata As String = " AND (Computata = 'T' OR Computata = 'P')"
+            If NonComputate.Checked = True Then StatoComputata = " AND ISNULL(Computata)"
+            If ComputateP.Checked = True Then StatoComputata = " AND Computata = 'P'"
+            If ComputateT.Checked = True Then StatoComputata = " AND Computata = 'T'"
+
+            If NonComputate.Checked = True Or ComputateP.Checked = True Or ComputateT.Checked = True Or ComputateAll.Checked = True Then
                 Strsql = "SELECT fattprovpag1.*, mandanti.ragsoc as nomemandante, clienti.ragsoc as nomecliente "
                 Strsql = Strsql & "FROM fattprovpag1 "
                 Strsql = Strsql & "LEFT JOIN mandanti ON fattprovpag1.codman = mandanti.codman "
                 Strsql = Strsql & "LEFT JOIN clienti ON fattprovpag1.codcli = clienti.codcli "
                 Strsql = Strsql & "LEFT JOIN agenti ON fattprovpag1.codage = agenti.codage "
                 ' The idriga > 0 term gives WHERE a leading condition, so every filter
-                ' fragment can begin with " and". Only rows marked T or P are read. MySQL
-                ' FORMAT(x,2) compares the amounts as two-decimal text, so a row stays only if
-                ' the agency or agent amount differs from its matured amount by at least a
-                ' cent after rounding. For example, ImpAz 100.004 and MaturatoAz 100.00 both
-                ' give "100.00", and the row is excluded if the agent amounts also match.
-                ' ImpAg1 and MaturatoAg1 play no part in this test.
-                Strsql = Strsql & "WHERE fattprovpag1.idriga> 0  " & SQLFiltri & " AND (Computata = 'T' OR Computata = 'P') AND (format(ImpAz,2)<>format(MaturatoAz,2) OR format(ImpAg,2)<>format(MaturatoAg,2)) "
+                ' fragment can begin with " and". Only rows of the chosen option are read.
+                ' MySQL FORMAT(x,2) compares the amounts as two-decimal text, so a row stays
+                ' only if the agency or agent amount differs from its matured amount by at
+                ' least a cent after rounding. For example, ImpAz 100.004 and MaturatoAz
+                ' 100.00 both give "100.00", and the row is excluded if the agent amounts also
+                ' match. ImpAg1 and MaturatoAg1 play no part in this test.
+                Strsql = Strsql & "WHERE fattprovpag1.idriga> 0  " & SQLFiltri & StatoComputata & " AND (format(ImpAz,2)<>format(MaturatoAz,2) OR format(ImpAg,2)<>format(MaturatoAg,2)) "
                 ' Sorting by principal name first is what keeps each principal's rows
                 ' together. The subtotal break in the loop compares each row's name with the
                 ' previous one, so any other leading sort key would split one principal into

@@ -258,6 +258,25 @@ Public Class VelinaturaTests
     End Sub
 
     <Fact>
+    Public Sub MensileCalendarioEscludiChiuseDelleParziali()
+        Riga("VEL-13")
+        Riga("VEL-14")
+        Sql("update fattprovpag set computata='P' where numfat in ('VEL-13', 'VEL-14')")
+        Dim nuova = "insert into fattprovpag1 (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimpdoc, provvaz, impaz, maturatoAz, provvag, impag, maturatoAg, `01Az`, computata) values ('FA', @p0, curdate(), @p1, @p2, 7, 3, 1000, 5, 50, @p3, 3, 30, 30, @p3, 'P')"
+        Sql(nuova, "VEL-13", codman, codcli, 20)
+        Sql(nuova, "VEL-14", codman, codcli, 50)
+        Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
+        f.ComputateP.Checked = True
+        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='Cliente Velinatura'")(0)("ID")
+        f.cmdCerca.PerformClick()
+        f.cmdMesi.PerformClick()
+        Assert.True(f.Button2.Visible)
+        'the calendar of the partly computed ones without those whose amounts are all matured
+        f.Button2.PerformClick()
+        Assert.Equal({"VEL-13"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(1).Value & "" <> "").Select(Function(r) r.Cells(3).Value.ToString))
+    End Sub
+
+    <Fact>
     Public Sub MensileCalendarioSubtotaliPerMandante()
         Sql("insert into mandanti (RagSoc) select 'Mandante Velinatura Z' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Velinatura Z')")
         Dim codman2 = CInt(Valore("select codman from mandanti where RagSoc='Mandante Velinatura Z'"))

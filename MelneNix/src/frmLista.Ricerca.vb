@@ -15,13 +15,13 @@ Partial Public Class frmLista
             FormMandCli = newfrm
             newfrm.MdiParent = frmMain
             newfrm.Show()
-            ' These header values are the defaults and stay in place when the grid is empty.
+            ' These header values are the defaults and stay in place when no row is selected.
             newfrm.txtIDCli.Text = Me.txtIDCli.Text
             newfrm.txtRagSocC.Text = Me.Label6.Text
             Try
-                If Me.GridListaMandCli.Rows.Count > 0 Then
-                    ' SelectedCells(12) is the thirteenth selected cell, so this reads the
-                    ' customer ID only when a whole row is selected.
+                If Me.GridListaMandCli.SelectedRows.Count > 0 Then
+                    ' SelectedCells(12) is the thirteenth selected cell: with a whole row selected,
+                    ' the row's customer ID.
                     newfrm.txtIDCli.Text = Me.GridListaMandCli.SelectedCells(12).Value.ToString
                     newfrm.txtRagSocC.Text = TrovaNomedaID("clienti", CInt(Me.GridListaMandCli.SelectedCells(12).Value.ToString))
                 End If
@@ -38,6 +38,7 @@ Partial Public Class frmLista
 
     Private Sub GridListaMandCli_DoubleClick1(sender As Object, e As EventArgs) Handles GridListaMandCli.DoubleClick
         ' This fills the open card (FormMandCli), made anew when it was closed, not a new window as ButtonNuovo does.
+        If Me.GridListaMandCli.SelectedRows.Count = 0 Then Exit Sub
         If FormMandCli.IsDisposed Then FormMandCli = New frmMandCli
         FormMandCli.VisualizzaDati(Me.GridListaMandCli.SelectedCells(0).Value.ToString, Me.GridListaMandCli.SelectedCells(12).Value.ToString)
         FormMandCli.cmdModifica.Enabled = True

@@ -195,6 +195,28 @@ Public Class OrdiniTests
         Assert.Equal(2, f.DataGridView1.Rows.Count)
     End Sub
 
+    ''' <summary>The client's principal cards with no row selected (the row Ctrl-clicked off): Nuovo opens a card
+    ''' for the client, ready to save, and a double-click on the grid does nothing.</summary>
+    <Fact>
+    Public Sub Lista_SchedeSenzaRigaScelta_NuovoPerIlCliente()
+        ApriProgramma("A")
+        Dim c = DalMenu(Of MelneNix.frmClienti)(Function(m) m.ClientiToolStripMenuItem)
+        c.txtCerca.Text = "Cliente Ordini"
+        c.Button12.PerformClick()
+        c.GridOperatori.CurrentCell = c.GridOperatori.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c.GridOperatori, {EventArgs.Empty})
+        c.SchedeMandCli.PerformClick()
+        Dim l = MelneNix.My.MyProject.Forms.frmLista
+        Assert.Equal(1, l.GridListaMandCli.Rows.Count)
+        'the selected row Ctrl-clicked off
+        l.GridListaMandCli.ClearSelection()
+        Assert.Empty(Messaggi(Sub() l.ButtonNuovo.PerformClick()))
+        Dim s = MelneNix.Module1.FormMandCli
+        Assert.Equal({"Cliente Ordini", "False", "True"}, {s.txtRagSocC.Text, CStr(s.cmdNuovo.Enabled), CStr(s.cmdSalva.Enabled)})
+        'a double-click with no row selected opens nothing
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l.GridListaMandCli, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Fulfilment as the user does it: Nuovo, principal and client, F9, the order double-clicked, Inserisci, number, Salva.</summary>
     <Fact>
     Public Sub Evasione_OrdineScelto_FatturaPartiteEvaso()

@@ -26,6 +26,7 @@ Partial Public Class frmOrdine
             Dim cn As New ADODB.Connection
             Dim rs2 As New ADODB.Recordset
             Dim testo As String = ""
+            Dim descrizione() As Object = {}
 
 
             connessione.ConnectionString = strConnMySQL
@@ -34,6 +35,10 @@ Partial Public Class frmOrdine
 
             If txtCodArticolo.Text <> "" Then
                 testsql2 = testsql2 & " and listino.codicearticolo ='" & Replace(Replace(CodiceArticolo, "\", "\\"), "'", "''") & "'"
+            Else
+                ' With only a description, the article of that description.
+                testsql2 = testsql2 & " and listino.descrizione = ?"
+                descrizione = {txtDesArticolo.Text}
             End If
 
 
@@ -42,6 +47,7 @@ Partial Public Class frmOrdine
 
             testosql = testosql & " WHERE listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
             comando = New MySqlCommand(testosql, connessione)
+            If descrizione.Length > 0 Then comando.Parameters.AddWithValue("?", descrizione(0))
 
             Dim provdblist As Double
 
@@ -166,7 +172,7 @@ Partial Public Class frmOrdine
 
                 testosql = testosql & " WHERE  listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(testosql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                rs2.Open(ComandoSql(cn, testosql, descrizione), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs2.EOF = False Then
                     System.Windows.Forms.Application.DoEvents()
 
@@ -273,7 +279,7 @@ Partial Public Class frmOrdine
 
                 testosql = testosql & " WHERE  listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(testosql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                rs2.Open(ComandoSql(cn, testosql, descrizione), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 lblCaric.Visible = True
                 System.Windows.Forms.Application.DoEvents()
                 If rs2.EOF = False Then
@@ -448,7 +454,7 @@ Partial Public Class frmOrdine
 
                 testosql = testosql & " WHERE  listino.idman = " & txtIDMan.Text & testsql2 & " order by listino.codicearticolo limit 100"
 
-                rs2.Open(testosql, cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                rs2.Open(ComandoSql(cn, testosql, descrizione), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs2.EOF = False Then
                     System.Windows.Forms.Application.DoEvents()
                     If IsDBNull(rs2.Fields.Item("soglia").Value) = False Then

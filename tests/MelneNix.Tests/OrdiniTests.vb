@@ -217,6 +217,23 @@ Public Class OrdiniTests
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l.GridListaMandCli, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>An article without a code, double-clicked in the search grid with its description typed: that
+    ''' article is loaded, not the last of the principal's list.</summary>
+    <Fact>
+    Public Sub ArticoloSenzaCodice_CaricatoPerDescrizione()
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, '', 'Rondella', 3, 'PZ', 1, 1, 22, 0)", codman)
+        Dim f = ApriOrdini()
+        f.Button6.PerformClick()
+        f.cbMandante.SelectedValue = CStr(codman)
+        f.EasycbCliente.SelectedValue = CStr(codcli)
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        Assert.Equal(3, f.DataGridView1.Rows.Count)
+        f.txtDesArticolo.Text = "Rondella"
+        f.DataGridView1.CurrentCell = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value) = "Rondella").Cells(2)
+        Messaggi(Sub() GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DataGridView1, {EventArgs.Empty}))
+        Assert.Equal({"", "Rondella", "3,00"}, {f.txtCodArticolo.Text, f.txtDesArticolo.Text, f.txtPrezzo.Text})
+    End Sub
+
     ''' <summary>Fulfilment as the user does it: Nuovo, principal and client, F9, the order double-clicked, Inserisci, number, Salva.</summary>
     <Fact>
     Public Sub Evasione_OrdineScelto_FatturaPartiteEvaso()

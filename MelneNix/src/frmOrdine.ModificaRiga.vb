@@ -287,6 +287,7 @@ Partial Public Class frmOrdine
         Dim rsT As New Recordset
         cnn.ConnectionString = strConn
         cnn.Open()
+        Try
         stringa = "select * from dettordini where idriga=" & CLng(txtIDRiga.Text)
         rsT.Open(stringa, cnn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
@@ -463,6 +464,9 @@ Partial Public Class frmOrdine
         ' Clearing the row id means a later save cannot target this line by mistake.
         txtIDRiga.Text = ""
         svuotacampidettaglio()
+        Finally
+            cnn.Close()
+        End Try
 
     End Sub
 End Class

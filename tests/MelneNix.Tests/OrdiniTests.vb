@@ -234,6 +234,30 @@ Public Class OrdiniTests
         Assert.Equal({"", "Rondella", "3,00"}, {f.txtCodArticolo.Text, f.txtDesArticolo.Text, f.txtPrezzo.Text})
     End Sub
 
+    ''' <summary>A saved line edited twice (double-click, new quantity, Inserisci): saved each time, and no
+    ''' database connection is left open by the edits.</summary>
+    <Fact>
+    Public Sub RigaModificata_SalvataSenzaConnessioniAperte()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim id = CInt(f.txtNumOrd.Text)
+        'the connections still open once the pools let their idle ones go
+        Dim aperte = Function()
+                         MySql.Data.MySqlClient.MySqlConnection.ClearAllPools()
+                         Return CLng(Valore("select count(*) from information_schema.processlist where db=@p0", Db))
+                     End Function
+        Dim prima = aperte()
+        For Each q In {"3", "4"}
+            f.DettOrdine.Rows(0).Selected = True
+            f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+            f.txtQnt.Text = q
+            Messaggi(Sub() f.cmdIns.PerformClick())
+        Next
+        Assert.Equal(prima, aperte())
+        Assert.Equal("24|240", Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0", id))
+    End Sub
+
     ''' <summary>Fulfilment as the user does it: Nuovo, principal and client, F9, the order double-clicked, Inserisci, number, Salva.</summary>
     <Fact>
     Public Sub Evasione_OrdineScelto_FatturaPartiteEvaso()

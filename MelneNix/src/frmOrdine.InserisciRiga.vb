@@ -251,9 +251,9 @@ jump:
             Dim fV4 As Double = 0
             Dim FV5 As Double = 0
 
-            ' From here to the end of the method, a failing statement is skipped and execution
-            ' goes on with the next one.
-            On Error Resume Next
+            ' From here until the line is committed, a failing statement undoes the line and shows
+            ' the error (ErroreRiga).
+            On Error GoTo ErroreRiga
 
             ' "Prz. Netto" in the first discount means a net price with no discount chain.
             If txtSc1.Text = "Prz. Netto" Then
@@ -347,6 +347,7 @@ jump:
 
         ' _______________________________________
         cn0.CommitTrans()
+        On Error GoTo 0
 
         '-----------------------------------------INSERIMENTO NUMORD
 
@@ -420,7 +421,12 @@ jump:
         DettOrdine.FirstDisplayedScrollingRowIndex = nuovaRiga.Index
         nuovaRiga.Selected = True
         CalcolaTotaliOrdine()
+        Exit Sub
 
+ErroreRiga:
+        cn0.RollbackTrans()
+        cn0.Close()
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     ''' <summary>

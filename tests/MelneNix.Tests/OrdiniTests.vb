@@ -234,6 +234,26 @@ Public Class OrdiniTests
         Assert.Equal({"", "Rondella", "3,00"}, {f.txtCodArticolo.Text, f.txtDesArticolo.Text, f.txtPrezzo.Text})
     End Sub
 
+    ''' <summary>A line whose price is retyped as no number is not saved: the error is shown and neither the
+    ''' database nor the grid holds the line.</summary>
+    <Fact>
+    Public Sub RigaConPrezzoNonNumerico_NonSalvata()
+        Dim f = ApriOrdini()
+        Dim m = Messaggi(Sub()
+                             f.Button6.PerformClick()
+                             f.cbMandante.SelectedValue = CStr(codman)
+                             f.EasycbCliente.SelectedValue = CStr(codcli)
+                             f.txtCodArticolo.Text = "ORD-A1"
+                             Invio(f.txtCodArticolo)
+                             f.txtQnt.Text = "2"
+                             f.txtPrezzo.Text = "1O"
+                             f.cmdIns.PerformClick()
+                         End Sub)
+        Assert.Single(m)
+        Assert.Equal(0, f.DettOrdine.Rows.Count)
+        Assert.Equal(0L, CLng(Valore("select count(*) from dettordini where codart='ORD-A1' and codcli=@p0", codcli)))
+    End Sub
+
     ''' <summary>A saved line edited twice (double-click, new quantity, Inserisci): saved each time, and no
     ''' database connection is left open by the edits.</summary>
     <Fact>

@@ -27,23 +27,24 @@ Partial Public Class frmOrdine
   ''' <summary>
   ''' The line amount is units times price, reduced by up to five discounts in order. Each discount
   ''' applies to what is left after the previous one. For example, 100 with 10 and 5 gives 90 and
-  ''' then 85.5, not 85.
+  ''' then 85.5, not 85. A pack, quantity, multiplier or price that is no number counts as 0 here;
+  ''' Inserisci reports it.
   ''' </summary>
   Public Sub CalcolaImporto()
     Dim Cf As Double
     If txtCF.Text <> "" Then
-      Cf = CDbl(txtCF.Text)
+      Cf = Numero(txtCF.Text)
     Else
       txtCF.Text = 1
       Cf = 1
     End If
     Dim Qnt As Double
     If txtQnt.Text <> "" Then
-      Qnt = txtQnt.Text
+      Qnt = Numero(txtQnt.Text)
     End If
     Dim Mlt As Double
     If txtMolt.Text <> "" Then
-      Mlt = txtMolt.Text
+      Mlt = Numero(txtMolt.Text)
     Else
       txtMolt.Text = 1
       Mlt = 1
@@ -51,7 +52,7 @@ Partial Public Class frmOrdine
     Dim NR As Double
     Dim Prz As Double
     If txtPrezzo.Text <> "" Then
-      Prz = txtPrezzo.Text
+      Prz = Numero(txtPrezzo.Text)
     End If
 
 

@@ -234,8 +234,8 @@ Public Class OrdiniTests
         Assert.Equal({"", "Rondella", "3,00"}, {f.txtCodArticolo.Text, f.txtDesArticolo.Text, f.txtPrezzo.Text})
     End Sub
 
-    ''' <summary>A line whose price is retyped as no number is not saved: the error is shown and neither the
-    ''' database nor the grid holds the line.</summary>
+    ''' <summary>A price retyped as no number, then the quantity: the amount is worked out without failing, and
+    ''' Inserisci does not save the line: the error is shown and neither the database nor the grid holds it.</summary>
     <Fact>
     Public Sub RigaConPrezzoNonNumerico_NonSalvata()
         Dim f = ApriOrdini()
@@ -245,8 +245,8 @@ Public Class OrdiniTests
                              f.EasycbCliente.SelectedValue = CStr(codcli)
                              f.txtCodArticolo.Text = "ORD-A1"
                              Invio(f.txtCodArticolo)
-                             f.txtQnt.Text = "2"
                              f.txtPrezzo.Text = "1O"
+                             f.txtQnt.Text = "2"
                              f.cmdIns.PerformClick()
                          End Sub)
         Assert.Single(m)

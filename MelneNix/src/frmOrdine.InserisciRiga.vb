@@ -347,7 +347,9 @@ jump:
 
         ' _______________________________________
         cn0.CommitTrans()
-        On Error GoTo 0
+        ' From the commit to the end of the method, a failing statement is skipped and execution
+        ' goes on with the next one.
+        On Error Resume Next
 
         '-----------------------------------------INSERIMENTO NUMORD
 

@@ -195,6 +195,89 @@ Public Class OrdiniTests
         Assert.Equal(2, f.DataGridView1.Rows.Count)
     End Sub
 
+    ''' <summary>The client's principal cards with no row selected (the row Ctrl-clicked off): Nuovo opens a card
+    ''' for the client, ready to save, and a double-click on the grid does nothing.</summary>
+    <Fact>
+    Public Sub Lista_SchedeSenzaRigaScelta_NuovoPerIlCliente()
+        ApriProgramma("A")
+        Dim c = DalMenu(Of MelneNix.frmClienti)(Function(m) m.ClientiToolStripMenuItem)
+        c.txtCerca.Text = "Cliente Ordini"
+        c.Button12.PerformClick()
+        c.GridOperatori.CurrentCell = c.GridOperatori.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c.GridOperatori, {EventArgs.Empty})
+        c.SchedeMandCli.PerformClick()
+        Dim l = MelneNix.My.MyProject.Forms.frmLista
+        Assert.Equal(1, l.GridListaMandCli.Rows.Count)
+        'the selected row Ctrl-clicked off
+        l.GridListaMandCli.ClearSelection()
+        Assert.Empty(Messaggi(Sub() l.ButtonNuovo.PerformClick()))
+        Dim s = MelneNix.Module1.FormMandCli
+        Assert.Equal({"Cliente Ordini", "False", "True"}, {s.txtRagSocC.Text, CStr(s.cmdNuovo.Enabled), CStr(s.cmdSalva.Enabled)})
+        'a double-click with no row selected opens nothing
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l.GridListaMandCli, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>An article without a code, double-clicked in the search grid with its description typed: that
+    ''' article is loaded, not the last of the principal's list.</summary>
+    <Fact>
+    Public Sub ArticoloSenzaCodice_CaricatoPerDescrizione()
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, '', 'Rondella', 3, 'PZ', 1, 1, 22, 0)", codman)
+        Dim f = ApriOrdini()
+        f.Button6.PerformClick()
+        f.cbMandante.SelectedValue = CStr(codman)
+        f.EasycbCliente.SelectedValue = CStr(codcli)
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        Assert.Equal(3, f.DataGridView1.Rows.Count)
+        f.txtDesArticolo.Text = "Rondella"
+        f.DataGridView1.CurrentCell = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value) = "Rondella").Cells(2)
+        Messaggi(Sub() GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DataGridView1, {EventArgs.Empty}))
+        Assert.Equal({"", "Rondella", "3,00"}, {f.txtCodArticolo.Text, f.txtDesArticolo.Text, f.txtPrezzo.Text})
+    End Sub
+
+    ''' <summary>A price retyped as no number, then the quantity: the amount is worked out without failing, and
+    ''' Inserisci does not save the line: the error is shown and neither the database nor the grid holds it.</summary>
+    <Fact>
+    Public Sub RigaConPrezzoNonNumerico_NonSalvata()
+        Dim f = ApriOrdini()
+        Dim m = Messaggi(Sub()
+                             f.Button6.PerformClick()
+                             f.cbMandante.SelectedValue = CStr(codman)
+                             f.EasycbCliente.SelectedValue = CStr(codcli)
+                             f.txtCodArticolo.Text = "ORD-A1"
+                             Invio(f.txtCodArticolo)
+                             f.txtPrezzo.Text = "1O"
+                             f.txtQnt.Text = "2"
+                             f.cmdIns.PerformClick()
+                         End Sub)
+        Assert.Single(m)
+        Assert.Equal(0, f.DettOrdine.Rows.Count)
+        Assert.Equal(0L, CLng(Valore("select count(*) from dettordini where codart='ORD-A1' and codcli=@p0", codcli)))
+    End Sub
+
+    ''' <summary>A saved line edited twice (double-click, new quantity, Inserisci): saved each time, and no
+    ''' database connection is left open by the edits.</summary>
+    <Fact>
+    Public Sub RigaModificata_SalvataSenzaConnessioniAperte()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim id = CInt(f.txtNumOrd.Text)
+        'the connections still open once the pools let their idle ones go
+        Dim aperte = Function()
+                         MySql.Data.MySqlClient.MySqlConnection.ClearAllPools()
+                         Return CLng(Valore("select count(*) from information_schema.processlist where db=@p0", Db))
+                     End Function
+        Dim prima = aperte()
+        For Each q In {"3", "4"}
+            f.DettOrdine.Rows(0).Selected = True
+            f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+            f.txtQnt.Text = q
+            Messaggi(Sub() f.cmdIns.PerformClick())
+        Next
+        Assert.Equal(prima, aperte())
+        Assert.Equal("24|240", Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0", id))
+    End Sub
+
     ''' <summary>Fulfilment as the user does it: Nuovo, principal and client, F9, the order double-clicked, Inserisci, number, Salva.</summary>
     <Fact>
     Public Sub Evasione_OrdineScelto_FatturaPartiteEvaso()

@@ -110,10 +110,12 @@ Public Class TabelleTests
     <Fact>
     Public Sub TabelleVuoteDoppioClic()
         Sql("delete from tabspedi") : Sql("delete from tabzone") : Sql("delete from tablinea")
+        Sql("delete from canalidistributivi") : Sql("delete from tabbanche")
         Dim main = ApriProgramma()
-        For Each voce In {main.SpedizioniToolStripMenuItem, main.ZoneToolStripMenuItem, main.StagioniLineeOrdiniToolStripMenuItem}
-            Messaggi(Sub() voce.PerformClick())
-            Dim g = Application.OpenForms.Cast(Of Form).Last(Function(x) x.MdiParent Is main).Controls.Find("GridSpedizioni", True)(0)
+        For Each v In {(main.SpedizioniToolStripMenuItem, "GridSpedizioni"), (main.ZoneToolStripMenuItem, "GridSpedizioni"), (main.StagioniLineeOrdiniToolStripMenuItem, "GridSpedizioni"),
+                       (main.CanaleDistributivoToolStripMenuItem, "GridOperatori"), (main.BancheToolStripMenuItem, "GridBanche")}
+            Messaggi(Sub() v.Item1.PerformClick())
+            Dim g = Application.OpenForms.Cast(Of Form).Last(Function(x) x.MdiParent Is main).Controls.Find(v.Item2, True)(0)
             Messaggi(Sub() Evento(g, "DoubleClick", EventArgs.Empty))
         Next
     End Sub
@@ -156,6 +158,8 @@ Public Class TabelleTests
         DoppioClic(f.GridOperatori, 1, "Prova Grande Distribuzione")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from canalidistributivi where canale like 'Prova%'"))
+        'Elimina again, with no row opened: it asks for a row.
+        Assert.Equal({"Selezionare la riga"}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
     End Sub
 
     <Theory>
@@ -292,6 +296,11 @@ Public Class TabelleTests
         DoppioClic(f.DataGridView2, 2, "prova_vecchio.pdf")
         Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0L, Conta("select count(*) from allegati where allegato='prova_vecchio.pdf'"))
+        'Double-click on a file's name (the cell alone is selected): Elimina deletes that file's row.
+        f.DataGridView2.CurrentCell = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(2).Value) = "prova_dialogo.jpg").Cells(2)
+        Evento(f.DataGridView2, "DoubleClick", EventArgs.Empty)
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0L, Conta("select count(*) from allegati where allegato='prova_dialogo.jpg'"))
     End Sub
 
     <Fact>

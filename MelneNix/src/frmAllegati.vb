@@ -143,7 +143,6 @@ Public Class frmAllegati
 
         If e.ColumnIndex = 3 Then
             Dim myPath As String = DataGridView2.Rows(e.RowIndex).Cells(3).Value
-            Dim retval As Integer
             System.Diagnostics.Process.Start(myPath)
 
 

@@ -364,7 +364,7 @@ Partial Public Class frmStatistiche
         ' ELENCO AGENTE CON FATTURATO
         '
         If Me.cbTipoStat.Text = "ELENCO AGENTI CON FATTURATO" Then
-            If e.Column.Index = 3 Or e.Column.Index = 4 Then
+            If e.Column.Index = 2 Or e.Column.Index = 3 Then
                 e.SortResult = Double.Parse(e.CellValue1.ToString()).CompareTo(Double.Parse(e.CellValue2.ToString()))
                 e.Handled = True
             End If

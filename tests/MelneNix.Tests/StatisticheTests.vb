@@ -174,7 +174,23 @@ Public Class StatisticheTests
         Assert.False(f.Button10.Enabled)
         'the agents again: their total shows again
         Assert.Equal({"Agente Statistiche | 6.000.100,00 | 2 | Mandante Statistiche", "Numero documenti: 2", "Totale Imponibile: 6.000.100,00"}, Cerca(f, "ELENCO AGENTI CON FATTURATO"))
+        'a second principal: sorting compares the amounts as numbers (6.000.100,00 after 950,00); the principal's name is left to the grid
+        Sql("insert into mandanti (RagSoc) values ('Altra Mandante Statistiche')")
+        Sql("insert into fatture (F_TipoDoc, F_NumFat, F_DataFat, F_CodMan, F_CodCli, F_CodAge, F_Imponibile) values ('FA', 'STAT-5', @p0, @p1, @p2, @p3, 950)", New Date(anno, 3, 20), CInt(Valore("select max(codman) from mandanti")), codcli, codage)
+        Assert.Equal({"Agente Statistiche | 6.000.100,00 | 2 | Mandante Statistiche", "Agente Statistiche | 950,00 | 1 | Altra Mandante Statistiche"}, Cerca(f, "ELENCO AGENTI CON FATTURATO").Take(2))
+        Assert.Equal("1", Confronta(f.GridOrdini, 2))
+        Assert.Equal("", Confronta(f.GridOrdini, 4))
     End Sub
+
+    ''' <summary>
+    ''' Raises the grid's SortCompare for the first and the last row of the column, as a click on its header does under .NET (Mono's
+    ''' grid sorts without it): the sign of the form's result, or "" when the form leaves the two cells to the grid.
+    ''' </summary>
+    Private Shared Function Confronta(g As DataGridView, col As Integer) As String
+        Dim e As New DataGridViewSortCompareEventArgs(g.Columns(col), g.Rows(0).Cells(col).Value, g.Rows(g.Rows.Count - 1).Cells(col).Value, 0, g.Rows.Count - 1)
+        GetType(DataGridView).GetMethod("OnSortCompare", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {e})
+        Return If(e.Handled, Math.Sign(e.SortResult).ToString, "")
+    End Function
 
     ''' <summary>Cerca as the user sees it: the visible cells of each row (cell 0 is the hidden id), then NB and lblTot1 (when shown).</summary>
     Private Shared Function Cerca(f As MelneNix.frmStatistiche, tipo As String) As String()

@@ -297,7 +297,7 @@ Partial Public Class frmStatistiche
         ' ORDINATI ARTICOLI
         '
         If Me.cbTipoStat.Text = "ORDINATO" Then
-            If e.Column.Index = 2 Or e.Column.Index = 3 Or e.Column.Index = 6 Then
+            If e.Column.Index = 3 Or e.Column.Index = 6 Then
                 e.SortResult = Double.Parse(e.CellValue1.ToString()).CompareTo(Double.Parse(e.CellValue2.ToString()))
                 e.Handled = True
             End If
@@ -321,7 +321,7 @@ Partial Public Class frmStatistiche
         ' ELENCO CLIENTI CON ORDINATO
         '
         If Me.cbTipoStat.Text = "ELENCO CLIENTI CON ORDINATO" Then
-            If e.Column.Index = 3 Or e.Column.Index = 4 Or e.Column.Index = 5 Or e.Column.Index = 6 Or e.Column.Index = 7 Or e.Column.Index = 8 Or e.Column.Index = 9 Or e.Column.Index = 10 Then
+            If e.Column.Index = 3 Or e.Column.Index = 4 Then
                 e.SortResult = Double.Parse(e.CellValue1.ToString()).CompareTo(Double.Parse(e.CellValue2.ToString()))
                 e.Handled = True
             End If
@@ -330,7 +330,7 @@ Partial Public Class frmStatistiche
         ' ELENCO CLIIENTI CON ORDINATO ZERO
         '
         If Me.cbTipoStat.Text = "ELENCO CLIENTI CON ORDINATO ZERO" Then
-            If e.Column.Index = 3 Or e.Column.Index = 4 Then
+            If e.Column.Index = 3 Then
                 e.SortResult = Double.Parse(e.CellValue1.ToString()).CompareTo(Double.Parse(e.CellValue2.ToString()))
                 e.Handled = True
             End If
@@ -374,7 +374,7 @@ Partial Public Class frmStatistiche
         ' ELENCO CLIENTI CON FATTURATO
         '
         If Me.cbTipoStat.Text = "ELENCO CLIENTI CON FATTURATO" Then
-            If e.Column.Index = 3 Or e.Column.Index = 4 Or e.Column.Index = 5 Or e.Column.Index = 7 Or e.Column.Index = 8 Or e.Column.Index = 9 Or e.Column.Index = 10 Then
+            If e.Column.Index = 3 Or e.Column.Index = 4 Then
                 e.SortResult = Double.Parse(e.CellValue1.ToString()).CompareTo(Double.Parse(e.CellValue2.ToString()))
                 e.Handled = True
             End If

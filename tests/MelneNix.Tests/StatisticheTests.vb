@@ -206,11 +206,15 @@ Public Class StatisticheTests
         f.cbMandante.Text = "Mandante Statistiche"
         Dim a = anno.ToString, gg = (Today - New Date(anno, 3, 10)).Days.ToString
         Assert.Equal({"10/03/" & a & " |  | 91301 | Mandante Statistiche | Cliente Statistiche | 9.000.000,00 |  | ", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ORDINATO"))
+        'sorting compares only the amounts, counts and numbers as numbers; dates and names are left to the grid
+        Assert.Equal({"", "0", "0"}, {2, 3, 6}.Select(Function(c) Confronta(f.GridOrdini, c)))
         Assert.Equal({"Agente Statistiche | 9.000.000,00 | 1 | Mandante Statistiche", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO AGENTI CON ORDINATO"))
         Assert.Equal({"Cliente Statistiche | Mandante Statistiche | 9.000.000,00 | 1 | Padova |  | S | 10+5", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON ORDINATO"))
+        Assert.Equal({"0", "", "", ""}, {3, 5, 6, 7}.Select(Function(c) Confronta(f.GridOrdini, c)))
         Assert.Equal({"Mandante Statistiche | 9.000.000,00 | 1 |  | ", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO DITTE CON ORDINATO"))
         f.cbAgente.Text = "Agente Statistiche"
         Assert.Equal({"Altro Cliente Statistiche |  |  |  |  |  |  | ", "Numero Clienti con Ordinato ZERO: 1", ""}, Cerca(f, "ELENCO CLIENTI CON ORDINATO ZERO"))
+        Assert.Equal("", Confronta(f.GridOrdini, 4))
         f.chkDate.Checked = True   ' Escludi Date: last year's order too
         Assert.Equal({"Cliente Statistiche | Mandante Statistiche | 6.000.000,00 | 91302 | 10/03/" & (anno - 1) & " | Padova |  | S | 10+5 | ",
                       "Cliente Statistiche | Mandante Statistiche | 9.000.000,00 | 91301 | 10/03/" & a & " | Padova |  | S | 10+5 | ", "Numero documenti: 2", "Totale Imponibile: 15.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON ORDINATO DETTAGLIATO"))
@@ -221,6 +225,7 @@ Public Class StatisticheTests
         f.chkDate.Checked = False
         Assert.Equal({"20/03/" & a & " | FA | STAT-1 | Mandante Statistiche | Cliente Statistiche | 6.000.000,00 | 0,00 | 0,00 |  | ", "Numero documenti: 1", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "FATTURATO"))
         Assert.Equal({"Cliente Statistiche | Mandante Statistiche | 6.000.000,00 | 1 | Padova | PD |  | S", "Numero documenti: 1", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON FATTURATO"))
+        Assert.Equal({"0", "", "", ""}, {3, 5, 7, 8}.Select(Function(c) Confronta(f.GridOrdini, c)))
         Assert.Equal({"STAT-A | Articolo Statistiche |  | 0,00 | 0,00 | 3.500.000,00 | 20/03/" & a & " | Mandante Statistiche | Cliente Statistiche",
                       "STAT-B | Articolo Statistiche |  | 0,00 | 0,00 | 2.500.000,00 | 20/03/" & a & " | Mandante Statistiche | Cliente Statistiche", "Numero articoli: 2", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "ELENCO ARTICOLI FATTURATI"))
         f.txtData1.Value = New Date(1990, 1, 1) : f.txtData2.Value = New Date(1990, 12, 31)

@@ -189,8 +189,8 @@ Public Class frmAvvio
         Cn.Close()
     End Sub
     ''' <summary>
-    ''' Loads only the listino rows of one principal. Fields are read by position, so the column
-    ''' order of listino decides what fills each column here.
+    ''' Loads only the listino rows of one principal. The first three fields are read by position,
+    ''' so the column order of listino decides what fills those columns; perciva is read by name.
     ''' </summary>
     Public Sub CaricaTabellaArticoli(IDMandante As Integer)
         TabellaArticoli.Clear()
@@ -206,7 +206,7 @@ Public Class frmAvvio
         CmSql = "select * from listino where idman = " & IDMandante & " order by codicearticolo,descrizione"
         Cm.Open(CmSql, Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Do While Not Cm.EOF
-            TabellaArticoli.Rows.Add(Cm.Fields(0).Value, Cm.Fields(1).Value, Cm.Fields(2).Value, Cm.Fields(53).Value)
+            TabellaArticoli.Rows.Add(Cm.Fields(0).Value, Cm.Fields(1).Value, Cm.Fields(2).Value, Cm.Fields("perciva").Value)
             ProgressBar1.Value = ProgressBar1.Value + 1
             Cm.MoveNext()
         Loop

@@ -203,6 +203,10 @@ Public Class frmAvvio
         Dim Cm As New Recordset
         Cn.Open(strConn)
         Dim CmSql = "", SqlWhere As String = ""
+        Cm.Open(ComandoSql(Cn, "select count(*) from listino where idman = ?", IDMandante), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        ProgressBar1.Maximum = Cm.Fields(0).Value
+        ProgressBar1.Value = 0
+        Cm.Close()
         CmSql = "select * from listino where idman = " & IDMandante & " order by codicearticolo,descrizione"
         Cm.Open(CmSql, Cn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         Do While Not Cm.EOF

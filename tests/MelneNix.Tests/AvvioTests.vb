@@ -54,6 +54,14 @@ Public Class AvvioTests
         'The price list row keeps its own article id and its principal.
         Dim art = MelneNix.Module1.TabellaListino.Select("codicearticolo='TEST-AVVIO'").Single()
         Assert.Equal({CInt(Valore("select idmag from listino where codicearticolo='TEST-AVVIO'")), 99999}, {CInt(art("idmag")), CInt(art("idman"))})
+        'The articles of one principal, loaded after a startup loader has left the bar full.
+        Dim avvio As New MelneNix.frmAvvio
+        avvio.Timer1.Enabled = False
+        avvio.CaricaTabellaCategoriaClienti()
+        avvio.CaricaTabellaArticoli(99999)
+        Assert.Equal({"TEST-AVVIO"}, MelneNix.Module1.TabellaArticoli.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("codicearticolo"))))
+        Assert.Equal(22.0, CDbl(MelneNix.Module1.TabellaArticoli.Rows(0)("perciva")))
+        avvio.Dispose()
         ChiudiTutto()
 
         main = ApriProgramma("A")

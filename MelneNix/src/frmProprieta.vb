@@ -296,6 +296,7 @@ Public Class frmProprieta
 
 
     Private Sub GridOperatori_DoubleClick(sender As Object, e As EventArgs) Handles GridOperatori.DoubleClick
+        If GridOperatori.SelectedCells.Count = 0 Then Exit Sub
         ' With full-row, single selection, the first two selected cells are read as the hidden ID
         ' and the description.
         If (GridOperatori.SelectedCells(0).Value = "") Then

@@ -110,10 +110,10 @@ Public Class TabelleTests
     <Fact>
     Public Sub TabelleVuoteDoppioClic()
         Sql("delete from tabspedi") : Sql("delete from tabzone") : Sql("delete from tablinea")
-        Sql("delete from canalidistributivi") : Sql("delete from tabbanche")
+        Sql("delete from canalidistributivi") : Sql("delete from tabbanche") : Sql("delete from tabfornitori")
         Dim main = ApriProgramma()
         For Each v In {(main.SpedizioniToolStripMenuItem, "GridSpedizioni"), (main.ZoneToolStripMenuItem, "GridSpedizioni"), (main.StagioniLineeOrdiniToolStripMenuItem, "GridSpedizioni"),
-                       (main.CanaleDistributivoToolStripMenuItem, "GridOperatori"), (main.BancheToolStripMenuItem, "GridBanche")}
+                       (main.CanaleDistributivoToolStripMenuItem, "GridOperatori"), (main.BancheToolStripMenuItem, "GridBanche"), (main.FornitoriToolStripMenuItem, "GridOperatori")}
             Messaggi(Sub() v.Item1.PerformClick())
             Dim g = Application.OpenForms.Cast(Of Form).Last(Function(x) x.MdiParent Is main).Controls.Find(v.Item2, True)(0)
             Messaggi(Sub() Evento(g, "DoubleClick", EventArgs.Empty))

@@ -375,6 +375,8 @@ Public Class TabelleTests
         Sql("insert into mandanti (RagSoc) values ('Prova Mandante'), ('Prova Altra')")
         Dim m1 = CStr(Valore("select codman from mandanti where RagSoc='Prova Mandante'"))
         Dim m2 = CStr(Valore("select codman from mandanti where RagSoc='Prova Altra'"))
+        'Cards left by other tests on the same principal codes (AvvioTests uses codes 1 and 2).
+        Sql("delete from mand_cli where codman in (@p0, @p1)", m1, m2)
         Sql("insert into mand_cli (codman, codcli, CodAge, clipercaz) values (@p0, 1, 1, 1), (@p0, 2, 1, 1), (@p1, 1, 1, 1)", m1, m2)
         Sql("insert into listino (codicearticolo, idman, Famiglia, listinoass, listinoriv, listinocli, listinopub, perciva) values " &
             "('TAB-A', @p0, 'TAB-F', 12.5, 30, 20, 40, 22), ('TAB-B', @p0, 'TAB-G', 10, 10, 10, 10, 22), ('TAB-DUP', @p0, 'TAB-G', 1, 1, 1, 1, 22), ('TAB-DUP', @p1, 'TAB-G', 1, 1, 1, 1, 22)", m1, m2)

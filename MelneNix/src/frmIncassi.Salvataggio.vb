@@ -168,8 +168,9 @@ Partial Public Class frmIncassi
         ' Column 12 is the check column that marks an item as covered by this payment.
         If e.ColumnIndex = 12 Then
 
-            ' With nothing left to allocate, the tick is undone and nothing else changes.
-            If VarImportoAggiornato1 = 0 Then
+            ' With nothing left to allocate, a new tick is undone and nothing else changes; unticking
+            ' goes on below and gives the item's amount back.
+            If VarImportoAggiornato1 = 0 And Me.GridPartite.SelectedRows(0).Cells(12).Value <> True Then
                 MsgBox("ATTENZIONE !!! - L'importo che hai a disposizione non è sufficiente.", MsgBoxStyle.Critical)
                 Me.GridPartite.SelectedRows(0).Cells(12).Value = False
                 Exit Sub

@@ -237,6 +237,13 @@ Public Class ContabilitaTests
         Spunta(f, "CON-I1")
         Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I1").Cells(7).Value)
         Assert.Equal("0,00", f.lblImportoAggiornato.Text)
+        'All of it allocated: unticking gives the amount back, ticking again takes it.
+        Spunta(f, "CON-I1")
+        Assert.Equal("", Riga(f.GridPartite, 2, "CON-I1").Cells(7).Value)
+        Assert.Equal("100,00", f.lblImportoAggiornato.Text)
+        Spunta(f, "CON-I1")
+        Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I1").Cells(7).Value)
+        Assert.Equal("0,00", f.lblImportoAggiornato.Text)
         f.cmdOK.PerformClick()
         Assert.Contains("OK - Incasso salvato.", Messaggi(Sub() f.cmdSalvaIncasso.PerformClick()))
 

@@ -247,6 +247,8 @@ Partial Public Class frmIncassi
             For r = 1 To NRec
                 If Not IsDBNull(rs.Fields("importo").Value) Then
                     ImportoDoc1 = rs.Fields("importo").Value
+                Else
+                    ImportoDoc1 = 0
                 End If
                 Dim SpesePartita As Double = rs.Fields("spese").Value
                 Dim AttivoPartita As String = rs.Fields("attivo").Value.ToString

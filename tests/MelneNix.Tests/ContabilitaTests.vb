@@ -297,6 +297,9 @@ Public Class ContabilitaTests
         Messaggi(Sub() f.cmdSalvaIncasso.PerformClick())
         Assert.Equal("N", Valore("select pagato from partite where idriga=@p0", doc))
         Assert.Equal(60.0, CDbl(Valore("select importo from partite where numfat='CON-I2' and attivo='A'")))
+        'A further instalment of the document with no amount adds nothing.
+        Sql("insert into partite (numfat, codman, codcli, codage, codpag, tipodoc, anno, datafat, datasca, attivo, descrizione) " &
+            "values ('CON-I2', @p0, @p1, @p2, @p3, 'FA', 2025, '2025-03-15', '2025-05-31', 'P', 'FA. n. CON-I2')", CodMan, CodCli, CodAge, CodPag)
         'A new collection finds the 40 still open.
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = CStr(CodMan)

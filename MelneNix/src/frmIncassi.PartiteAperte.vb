@@ -250,9 +250,11 @@ Partial Public Class frmIncassi
                 Else
                     ImportoDoc1 = 0
                 End If
-                Dim SpesePartita As Double = rs.Fields("spese").Value
+                Dim SpesePartita As Double = 0
+                If Not IsDBNull(rs.Fields("spese").Value) Then SpesePartita = rs.Fields("spese").Value
                 Dim AttivoPartita As String = rs.Fields("attivo").Value.ToString
-                Dim ImportoAcconto As Double = rs.Fields("Acconti").Value
+                Dim ImportoAcconto As Double = 0
+                If Not IsDBNull(rs.Fields("Acconti").Value) Then ImportoAcconto = rs.Fields("Acconti").Value
                 If AttivoPartita = "A" Then
                     TotalePartiteDoc = TotalePartiteDoc + ImportoAcconto + ImportoDoc1
                 Else

@@ -431,8 +431,8 @@ Partial Public Class frmPartite
 
     ''' <summary>
     ''' Deletes one ledger row. Its numinc is read first, because after the DELETE it can no longer
-    ''' be fetched. Every row carrying that numinc is then set back to unpaid with numinc and
-    ''' datainc emptied. Only after that is the row itself removed.
+    ''' be fetched. When it has one, every row carrying that numinc is then set back to unpaid with
+    ''' numinc and datainc emptied. Only after that is the row itself removed.
     ''' </summary>
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
 
@@ -463,8 +463,10 @@ Partial Public Class frmPartite
             End If
             myRec.Close()
 
-            StringaSql = "update partite Set pagato='N', numinc='', datainc='' where numinc = ?"
-            CreaComando(myCnn, StringaSql, NumInc).Execute(Righe)
+            If NumInc <> "" Then
+                StringaSql = "update partite Set pagato='N', numinc='', datainc='' where numinc = ?"
+                CreaComando(myCnn, StringaSql, NumInc).Execute(Righe)
+            End If
 
             StringaSql = "DELETE FROM partite WHERE idriga = ?"
             CreaComando(myCnn, StringaSql, txtIDP.Text).Execute(Righe)

@@ -119,9 +119,13 @@ Public Class ContabilitaTests
         Assert.Equal(120.0, CDbl(Valore("select importo from partite where idriga=@p0", id)))
         Assert.Equal(1L, CLng(Valore("select count(*) from partite where numfat='CON-1'")))
 
+        'Another item, settled by hand after its collection was deleted (numinc emptied), stays settled.
+        Dim altra = Partita("CON-2", 50)
+        Sql("update partite set pagato='S', numinc='' where idriga=@p0", altra)
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga del partitario cancellata."},
                      Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
         Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='CON-1'")))
+        Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", altra))
     End Sub
 
     <Fact>

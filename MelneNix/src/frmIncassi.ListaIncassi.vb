@@ -416,16 +416,17 @@ Partial Public Class frmIncassi
         sMsg = "DELETE FROM dettincassip WHERE numinc = ? And annoinc = ?"
         ComandoSql(DbConn, sMsg, GridIncassi.CurrentRow.Cells("numinc").Value, GridIncassi.CurrentRow.Cells("anno").Value).Execute()
 
-        ' Cheques are matched on the payment number alone, without the year.
-        sMsg = "DELETE FROM assegni WHERE numincasso = ?"
+        ' Cheques carry the payment number alone, without the year, so a cheque that a cheque line
+        ' of another year's payment with the same number still lists is kept.
+        sMsg = "DELETE FROM assegni WHERE numincasso = ? AND NOT EXISTS (SELECT 1 FROM dettincassia WHERE dettincassia.numinc = assegni.numincasso AND dettincassia.tipomo = 'A' AND dettincassia.numass <=> assegni.numass AND dettincassia.valor = assegni.importo)"
         ComandoSql(DbConn, sMsg, GridIncassi.CurrentRow.Cells("numinc").Value).Execute()
 
         'annullo il pagamento all'interno del partitario
 
-        sMsg = "UPDATE partite SET pagato='N', numinc='', datainc='' WHERE numinc = ?"
-        ' Open items paid by this payment go back to unpaid before the ledger rows created with it
-        ' are deleted.
-        ComandoSql(DbConn, sMsg, GridIncassi.CurrentRow.Cells("numinc").Value).Execute()
+        sMsg = "UPDATE partite SET pagato='N', numinc='', datainc='' WHERE numinc = ? AND LEFT(datainc, 4) = ?"
+        ' Open items paid by this payment (its number, and its year in the payment date they carry)
+        ' go back to unpaid before the ledger rows created with it are deleted.
+        ComandoSql(DbConn, sMsg, GridIncassi.CurrentRow.Cells("numinc").Value, GridIncassi.CurrentRow.Cells("anno").Value).Execute()
 
 
         '--------------------------------------------------------------------------------

@@ -268,13 +268,27 @@ Public Class ContabilitaTests
         Assert.Equal(CStr(pag), f.GridPartite.Rows(0).Cells(13).Value)
         Assert.Equal("100,00", f.lblTotaleIncasso.Text)
 
-        'Delete it: lines, items, its ledger row go, the document is open again.
+        'A collection of the year before with the same number, its cheque and the item it paid; a cheque of this one
+        'entered in the cheque list.
+        Dim anno = CInt(Valore("select annoinc from incassi where numinc=@p0", num))
+        Dim dataVecchia = (anno - 1) & "-05-10"
+        Sql("insert into incassi (numinc, annoinc, codcli, datainc, totinc) values (@p0, @p1, @p2, @p3, 30)", num, anno - 1, CodCli, dataVecchia)
+        Sql("insert into dettincassia (numinc, annoinc, tipomo, numas, valor, numass) values (@p0, @p1, 'A', 'Assegno n. 77', 30, '77')", num, anno - 1)
+        Sql("insert into assegni (numincasso, numass, importo) values (@p0, '77', 30)", num)
+        Dim vecchia = Partita("CON-I0", 30)
+        Sql("update partite set pagato='S', numinc=@p0, datainc=@p1 where idriga=@p2", num, dataVecchia, vecchia)
+        Sql("insert into assegni (numincasso, numass, importo) values (@p0, '88', 100)", num)
+
+        'Delete it: lines, items, its ledger row, its cheque go, the document is open again; the other year's stay.
         Seleziona(f.GridIncassi, Riga(f.GridIncassi, 1, CStr(num)), 1)
         Assert.Contains("OK - Incasso cancellato.", Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
-        Assert.Equal(0L, CLng(Valore("select count(*) from incassi where numinc=@p0", num)))
-        Assert.Equal(0L, CLng(Valore("select count(*) from dettincassia where numinc=@p0", num)))
+        Assert.Equal(0L, CLng(Valore("select count(*) from incassi where numinc=@p0 and annoinc=@p1", num, anno)))
+        Assert.Equal(0L, CLng(Valore("select count(*) from dettincassia where numinc=@p0 and annoinc=@p1", num, anno)))
         Assert.Equal(0L, CLng(Valore("select count(*) from partite where idriga=@p0", pag)))
         Assert.Equal("N", Valore("select pagato from partite where idriga=@p0", doc))
+        Assert.Equal("77", Valore("select group_concat(numass) from assegni where numincasso=@p0", num) & "")
+        Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", vecchia))
+        Assert.Equal(1L, CLng(Valore("select count(*) from incassi where numinc=@p0", num)))
     End Sub
 
     <Fact>

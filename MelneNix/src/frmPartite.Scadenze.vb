@@ -430,9 +430,10 @@ Partial Public Class frmPartite
     End Sub
 
     ''' <summary>
-    ''' Deletes one ledger row. Its numinc is read first, because after the DELETE it can no longer
-    ''' be fetched. When it has one, every row carrying that numinc is then set back to unpaid with
-    ''' numinc and datainc emptied. Only after that is the row itself removed.
+    ''' Deletes one ledger row. Its numinc and datainc are read first, because after the DELETE they
+    ''' can no longer be fetched. When it has a numinc, every row carrying that numinc and datainc
+    ''' (the same number is used by payments of other years) is then set back to unpaid with numinc
+    ''' and datainc emptied. Only after that is the row itself removed.
     ''' </summary>
     Private Sub cmdElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdElimina.Click
 
@@ -442,6 +443,7 @@ Partial Public Class frmPartite
         Dim StringaSql As String
         Dim Risposta As MsgBoxResult
         Dim NumInc As String
+        Dim DataInc As String
         Dim Righe As Object = Nothing
 
         Risposta = MsgBox("Sei Sicuro di cancellare la riga selezionata ?", vbQuestion + vbYesNo)
@@ -452,7 +454,7 @@ Partial Public Class frmPartite
         myCnn.ConnectionString = strConn
         myCnn.Open()
 
-        myRec.Open(CreaComando(myCnn, "Select numinc FROM partite WHERE idriga = ?", txtIDP.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        myRec.Open(CreaComando(myCnn, "Select numinc, datainc FROM partite WHERE idriga = ?", txtIDP.Text), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If myRec.EOF = True Then
             MsgBox("Partita non trovata", vbCritical + vbOKOnly)
         Else
@@ -461,11 +463,12 @@ Partial Public Class frmPartite
             Else
                 NumInc = ""
             End If
+            DataInc = myRec.Fields(1).Value & ""
             myRec.Close()
 
             If NumInc <> "" Then
-                StringaSql = "update partite Set pagato='N', numinc='', datainc='' where numinc = ?"
-                CreaComando(myCnn, StringaSql, NumInc).Execute(Righe)
+                StringaSql = "update partite Set pagato='N', numinc='', datainc='' where numinc = ? and datainc = ?"
+                CreaComando(myCnn, StringaSql, NumInc, DataInc).Execute(Righe)
             End If
 
             StringaSql = "DELETE FROM partite WHERE idriga = ?"

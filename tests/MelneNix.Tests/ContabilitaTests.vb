@@ -177,6 +177,28 @@ Public Class ContabilitaTests
         Assert.Equal("2025", f.txtAnnoDoc.Text)
     End Sub
 
+    <Fact>
+    Public Sub PartitarioEliminaRigaDiUnIncasso()
+        'Collection 9903 of 2025 paid CON-Y2 (its own row CON-Y3); collection 9903 of 2024 paid CON-Y1.
+        Dim vecchia = Partita("CON-Y1", 40)
+        Dim pagata = Partita("CON-Y2", 30)
+        Dim propria = Partita("CON-Y3", 30, "A")
+        Sql("update partite set pagato='S', numinc='9903', datainc='2024-05-10' where idriga=@p0", vecchia)
+        Sql("update partite set pagato='S', numinc='9903', datainc='2025-03-20' where idriga in (@p0, @p1)", pagata, propria)
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
+        f.cbMan.SelectedValue = CStr(CodMan)
+        f.chkAperte.Checked = False
+        f.chkChiuse.Checked = True
+        f.cmdCerca.PerformClick()
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(propria)), 3)
+        Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        'The item of that collection is open again; the other year's stays paid.
+        Assert.Equal(0L, CLng(Valore("select count(*) from partite where idriga=@p0", propria)))
+        Assert.Equal("N", Valore("select pagato from partite where idriga=@p0", pagata))
+        Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", vecchia))
+    End Sub
+
     '--- Commissions of a document, from the ledger
 
     <Fact>

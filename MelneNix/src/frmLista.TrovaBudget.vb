@@ -164,7 +164,7 @@ Partial Public Class frmLista
                 If FormAttivo = "Clienti" Then Label2.Text = "CLIENTE : " & rs2.Fields("ragsocC").Value
                 If FormAttivo = "Agenti" Then
                     ' In agent mode a NULL agent name means the one aggregate row matched nothing.
-                    ' The chart is cleared and hidden before the early exit.
+                    ' The chart is cleared and hidden, and the next principal is taken.
                     If IsDBNull(rs2.Fields("ragsocA").Value) Then
                         MsgBox("ATTENZIONE ! - Nessuna corrispondenza trovata.", vbCritical)
                         Chart1.Series("Target").Points.Clear()
@@ -177,7 +177,7 @@ Partial Public Class frmLista
                             Chart1.Visible = False
                             GroupPerc.Visible = False
                         End If
-                        GoTo Chiudi
+                        GoTo Successivo
                     Else
                         Label2.Text = "AGENTE : " & rs2.Fields("ragsocA").Value
                     End If
@@ -232,20 +232,20 @@ Partial Public Class frmLista
                     ' The aggregate queries have SUM but no GROUP BY, so they always return
                     ' exactly one row. When nothing matches, its target columns come back NULL. In
                     ' invoice mode that row hides the chart and percentage box without any
-                    ' message. GoTo Chiudi leaves both loops, so principals after this one are not
-                    ' listed.
-                    If RadioButton2.Checked = True And IsDBNull(rs2.Fields(0).Value) = True Then Chart1.Visible = False : GroupPerc.Visible = False : GoTo Chiudi
+                    ' message. GoTo Successivo lists no row for this principal and goes on with the
+                    ' next one.
+                    If RadioButton2.Checked = True And IsDBNull(rs2.Fields(0).Value) = True Then Chart1.Visible = False : GroupPerc.Visible = False : GoTo Successivo
                     If IsDBNull(rs2.Fields(0).Value) Then
                         MsgBox("ATTENZIONE - Nessuna corrispondenza trovata nel periodo corrente!", vbInformation)
-                        GoTo Chiudi
+                        GoTo Successivo
                     End If
 
-                    ' A zero first-quarter target stops the whole listing. This check is what lets
-                    ' the first-quarter percentage divide by totori1 without testing it, unlike
-                    ' quarters 2 to 4.
+                    ' A zero first-quarter target leaves this principal out of the listing. This check
+                    ' is what lets the first-quarter percentage divide by totori1 without testing it,
+                    ' unlike quarters 2 to 4.
                     If totori1 = 0 Then
                         MsgBox("ATTENZIONE - Devi inserire gli importi nei 4 trimestri indicati nella sezione Budget!", vbInformation)
-                        GoTo Chiudi
+                        GoTo Successivo
                     End If
                     Dim rsOT1 As New ADODB.Recordset
                     ' These first-quarter bounds are set before the mode branch. The invoice
@@ -677,6 +677,8 @@ Partial Public Class frmLista
                     If DataGridBudgetO.Rows.Count > 0 Then DataGridBudgetO.Rows(DataGridBudgetO.Rows.Count - 1).Height = 35
                     rs2.MoveNext()
                 Loop
+' Reached after the principal's rows and by GoTo when the principal has nothing to list.
+Successivo:
                 rsman.MoveNext()
             Loop
             ' After an invoice run the series is renamed "Fatturato" (see the end of this method).
@@ -763,7 +765,7 @@ Partial Public Class frmLista
                 End If
             End If
 
-' Reached both at the normal end and through every GoTo. Only the objects still open are closed.
+' Reached at the normal end and by the GoTo of an empty grid. Only the objects still open are closed.
 Chiudi:
             Finally
             If rsman.State = ADODB.ObjectStateEnum.adStateOpen Then rsman.Close()

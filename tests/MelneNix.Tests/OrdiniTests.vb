@@ -217,6 +217,33 @@ Public Class OrdiniTests
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l.GridListaMandCli, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>The client's budget (Budget on its card) over two principals, the first with no orders this year:
+    ''' that one is reported and left out, the second is listed and charted.</summary>
+    <Fact>
+    Public Sub Budget_MandanteSenzaOrdini_ElencaIlSuccessivo()
+        Sql("insert into mandanti (RagSoc) select 'Mandante Ordini B' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Ordini B')")
+        Dim codmanB = CInt(Valore("select codman from mandanti where RagSoc='Mandante Ordini B'"))
+        Assert.True(codmanB > codman)
+        Sql("delete from target where codcli=@p0", codcli)
+        For Each m In {codman, codmanB}
+            Sql("insert into target (codman, codcli, data, competenza, tar1, tar2, tar3, tar4) values (@p0, @p1, curdate(), year(curdate()), 1000, 1000, 1000, 1000)", m, codcli)
+        Next
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, Imponibile) values (1, curdate(), @p0, @p1, 500)", codmanB, codcli)
+        ApriProgramma("A")
+        Dim c = DalMenu(Of MelneNix.frmClienti)(Function(m) m.ClientiToolStripMenuItem)
+        c.txtCerca.Text = "Cliente Ordini"
+        c.Button12.PerformClick()
+        c.GridOperatori.CurrentCell = c.GridOperatori.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c.GridOperatori, {EventArgs.Empty})
+        c.cbCompetenza.Text = CStr(Date.Today.Year)
+        Dim msg = Messaggi(Sub() c.cmdBudget.PerformClick())
+        Assert.Contains("ATTENZIONE - Nessuna corrispondenza trovata nel periodo corrente!", msg)
+        Dim l = MelneNix.My.MyProject.Forms.frmLista
+        Assert.Equal({"Mandante Ordini B"}, l.DataGridBudgetO.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray)
+        Assert.Equal("Mandante Ordini B", l.Label14.Text)
+        Assert.Equal(5, l.Chart1.Series("Ordinato").Points.Count)
+    End Sub
+
     ''' <summary>An article without a code, double-clicked in the search grid with its description typed: that
     ''' article is loaded, not the last of the principal's list.</summary>
     <Fact>

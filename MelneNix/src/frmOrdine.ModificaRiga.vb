@@ -239,9 +239,9 @@ Partial Public Class frmOrdine
         End If
         txtCF.Text = DettOrdine.SelectedRows(0).Cells(5).Value.ToString
         txtQnt.Text = DettOrdine.SelectedRows(0).Cells(6).Value.ToString
-        ' Pieces are quantity times multiplier times pack, with the strings converted at run time.
-        ' Example: quantity 3, multiplier 1, pack 12 gives 36.
-        txtNR.Text = DettOrdine.SelectedRows(0).Cells(6).Value.ToString * (DettOrdine.SelectedRows(0).Cells(4).Value.ToString * DettOrdine.SelectedRows(0).Cells(5).Value.ToString)
+        ' Pieces are the line's own (column 7): a line priced by pack ("Non considerare la CF") has as
+        ' many pieces as packs, not quantity times pack.
+        txtNR.Text = DettOrdine.SelectedRows(0).Cells(7).Value.ToString
         txtImporto.Text = DettOrdine.SelectedRows(0).Cells(12).Value.ToString   ''8.06.10
         cmdCan.Enabled = True
         DataGridView1.Visible = False

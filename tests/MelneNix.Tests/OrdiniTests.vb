@@ -305,6 +305,34 @@ Public Class OrdiniTests
         Assert.Equal("24|240", Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0", id))
     End Sub
 
+    ''' <summary>An article priced by pack (2 packs of 6 are 2 pieces, 20,00): its saved line double-clicked, a note
+    ''' typed and Inserisci: the line keeps its 2 pieces and 20,00.</summary>
+    <Fact>
+    Public Sub RigaAConfezioneModificata_TienePezziEImporto()
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-C1', 'Scatola', 10, 'CF', 1, 6, 22, 1)", codman)
+        Dim f = ApriOrdini()
+        Messaggi(Sub()
+                     f.Button6.PerformClick()
+                     f.cbMandante.SelectedValue = CStr(codman)
+                     f.EasycbCliente.SelectedValue = CStr(codcli)
+                     f.txtCodArticolo.Text = "ORD-C1"
+                     Invio(f.txtCodArticolo)
+                     f.txtQnt.Text = "2"
+                     f.cmdIns.PerformClick()
+                     f.cmdSalvaOrdine.PerformClick()
+                 End Sub)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal("2|20", Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0", id))
+        f.DettOrdine.Rows(0).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+        Assert.Equal("2", f.txtNR.Text)
+        f.txtNoteR.Text = "urgente"
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Assert.Equal("2|20|urgente", Valore("select concat_ws('|', 0+Nr, 0+totale, dettaglio) from dettordini where idordine=@p0", id))
+        Assert.Equal(20.0, CDbl(Valore("select imponibile from ordini where idordine=@p0", id)))
+    End Sub
+
     ''' <summary>Fulfilment as the user does it: Nuovo, principal and client, F9, the order double-clicked, Inserisci, number, Salva.</summary>
     <Fact>
     Public Sub Evasione_OrdineScelto_FatturaPartiteEvaso()

@@ -402,6 +402,9 @@ Partial Public Class frmOrdine
         rsT.Close()
         'aggiorno griglia
 
+        ' The edited line (txtIDRiga) is made the current row again, as another row may have been
+        ' clicked since its double-click.
+        DettOrdine.CurrentCell = DettOrdine.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = txtIDRiga.Text).Cells(1)
         DettOrdine.CurrentRow.Cells(1).Value = txtCodArticolo.Text
         DettOrdine.CurrentRow.Cells(2).Value = txtDesArticolo.Text
         DettOrdine.CurrentRow.Cells(3).Value = cbUM.Text

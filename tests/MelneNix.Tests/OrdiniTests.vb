@@ -333,6 +333,38 @@ Public Class OrdiniTests
         Assert.Equal(20.0, CDbl(Valore("select imponibile from ordini where idordine=@p0", id)))
     End Sub
 
+    ''' <summary>Two lines; the first double-clicked, then the second clicked before Inserisci: the
+    ''' double-clicked line is the one changed, in the database and in the grid alike.</summary>
+    <Fact>
+    Public Sub RigaDoppioCliccata_AltraRigaCliccata_GrigliaComeIlDb()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim id = CInt(f.txtNumOrd.Text)
+        f.txtCodArticolo.Text = "ORD-B1"
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        f.txtQnt.Text = "2"
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Dim righe = Function() String.Join(";", f.DettOrdine.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & r.Cells(6).Value))
+        Dim db = Function() CStr(Valore("select group_concat(concat_ws('|', codart, 0+Qnt) order by idriga separator ';') from dettordini where idordine=@p0", id))
+        Dim doppio = Sub(i As Integer)
+                         f.DettOrdine.ClearSelection()
+                         f.DettOrdine.Rows(i).Selected = True
+                         f.DettOrdine.CurrentCell = f.DettOrdine.Rows(i).Cells(1)
+                         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+                     End Sub
+        Dim clic = Sub(i As Integer)
+                       f.DettOrdine.ClearSelection()
+                       f.DettOrdine.CurrentCell = f.DettOrdine.Rows(i).Cells(1)
+                   End Sub
+        Assert.Equal("ORD-A1|2;ORD-B1|2", righe())
+        doppio(0)
+        f.txtQnt.Text = "5"
+        clic(1)
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Assert.Equal("ORD-A1|5;ORD-B1|2", db())
+        Assert.Equal(db(), righe())
+    End Sub
+
     ''' <summary>Fulfilment as the user does it: Nuovo, principal and client, F9, the order double-clicked, Inserisci, number, Salva.</summary>
     <Fact>
     Public Sub Evasione_OrdineScelto_FatturaPartiteEvaso()

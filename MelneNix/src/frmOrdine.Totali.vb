@@ -44,9 +44,10 @@ Partial Public Class frmOrdine
         Cmd.Parameters.Append(Cmd.CreateParameter("idriga", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, txtIDRiga.Text))
         Cmd.Execute()
 
-        ' Grid rows are removed only after the database delete has run.
+        ' Grid rows are removed only after the database delete has run. The row removed is the
+        ' deleted line's (txtIDRiga), even if another row was clicked since its double-click.
         For Each r As DataGridViewRow In DettOrdine.Rows.Cast(Of DataGridViewRow)().ToList()
-            If r.Selected Then
+            If CStr(r.Cells(0).Value) = txtIDRiga.Text Then
                 DettOrdine.Rows.Remove(r)
             End If
         Next

@@ -333,8 +333,8 @@ Public Class OrdiniTests
         Assert.Equal(20.0, CDbl(Valore("select imponibile from ordini where idordine=@p0", id)))
     End Sub
 
-    ''' <summary>Two lines; the first double-clicked, then the second clicked before Inserisci: the
-    ''' double-clicked line is the one changed, in the database and in the grid alike.</summary>
+    ''' <summary>Two lines; the first double-clicked, then the second clicked before Inserisci or Elimina: the
+    ''' double-clicked line is the one changed or deleted, in the database and in the grid alike.</summary>
     <Fact>
     Public Sub RigaDoppioCliccata_AltraRigaCliccata_GrigliaComeIlDb()
         Dim f = ApriOrdini()
@@ -362,6 +362,11 @@ Public Class OrdiniTests
         clic(1)
         Messaggi(Sub() f.cmdIns.PerformClick())
         Assert.Equal("ORD-A1|5;ORD-B1|2", db())
+        Assert.Equal(db(), righe())
+        doppio(0)
+        clic(1)
+        Messaggi(Sub() f.cmdCan.PerformClick(), DialogResult.Yes)
+        Assert.Equal("ORD-B1|2", db())
         Assert.Equal(db(), righe())
     End Sub
 

@@ -237,6 +237,9 @@ Partial Public Class frmOrdine
         If Not IsNothing(DettOrdine.SelectedRows(0).Cells(19).Value) Then
             txtFamiglia.Text = DettOrdine.SelectedRows(0).Cells(19).Value.ToString '23.12.08
         End If
+        ' A line whose pieces equal its quantity while its pack is not 1 was priced by pack: "Non
+        ' considerare la CF" is ticked so, and a changed quantity counts its pieces the same way.
+        CheckConfezione.Checked = (Numero(DettOrdine.SelectedRows(0).Cells(7).Value.ToString) = Numero(DettOrdine.SelectedRows(0).Cells(6).Value.ToString) And Numero(DettOrdine.SelectedRows(0).Cells(5).Value.ToString) <> 1)
         txtCF.Text = DettOrdine.SelectedRows(0).Cells(5).Value.ToString
         txtQnt.Text = DettOrdine.SelectedRows(0).Cells(6).Value.ToString
         ' Pieces are the line's own (column 7): a line priced by pack ("Non considerare la CF") has as

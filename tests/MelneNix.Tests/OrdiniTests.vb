@@ -306,7 +306,8 @@ Public Class OrdiniTests
     End Sub
 
     ''' <summary>An article priced by pack (2 packs of 6 are 2 pieces, 20,00): its saved line double-clicked, a note
-    ''' typed and Inserisci: the line keeps its 2 pieces and 20,00.</summary>
+    ''' typed and Inserisci: the line keeps its 2 pieces and 20,00; after a line priced by piece, its quantity changed
+    ''' counts packs as pieces again.</summary>
     <Fact>
     Public Sub RigaAConfezioneModificata_TienePezziEImporto()
         Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-C1', 'Scatola', 10, 'CF', 1, 6, 22, 1)", codman)
@@ -331,6 +332,19 @@ Public Class OrdiniTests
         Messaggi(Sub() f.cmdIns.PerformClick())
         Assert.Equal("2|20|urgente", Valore("select concat_ws('|', 0+Nr, 0+totale, dettaglio) from dettordini where idordine=@p0", id))
         Assert.Equal(20.0, CDbl(Valore("select imponibile from ordini where idordine=@p0", id)))
+        'a line of an article priced by piece added, then the pack line double-clicked again and its quantity made 3: 3 pieces, 30,00
+        f.txtCodArticolo.Text = "ORD-A1"
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        f.txtQnt.Text = "1"
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        f.DettOrdine.ClearSelection()
+        f.DettOrdine.Rows(0).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+        f.txtQnt.Text = "3"
+        Assert.Equal("3", f.txtNR.Text)
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Assert.Equal("3|30", Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0 and codart='ORD-C1'", id))
     End Sub
 
     ''' <summary>Two lines; the first double-clicked, then the second clicked before Inserisci or Elimina: the

@@ -102,9 +102,8 @@ Partial Public Class frmOrdine
                         End With
                         strsql = "update dettordini set Qnt =?, Conf =? , Nr =?, totale =? where idriga=?"
                         ' Values are bound by position and must follow the placeholders: Qnt,
-                        ' Conf, Nr, totale, idriga. The total is passed as a string, so it goes as
-                        ' text.
-                        rsDett.Open(ComandoSql(cn0, strsql, DettOrdine.CurrentRow.Cells(6).Value, DettOrdine.CurrentRow.Cells(5).Value, DettOrdine.CurrentRow.Cells(7).Value, Convert.ToString(DettOrdine.CurrentRow.Cells(12).Value), DettOrdine.CurrentRow.Cells(0).Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                        ' Conf, Nr, totale, idriga. The total goes as a number, with its cents.
+                        rsDett.Open(ComandoSql(cn0, strsql, DettOrdine.CurrentRow.Cells(6).Value, DettOrdine.CurrentRow.Cells(5).Value, DettOrdine.CurrentRow.Cells(7).Value, DettOrdine.CurrentRow.Cells(12).Value, DettOrdine.CurrentRow.Cells(0).Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                         cn0.Close()
                         svuotacampidettaglio()

@@ -75,6 +75,21 @@ Public Class OrdiniTests
         Assert.Equal(707, CInt(Valore("select codpag from ordini where idordine=@p0", id)))
     End Sub
 
+    ''' <summary>The same article at 2,35 typed again and summed: 5 pieces are stored as 11,75, cents kept.</summary>
+    <Fact>
+    Public Sub StessoArticolo_SommaLaQuantita()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-C1', 'Rondella', 2.35, 'PZ', 1, 1, 22, 0)", codman)
+        For Each q In {"2", "3"}
+            f.txtCodArticolo.Text = "ORD-C1"
+            Messaggi(Sub() Invio(f.txtCodArticolo))
+            f.txtQnt.Text = q
+            Messaggi(Sub() f.cmdIns.PerformClick(), DialogResult.Yes)
+        Next
+        Assert.Equal("5|11.75", CStr(Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0 and codart='ORD-C1'", CInt(f.txtNumOrd.Text))))
+    End Sub
+
     ''' <summary>The pack box emptied by the user: it counts as 1, so 2 at 10 make 2 pieces and 20.</summary>
     <Fact>
     Public Sub ConfezioneVuota_ContaUno()

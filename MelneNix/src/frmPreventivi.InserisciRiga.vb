@@ -59,11 +59,13 @@ Partial Public Class frmPreventivi
                 ' stays as it is.
                 DettOrdine.CurrentRow.Cells(6).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(6).Value) + Convert.ToDouble(txtQnt.Text)
                 DettOrdine.CurrentRow.Cells(7).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(7).Value) + Convert.ToDouble(txtNR.Text)
+                ' The line amount is the net price times the pieces, for example 14 × 30 = 420.
+                DettOrdine.CurrentRow.Cells(12).Value = Convert.ToDouble(DettOrdine.CurrentRow.Cells(11).Value) * Convert.ToDouble(DettOrdine.CurrentRow.Cells(7).Value)
                 Conn.ConnectionString = strConn
                 Conn.Open()
                 ' The stored line is found by the idriga kept in cell 0.
-                Sql = "update dettPreventivi set Qnt =" & CDbl(DettOrdine.CurrentRow.Cells(6).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Conf =" & CDbl(DettOrdine.CurrentRow.Cells(5).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " , Nr =" & CDbl(DettOrdine.CurrentRow.Cells(7).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where idriga=" & CLng(DettOrdine.CurrentRow.Cells(0).Value)
-                RsArt.Open(Sql, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                Sql = "update dettPreventivi set Qnt =?, Conf =?, Nr =?, totale =? where idriga=?"
+                RsArt.Open(ComandoSql(Conn, Sql, CDbl(DettOrdine.CurrentRow.Cells(6).Value), CDbl(DettOrdine.CurrentRow.Cells(5).Value), CDbl(DettOrdine.CurrentRow.Cells(7).Value), CDbl(DettOrdine.CurrentRow.Cells(12).Value), CLng(DettOrdine.CurrentRow.Cells(0).Value)), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 Conn.Close()
 
                 svuotacampidettaglio()

@@ -304,7 +304,7 @@ Public Class PreventiviTests
     End Sub
 
     ''' <summary>The older quote window (frmPreventivi, no menu entry): a quote with no lines yet reopened from its
-    ''' list, and an article called up on price list 4.</summary>
+    ''' list, an article called up on price list 4, inserted and then summed into by the same article.</summary>
     <Fact>
     Public Sub VecchiaFinestraArticoloDelListino4()
         Sql("update listino set listinopub=14 where idman=@p0", codman)
@@ -321,6 +321,17 @@ Public Class PreventiviTests
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         Assert.Equal("14,00", f.txtPrezzo.Text)
+        '2 packs of 6 inserted, then the same article again, 3 packs summed into it: 30 pieces at 14 = 420
+        f.txtQnt.Text = 2
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+        f.txtCodArticolo.Text = "PRE-ART"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        f.txtQnt.Text = 3
+        Assert.Contains("già presente", String.Join("|", Messaggi(Sub() Clic(f.cmdIns), DialogResult.Yes)))
+        Assert.Equal("30|420", CStr(Valore("select concat_ws('|', 0+Nr, 0+totale) from dettpreventivi where idordine=@p0", id)))
+        Assert.Equal(420.0, CDbl(f.DettOrdine.Rows(0).Cells(12).Value))
+        Assert.Equal("420,00", f.txtTotImponibile.Text)
     End Sub
 
     <Fact>

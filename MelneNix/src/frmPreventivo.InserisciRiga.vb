@@ -151,7 +151,7 @@ Partial Public Class frmPreventivo
                         cmdAgg.Parameters.Append(cmdAgg.CreateParameter("Qnt", DataTypeEnum.adDouble, ParameterDirectionEnum.adParamInput, 0, DettOrdine.CurrentRow.Cells(6).Value))
                         cmdAgg.Parameters.Append(cmdAgg.CreateParameter("Conf", DataTypeEnum.adDouble, ParameterDirectionEnum.adParamInput, 0, DettOrdine.CurrentRow.Cells(5).Value))
                         cmdAgg.Parameters.Append(cmdAgg.CreateParameter("Nr", DataTypeEnum.adDouble, ParameterDirectionEnum.adParamInput, 0, DettOrdine.CurrentRow.Cells(7).Value))
-                        cmdAgg.Parameters.Append(cmdAgg.CreateParameter("totale", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, DettOrdine.CurrentRow.Cells(12).Value))
+                        cmdAgg.Parameters.Append(cmdAgg.CreateParameter("totale", DataTypeEnum.adDouble, ParameterDirectionEnum.adParamInput, 0, DettOrdine.CurrentRow.Cells(12).Value))
                         cmdAgg.Parameters.Append(cmdAgg.CreateParameter("idriga", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, DettOrdine.CurrentRow.Cells(0).Value))
 
                         rec.Open(cmdAgg, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)

@@ -116,6 +116,17 @@ Public Class PreventiviTests
         Assert.Equal(5.0, CDbl(Valore("select Qnt from dettpreventivi where idordine=@p0", id)))
         Assert.Equal(30.0, CDbl(Valore("select Nr from dettpreventivi where idordine=@p0", id)))
         Assert.Equal("300,00", f.txtTotImponibile.Text)
+        'an article at 2,35 a piece: 2 pieces, then 3 summed, 5 × 2,35 = 11,75 with its cents
+        Sql("insert into listino (idman, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva, datalistino2) values (@p0, 'PRE-AR2', 'Vite', 'PZ', 1, 1, 2.35, 22, 0)", codman)
+        f.txtCodArticolo.Text = "PRE-AR2"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        f.txtQnt.Text = 2
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+        f.txtCodArticolo.Text = "PRE-AR2"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        f.txtQnt.Text = 3
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.Yes)
+        Assert.Equal("5|11.75", CStr(Valore("select concat_ws('|', 0+Nr, 0+totale) from dettpreventivi where idordine=@p0 and codart='PRE-AR2'", id)))
     End Sub
 
     <Fact>

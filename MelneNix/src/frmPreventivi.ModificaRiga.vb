@@ -342,8 +342,8 @@ Partial Public Class frmPreventivi
 
         rNet = rNR * rImporto
         ' The value written to PrzNetto is amount divided by Nr. Example: amount 120 and Nr 24
-        ' give 5.000. This is Double division, so Nr 0 does not throw.
-        rIva = rImporto / rNR
+        ' give 5.000. With Nr 0 it stays 0.
+        If rNR <> 0 Then rIva = rImporto / rNR
 
         recDett.Fields("PrzNetto").Value = Format(rIva, "###,##0.000")
         If txtPercAz.Text <> "" Then

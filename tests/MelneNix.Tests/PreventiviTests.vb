@@ -315,7 +315,8 @@ Public Class PreventiviTests
     End Sub
 
     ''' <summary>The older quote window (frmPreventivi, no menu entry): a quote with no lines yet reopened from its
-    ''' list, an article called up on price list 4, inserted and then summed into by the same article.</summary>
+    ''' list, an article called up on price list 4, inserted, summed into by the same article, then edited down to 0
+    ''' pieces.</summary>
     <Fact>
     Public Sub VecchiaFinestraArticoloDelListino4()
         Sql("update listino set listinopub=14 where idman=@p0", codman)
@@ -343,6 +344,13 @@ Public Class PreventiviTests
         Assert.Equal("30|420", CStr(Valore("select concat_ws('|', 0+Nr, 0+totale) from dettpreventivi where idordine=@p0", id)))
         Assert.Equal(420.0, CDbl(f.DettOrdine.Rows(0).Cells(12).Value))
         Assert.Equal("420,00", f.txtTotImponibile.Text)
+        f.DettOrdine.Rows(0).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+        Evento(f.DettOrdine, "DoubleClick")
+        f.txtQnt.Text = 0
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+        'the line edited down to 0 pieces is stored with net price and total 0
+        Assert.Equal("0|0|0", CStr(Valore("select concat_ws('|', 0+Nr, 0+PrzNetto, 0+totale) from dettpreventivi where idordine=@p0", id)))
     End Sub
 
     <Fact>

@@ -558,10 +558,10 @@ Public Class frmStorico
             ' Up to four "+" are handled, giving five fields. With more than four, no case matches
             ' and the fields are left unchanged.
             If rs2 <> "" And rs2 <> "0" Then
-                ' "P.Netto" or "OMAGGIO" leaves the whole method. That row is not inserted and
-                ' FormOrdine is not brought to the front.
+                ' "P.Netto" or "OMAGGIO" carries no discount chain, so the row goes in with
+                ' discount 0, as an empty or "0" one does.
                 If rs2 = "P.Netto" Or rs2 = "OMAGGIO" Then
-                    Exit Sub
+                    rs2 = "0"
                 End If
                 Select Case ContaSegniPiu(rs2, "+")
                     Case 0
@@ -614,7 +614,7 @@ Public Class frmStorico
                 rs2 = DettStorico.SelectedRows.Item(0).Cells.Item(11).Value.ToString
                 If rs2 <> "" Then
                     If rs2 = "P.Netto" Or rs2 = "OMAGGIO" Then
-                        Exit Sub
+                        rs2 = "0"
                     End If
                     Select Case ContaSegniPiu(rs2, "+")
                         Case 0
@@ -696,7 +696,7 @@ Public Class frmStorico
                 rs1 = DataGridFast.Rows(i).Cells(11).Value.ToString
                 If rs1 <> "" And rs1 <> "0" Then
                     If rs1 = "P.Netto" Or rs1 = "OMAGGIO" Then
-                        Exit Sub
+                        rs1 = "0"
                     End If
                     Select Case ContaSegniPiu(rs1, "+")
                         Case 0
@@ -794,7 +794,7 @@ Public Class frmStorico
                 rs1 = DataGridFast.Rows(i).Cells(11).Value.ToString
                 If rs1 <> "" And rs1 <> "0" Then
                     If rs1 = "P.Netto" Or rs1 = "OMAGGIO" Then
-                        Exit Sub
+                        rs1 = "0"
                     End If
                     Select Case ContaSegniPiu(rs1, "+")
                         Case 0

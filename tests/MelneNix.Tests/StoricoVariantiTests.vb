@@ -63,6 +63,7 @@ Public Class StoricoVariantiTests
 
     <Fact>
     Public Sub Storico_ApplicaRigaAllOrdine()
+        Sql("update dettordini set scontistica='P.Netto' where codart='STO-A1'")
         Dim f = NuovoOrdine()
         Messaggi(Sub() f.Button2.PerformClick())
         Dim s = MelneNix.Module1.FormStorico
@@ -78,6 +79,41 @@ Public Class StoricoVariantiTests
         Assert.Equal("STO-B2", CStr(f.DettOrdine.Rows(0).Cells(1).Value))
         Assert.Equal(3.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-B2'", id)))
         Assert.Equal(CStr(Valore("select idriga from dettordini where idordine=@p0", id)), CStr(f.DettOrdine.Rows(0).Cells(0).Value))
+        ' A net-price line (no discount chain) goes in as well.
+        r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "STO-A1")
+        s.DettStorico.ClearSelection()
+        r.Selected = True
+        Messaggi(Sub() s.Button1.PerformClick())
+        Assert.Equal(2, f.DettOrdine.Rows.Count)
+        Assert.Equal(5.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-A1'", id)))
+    End Sub
+
+    <Fact>
+    Public Sub Storico_OrdineFast_RigaPrezzoNetto()
+        Sql("update dettordini set scontistica='P.Netto' where codart='STO-B2'")
+        Dim f = NuovoOrdine()
+        Messaggi(Sub() f.Button2.PerformClick())
+        Dim s = MelneNix.Module1.FormStorico
+        Messaggi(Sub() s.ButtonFast.PerformClick())
+        Dim g = s.DataGridFast
+        Assert.Equal(3, g.Rows.Count)
+        ' Qtà typed on B2 (net price, no discount chain) and on one of the two A1 rows.
+        Dim a1 = False
+        For Each r As DataGridViewRow In g.Rows
+            If CStr(r.Cells(2).Value) = "STO-A1" Then
+                If a1 Then Continue For
+                a1 = True
+            End If
+            g.CurrentCell = r.Cells(4)
+            r.Cells(4).Value = "2"
+            GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(4, r.Index)})
+        Next
+        Dim m = Messaggi(Sub() s.Button1.PerformClick())
+        Assert.Contains("Ok - Aggiunte righe selezionate", m)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal(2, f.DettOrdine.Rows.Count)
+        Assert.Equal(2.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-B2'", id)))
+        Assert.Equal(2.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-A1'", id)))
     End Sub
 
     <Fact>

@@ -882,6 +882,11 @@ Public Class frmStorico
             End If
 
 
+            ' A closed order window, or one with no mandante chosen, has nothing to take the lines.
+            If FormOrdine.IsDisposed Or FormOrdine.txtIDMan.Text = "" Then
+                MsgBox("E' necessario aprire un ordine", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
             If FormOrdine.txtNumOrd.Text = "" Then
                 rs2 = "SELECT max(numOrd) FROM ordini WHERE codman=" & NumeroSql(FormOrdine.txtIDMan.Text) & " and year(dataord)=" & Now.Year
                 rd.Open(rs2, adoConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -1178,6 +1183,11 @@ Public Class frmStorico
             End If
 
 
+            ' A closed quote window, or one with no mandante chosen, has nothing to take the lines.
+            If FormPreventivo.IsDisposed Or FormPreventivo.txtIDMan.Text = "" Then
+                MsgBox("E' necessario aprire un preventivo", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
             If FormPreventivo.txtNumOrd.Text = "" Then
                 rs2 = "SELECT max(numOrd) FROM preventivi WHERE codman=" & NumeroSql(FormPreventivo.txtIDMan.Text) & " and year(dataord)=" & Now.Year
                 rd.Open(rs2, adoConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)

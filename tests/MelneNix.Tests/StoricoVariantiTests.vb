@@ -86,6 +86,10 @@ Public Class StoricoVariantiTests
         Messaggi(Sub() s.Button1.PerformClick())
         Assert.Equal(2, f.DettOrdine.Rows.Count)
         Assert.Equal(5.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-A1'", id)))
+        ' With the order window closed there is nothing to apply to.
+        f.Close()
+        Assert.Equal({"E' necessario aprire un ordine"}, Messaggi(Sub() s.Button1.PerformClick()))
+        Assert.Equal(2L, CLng(Valore("select count(*) from dettordini where idordine=@p0", id)))
     End Sub
 
     <Fact>
@@ -114,6 +118,32 @@ Public Class StoricoVariantiTests
         Assert.Equal(2, f.DettOrdine.Rows.Count)
         Assert.Equal(2.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-B2'", id)))
         Assert.Equal(2.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-A1'", id)))
+    End Sub
+
+    <Fact>
+    Public Sub Storico_ApplicaRigaAlPreventivo()
+        Dim f = NuovoOrdine()
+        Messaggi(Sub() f.Button2.PerformClick())
+        Dim s = MelneNix.Module1.FormStorico
+        Dim r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "STO-B2")
+        s.DettStorico.ClearSelection()
+        r.Selected = True
+        ' No quote window open yet: nothing to apply to.
+        Assert.Equal({"E' necessario aprire un preventivo"}, Messaggi(Sub() s.Button4.PerformClick()))
+        Assert.Equal(0L, CLng(Valore("select count(*) from preventivi where codman=@p0", codman)))
+        Dim main = MelneNix.My.MyProject.Forms.frmMain
+        Messaggi(Sub() main.PreventiviToolStripMenuItem.PerformClick())
+        Dim p = MelneNix.Module1.FormPreventivo
+        Messaggi(Sub()
+                     p.Button6.PerformClick()
+                     p.cbMandante.SelectedValue = CStr(codman)
+                     p.EasycbCliente.SelectedValue = CStr(codcli)
+                 End Sub)
+        Assert.Equal({"Ok - Aggiunte righe selezionate"}, Messaggi(Sub() s.Button4.PerformClick()))
+        Dim id = CInt(p.txtNumOrd.Text)
+        Assert.Equal(3.0, CDbl(Valore("select Qnt from dettpreventivi where idordine=@p0 and codart='STO-B2'", id)))
+        Assert.Equal(1, p.DettOrdine.Rows.Count)
+        Assert.Equal(0, f.DettOrdine.Rows.Count)
     End Sub
 
     <Fact>

@@ -247,10 +247,14 @@ Partial Public Class frmIncassi
             For r = 1 To NRec
                 If Not IsDBNull(rs.Fields("importo").Value) Then
                     ImportoDoc1 = rs.Fields("importo").Value
+                Else
+                    ImportoDoc1 = 0
                 End If
-                Dim SpesePartita As Double = rs.Fields("spese").Value
+                Dim SpesePartita As Double = 0
+                If Not IsDBNull(rs.Fields("spese").Value) Then SpesePartita = rs.Fields("spese").Value
                 Dim AttivoPartita As String = rs.Fields("attivo").Value.ToString
-                Dim ImportoAcconto As Double = rs.Fields("Acconti").Value
+                Dim ImportoAcconto As Double = 0
+                If Not IsDBNull(rs.Fields("Acconti").Value) Then ImportoAcconto = rs.Fields("Acconti").Value
                 If AttivoPartita = "A" Then
                     TotalePartiteDoc = TotalePartiteDoc + ImportoAcconto + ImportoDoc1
                 Else

@@ -237,11 +237,14 @@ Partial Public Class frmOrdine
         If Not IsNothing(DettOrdine.SelectedRows(0).Cells(19).Value) Then
             txtFamiglia.Text = DettOrdine.SelectedRows(0).Cells(19).Value.ToString '23.12.08
         End If
+        ' A line whose pieces equal its quantity while its pack is not 1 was priced by pack: "Non
+        ' considerare la CF" is ticked so, and a changed quantity counts its pieces the same way.
+        CheckConfezione.Checked = (Numero(DettOrdine.SelectedRows(0).Cells(7).Value.ToString) = Numero(DettOrdine.SelectedRows(0).Cells(6).Value.ToString) And Numero(DettOrdine.SelectedRows(0).Cells(5).Value.ToString) <> 1)
         txtCF.Text = DettOrdine.SelectedRows(0).Cells(5).Value.ToString
         txtQnt.Text = DettOrdine.SelectedRows(0).Cells(6).Value.ToString
-        ' Pieces are quantity times multiplier times pack, with the strings converted at run time.
-        ' Example: quantity 3, multiplier 1, pack 12 gives 36.
-        txtNR.Text = DettOrdine.SelectedRows(0).Cells(6).Value.ToString * (DettOrdine.SelectedRows(0).Cells(4).Value.ToString * DettOrdine.SelectedRows(0).Cells(5).Value.ToString)
+        ' Pieces are the line's own (column 7): a line priced by pack ("Non considerare la CF") has as
+        ' many pieces as packs, not quantity times pack.
+        txtNR.Text = DettOrdine.SelectedRows(0).Cells(7).Value.ToString
         txtImporto.Text = DettOrdine.SelectedRows(0).Cells(12).Value.ToString   ''8.06.10
         cmdCan.Enabled = True
         DataGridView1.Visible = False
@@ -402,6 +405,9 @@ Partial Public Class frmOrdine
         rsT.Close()
         'aggiorno griglia
 
+        ' The edited line (txtIDRiga) is made the current row again, as another row may have been
+        ' clicked since its double-click.
+        DettOrdine.CurrentCell = DettOrdine.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = txtIDRiga.Text).Cells(1)
         DettOrdine.CurrentRow.Cells(1).Value = txtCodArticolo.Text
         DettOrdine.CurrentRow.Cells(2).Value = txtDesArticolo.Text
         DettOrdine.CurrentRow.Cells(3).Value = cbUM.Text

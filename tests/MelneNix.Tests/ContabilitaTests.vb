@@ -119,9 +119,13 @@ Public Class ContabilitaTests
         Assert.Equal(120.0, CDbl(Valore("select importo from partite where idriga=@p0", id)))
         Assert.Equal(1L, CLng(Valore("select count(*) from partite where numfat='CON-1'")))
 
+        'Another item, settled by hand after its collection was deleted (numinc emptied), stays settled.
+        Dim altra = Partita("CON-2", 50)
+        Sql("update partite set pagato='S', numinc='' where idriga=@p0", altra)
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga del partitario cancellata."},
                      Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
         Assert.Equal(0L, CLng(Valore("select count(*) from partite where numfat='CON-1'")))
+        Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", altra))
     End Sub
 
     <Fact>
@@ -171,6 +175,28 @@ Public Class ContabilitaTests
         Assert.Empty(Messaggi(Sub() Evento(f.txtDataDoc, "LostFocus", EventArgs.Empty)))
         Assert.Equal("FA. n. CON-D del 15/03/2025", f.txtDescMov.Text)
         Assert.Equal("2025", f.txtAnnoDoc.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PartitarioEliminaRigaDiUnIncasso()
+        'Collection 9903 of 2025 paid CON-Y2 (its own row CON-Y3); collection 9903 of 2024 paid CON-Y1.
+        Dim vecchia = Partita("CON-Y1", 40)
+        Dim pagata = Partita("CON-Y2", 30)
+        Dim propria = Partita("CON-Y3", 30, "A")
+        Sql("update partite set pagato='S', numinc='9903', datainc='2024-05-10' where idriga=@p0", vecchia)
+        Sql("update partite set pagato='S', numinc='9903', datainc='2025-03-20' where idriga in (@p0, @p1)", pagata, propria)
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
+        f.cbMan.SelectedValue = CStr(CodMan)
+        f.chkAperte.Checked = False
+        f.chkChiuse.Checked = True
+        f.cmdCerca.PerformClick()
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(propria)), 3)
+        Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        'The item of that collection is open again; the other year's stays paid.
+        Assert.Equal(0L, CLng(Valore("select count(*) from partite where idriga=@p0", propria)))
+        Assert.Equal("N", Valore("select pagato from partite where idriga=@p0", pagata))
+        Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", vecchia))
     End Sub
 
     '--- Commissions of a document, from the ledger
@@ -237,6 +263,13 @@ Public Class ContabilitaTests
         Spunta(f, "CON-I1")
         Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I1").Cells(7).Value)
         Assert.Equal("0,00", f.lblImportoAggiornato.Text)
+        'All of it allocated: unticking gives the amount back, ticking again takes it.
+        Spunta(f, "CON-I1")
+        Assert.Equal("", Riga(f.GridPartite, 2, "CON-I1").Cells(7).Value)
+        Assert.Equal("100,00", f.lblImportoAggiornato.Text)
+        Spunta(f, "CON-I1")
+        Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I1").Cells(7).Value)
+        Assert.Equal("0,00", f.lblImportoAggiornato.Text)
         f.cmdOK.PerformClick()
         Assert.Contains("OK - Incasso salvato.", Messaggi(Sub() f.cmdSalvaIncasso.PerformClick()))
 
@@ -257,13 +290,27 @@ Public Class ContabilitaTests
         Assert.Equal(CStr(pag), f.GridPartite.Rows(0).Cells(13).Value)
         Assert.Equal("100,00", f.lblTotaleIncasso.Text)
 
-        'Delete it: lines, items, its ledger row go, the document is open again.
+        'A collection of the year before with the same number, its cheque and the item it paid; a cheque of this one
+        'entered in the cheque list.
+        Dim anno = CInt(Valore("select annoinc from incassi where numinc=@p0", num))
+        Dim dataVecchia = (anno - 1) & "-05-10"
+        Sql("insert into incassi (numinc, annoinc, codcli, datainc, totinc) values (@p0, @p1, @p2, @p3, 30)", num, anno - 1, CodCli, dataVecchia)
+        Sql("insert into dettincassia (numinc, annoinc, tipomo, numas, valor, numass) values (@p0, @p1, 'A', 'Assegno n. 77', 30, '77')", num, anno - 1)
+        Sql("insert into assegni (numincasso, numass, importo) values (@p0, '77', 30)", num)
+        Dim vecchia = Partita("CON-I0", 30)
+        Sql("update partite set pagato='S', numinc=@p0, datainc=@p1 where idriga=@p2", num, dataVecchia, vecchia)
+        Sql("insert into assegni (numincasso, numass, importo) values (@p0, '88', 100)", num)
+
+        'Delete it: lines, items, its ledger row, its cheque go, the document is open again; the other year's stay.
         Seleziona(f.GridIncassi, Riga(f.GridIncassi, 1, CStr(num)), 1)
         Assert.Contains("OK - Incasso cancellato.", Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
-        Assert.Equal(0L, CLng(Valore("select count(*) from incassi where numinc=@p0", num)))
-        Assert.Equal(0L, CLng(Valore("select count(*) from dettincassia where numinc=@p0", num)))
+        Assert.Equal(0L, CLng(Valore("select count(*) from incassi where numinc=@p0 and annoinc=@p1", num, anno)))
+        Assert.Equal(0L, CLng(Valore("select count(*) from dettincassia where numinc=@p0 and annoinc=@p1", num, anno)))
         Assert.Equal(0L, CLng(Valore("select count(*) from partite where idriga=@p0", pag)))
         Assert.Equal("N", Valore("select pagato from partite where idriga=@p0", doc))
+        Assert.Equal("77", Valore("select group_concat(numass) from assegni where numincasso=@p0", num) & "")
+        Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", vecchia))
+        Assert.Equal(1L, CLng(Valore("select count(*) from incassi where numinc=@p0", num)))
     End Sub
 
     <Fact>
@@ -290,6 +337,9 @@ Public Class ContabilitaTests
         Messaggi(Sub() f.cmdSalvaIncasso.PerformClick())
         Assert.Equal("N", Valore("select pagato from partite where idriga=@p0", doc))
         Assert.Equal(60.0, CDbl(Valore("select importo from partite where numfat='CON-I2' and attivo='A'")))
+        'A further instalment of the document with no amount adds nothing.
+        Sql("insert into partite (numfat, codman, codcli, codage, codpag, tipodoc, anno, datafat, datasca, attivo, descrizione) " &
+            "values ('CON-I2', @p0, @p1, @p2, @p3, 'FA', 2025, '2025-03-15', '2025-05-31', 'P', 'FA. n. CON-I2')", CodMan, CodCli, CodAge, CodPag)
         'A new collection finds the 40 still open.
         f.cmdNuovo.PerformClick()
         f.cbMandante.SelectedValue = CStr(CodMan)

@@ -75,6 +75,21 @@ Public Class OrdiniTests
         Assert.Equal(707, CInt(Valore("select codpag from ordini where idordine=@p0", id)))
     End Sub
 
+    ''' <summary>The same article at 2,35 typed again and summed: 5 pieces are stored as 11,75, cents kept.</summary>
+    <Fact>
+    Public Sub StessoArticolo_SommaLaQuantita()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-C1', 'Rondella', 2.35, 'PZ', 1, 1, 22, 0)", codman)
+        For Each q In {"2", "3"}
+            f.txtCodArticolo.Text = "ORD-C1"
+            Messaggi(Sub() Invio(f.txtCodArticolo))
+            f.txtQnt.Text = q
+            Messaggi(Sub() f.cmdIns.PerformClick(), DialogResult.Yes)
+        Next
+        Assert.Equal("5|11.75", CStr(Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0 and codart='ORD-C1'", CInt(f.txtNumOrd.Text))))
+    End Sub
+
     ''' <summary>The pack box emptied by the user: it counts as 1, so 2 at 10 make 2 pieces and 20.</summary>
     <Fact>
     Public Sub ConfezioneVuota_ContaUno()
@@ -217,6 +232,33 @@ Public Class OrdiniTests
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l.GridListaMandCli, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>The client's budget (Budget on its card) over two principals, the first with no orders this year:
+    ''' that one is reported and left out, the second is listed and charted.</summary>
+    <Fact>
+    Public Sub Budget_MandanteSenzaOrdini_ElencaIlSuccessivo()
+        Sql("insert into mandanti (RagSoc) select 'Mandante Ordini B' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Ordini B')")
+        Dim codmanB = CInt(Valore("select codman from mandanti where RagSoc='Mandante Ordini B'"))
+        Assert.True(codmanB > codman)
+        Sql("delete from target where codcli=@p0", codcli)
+        For Each m In {codman, codmanB}
+            Sql("insert into target (codman, codcli, data, competenza, tar1, tar2, tar3, tar4) values (@p0, @p1, curdate(), year(curdate()), 1000, 1000, 1000, 1000)", m, codcli)
+        Next
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, Imponibile) values (1, curdate(), @p0, @p1, 500)", codmanB, codcli)
+        ApriProgramma("A")
+        Dim c = DalMenu(Of MelneNix.frmClienti)(Function(m) m.ClientiToolStripMenuItem)
+        c.txtCerca.Text = "Cliente Ordini"
+        c.Button12.PerformClick()
+        c.GridOperatori.CurrentCell = c.GridOperatori.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c.GridOperatori, {EventArgs.Empty})
+        c.cbCompetenza.Text = CStr(Date.Today.Year)
+        Dim msg = Messaggi(Sub() c.cmdBudget.PerformClick())
+        Assert.Contains("ATTENZIONE - Nessuna corrispondenza trovata nel periodo corrente!", msg)
+        Dim l = MelneNix.My.MyProject.Forms.frmLista
+        Assert.Equal({"Mandante Ordini B"}, l.DataGridBudgetO.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray)
+        Assert.Equal("Mandante Ordini B", l.Label14.Text)
+        Assert.Equal(5, l.Chart1.Series("Ordinato").Points.Count)
+    End Sub
+
     ''' <summary>An article without a code, double-clicked in the search grid with its description typed: that
     ''' article is loaded, not the last of the principal's list.</summary>
     <Fact>
@@ -276,6 +318,85 @@ Public Class OrdiniTests
         Next
         Assert.Equal(prima, aperte())
         Assert.Equal("24|240", Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0", id))
+    End Sub
+
+    ''' <summary>An article priced by pack (2 packs of 6 are 2 pieces, 20,00): its saved line double-clicked, a note
+    ''' typed and Inserisci: the line keeps its 2 pieces and 20,00; after a line priced by piece, its quantity changed
+    ''' counts packs as pieces again.</summary>
+    <Fact>
+    Public Sub RigaAConfezioneModificata_TienePezziEImporto()
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-C1', 'Scatola', 10, 'CF', 1, 6, 22, 1)", codman)
+        Dim f = ApriOrdini()
+        Messaggi(Sub()
+                     f.Button6.PerformClick()
+                     f.cbMandante.SelectedValue = CStr(codman)
+                     f.EasycbCliente.SelectedValue = CStr(codcli)
+                     f.txtCodArticolo.Text = "ORD-C1"
+                     Invio(f.txtCodArticolo)
+                     f.txtQnt.Text = "2"
+                     f.cmdIns.PerformClick()
+                     f.cmdSalvaOrdine.PerformClick()
+                 End Sub)
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal("2|20", Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0", id))
+        f.DettOrdine.Rows(0).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+        Assert.Equal("2", f.txtNR.Text)
+        f.txtNoteR.Text = "urgente"
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Assert.Equal("2|20|urgente", Valore("select concat_ws('|', 0+Nr, 0+totale, dettaglio) from dettordini where idordine=@p0", id))
+        Assert.Equal(20.0, CDbl(Valore("select imponibile from ordini where idordine=@p0", id)))
+        'a line of an article priced by piece added, then the pack line double-clicked again and its quantity made 3: 3 pieces, 30,00
+        f.txtCodArticolo.Text = "ORD-A1"
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        f.txtQnt.Text = "1"
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        f.DettOrdine.ClearSelection()
+        f.DettOrdine.Rows(0).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+        f.txtQnt.Text = "3"
+        Assert.Equal("3", f.txtNR.Text)
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Assert.Equal("3|30", Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0 and codart='ORD-C1'", id))
+    End Sub
+
+    ''' <summary>Two lines; the first double-clicked, then the second clicked before Inserisci or Elimina: the
+    ''' double-clicked line is the one changed or deleted, in the database and in the grid alike.</summary>
+    <Fact>
+    Public Sub RigaDoppioCliccata_AltraRigaCliccata_GrigliaComeIlDb()
+        Dim f = ApriOrdini()
+        NuovoOrdine(f)
+        Dim id = CInt(f.txtNumOrd.Text)
+        f.txtCodArticolo.Text = "ORD-B1"
+        Messaggi(Sub() Invio(f.txtCodArticolo))
+        f.txtQnt.Text = "2"
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Dim righe = Function() String.Join(";", f.DettOrdine.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & r.Cells(6).Value))
+        Dim db = Function() CStr(Valore("select group_concat(concat_ws('|', codart, 0+Qnt) order by idriga separator ';') from dettordini where idordine=@p0", id))
+        Dim doppio = Sub(i As Integer)
+                         f.DettOrdine.ClearSelection()
+                         f.DettOrdine.Rows(i).Selected = True
+                         f.DettOrdine.CurrentCell = f.DettOrdine.Rows(i).Cells(1)
+                         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+                     End Sub
+        Dim clic = Sub(i As Integer)
+                       f.DettOrdine.ClearSelection()
+                       f.DettOrdine.CurrentCell = f.DettOrdine.Rows(i).Cells(1)
+                   End Sub
+        Assert.Equal("ORD-A1|2;ORD-B1|2", righe())
+        doppio(0)
+        f.txtQnt.Text = "5"
+        clic(1)
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        Assert.Equal("ORD-A1|5;ORD-B1|2", db())
+        Assert.Equal(db(), righe())
+        doppio(0)
+        clic(1)
+        Messaggi(Sub() f.cmdCan.PerformClick(), DialogResult.Yes)
+        Assert.Equal("ORD-B1|2", db())
+        Assert.Equal(db(), righe())
     End Sub
 
     ''' <summary>Fulfilment as the user does it: Nuovo, principal and client, F9, the order double-clicked, Inserisci, number, Salva.</summary>

@@ -116,6 +116,17 @@ Public Class PreventiviTests
         Assert.Equal(5.0, CDbl(Valore("select Qnt from dettpreventivi where idordine=@p0", id)))
         Assert.Equal(30.0, CDbl(Valore("select Nr from dettpreventivi where idordine=@p0", id)))
         Assert.Equal("300,00", f.txtTotImponibile.Text)
+        'an article at 2,35 a piece: 2 pieces, then 3 summed, 5 × 2,35 = 11,75 with its cents
+        Sql("insert into listino (idman, codicearticolo, descrizione, unitadimisura, moltiplicatore, quantita, listinoass, perciva, datalistino2) values (@p0, 'PRE-AR2', 'Vite', 'PZ', 1, 1, 2.35, 22, 0)", codman)
+        f.txtCodArticolo.Text = "PRE-AR2"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        f.txtQnt.Text = 2
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+        f.txtCodArticolo.Text = "PRE-AR2"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        f.txtQnt.Text = 3
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.Yes)
+        Assert.Equal("5|11.75", CStr(Valore("select concat_ws('|', 0+Nr, 0+totale) from dettpreventivi where idordine=@p0 and codart='PRE-AR2'", id)))
     End Sub
 
     <Fact>
@@ -304,7 +315,8 @@ Public Class PreventiviTests
     End Sub
 
     ''' <summary>The older quote window (frmPreventivi, no menu entry): a quote with no lines yet reopened from its
-    ''' list, and an article called up on price list 4.</summary>
+    ''' list, an article called up on price list 4, inserted, summed into by the same article, then edited down to 0
+    ''' pieces.</summary>
     <Fact>
     Public Sub VecchiaFinestraArticoloDelListino4()
         Sql("update listino set listinopub=14 where idman=@p0", codman)
@@ -321,6 +333,24 @@ Public Class PreventiviTests
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
         Assert.Equal("14,00", f.txtPrezzo.Text)
+        '2 packs of 6 inserted, then the same article again, 3 packs summed into it: 30 pieces at 14 = 420
+        f.txtQnt.Text = 2
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+        f.txtCodArticolo.Text = "PRE-ART"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        f.txtQnt.Text = 3
+        Assert.Contains("già presente", String.Join("|", Messaggi(Sub() Clic(f.cmdIns), DialogResult.Yes)))
+        Assert.Equal("30|420", CStr(Valore("select concat_ws('|', 0+Nr, 0+totale) from dettpreventivi where idordine=@p0", id)))
+        Assert.Equal(420.0, CDbl(f.DettOrdine.Rows(0).Cells(12).Value))
+        Assert.Equal("420,00", f.txtTotImponibile.Text)
+        f.DettOrdine.Rows(0).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
+        Evento(f.DettOrdine, "DoubleClick")
+        f.txtQnt.Text = 0
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+        'the line edited down to 0 pieces is stored with net price and total 0
+        Assert.Equal("0|0|0", CStr(Valore("select concat_ws('|', 0+Nr, 0+PrzNetto, 0+totale) from dettpreventivi where idordine=@p0", id)))
     End Sub
 
     <Fact>

@@ -174,7 +174,23 @@ Public Class StatisticheTests
         Assert.False(f.Button10.Enabled)
         'the agents again: their total shows again
         Assert.Equal({"Agente Statistiche | 6.000.100,00 | 2 | Mandante Statistiche", "Numero documenti: 2", "Totale Imponibile: 6.000.100,00"}, Cerca(f, "ELENCO AGENTI CON FATTURATO"))
+        'a second principal: sorting compares the amounts as numbers (6.000.100,00 after 950,00); the principal's name is left to the grid
+        Sql("insert into mandanti (RagSoc) values ('Altra Mandante Statistiche')")
+        Sql("insert into fatture (F_TipoDoc, F_NumFat, F_DataFat, F_CodMan, F_CodCli, F_CodAge, F_Imponibile) values ('FA', 'STAT-5', @p0, @p1, @p2, @p3, 950)", New Date(anno, 3, 20), CInt(Valore("select max(codman) from mandanti")), codcli, codage)
+        Assert.Equal({"Agente Statistiche | 6.000.100,00 | 2 | Mandante Statistiche", "Agente Statistiche | 950,00 | 1 | Altra Mandante Statistiche"}, Cerca(f, "ELENCO AGENTI CON FATTURATO").Take(2))
+        Assert.Equal("1", Confronta(f.GridOrdini, 2))
+        Assert.Equal("", Confronta(f.GridOrdini, 4))
     End Sub
+
+    ''' <summary>
+    ''' Raises the grid's SortCompare for the first and the last row of the column, as a click on its header does under .NET (Mono's
+    ''' grid sorts without it): the sign of the form's result, or "" when the form leaves the two cells to the grid.
+    ''' </summary>
+    Private Shared Function Confronta(g As DataGridView, col As Integer) As String
+        Dim e As New DataGridViewSortCompareEventArgs(g.Columns(col), g.Rows(0).Cells(col).Value, g.Rows(g.Rows.Count - 1).Cells(col).Value, 0, g.Rows.Count - 1)
+        GetType(DataGridView).GetMethod("OnSortCompare", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {e})
+        Return If(e.Handled, Math.Sign(e.SortResult).ToString, "")
+    End Function
 
     ''' <summary>Cerca as the user sees it: the visible cells of each row (cell 0 is the hidden id), then NB and lblTot1 (when shown).</summary>
     Private Shared Function Cerca(f As MelneNix.frmStatistiche, tipo As String) As String()
@@ -190,11 +206,15 @@ Public Class StatisticheTests
         f.cbMandante.Text = "Mandante Statistiche"
         Dim a = anno.ToString, gg = (Today - New Date(anno, 3, 10)).Days.ToString
         Assert.Equal({"10/03/" & a & " |  | 91301 | Mandante Statistiche | Cliente Statistiche | 9.000.000,00 |  | ", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ORDINATO"))
+        'sorting compares only the amounts, counts and numbers as numbers; dates and names are left to the grid
+        Assert.Equal({"", "0", "0"}, {2, 3, 6}.Select(Function(c) Confronta(f.GridOrdini, c)))
         Assert.Equal({"Agente Statistiche | 9.000.000,00 | 1 | Mandante Statistiche", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO AGENTI CON ORDINATO"))
         Assert.Equal({"Cliente Statistiche | Mandante Statistiche | 9.000.000,00 | 1 | Padova |  | S | 10+5", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON ORDINATO"))
+        Assert.Equal({"0", "", "", ""}, {3, 5, 6, 7}.Select(Function(c) Confronta(f.GridOrdini, c)))
         Assert.Equal({"Mandante Statistiche | 9.000.000,00 | 1 |  | ", "Numero documenti: 1", "Totale Imponibile: 9.000.000,00"}, Cerca(f, "ELENCO DITTE CON ORDINATO"))
         f.cbAgente.Text = "Agente Statistiche"
         Assert.Equal({"Altro Cliente Statistiche |  |  |  |  |  |  | ", "Numero Clienti con Ordinato ZERO: 1", ""}, Cerca(f, "ELENCO CLIENTI CON ORDINATO ZERO"))
+        Assert.Equal("", Confronta(f.GridOrdini, 4))
         f.chkDate.Checked = True   ' Escludi Date: last year's order too
         Assert.Equal({"Cliente Statistiche | Mandante Statistiche | 6.000.000,00 | 91302 | 10/03/" & (anno - 1) & " | Padova |  | S | 10+5 | ",
                       "Cliente Statistiche | Mandante Statistiche | 9.000.000,00 | 91301 | 10/03/" & a & " | Padova |  | S | 10+5 | ", "Numero documenti: 2", "Totale Imponibile: 15.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON ORDINATO DETTAGLIATO"))
@@ -205,6 +225,7 @@ Public Class StatisticheTests
         f.chkDate.Checked = False
         Assert.Equal({"20/03/" & a & " | FA | STAT-1 | Mandante Statistiche | Cliente Statistiche | 6.000.000,00 | 0,00 | 0,00 |  | ", "Numero documenti: 1", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "FATTURATO"))
         Assert.Equal({"Cliente Statistiche | Mandante Statistiche | 6.000.000,00 | 1 | Padova | PD |  | S", "Numero documenti: 1", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "ELENCO CLIENTI CON FATTURATO"))
+        Assert.Equal({"0", "", "", ""}, {3, 5, 7, 8}.Select(Function(c) Confronta(f.GridOrdini, c)))
         Assert.Equal({"STAT-A | Articolo Statistiche |  | 0,00 | 0,00 | 3.500.000,00 | 20/03/" & a & " | Mandante Statistiche | Cliente Statistiche",
                       "STAT-B | Articolo Statistiche |  | 0,00 | 0,00 | 2.500.000,00 | 20/03/" & a & " | Mandante Statistiche | Cliente Statistiche", "Numero articoli: 2", "Totale Imponibile: 6.000.000,00"}, Cerca(f, "ELENCO ARTICOLI FATTURATI"))
         f.txtData1.Value = New Date(1990, 1, 1) : f.txtData2.Value = New Date(1990, 12, 31)

@@ -110,10 +110,10 @@ Public Class TabelleTests
     <Fact>
     Public Sub TabelleVuoteDoppioClic()
         Sql("delete from tabspedi") : Sql("delete from tabzone") : Sql("delete from tablinea")
-        Sql("delete from canalidistributivi") : Sql("delete from tabbanche")
+        Sql("delete from canalidistributivi") : Sql("delete from tabbanche") : Sql("delete from tabfornitori")
         Dim main = ApriProgramma()
         For Each v In {(main.SpedizioniToolStripMenuItem, "GridSpedizioni"), (main.ZoneToolStripMenuItem, "GridSpedizioni"), (main.StagioniLineeOrdiniToolStripMenuItem, "GridSpedizioni"),
-                       (main.CanaleDistributivoToolStripMenuItem, "GridOperatori"), (main.BancheToolStripMenuItem, "GridBanche")}
+                       (main.CanaleDistributivoToolStripMenuItem, "GridOperatori"), (main.BancheToolStripMenuItem, "GridBanche"), (main.FornitoriToolStripMenuItem, "GridOperatori")}
             Messaggi(Sub() v.Item1.PerformClick())
             Dim g = Application.OpenForms.Cast(Of Form).Last(Function(x) x.MdiParent Is main).Controls.Find(v.Item2, True)(0)
             Messaggi(Sub() Evento(g, "DoubleClick", EventArgs.Empty))
@@ -375,6 +375,8 @@ Public Class TabelleTests
         Sql("insert into mandanti (RagSoc) values ('Prova Mandante'), ('Prova Altra')")
         Dim m1 = CStr(Valore("select codman from mandanti where RagSoc='Prova Mandante'"))
         Dim m2 = CStr(Valore("select codman from mandanti where RagSoc='Prova Altra'"))
+        'Cards left by other tests on the same principal codes (AvvioTests uses codes 1 and 2).
+        Sql("delete from mand_cli where codman in (@p0, @p1)", m1, m2)
         Sql("insert into mand_cli (codman, codcli, CodAge, clipercaz) values (@p0, 1, 1, 1), (@p0, 2, 1, 1), (@p1, 1, 1, 1)", m1, m2)
         Sql("insert into listino (codicearticolo, idman, Famiglia, listinoass, listinoriv, listinocli, listinopub, perciva) values " &
             "('TAB-A', @p0, 'TAB-F', 12.5, 30, 20, 40, 22), ('TAB-B', @p0, 'TAB-G', 10, 10, 10, 10, 22), ('TAB-DUP', @p0, 'TAB-G', 1, 1, 1, 1, 22), ('TAB-DUP', @p1, 'TAB-G', 1, 1, 1, 1, 22)", m1, m2)

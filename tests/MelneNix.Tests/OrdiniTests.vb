@@ -48,19 +48,27 @@ Public Class OrdiniTests
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(Chr(13))})
     End Sub
 
-    ''' <summary>New order, principal and client, article found by code, 2 packs of 6 at 10, saved.</summary>
-    Private Function NuovoOrdine(f As MelneNix.frmOrdine) As List(Of String)
+    ''' <summary>New order, principal and client, article found by code (ORD-A1: 2 packs of 6 at 10), 2 of it, saved.</summary>
+    Private Function NuovoOrdine(f As MelneNix.frmOrdine, Optional codice As String = "ORD-A1") As List(Of String)
         Return Messaggi(Sub()
                             f.Button6.PerformClick()
                             f.cbMandante.SelectedValue = CStr(codman)
                             f.EasycbCliente.SelectedValue = CStr(codcli)
-                            f.txtCodArticolo.Text = "ORD-A1"
+                            f.txtCodArticolo.Text = codice
                             Invio(f.txtCodArticolo)
                             f.txtQnt.Text = "2"
                             f.cmdIns.PerformClick()
                             f.cmdSalvaOrdine.PerformClick()
                         End Sub)
     End Function
+
+    ''' <summary>The order line of grid row i selected, made current and double-clicked, as a user does.</summary>
+    Private Shared Sub DoppioClicRiga(f As MelneNix.frmOrdine, i As Integer)
+        f.DettOrdine.ClearSelection()
+        f.DettOrdine.Rows(i).Selected = True
+        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(i).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+    End Sub
 
     <Fact>
     Public Sub NuovoOrdine_SalvaTestataERighe()
@@ -80,14 +88,14 @@ Public Class OrdiniTests
     Public Sub StessoArticolo_SommaLaQuantita()
         Dim f = ApriOrdini()
         NuovoOrdine(f)
-        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-C1', 'Rondella', 2.35, 'PZ', 1, 1, 22, 0)", codman)
+        Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-D1', 'Rondella', 2.35, 'PZ', 1, 1, 22, 0)", codman)
         For Each q In {"2", "3"}
-            f.txtCodArticolo.Text = "ORD-C1"
+            f.txtCodArticolo.Text = "ORD-D1"
             Messaggi(Sub() Invio(f.txtCodArticolo))
             f.txtQnt.Text = q
             Messaggi(Sub() f.cmdIns.PerformClick(), DialogResult.Yes)
         Next
-        Assert.Equal("5|11.75", CStr(Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0 and codart='ORD-C1'", CInt(f.txtNumOrd.Text))))
+        Assert.Equal("5|11.75", CStr(Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0 and codart='ORD-D1'", CInt(f.txtNumOrd.Text))))
     End Sub
 
     ''' <summary>The pack box emptied by the user: it counts as 1, so 2 at 10 make 2 pieces and 20.</summary>
@@ -152,9 +160,7 @@ Public Class OrdiniTests
         Dim f = ApriOrdini()
         NuovoOrdine(f)
         Dim id = CInt(f.txtNumOrd.Text)
-        f.DettOrdine.Rows(0).Selected = True
-        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+        DoppioClicRiga(f, 0)
         Assert.Equal("2", f.txtQnt.Text)
         Messaggi(Sub() f.cmdCan.PerformClick(), DialogResult.Yes)
         Assert.Equal(0, f.DettOrdine.Rows.Count)
@@ -310,9 +316,7 @@ Public Class OrdiniTests
                      End Function
         Dim prima = aperte()
         For Each q In {"3", "4"}
-            f.DettOrdine.Rows(0).Selected = True
-            f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
-            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+            DoppioClicRiga(f, 0)
             f.txtQnt.Text = q
             Messaggi(Sub() f.cmdIns.PerformClick())
         Next
@@ -327,21 +331,10 @@ Public Class OrdiniTests
     Public Sub RigaAConfezioneModificata_TienePezziEImporto()
         Sql("insert into listino (idman, codicearticolo, descrizione, listinoass, unitadimisura, moltiplicatore, quantita, perciva, datalistino2) values (@p0, 'ORD-C1', 'Scatola', 10, 'CF', 1, 6, 22, 1)", codman)
         Dim f = ApriOrdini()
-        Messaggi(Sub()
-                     f.Button6.PerformClick()
-                     f.cbMandante.SelectedValue = CStr(codman)
-                     f.EasycbCliente.SelectedValue = CStr(codcli)
-                     f.txtCodArticolo.Text = "ORD-C1"
-                     Invio(f.txtCodArticolo)
-                     f.txtQnt.Text = "2"
-                     f.cmdIns.PerformClick()
-                     f.cmdSalvaOrdine.PerformClick()
-                 End Sub)
+        NuovoOrdine(f, "ORD-C1")
         Dim id = CInt(f.txtNumOrd.Text)
         Assert.Equal("2|20", Valore("select concat_ws('|', 0+Nr, 0+totale) from dettordini where idordine=@p0", id))
-        f.DettOrdine.Rows(0).Selected = True
-        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+        DoppioClicRiga(f, 0)
         Assert.Equal("2", f.txtNR.Text)
         f.txtNoteR.Text = "urgente"
         Messaggi(Sub() f.cmdIns.PerformClick())
@@ -352,10 +345,7 @@ Public Class OrdiniTests
         Messaggi(Sub() Invio(f.txtCodArticolo))
         f.txtQnt.Text = "1"
         Messaggi(Sub() f.cmdIns.PerformClick())
-        f.DettOrdine.ClearSelection()
-        f.DettOrdine.Rows(0).Selected = True
-        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(0).Cells(1)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
+        DoppioClicRiga(f, 0)
         f.txtQnt.Text = "3"
         Assert.Equal("3", f.txtNR.Text)
         Messaggi(Sub() f.cmdIns.PerformClick())
@@ -375,24 +365,18 @@ Public Class OrdiniTests
         Messaggi(Sub() f.cmdIns.PerformClick())
         Dim righe = Function() String.Join(";", f.DettOrdine.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & r.Cells(6).Value))
         Dim db = Function() CStr(Valore("select group_concat(concat_ws('|', codart, 0+Qnt) order by idriga separator ';') from dettordini where idordine=@p0", id))
-        Dim doppio = Sub(i As Integer)
-                         f.DettOrdine.ClearSelection()
-                         f.DettOrdine.Rows(i).Selected = True
-                         f.DettOrdine.CurrentCell = f.DettOrdine.Rows(i).Cells(1)
-                         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DettOrdine, {EventArgs.Empty})
-                     End Sub
         Dim clic = Sub(i As Integer)
                        f.DettOrdine.ClearSelection()
                        f.DettOrdine.CurrentCell = f.DettOrdine.Rows(i).Cells(1)
                    End Sub
         Assert.Equal("ORD-A1|2;ORD-B1|2", righe())
-        doppio(0)
+        DoppioClicRiga(f, 0)
         f.txtQnt.Text = "5"
         clic(1)
         Messaggi(Sub() f.cmdIns.PerformClick())
         Assert.Equal("ORD-A1|5;ORD-B1|2", db())
         Assert.Equal(db(), righe())
-        doppio(0)
+        DoppioClicRiga(f, 0)
         clic(1)
         Messaggi(Sub() f.cmdCan.PerformClick(), DialogResult.Yes)
         Assert.Equal("ORD-B1|2", db())

@@ -245,10 +245,11 @@ Partial Public Class frmVelinatura1
 
         rs.Fields("provvaz").Value = GridOrdini.CurrentRow.Cells(7).Value
         rs.Fields("impaz").Value = GridOrdini.CurrentRow.Cells(8).Value
-        ' On a normal save maturatoAz is replaced by this year's total, not added to it.
-        rs.Fields("maturatoAz").Value = TotaleAz
+        ' On a normal save maturatoAz is this year's total plus the extra-year months already on
+        ' the row, as the extra path adds them the other way round.
+        rs.Fields("maturatoAz").Value = TotaleAz + SommaMesi(rs, "Az2")
 
-        NuovoMat = TotaleAz
+        NuovoMat = rs.Fields("maturatoAz").Value
 
         Impaz = txtImportoAz.Text
         txtMaturato.Text = NuovoMat
@@ -547,8 +548,9 @@ Partial Public Class frmVelinatura1
         strsql = "select * FROM fattprovpag WHERE numfat ='" & NumDoc.Replace("\", "\\").Replace("'", "''") & "' AND datafat = '" & DateMySql(DataDoc) & "' AND codman = '" & CodMan.Replace("\", "\\").Replace("'", "''") & "'"
         rsF.Open(strsql, Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        ' On a normal save the invoice totals are overwritten with this entry's three totals.
-        rsF.Fields("impazL").Value = TotaleAz
+        ' On a normal save the invoice totals are overwritten with this entry's three totals, the
+        ' company one with its extra year.
+        rsF.Fields("impazL").Value = NuovoMat
         rsF.Fields("impagL").Value = TotaleAg
         rsF.Fields("impag1L").Value = TotaleAg1
 

@@ -206,6 +206,12 @@ Public Class VelinaturaTests
         Assert.Equal({"E' Competenza EXTRA?", "Salvataggio avvenuto con successo."}, Messaggi(Sub() Alza(f.PictureBox2, "OnClick", EventArgs.Empty), DialogResult.Yes))
         Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag1 where numfat='VEL-7' and `01Az`=20 and `01Az2`=15 and maturatoAz=65 and computata='P'")))
         Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-7' and impazl=65 and impagl=30 and competenza2='2024'")))
+        'a normal save afterwards (20 and 30, not extra) keeps the extra year's 15 in the totals
+        f.TextBox1.Text = "20"
+        f.TextBox2.Text = "30"
+        Assert.Equal({"E' Competenza EXTRA?", "Salvataggio avvenuto con successo."}, Messaggi(Sub() Alza(f.PictureBox2, "OnClick", EventArgs.Empty), DialogResult.No))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag1 where numfat='VEL-7' and `01Az`=20 and `01Az2`=15 and maturatoAz=65 and computata='P'")))
+        Assert.Equal(1L, CLng(Valore("select count(*) from fattprovpag where numfat='VEL-7' and impazl=65")))
         Assert.Equal({"Sei Sicuro di cancellare la riga selezionata ?", "OK - Riga Cancellata."}, Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes))
         Assert.Equal(0L, CLng(Valore("select count(*) from fattprovpag1 where numfat='VEL-7'")))
         'and the document's statement row is back as before the save

@@ -642,8 +642,8 @@ Partial Public Class frmVelinatura1
                 Dim ImpMatAZ11 As Double = 0
                 Dim ImpMatAZ12 As Double = 0
 
-                ' Per-month sums across all rows of the result. Nothing resets them when the
-                ' principal changes. The suffix is one less than the month: ImpMaturatoMeseAZ
+                ' Per-month sums of the current principal's rows, reset with its subtotal.
+                ' The suffix is one less than the month: ImpMaturatoMeseAZ
                 ' is January, ImpMaturatoMeseAZ1 is February, and ImpMaturatoMeseAZ11 is
                 ' December.
                 Dim ImpMaturatoMeseAZ As Double = 0
@@ -765,6 +765,9 @@ Partial Public Class frmVelinatura1
                             SommaMandanteMATAG = 0
                             SommaMandanteTOTIMPAG1 = 0
                             SommaMandanteMATAG1 = 0
+                            ImpMaturatoMeseAZ = 0 : ImpMaturatoMeseAZ1 = 0 : ImpMaturatoMeseAZ2 = 0 : ImpMaturatoMeseAZ3 = 0 : ImpMaturatoMeseAZ4 = 0 : ImpMaturatoMeseAZ5 = 0 : ImpMaturatoMeseAZ6 = 0 : ImpMaturatoMeseAZ7 = 0 : ImpMaturatoMeseAZ8 = 0 : ImpMaturatoMeseAZ9 = 0 : ImpMaturatoMeseAZ10 = 0 : ImpMaturatoMeseAZ11 = 0
+                            ImpMaturatoMeseAG = 0 : ImpMaturatoMeseAG1 = 0 : ImpMaturatoMeseAG2 = 0 : ImpMaturatoMeseAG3 = 0 : ImpMaturatoMeseAG4 = 0 : ImpMaturatoMeseAG5 = 0 : ImpMaturatoMeseAG6 = 0 : ImpMaturatoMeseAG7 = 0 : ImpMaturatoMeseAG8 = 0 : ImpMaturatoMeseAG9 = 0 : ImpMaturatoMeseAG10 = 0 : ImpMaturatoMeseAG11 = 0
+                            ImpMaturatoMeseAG1_0 = 0 : ImpMaturatoMeseAG1_1 = 0 : ImpMaturatoMeseAG1_2 = 0 : ImpMaturatoMeseAG1_3 = 0 : ImpMaturatoMeseAG1_4 = 0 : ImpMaturatoMeseAG1_5 = 0 : ImpMaturatoMeseAG1_6 = 0 : ImpMaturatoMeseAG1_7 = 0 : ImpMaturatoMeseAG1_8 = 0 : ImpMaturatoMeseAG1_9 = 0 : ImpMaturatoMeseAG1_10 = 0 : ImpMaturatoMeseAG1_11 = 0
 
                         End If
 
@@ -1241,8 +1244,7 @@ Partial Public Class frmVelinatura1
 
                 ' Subtotal of the last principal, which the in-loop break never reaches. This
                 ' row uses the full layout, so the monthly sums land under the month headers
-                ' of each block. Those monthly figures cover every row read, not only this
-                ' principal.
+                ' of each block.
                 GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {GridOrdini.RowCount, "", "", "", "TOTALE Mandante", "", Format(SommaMandanteTOTIMPFATT, "###,##0.00"), "", "", Format(SommaMandanteTOTIMPAZ, "###,##0.00"), Format(SommaMandanteMATAZ, "###,##0.00"), "", _
                                                                                     Format(ImpMaturatoMeseAZ, "N2"), Format(ImpMaturatoMeseAZ1, "N2"), Format(ImpMaturatoMeseAZ2, "N2"), Format(ImpMaturatoMeseAZ3, "N2"), _
                                                                                     Format(ImpMaturatoMeseAZ4, "N2"), Format(ImpMaturatoMeseAZ5, "N2"), Format(ImpMaturatoMeseAZ6, "N2"), Format(ImpMaturatoMeseAZ7, "N2"), _

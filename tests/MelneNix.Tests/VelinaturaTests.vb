@@ -299,9 +299,12 @@ Public Class VelinaturaTests
         f.Button1.PerformClick()
         f.cmdMesi.PerformClick()
         'each principal's subtotal in the calendar layout: label, amounts and its own months (Gennaio, Febbraio)
-        Dim subtotali = f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(4).Value & "" = "TOTALE Mandante").
+        Dim subtotali = Function() f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(4).Value & "" = "TOTALE Mandante").
             Select(Function(r) String.Join("|", {3, 8, 10, 12, 13}.Select(Function(i) r.Cells(i).Value & ""))).ToList()
-        Assert.Equal({"||70,00|30,00|40,00", "||10,00|10,00|0,00"}, subtotali)
+        Assert.Equal({"||70,00|30,00|40,00", "||10,00|10,00|0,00"}, subtotali())
+        'and so after Escludi le computate chiuse (both still open: matured differs from the amount)
+        f.Button2.PerformClick()
+        Assert.Equal({"||70,00|30,00|40,00", "||10,00|10,00|0,00"}, subtotali())
     End Sub
 
     <Fact>

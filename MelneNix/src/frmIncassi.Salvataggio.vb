@@ -49,10 +49,11 @@ Partial Public Class frmIncassi
 
             ' VADO A LEGGERE IL VALORE TOTALE INCASSATO PER LA PARTITA IN QUESTIONE
             If Not GridPartite.Rows(I).Cells(5).Value.ToString = "" Then
-                ' The Double variable takes the cell text through implicit conversion. It is not
-                ' reset per row, so when cell 5 is empty it keeps the previous row's value. Under
+                ' The Double variable takes the cell text through implicit conversion. Under
                 ' On Error Resume Next a failed conversion skips the line.
                 ValoreCella9 = GridPartite.Rows(I).Cells(5).Value.ToString
+            Else
+                ValoreCella9 = 0
             End If
 
             ' Seleziono le altre partite che si riferiscono allo stesso documento

@@ -347,6 +347,23 @@ Public Class ContabilitaTests
         Assert.Equal("40,00", Riga(f.GridPartite, 2, "CON-I2").Cells(6).Value)
     End Sub
 
+    <Fact>
+    Public Sub IncassoRielaboraRigaSenzaPagato()
+        'A collection on record: a down payment of 200 on CON-X, then two balance lines of CON-Y.
+        Sql("insert into incassi (numinc, annoinc, codcli, codman, datainc, totinc) values (9904, 2025, @p0, @p1, '2025-03-20', 1000)", CodCli, CodMan)
+        Sql("insert into dettincassip (numinc, annoinc, tipdo, numfa, datfa, valfa, sa) values " &
+            "(9904, 2025, 'FA', 'CON-X', '2025-03-15', 200, 'A'), (9904, 2025, 'FA', 'CON-Y', '2025-03-15', 500, 'S'), (9904, 2025, 'FA', 'CON-Y', '2025-03-15', 300, 'S')")
+        Dim f = Apri(Of MelneNix.frmIncassi)(Function(m) m.IncassiToolStripMenuItem)
+        Incassi.Add(f)
+        f.cmdCerca.PerformClick()
+        Seleziona(f.GridIncassi, Riga(f.GridIncassi, 1, "9904"), 1)
+        Evento(f.GridIncassi, "DoubleClick", EventArgs.Empty)
+        f.cmdRielabora.PerformClick()
+        'CON-Y's lines become one; nothing was paid on its first, so 300 stays (not 300 − CON-X's 200).
+        Assert.Equal(2, f.GridPartite.RowCount)
+        Assert.Equal(300.0, CDbl(Riga(f.GridPartite, 2, "CON-Y").Cells(6).Value))
+    End Sub
+
     '--- Remittance letter to the principal, from Contabilità › Rimesse (the collections window)
 
     <Fact>

@@ -107,8 +107,8 @@ Partial Public Class frmIncassi
         If Not txtImportoIncasso.Text = "" Then
             ValoreIncasso = txtImportoIncasso.Text
             ' The text is converted to Boolean, so "0" counts as False and leaves the share
-            ' unchanged; empty or non-numeric text raises an exception instead.
-            If TextBox3.Text Then
+            ' unchanged; empty or non-numeric text leaves it unchanged too.
+            If IsNumeric(TextBox3.Text) AndAlso TextBox3.Text Then
                 ValoreRicarico = TextBox3.Text
                 ' Share = payment × percentage / 100, e.g. 1.000,00 × 12,50 / 100 = 125,00.
                 Totale = ValoreIncasso * ValoreRicarico / 100
@@ -127,7 +127,7 @@ Partial Public Class frmIncassi
 
         If Not txtImportoIncasso.Text = "" Then
             ValoreIncasso = txtImportoIncasso.Text
-            If TextBox4.Text Then
+            If IsNumeric(TextBox4.Text) AndAlso TextBox4.Text Then
                 ValoreRicarico = TextBox4.Text
                 Totale = ValoreIncasso * ValoreRicarico / 100
                 txtImpAg.Text = Format(Totale, "###,##0.00")
@@ -144,7 +144,7 @@ Partial Public Class frmIncassi
 
         If Not txtImportoIncasso.Text = "" Then
             ValoreIncasso = txtImportoIncasso.Text
-            If TextBox5.Text Then
+            If IsNumeric(TextBox5.Text) AndAlso TextBox5.Text Then
                 ValoreRicarico = TextBox5.Text
                 Totale = ValoreIncasso * ValoreRicarico / 100
                 txtImpSu.Text = Format(Totale, "###,##0.00")

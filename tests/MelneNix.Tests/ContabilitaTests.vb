@@ -348,6 +348,26 @@ Public Class ContabilitaTests
     End Sub
 
     <Fact>
+    Public Sub IncassoPercentualeVuotaLasciaLaQuota()
+        Partita("CON-I3", 100)
+        Dim f = NuovoIncasso("100,00")
+        Spunta(f, "CON-I3")
+        Dim perc = {f.TextBox3, f.TextBox4, f.TextBox5}, quota = {f.txtImpAz, f.txtImpAg, f.txtImpSu}
+        For i = 0 To 2
+            'An emptied (or lone-comma) percentage leaves its share as it was; a percentage gives its share of the payment.
+            quota(i).Text = "7,00"
+            For Each v In {"", ","}
+                perc(i).Text = v
+                Evento(perc(i), "LostFocus", EventArgs.Empty)
+                Assert.Equal("7,00", quota(i).Text)
+            Next
+            perc(i).Text = "12,50"
+            Evento(perc(i), "LostFocus", EventArgs.Empty)
+            Assert.Equal("12,50", quota(i).Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub IncassoRielaboraRigaSenzaPagato()
         'A collection on record: a down payment of 200 on CON-X, then two balance lines of CON-Y.
         Sql("insert into incassi (numinc, annoinc, codcli, codman, datainc, totinc) values (9904, 2025, @p0, @p1, '2025-03-20', 1000)", CodCli, CodMan)

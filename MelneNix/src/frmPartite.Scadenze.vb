@@ -175,6 +175,9 @@ Partial Public Class frmPartite
             End If
         Else
             MsgBox("ATTENZIONE ! - La riga selezionata non può essere modificata o eliminata.", vbCritical + vbOKOnly)
+            cmdElimina.Enabled = False
+            cmdModifica.Enabled = False
+            Exit Sub
         End If
         cmdElimina.Enabled = True
         cmdModifica.Enabled = True

@@ -389,14 +389,16 @@ Partial Public Class frmPartite
     End Sub
 
     ''' <summary>
-    ''' With the entry panel showing, this only returns to the list. The form is hidden, not closed,
-    ''' and only from the list view.
+    ''' With the entry panel showing, this returns to the list, where delete and edit wait for a row to
+    ''' be opened again. The form is hidden, not closed, and only from the list view.
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
 
         If GroupBox4.Visible = True Then
             GroupBox4.Visible = False
             GroupBox6.Visible = True
+            cmdElimina.Enabled = False
+            cmdModifica.Enabled = False
         Else
             Me.Hide()
         End If

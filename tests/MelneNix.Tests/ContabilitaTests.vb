@@ -199,6 +199,27 @@ Public Class ContabilitaTests
         Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", vecchia))
     End Sub
 
+    <Fact>
+    Public Sub PartitarioChiudiNonLasciaEliminareLaPartitaAperta()
+        Dim x = Partita("CON-E1", 10)
+        Dim y = Partita("CON-E2", 20)
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
+        f.cbMan.SelectedValue = CStr(CodMan)
+        f.cmdCerca.PerformClick()
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(x)), 3)
+        Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
+        Assert.True(f.cmdElimina.Enabled)
+        'Back to the list: the total row cannot be opened, another row is only selected; neither lets CON-E1 be deleted.
+        f.Button9.PerformClick()
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 3, "TOTALE GENERALE "), 3)
+        Assert.Equal({"Selezionare la riga !"}, Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty)))
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(y)), 3)
+        Assert.False(f.cmdElimina.Enabled)
+        Assert.False(f.cmdModifica.Enabled)
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(1L, CLng(Valore("select count(*) from partite where idriga=@p0", x)))
+    End Sub
+
     '--- Commissions of a document, from the ledger
 
     <Fact>

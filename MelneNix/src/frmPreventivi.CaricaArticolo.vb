@@ -212,6 +212,8 @@ Partial Public Class frmPreventivi
                 End If
                 rs1.Close()
             End If
+            cn.Close()
+            If conn.State <> 0 Then conn.Close()
 
             EsistonoPezzature(txtCodArticolo.Text, txtIDMan.Text)
             Application.DoEvents()

@@ -9,6 +9,7 @@ Public Class StoricoVariantiTests
     Public Sub New()
         Sql("delete from dettordini where codart like 'STO-%'")
         Sql("delete from ordini where noteord='Storico'")
+        Sql("delete from promozioni where codart like 'STO-%'")
         Sql("insert into mandanti (RagSoc) select 'Mandante Storico' from dual where not exists (select 1 from mandanti where RagSoc='Mandante Storico')")
         Sql("insert into clienti (RagSoc) select 'Cliente Storico' from dual where not exists (select 1 from clienti where RagSoc='Cliente Storico')")
         codman = CInt(Valore("select codman from mandanti where RagSoc='Mandante Storico'"))
@@ -118,6 +119,31 @@ Public Class StoricoVariantiTests
         Assert.Equal(2, f.DettOrdine.Rows.Count)
         Assert.Equal(2.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-B2'", id)))
         Assert.Equal(2.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-A1'", id)))
+    End Sub
+
+    <Fact>
+    Public Sub Storico_OrdineFast_ArticoloInPromozione()
+        ' B2 was bought as 3 packs of 6 with multiplier 2; a promotion valid today sells it at 3,50, 4 at a time.
+        Sql("update dettordini set moltiplicatore=2, Conf=6, Nr=36 where codart='STO-B2'")
+        Sql("insert into promozioni (codman, codcli, codart, attiva, datasellin1, datasellin2, importo, scontistica, scontoextra, qnt) " &
+            "values (@p0, @p1, 'STO-B2', 1, curdate() - interval 1 day, curdate() + interval 1 day, 3.5, '', '', 4)", codman, codcli)
+        Dim f = NuovoOrdine()
+        Messaggi(Sub() f.Button2.PerformClick())
+        Dim s = MelneNix.Module1.FormStorico
+        Messaggi(Sub() s.ButtonFast.PerformClick())
+        Dim g = s.DataGridFast
+        Dim r = g.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(2).Value) = "STO-B2")
+        Assert.Equal("4", CStr(r.Cells(4).Value))
+        g.CurrentCell = r.Cells(4)
+        r.Cells(4).Value = "5"
+        GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(4, r.Index)})
+        ' 5 × multiplier 2 = 10, at 3,50 each.
+        Assert.Equal("10", CStr(r.Cells(24).Value))
+        Assert.Equal("35,00", CStr(r.Cells(25).Value))
+        Assert.Contains("Ok - Aggiunte righe selezionate", Messaggi(Sub() s.Button1.PerformClick()))
+        Dim id = CInt(f.txtNumOrd.Text)
+        Assert.Equal(6.0, CDbl(Valore("select Conf from dettordini where idordine=@p0 and codart='STO-B2'", id)))
+        Assert.Equal(5.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-B2'", id)))
     End Sub
 
     <Fact>

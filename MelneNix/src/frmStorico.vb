@@ -686,8 +686,8 @@ Public Class frmStorico
                 frmPromozioni.txtCodArticolo.Text = DataGridFast.Rows(i).Cells("CellaCodArt").Value.ToString
                 frmPromozioni.txtDesArticolo.Text = DataGridFast.Rows(i).Cells("CellDescrizione").Value.ToString
                 frmPromozioni.cbUM.Text = DataGridFast.Rows(i).Cells("CellaUM").Value.ToString
-                frmPromozioni.txtMolt.Text = DataGridFast.Rows(i).Cells("CellaMolt").Value.ToString
-                frmPromozioni.txtCF.Text = DataGridFast.Rows(i).Cells("CellaCF").Value.ToString
+                frmPromozioni.txtMolt.Text = DataGridFast.Rows(i).Cells("CellaCF").Value.ToString
+                frmPromozioni.txtCF.Text = DataGridFast.Rows(i).Cells(9).Value.ToString
                 frmPromozioni.txtQnt.Text = DataGridFast.Rows(i).Cells("CellaQtà").Value.ToString
                 frmPromozioni.txtPrezzo.Text = DataGridFast.Rows(i).Cells("CellaPListino").Value.ToString
                 FormOrdine.txtPercIva.Text = DataGridFast.Rows(i).Cells("CellaPercIva").Value.ToString

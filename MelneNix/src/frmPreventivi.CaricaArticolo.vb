@@ -377,6 +377,7 @@ Partial Public Class frmPreventivi
             TrovaNumeroOrdine = rs1.Fields(0).Value
         End If
         rs1.Close()
+        conn.Close()
     End Function
 
     Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click

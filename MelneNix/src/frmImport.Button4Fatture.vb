@@ -274,7 +274,10 @@ Partial Public Class frmImport
                 MsgBox(Globals.Res.GetText(19192) & ncont & Globals.Res.GetText(19196), MsgBoxStyle.Information)
                 Dim risposta As MsgBoxResult
                 risposta = MsgBox(Globals.Res.GetText(19200) & ncont & Globals.Res.GetText(19204), MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
-                If risposta = MsgBoxResult.No Then Exit Sub
+                If risposta = MsgBoxResult.No Then
+                    Button1.Enabled = True
+                    Exit Sub
+                End If
                 Cursor.Current = Cursors.WaitCursor
 
                 For iSel As Integer = 0 To listaFatture.RowCount - 1
@@ -342,6 +345,7 @@ Partial Public Class frmImport
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Button1.Enabled = True
         End Try
 
 

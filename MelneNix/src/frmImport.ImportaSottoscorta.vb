@@ -354,6 +354,7 @@ Partial Public Class frmImport
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Button1.Enabled = True
         Finally
             If RDett1.State <> ADODB.ObjectStateEnum.adStateClosed Then RDett1.Close()
             If Cn.State <> ADODB.ObjectStateEnum.adStateClosed Then Cn.Close()

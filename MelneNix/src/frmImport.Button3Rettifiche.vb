@@ -612,6 +612,7 @@ Partial Public Class frmImport
         Catch ex As Exception
 
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Button1.Enabled = True
 
 
         End Try

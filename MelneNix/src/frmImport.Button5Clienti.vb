@@ -157,7 +157,7 @@ Partial Public Class frmImport
                         End If
 
                         ' Only the first row of each client creates a document. Later rows of
-                        ' the same client go to the Else branch and only reset the running
+                        ' the same client go to the Else branch and add to the running
                         ' values.
                         If id_cli1 <> id_cli Then
                             rs.AddNew()
@@ -224,15 +224,15 @@ Partial Public Class frmImport
                             Label1.Text = PB1.Value
                             nuovocliente = True
                         Else
-                            ' Later rows overwrite totimp rather than adding to it. Whatever
-                            ' value is left here is what the flush for this client writes.
+                            ' Later rows add their amount to totimp. The sum left here is what
+                            ' the flush for this client writes.
                             If CDbl(arr(37)) > 0 Then
-                                totimp = CDbl(arr(39))
+                                totimp = totimp + CDbl(arr(39))
                                 totiva = totimp * importo / 100
                                 totpro = totimp + totimp * importo / 100
                                 datad = totimp
                             Else
-                                totimp = CDbl(arr(39)) * -1
+                                totimp = totimp + CDbl(arr(39)) * -1
                                 totiva = totimp * importo / 100 * -1
                                 totpro = (totimp + totimp * importo / 100) * -1
                                 datad = totimp * -1

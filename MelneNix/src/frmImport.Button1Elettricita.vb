@@ -141,7 +141,7 @@ Partial Public Class frmImport
                     If campo3 <> campo9 And flag_riga1 Then
                         rsFatture.Close()
 
-                        strSQL = "SELECT * FROM Tab_Fatturazione WHERE Fat_NumeroPR='" & Replace(campo3, "'", "''") & "' AND Fat_Mandante=" & CInt(txtIDMan.Text) & " AND Fat_TipoFattura='" & FormattaDataSQL(com_id) & "' ORDER BY fat_id"
+                        strSQL = "SELECT * FROM Tab_Fatturazione WHERE Fat_NumeroPR='" & Replace(campo3, "'", "''") & "' AND Fat_Mandante=" & CInt(txtIDMan.Text) & " AND Fat_DataCar='" & FormattaDataSQL(com_id) & "' ORDER BY fat_id"
                         rsFatture.Open(strSQL, StringaConnessione, 2, 3)
 
                         ' campo3 still differs from campo9 here, so the Else branch below always
@@ -240,7 +240,7 @@ Partial Public Class frmImport
                 ' the campo3, com_id and campo4 left from the loop.
                 rsFatture.Close()
 
-                strSQL = "SELECT * FROM Tab_Fatturazione WHERE Fat_NumeroPR='" & Replace(campo3, "'", "''") & "' AND Fat_Mandante=" & CInt(txtIDMan.Text) & " AND Fat_TipoFattura='" & FormattaDataSQL(com_id) & "' ORDER BY fat_id"
+                strSQL = "SELECT * FROM Tab_Fatturazione WHERE Fat_NumeroPR='" & Replace(campo3, "'", "''") & "' AND Fat_Mandante=" & CInt(txtIDMan.Text) & " AND Fat_DataCar='" & FormattaDataSQL(com_id) & "' ORDER BY fat_id"
 
                 rsFatture.Open(strSQL, StringaConnessione, 2, 3)
 

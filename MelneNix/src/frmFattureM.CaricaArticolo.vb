@@ -6,8 +6,8 @@ Partial Public Class frmFattureM
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Loads the article with code CodiceArticolo for the manufacturer in txtIDMan into the detail
-    ''' fields. It then fills discounts and commissions according to the opt1/opt2 and opt4/opt5 pairing. When
+    ''' Loads the article with code CodiceArticolo (with no code typed, the article of the typed
+    ''' description) for the manufacturer in txtIDMan into the detail fields. It then fills discounts and commissions according to the opt1/opt2 and opt4/opt5 pairing. When
     ''' both code and description are empty, or the manufacturer is not numeric, it only clears the
     ''' fields and hides the grid.
     ''' </summary>
@@ -33,10 +33,11 @@ Partial Public Class frmFattureM
             Dim CmdMySQL As MySqlCommand = ConnectionMySQL.CreateCommand
             '*************************************
             Dim SqlMySQL As String
-            ' ncX collects extra WHERE conditions appended after the manufacturer filter. It stays
-            ' empty when no code is typed.
+            ' ncX collects extra WHERE conditions appended after the manufacturer filter: the code,
+            ' or with no code typed the description.
             Dim ncX As String
             ncX = ""
+            Dim Descrizione As String = txtDesArticolo.Text
             '*************************************
             Dim cn As New ADODB.Connection
             Dim rs As New ADODB.Recordset
@@ -46,10 +47,11 @@ Partial Public Class frmFattureM
             ConnectionMySQL.Open()
 
 
-            ' With only a description typed, no code condition is added, and the query returns up
-            ' to the first 100 articles of the manufacturer.
+            ' With only a description typed, the article of that description is loaded.
             If txtCodArticolo.Text <> "" Then
                 ncX = ncX & " and listino.codicearticolo = @codicearticolo"
+            Else
+                ncX = ncX & " and listino.descrizione = @descrizione"
             End If
 
             SqlMySQL = "SELECT " &
@@ -110,9 +112,10 @@ Partial Public Class frmFattureM
             SqlMySQL = SqlMySQL & " WHERE  listino.idman = " & txtIDMan.Text & ncX & " order by listino.codicearticolo limit 100"
 
             CmdMySQL = New MySqlCommand(SqlMySQL, ConnectionMySQL)
-            ' The filter compares against the argument CodiceArticolo, not the text box. The
-            ' parameter is added even when ncX holds no placeholder.
+            ' The filter compares against the argument CodiceArticolo, not the text box. Both
+            ' parameters are added even when ncX holds only one of the placeholders.
             CmdMySQL.Parameters.AddWithValue("@codicearticolo", CodiceArticolo)
+            CmdMySQL.Parameters.AddWithValue("@descrizione", Descrizione)
 
             '*****************************************
             Dim myReaderMySQLx As MySqlDataReader
@@ -220,6 +223,7 @@ Partial Public Class frmFattureM
 
                 CmdMySQL = New MySqlCommand(SqlMySQL, ConnectionMySQL)
                 CmdMySQL.Parameters.AddWithValue("@codicearticolo", CodiceArticolo)
+                CmdMySQL.Parameters.AddWithValue("@descrizione", Descrizione)
 
                 '*****************************************
                 Dim myReaderMySQLa As MySqlDataReader
@@ -374,6 +378,7 @@ Partial Public Class frmFattureM
 
                 CmdMySQL = New MySqlCommand(SqlMySQL, ConnectionMySQL)
                 CmdMySQL.Parameters.AddWithValue("@codicearticolo", CodiceArticolo)
+                CmdMySQL.Parameters.AddWithValue("@descrizione", Descrizione)
 
                 '*****************************************
                 Dim myReaderMySQLa As MySqlDataReader
@@ -539,6 +544,7 @@ Partial Public Class frmFattureM
 
                 CmdMySQL = New MySqlCommand(SqlMySQL, ConnectionMySQL)
                 CmdMySQL.Parameters.AddWithValue("@codicearticolo", CodiceArticolo)
+                CmdMySQL.Parameters.AddWithValue("@descrizione", Descrizione)
 
                 '*****************************************
                 Dim myReaderMySQLa As MySqlDataReader

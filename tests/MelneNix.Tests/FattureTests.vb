@@ -319,6 +319,19 @@ Public Class FattureTests
         Assert.Equal("15/01/" & y & ",15/02/" & y, CStr(Valore("select group_concat(date_format(datasca, '%d/%m/%Y') order by datasca) from partite where numfat='FAT-1'")))
     End Sub
 
+    ''' <summary>Only a description typed and Enter in the empty code: the article of that description is loaded, not the principal's last one.</summary>
+    <Fact>
+    Public Sub Documenti_ArticoloCercatoPerDescrizione()
+        Sql("insert into listino (codicearticolo, descrizione, listinoass, unitadimisura, perciva, quantita, idman) values ('FAT-BUL', 'Bullone Fatture', 7, 'PZ', 22, 1, @p0)", CodMan)
+        Dim f = ApriDocumenti()
+        f.Button6.PerformClick()
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Scegli(f.cbCliente, "Cliente Fatture")
+        f.txtDesArticolo.Text = "Articolo Fatture"
+        Messaggi(Sub() Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13))))
+        Assert.Equal({"FAT-ART", "Articolo Fatture", "12,50"}, {f.txtCodArticolo.Text, f.txtDesArticolo.Text, f.txtPrezzo.Text})
+    End Sub
+
     <Fact>
     Public Sub Documenti_SalvaSenzaCliente()
         Dim f = ApriDocumenti()

@@ -309,8 +309,9 @@ Partial Public Class frmFatture
             f2.MdiParent = frmMain
             f2.Show()
             f2.txtIDCliente.Text = txtIDClienteV.Text
-            f2.txtRagSocC.Text = cbMandanteD.Text
-            f2.cbCliente.Text = cbMandanteD.Text
+            ' The name is taken from the combo of the current list mode (principals or customers).
+            f2.txtRagSocC.Text = If(Label41.Text = "MANDANTI", cbMandanteD.Text, cbCliente.Text)
+            f2.cbCliente.Text = f2.txtRagSocC.Text
             f2.txtIDCli.Text = txtIDClienteV.Text
             f2.cbCompetenzaV.Text = cbCompetenzaV.Text
             f2.txtNumeroV.Text = txtNumeroV.Text

@@ -102,6 +102,18 @@ Public Class FattureTests
         Assert.Equal({"Selezionare la mandante"}, Messaggi(Sub() f.cmdIns.PerformClick()))
     End Sub
 
+    ''' <summary>Destinations asked for a customer that has none, answered Yes: the new destination is that customer's, by name.</summary>
+    <Fact>
+    Public Sub Fatture_NuovaDestinazioneDelCliente()
+        Dim f = ApriFatture()
+        f.optDdt.Checked = True
+        f.cmdNuovo.PerformClick()
+        Scegli(f.cbCliente, "Cliente Fatture")
+        Messaggi(Sub() f.Destinazioni.PerformClick(), DialogResult.Yes)
+        Dim d = f.MdiParent.MdiChildren.OfType(Of MelneNix.frmDestinazioni)().Single()
+        Assert.Equal({CodCli, "Cliente Fatture", "Cliente Fatture"}, {d.txtIDCli.Text, d.txtRagSocC.Text, d.cbCliente.Text})
+    End Sub
+
     ''' <summary>Double-clicks the invoice of the principal in the list.</summary>
     Private Shared Sub ApriDallElenco(f As MelneNix.frmFatture)
         f.GridElencoFatture.CurrentCell = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "Mandante Fatture").Cells(1)

@@ -159,11 +159,11 @@ Partial Public Class frmFatture
         If e.KeyCode = Keys.F2 Then
 
 
-            ' SuppressKeyPress keeps F2 from reaching the text box. The grid must already hold at
-            ' least one row, because Rows(0) is addressed directly.
+            ' SuppressKeyPress keeps F2 from reaching the text box. The first row is made current
+            ' only when the grid holds one.
             e.SuppressKeyPress = True
             Me.DataGridView1.Focus()
-            Me.DataGridView1.CurrentCell = Me.DataGridView1.Rows(0).Cells(1)
+            If Me.DataGridView1.Rows.Count > 0 Then Me.DataGridView1.CurrentCell = Me.DataGridView1.Rows(0).Cells(1)
 
         End If
 

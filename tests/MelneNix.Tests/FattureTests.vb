@@ -102,6 +102,19 @@ Public Class FattureTests
         Assert.Equal({"Selezionare la mandante"}, Messaggi(Sub() f.cmdIns.PerformClick()))
     End Sub
 
+    ''' <summary>F2 in the article code while the article grid is empty (no code, or no match): nothing to move to, no error.</summary>
+    <Fact>
+    Public Sub Fatture_F2SenzaArticoli()
+        Dim f = ApriFatture()
+        f.optProvvigioni.Checked = True
+        f.cmdNuovo.PerformClick()
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Evento(f.txtCodArticolo, "OnKeyUp", New KeyEventArgs(Keys.F2))
+        f.txtCodArticolo.Text = "FAT-NESSUNO"
+        Evento(f.txtCodArticolo, "OnKeyUp", New KeyEventArgs(Keys.F2))
+        Assert.Equal(0, f.DataGridView1.Rows.Count)
+    End Sub
+
     ''' <summary>Destinations asked for a customer that has none, answered Yes: the new destination is that customer's, by name.</summary>
     <Fact>
     Public Sub Fatture_NuovaDestinazioneDelCliente()

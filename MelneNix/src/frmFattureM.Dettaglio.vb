@@ -429,8 +429,8 @@ Partial Public Class frmFattureM
         If e.KeyCode = Keys.F2 Then
             e.SuppressKeyPress = True
             DataGridView1.Focus()
-            ' Rows(0) needs the grid to hold at least one row.
-            DataGridView1.CurrentCell = DataGridView1.Rows(0).Cells(1)
+            ' The first row is made current only when the grid holds one.
+            If DataGridView1.Rows.Count > 0 Then DataGridView1.CurrentCell = DataGridView1.Rows(0).Cells(1)
         End If
 
     End Sub

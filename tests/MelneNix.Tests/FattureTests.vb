@@ -357,6 +357,16 @@ Public Class FattureTests
         Assert.Equal({"FAT-ART", "Articolo Fatture", "12,50"}, {f.txtCodArticolo.Text, f.txtDesArticolo.Text, f.txtPrezzo.Text})
     End Sub
 
+    ''' <summary>F2 in the article code while the article grid is empty: nothing to move to, no error.</summary>
+    <Fact>
+    Public Sub Documenti_F2SenzaArticoli()
+        Dim f = ApriDocumenti()
+        f.Button6.PerformClick()
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Evento(f.txtCodArticolo, "OnKeyUp", New KeyEventArgs(Keys.F2))
+        Assert.Equal(0, f.DataGridView1.Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub Documenti_SalvaSenzaCliente()
         Dim f = ApriDocumenti()

@@ -52,12 +52,12 @@ Partial Public Class frmBudget
         Dim imp4 As Double = 0
         Dim imp5 As Double = 0
         Dim imp6 As Double = 0
-        If (txtImporto1.Text <> "") Then imp1 = CDbl(txtImporto1.Text)
-        If (txtImporto2.Text <> "") Then imp2 = CDbl(txtImporto2.Text)
-        If (txtImporto3.Text <> "") Then imp3 = CDbl(txtImporto3.Text)
-        If (txtImporto4.Text <> "") Then imp4 = CDbl(txtImporto4.Text)
-        If (txtImporto5.Text <> "") Then imp5 = CDbl(txtImporto5.Text)
-        If (txtImporto6.Text <> "") Then imp6 = CDbl(txtImporto6.Text)
+        If IsNumeric(txtImporto1.Text) Then imp1 = CDbl(txtImporto1.Text)
+        If IsNumeric(txtImporto2.Text) Then imp2 = CDbl(txtImporto2.Text)
+        If IsNumeric(txtImporto3.Text) Then imp3 = CDbl(txtImporto3.Text)
+        If IsNumeric(txtImporto4.Text) Then imp4 = CDbl(txtImporto4.Text)
+        If IsNumeric(txtImporto5.Text) Then imp5 = CDbl(txtImporto5.Text)
+        If IsNumeric(txtImporto6.Text) Then imp6 = CDbl(txtImporto6.Text)
         tot = imp1 + imp2 + imp3 + imp4 + imp5 + imp6
         txtTotO.Text = Format(tot, "N2")
     End Sub
@@ -77,12 +77,12 @@ Partial Public Class frmBudget
         Dim imp4 As Double = 0
         Dim imp5 As Double = 0
         Dim imp6 As Double = 0
-        If (txtImportoF1.Text <> "") Then imp1 = CDbl(txtImportoF1.Text)
-        If (txtImportoF2.Text <> "") Then imp2 = CDbl(txtImportoF2.Text)
-        If (txtImportoF3.Text <> "") Then imp3 = CDbl(txtImportoF3.Text)
-        If (txtImportoF4.Text <> "") Then imp4 = CDbl(txtImportoF4.Text)
-        If (txtImportoF5.Text <> "") Then imp5 = CDbl(txtImportoF5.Text)
-        If (txtImportoF6.Text <> "") Then imp6 = CDbl(txtImportoF6.Text)
+        If IsNumeric(txtImportoF1.Text) Then imp1 = CDbl(txtImportoF1.Text)
+        If IsNumeric(txtImportoF2.Text) Then imp2 = CDbl(txtImportoF2.Text)
+        If IsNumeric(txtImportoF3.Text) Then imp3 = CDbl(txtImportoF3.Text)
+        If IsNumeric(txtImportoF4.Text) Then imp4 = CDbl(txtImportoF4.Text)
+        If IsNumeric(txtImportoF5.Text) Then imp5 = CDbl(txtImportoF5.Text)
+        If IsNumeric(txtImportoF6.Text) Then imp6 = CDbl(txtImportoF6.Text)
         tot = imp1 + imp2 + imp3 + imp4 + imp5 + imp6
         txtTotF.Text = Format(tot, "N2")
     End Sub

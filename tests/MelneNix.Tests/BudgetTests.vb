@@ -131,6 +131,12 @@ Public Class BudgetTests
         Assert.Equal("0", f.txtTotO.Text)
         f.txtImporto5.Text = "30" : Evento(f.txtImporto5, "LostFocus")
         Assert.Equal("220,00", f.txtTotO.Text)
+        'a letter in an amount, left before its check runs (a mouse click), counts as 0 in both totals
+        f.txtImporto5.Text = "x" : Evento(f.txtImporto5, "LostFocus")
+        Assert.Equal("190,00", f.txtTotO.Text)
+        Evento(f.txtImportoF5, "LostFocus")
+        Assert.Equal("190,00", f.txtTotF.Text)
+        Messaggi(Sub() f.ValidateChildren())
         'the number check formats amounts and refuses text
         f.txtImportoF6.Text = "12,5"
         Evento(f.txtImportoF6, "Validating", New System.ComponentModel.CancelEventArgs())

@@ -270,9 +270,9 @@ Partial Public Class frmBudgetM
     End Sub
 
     Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
-        ' CDbl throws InvalidCastException if the total box is empty or not a number in the
-        ' current culture. The clear buttons write 0 there, so it still parses after a reset.
-        Dim xTot As Double = CDbl(txtTotO.Text)
+        ' An empty total, or one that is not a number in the current culture, is spread as 0.
+        Dim xTot As Double = 0.0
+        If IsNumeric(txtTotO.Text) Then xTot = CDbl(txtTotO.Text)
         Dim xImp1 As Double = 0.0
         Dim xImp2 As Double = 0.0
         Dim xImp3 As Double = 0.0
@@ -317,8 +317,9 @@ Partial Public Class frmBudgetM
     End Sub
 
     Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox6.Click
-        ' An empty or non-numeric txtTotF throws here, as on the order side.
-        Dim xTotF As Double = CDbl(txtTotF.Text)
+        ' An empty or non-numeric txtTotF is spread as 0, as on the order side.
+        Dim xTotF As Double = 0.0
+        If IsNumeric(txtTotF.Text) Then xTotF = CDbl(txtTotF.Text)
         Dim xImp1 As Double = 0.0
         Dim xImp2 As Double = 0.0
         Dim xImp3 As Double = 0.0

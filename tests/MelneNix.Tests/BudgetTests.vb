@@ -194,6 +194,10 @@ Public Class BudgetTests
     <Fact>
     Public Sub BudgetMensileRipartisceETotali()
         Dim f = Apri(Of MelneNix.frmBudgetM)(Function(m) m.BudgetMensileToolStripMenuItem)
+        'splitting an empty total gives twelve zero months, on the invoicing side too
+        Evento(f.PictureBox5, "Click") : Evento(f.PictureBox6, "Click")
+        Assert.Equal("0,00", f.txtImporto12.Text)
+        Assert.Equal("0,00", f.txtImportoF12.Text)
         f.txtTotO.Text = "1200"
         Evento(f.PictureBox5, "Click")
         Assert.Equal("100,00", f.txtImporto12.Text)

@@ -103,21 +103,21 @@ Partial Public Class frmBudgetM
         Dim xIMP10 As Double = 0.0
         Dim xIMP11 As Double = 0.0
         Dim xIMP12 As Double = 0.0
-        If txtImporto1.Text <> "" Then xIMP1 = CDbl(txtImporto1.Text)
-        If txtImporto2.Text <> "" Then xIMP2 = CDbl(txtImporto2.Text)
-        If txtImporto3.Text <> "" Then xIMP3 = CDbl(txtImporto3.Text)
-        If txtImporto4.Text <> "" Then xIMP4 = CDbl(txtImporto4.Text)
-        If txtImporto5.Text <> "" Then xIMP5 = CDbl(txtImporto5.Text)
-        If txtImporto6.Text <> "" Then xIMP6 = CDbl(txtImporto6.Text)
-        If txtImporto7.Text <> "" Then xIMP7 = CDbl(txtImporto7.Text)
-        If txtImporto8.Text <> "" Then xIMP8 = CDbl(txtImporto8.Text)
-        If txtImporto9.Text <> "" Then xIMP9 = CDbl(txtImporto9.Text)
-        If txtImporto10.Text <> "" Then xIMP10 = CDbl(txtImporto10.Text)
-        If txtImporto11.Text <> "" Then xIMP11 = CDbl(txtImporto11.Text)
-        If txtImporto12.Text <> "" Then xIMP12 = CDbl(txtImporto12.Text)
+        If IsNumeric(txtImporto1.Text) Then xIMP1 = CDbl(txtImporto1.Text)
+        If IsNumeric(txtImporto2.Text) Then xIMP2 = CDbl(txtImporto2.Text)
+        If IsNumeric(txtImporto3.Text) Then xIMP3 = CDbl(txtImporto3.Text)
+        If IsNumeric(txtImporto4.Text) Then xIMP4 = CDbl(txtImporto4.Text)
+        If IsNumeric(txtImporto5.Text) Then xIMP5 = CDbl(txtImporto5.Text)
+        If IsNumeric(txtImporto6.Text) Then xIMP6 = CDbl(txtImporto6.Text)
+        If IsNumeric(txtImporto7.Text) Then xIMP7 = CDbl(txtImporto7.Text)
+        If IsNumeric(txtImporto8.Text) Then xIMP8 = CDbl(txtImporto8.Text)
+        If IsNumeric(txtImporto9.Text) Then xIMP9 = CDbl(txtImporto9.Text)
+        If IsNumeric(txtImporto10.Text) Then xIMP10 = CDbl(txtImporto10.Text)
+        If IsNumeric(txtImporto11.Text) Then xIMP11 = CDbl(txtImporto11.Text)
+        If IsNumeric(txtImporto12.Text) Then xIMP12 = CDbl(txtImporto12.Text)
         txtTotO.Text = Format(xTotO, "N2")
-        ' Recomputes from scratch over all twelve order fields, with empty ones as 0. Only the
-        ' display changes; the order months' LostFocus shows the total through here.
+        ' Recomputes from scratch over all twelve order fields, with empty or non-numeric ones as
+        ' 0. Only the display changes; the order months' LostFocus shows the total through here.
         xTotO = xIMP1 + xIMP2 + xIMP3 + xIMP4 + xIMP5 + xIMP6 + xIMP7 + xIMP8 + xIMP9 + xIMP10 + xIMP11 + xIMP12
         txtTotO.Text = Format(xTotO, "N2")
     End Sub
@@ -374,18 +374,18 @@ Partial Public Class frmBudgetM
         Dim xIMP10 As Double = 0.0
         Dim xIMP11 As Double = 0.0
         Dim xIMP12 As Double = 0.0
-        If txtImportoF1.Text <> "" Then xIMP1 = CDbl(txtImportoF1.Text)
-        If txtImportoF2.Text <> "" Then xIMP2 = CDbl(txtImportoF2.Text)
-        If txtImportoF3.Text <> "" Then xIMP3 = CDbl(txtImportoF3.Text)
-        If txtImportoF4.Text <> "" Then xIMP4 = CDbl(txtImportoF4.Text)
-        If txtImportoF5.Text <> "" Then xIMP5 = CDbl(txtImportoF5.Text)
-        If txtImportoF6.Text <> "" Then xIMP6 = CDbl(txtImportoF6.Text)
-        If txtImportoF7.Text <> "" Then xIMP7 = CDbl(txtImportoF7.Text)
-        If txtImportoF8.Text <> "" Then xIMP8 = CDbl(txtImportoF8.Text)
-        If txtImportoF9.Text <> "" Then xIMP9 = CDbl(txtImportoF9.Text)
-        If txtImportoF10.Text <> "" Then xIMP10 = CDbl(txtImportoF10.Text)
-        If txtImportoF11.Text <> "" Then xIMP11 = CDbl(txtImportoF11.Text)
-        If txtImportoF12.Text <> "" Then xIMP12 = CDbl(txtImportoF12.Text)
+        If IsNumeric(txtImportoF1.Text) Then xIMP1 = CDbl(txtImportoF1.Text)
+        If IsNumeric(txtImportoF2.Text) Then xIMP2 = CDbl(txtImportoF2.Text)
+        If IsNumeric(txtImportoF3.Text) Then xIMP3 = CDbl(txtImportoF3.Text)
+        If IsNumeric(txtImportoF4.Text) Then xIMP4 = CDbl(txtImportoF4.Text)
+        If IsNumeric(txtImportoF5.Text) Then xIMP5 = CDbl(txtImportoF5.Text)
+        If IsNumeric(txtImportoF6.Text) Then xIMP6 = CDbl(txtImportoF6.Text)
+        If IsNumeric(txtImportoF7.Text) Then xIMP7 = CDbl(txtImportoF7.Text)
+        If IsNumeric(txtImportoF8.Text) Then xIMP8 = CDbl(txtImportoF8.Text)
+        If IsNumeric(txtImportoF9.Text) Then xIMP9 = CDbl(txtImportoF9.Text)
+        If IsNumeric(txtImportoF10.Text) Then xIMP10 = CDbl(txtImportoF10.Text)
+        If IsNumeric(txtImportoF11.Text) Then xIMP11 = CDbl(txtImportoF11.Text)
+        If IsNumeric(txtImportoF12.Text) Then xIMP12 = CDbl(txtImportoF12.Text)
         txtTotF.Text = Format(xTotF, "N2")
         ' This stores the sum in TOTALEF as well as showing it; the invoicing months' LostFocus
         ' shows the total through here.

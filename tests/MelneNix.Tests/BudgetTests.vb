@@ -209,6 +209,12 @@ Public Class BudgetTests
         Assert.Equal("1.310,00", f.txtTotO.Text)
         Evento(f.txtImportoF8, "LostFocus") : Evento(f.txtImportoF8, "LostFocus")
         Assert.Equal("150,00", f.txtTotF.Text)
+        'a letter in a month, left before its check runs (a mouse click), counts as 0 in both totals
+        f.txtImporto8.Text = "x" : Evento(f.txtImporto8, "LostFocus")
+        Assert.Equal("1.160,00", f.txtTotO.Text)
+        Evento(f.txtImportoF8, "LostFocus")
+        Assert.Equal("0,00", f.txtTotF.Text)
+        Messaggi(Sub() f.ValidateChildren())
         f.txtPerc7.Text = "5" : Evento(f.txtPerc7, "LostFocus")
         Assert.Equal("5", f.txtPercF7.Text)
         'a letter typed in a month: leaving the box gives the message, empties it and the program goes on

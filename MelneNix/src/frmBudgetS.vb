@@ -539,10 +539,10 @@ Public Class frmBudgetS
         Dim IMP2 As Double = 0
         Dim IMP3 As Double = 0
         Dim IMP4 As Double = 0
-        If txtImporto1.Text <> "" Then IMP1 = txtImporto1.Text
-        If txtImporto2.Text <> "" Then IMP2 = txtImporto2.Text
-        If txtImporto3.Text <> "" Then IMP3 = txtImporto3.Text
-        If txtImporto4.Text <> "" Then IMP4 = txtImporto4.Text
+        If IsNumeric(txtImporto1.Text) Then IMP1 = txtImporto1.Text
+        If IsNumeric(txtImporto2.Text) Then IMP2 = txtImporto2.Text
+        If IsNumeric(txtImporto3.Text) Then IMP3 = txtImporto3.Text
+        If IsNumeric(txtImporto4.Text) Then IMP4 = txtImporto4.Text
 
         txtTotO.Text = Format(TOT1, "N2")
 
@@ -647,10 +647,10 @@ Public Class frmBudgetS
         Dim IMP4 As Double = 0
 
 
-        If txtImportoF1.Text <> "" Then IMP1 = txtImportoF1.Text
-        If txtImportoF2.Text <> "" Then IMP2 = txtImportoF2.Text
-        If txtImportoF3.Text <> "" Then IMP3 = txtImportoF3.Text
-        If txtImportoF4.Text <> "" Then IMP4 = txtImportoF4.Text
+        If IsNumeric(txtImportoF1.Text) Then IMP1 = txtImportoF1.Text
+        If IsNumeric(txtImportoF2.Text) Then IMP2 = txtImportoF2.Text
+        If IsNumeric(txtImportoF3.Text) Then IMP3 = txtImportoF3.Text
+        If IsNumeric(txtImportoF4.Text) Then IMP4 = txtImportoF4.Text
         txtTotF.Text = Format(TOT1, "N2")
 
         TOTALEF = IMP1 + IMP2 + IMP3 + IMP4

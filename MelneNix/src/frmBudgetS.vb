@@ -601,7 +601,7 @@ Public Class frmBudgetS
 
     Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
         Dim TOT1 As Double = 0
-        If txtTotO.Text <> "" Then TOT1 = txtTotO.Text
+        If IsNumeric(txtTotO.Text) Then TOT1 = txtTotO.Text
         Dim importo1 As Double = 0
         Dim importo2 As Double = 0
         Dim importo3 As Double = 0
@@ -621,7 +621,7 @@ Public Class frmBudgetS
 
     Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox6.Click
         Dim TOT1 As Double = 0
-        If txtTotF.Text <> "" Then TOT1 = txtTotF.Text
+        If IsNumeric(txtTotF.Text) Then TOT1 = txtTotF.Text
         Dim importo1 As Double = 0
         Dim importo2 As Double = 0
         Dim importo3 As Double = 0

@@ -156,11 +156,14 @@ Public Class BudgetTests
         'splitting an empty total gives four zero amounts
         Evento(f.PictureBox5, "Click")
         Assert.Equal("0,00", f.txtImporto4.Text)
-        'a letter in an amount, left before its check runs (a mouse click), counts as 0 in both totals
+        'a letter in an amount, left before its check runs (a mouse click), counts as 0 in both totals;
+        'a letter in the total splits as zero amounts
         f.txtImporto4.Text = "x" : Evento(f.txtImporto4, "LostFocus")
         Assert.Equal("0,00", f.txtTotO.Text)
         Evento(f.PictureBox7, "Click")
         Assert.Equal("0,00", f.txtTotF.Text)
+        f.txtTotF.Text = "x" : Evento(f.PictureBox6, "Click")
+        Assert.Equal("0,00", f.txtImportoF4.Text)
         Messaggi(Sub() f.ValidateChildren())
         f.cbMandante.SelectedValue = codman.ToString
         f.cbCliente.SelectedValue = codcli.ToString

@@ -14,8 +14,8 @@ Public Class frmDashboard
     Private Sub frmDashboard_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.BackgroundImageLayout = ImageLayout.Center
         ' setto le date
-        txtData1.Value = CDate("01" & "/01/" & Now.Year)
-        txtData2.Value = CDate("31" & "/12/" & Now.Year)
+        txtData1.Value = New Date(Now.Year, 1, 1)
+        txtData2.Value = New Date(Now.Year, 12, 31)
         ' carico
         Call CaricaDati()
     End Sub

@@ -328,6 +328,22 @@ Public Class StatisticheTests
     End Sub
 
     <Fact>
+    Public Sub DateDelleRicercheConIlMesePrimaDelGiorno()
+        Dim main = ApriProgramma()
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            'the dashboard opens on the whole of this year
+            Messaggi(Sub() main.DashboardToolStripMenuItem.PerformClick())
+            Dim d = main.MdiChildren.OfType(Of MelneNix.frmDashboard)().Single()
+            Assert.Equal(New Date(anno, 1, 1), d.txtData1.Value.Date)
+            Assert.Equal(New Date(anno, 12, 31), d.txtData2.Value.Date)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GraficiTortaDellaListaEAvvisoSenzaTorta()
         Dim f = Apri(Of MelneNix.frmGrafici)(Function(m) m.GraficiToolStripMenuItem1)
         Dim c2 As Object = f.Panel1.Controls("Chart2"), c3 As Object = f.Panel1.Controls("Chart3")

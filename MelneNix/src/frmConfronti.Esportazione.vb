@@ -20,15 +20,14 @@ Partial Public Class frmConfronti
     End Sub
 
     Private Sub cbPeriodo1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbPeriodo1.SelectedIndexChanged
-        ' CDate parses with the current culture, so "31/12/" converts only where the day comes
-        ' before the month; otherwise it throws.
-        txtData1.Value = CDate("01/01/" & cbPeriodo1.Text)
-        txtData2.Value = CDate("31/12/" & cbPeriodo1.Text)
+        ' The dates are built from the year, so they do not depend on the culture's date order.
+        txtData1.Value = New Date(CInt(cbPeriodo1.Text), 1, 1)
+        txtData2.Value = New Date(CInt(cbPeriodo1.Text), 12, 31)
     End Sub
 
     Private Sub cbPeriodo2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbPeriodo2.SelectedIndexChanged
-        txtData3.Value = CDate("01/01/" & cbPeriodo2.Text)
-        txtData4.Value = CDate("31/12/" & cbPeriodo2.Text)
+        txtData3.Value = New Date(CInt(cbPeriodo2.Text), 1, 1)
+        txtData4.Value = New Date(CInt(cbPeriodo2.Text), 12, 31)
     End Sub
 
     ''' <summary>

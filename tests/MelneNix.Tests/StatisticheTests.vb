@@ -338,6 +338,13 @@ Public Class StatisticheTests
             Dim d = main.MdiChildren.OfType(Of MelneNix.frmDashboard)().Single()
             Assert.Equal(New Date(anno, 1, 1), d.txtData1.Value.Date)
             Assert.Equal(New Date(anno, 12, 31), d.txtData2.Value.Date)
+            'a year chosen in the comparison gives its first and last day
+            main.ConfrontiToolStripMenuItem.PerformClick()
+            Dim f = main.MdiChildren.OfType(Of MelneNix.frmConfronti)().Single()
+            f.cbPeriodo1.SelectedItem = "2022"
+            f.cbPeriodo2.SelectedItem = "2023"
+            Assert.Equal(New Date(2022, 12, 31), f.txtData2.Value.Date)
+            Assert.Equal(New Date(2023, 1, 1), f.txtData3.Value.Date)
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = cultura
         End Try

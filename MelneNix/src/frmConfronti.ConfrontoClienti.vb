@@ -46,6 +46,7 @@ Partial Public Class frmConfronti
         Dim TabRiep01 As New DataTable
 
         TabRiep01.Columns.Add("Cliente")
+        TabRiep01.Columns.Add("CodCli")
 
         Dim TabOrdini_01 As New DataTable
         Dim TabOrdini_02 As New DataTable
@@ -61,6 +62,7 @@ Partial Public Class frmConfronti
 
             TabOrdini_01.Columns.Add("Categoria")
             TabOrdini_01.Columns.Add("Scontistica")
+            TabOrdini_01.Columns.Add("CodCli")
 
 
             TabOrdini_02.Columns.Add("Cliente")
@@ -68,6 +70,7 @@ Partial Public Class frmConfronti
             TabOrdini_02.Columns.Add("Ordini")
             TabOrdini_02.Columns.Add("Categoria")
             TabOrdini_02.Columns.Add("Scontistica")
+            TabOrdini_02.Columns.Add("CodCli")
         End If
 
         If optFatture.Checked Then
@@ -76,12 +79,14 @@ Partial Public Class frmConfronti
             TabFatture_01.Columns.Add("Fatture")
             TabFatture_01.Columns.Add("Categoria")
             TabFatture_01.Columns.Add("Scontistica")
+            TabFatture_01.Columns.Add("CodCli")
 
             TabFatture_02.Columns.Add("Cliente")
             TabFatture_02.Columns.Add("Importo")
             TabFatture_02.Columns.Add("Fatture")
             TabFatture_02.Columns.Add("Categoria")
             TabFatture_02.Columns.Add("Scontistica")
+            TabFatture_02.Columns.Add("CodCli")
         End If
 
         If optOrdini.Checked Then
@@ -134,18 +139,19 @@ Partial Public Class frmConfronti
             Rs_Mand.Open("SET session sql_big_selects=1;", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' This sorted list of all company names fixes the row order of the grid. Customers are
-            ' matched to the period tables by name, not code. Documents whose customer code has no
-            ' clienti row carry a null name and are never shown.
-            Rs_Mand.Open("Select ragsoc from clienti order by ragsoc", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            ' matched to the period tables by code, so two customers with one name keep their own
+            ' rows. Documents whose customer code has no clienti row are never shown.
+            Rs_Mand.Open("Select ragsoc, codcli from clienti order by ragsoc", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Do While Not Rs_Mand.EOF = True
-                TabRiep01.Rows.Add(Rs_Mand.Fields(0).Value)
+                TabRiep01.Rows.Add(Rs_Mand.Fields(0).Value, Rs_Mand.Fields(1).Value)
 
                 Rs_Mand.MoveNext()
             Loop
             Rs_Mand.Close()
 
-            ' The loops below read columns by position: 0 amount sum, 2 document count, 3 company
-            ' name, 4 category, 5 to 9 discounts. The order of this select list must not change.
+            ' The loops below read columns by position: 0 amount sum, 1 customer code, 2 document
+            ' count, 3 company name, 4 category, 5 to 9 discounts. The order of this select list must
+            ' not change.
             SqlOrd01 = "SELECT SUM(ordini.imponibile), ordini.codcli, count(numord), clienti.RAGSOC, categoriaclienti.categoria as categoria, mand_cli.SC_1_01, mand_cli.SC_1_02, mand_cli.SC_1_03, mand_cli.SC_1_04, mand_cli.SC_1_05 "
             SqlOrd01 = SqlOrd01 & "FROM ordini "
             SqlOrd01 = SqlOrd01 & "LEFT JOIN clienti ON ordini.codcli = clienti.codcli "
@@ -186,7 +192,7 @@ Partial Public Class frmConfronti
                         If Rs_Mand.Fields(8).Value.ToString <> "" AndAlso Rs_Mand.Fields(8).Value.ToString <> 0 Then wPercSconto = wPercSconto & "+" & Rs_Mand.Fields(8).Value
                         If Rs_Mand.Fields(9).Value.ToString <> "" AndAlso Rs_Mand.Fields(9).Value.ToString <> 0 Then wPercSconto = wPercSconto & "+" & Rs_Mand.Fields(9).Value
                         'WRITE THE DATA IN THE TABLE
-                        TabOrdini_01.Rows.Add(Rs_Mand.Fields(3).Value, Rs_Mand.Fields(0).Value, Rs_Mand.Fields(2).Value, Rs_Mand.Fields(4).Value, wPercSconto)
+                        TabOrdini_01.Rows.Add(Rs_Mand.Fields(3).Value, Rs_Mand.Fields(0).Value, Rs_Mand.Fields(2).Value, Rs_Mand.Fields(4).Value, wPercSconto, Rs_Mand.Fields(1).Value)
                     End If
                     Rs_Mand.MoveNext()
                 Loop
@@ -251,7 +257,7 @@ Partial Public Class frmConfronti
                         If mrs_riporto.Fields(8).Value.ToString <> "" AndAlso mrs_riporto.Fields(8).Value.ToString <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(8).Value
                         If mrs_riporto.Fields(9).Value.ToString <> "" AndAlso mrs_riporto.Fields(9).Value.ToString <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(9).Value
                         'WRITE THE DATA IN THE TABLE
-                        TabOrdini_02.Rows.Add(mrs_riporto.Fields(3).Value, mrs_riporto.Fields(0).Value, mrs_riporto.Fields(2).Value, mrs_riporto.Fields(4).Value, wPercSconto01)
+                        TabOrdini_02.Rows.Add(mrs_riporto.Fields(3).Value, mrs_riporto.Fields(0).Value, mrs_riporto.Fields(2).Value, mrs_riporto.Fields(4).Value, wPercSconto01, mrs_riporto.Fields(1).Value)
                     End If
                     mrs_riporto.MoveNext()
                 Loop
@@ -292,9 +298,9 @@ Partial Public Class frmConfronti
 
             Rs_Mand.Open("SET session sql_big_selects=1;", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-            Rs_Mand.Open("Select ragsoc from clienti order by ragsoc", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Rs_Mand.Open("Select ragsoc, codcli from clienti order by ragsoc", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Do While Not Rs_Mand.EOF = True
-                TabRiep01.Rows.Add(Rs_Mand.Fields(0).Value)
+                TabRiep01.Rows.Add(Rs_Mand.Fields(0).Value, Rs_Mand.Fields(1).Value)
                 Rs_Mand.MoveNext()
             Loop
             Rs_Mand.Close()
@@ -327,7 +333,7 @@ Partial Public Class frmConfronti
                     If IsDBNull(Rs_Mand.Fields(8).Value) = False Then wPercSconto = wPercSconto & "+" & Rs_Mand.Fields(8).Value
                     If IsDBNull(Rs_Mand.Fields(9).Value) = False Then wPercSconto = wPercSconto & "+" & Rs_Mand.Fields(9).Value
                     'WRITE THE DATA IN THE TABLE
-                    TabFatture_01.Rows.Add(Rs_Mand.Fields(3).Value, Rs_Mand.Fields(0).Value, Rs_Mand.Fields(2).Value, Rs_Mand.Fields(4).Value, wPercSconto)
+                    TabFatture_01.Rows.Add(Rs_Mand.Fields(3).Value, Rs_Mand.Fields(0).Value, Rs_Mand.Fields(2).Value, Rs_Mand.Fields(4).Value, wPercSconto, Rs_Mand.Fields(1).Value)
                     Rs_Mand.MoveNext()
                 Loop
             End If
@@ -376,7 +382,7 @@ Partial Public Class frmConfronti
                         If mrs_riporto.Fields(7).Value <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(7).Value
                         If mrs_riporto.Fields(8).Value.ToString <> "" AndAlso mrs_riporto.Fields(8).Value.ToString <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(8).Value
                         If mrs_riporto.Fields(9).Value.ToString <> "" AndAlso mrs_riporto.Fields(9).Value.ToString <> 0 Then wPercSconto01 = wPercSconto01 & "+" & mrs_riporto.Fields(9).Value
-                        TabFatture_02.Rows.Add(mrs_riporto.Fields(3).Value, mrs_riporto.Fields(0).Value, mrs_riporto.Fields(2).Value, mrs_riporto.Fields(4).Value, wPercSconto01)
+                        TabFatture_02.Rows.Add(mrs_riporto.Fields(3).Value, mrs_riporto.Fields(0).Value, mrs_riporto.Fields(2).Value, mrs_riporto.Fields(4).Value, wPercSconto01, mrs_riporto.Fields(1).Value)
                     End If
                     mrs_riporto.MoveNext()
                 Loop
@@ -427,7 +433,7 @@ Partial Public Class frmConfronti
             Dim Riga3 As DataRow = TabRiep01.Rows(ww)
             Dim fClienteR = TabRiep01.Columns("Cliente")
 
-            ' Customers with a null company name cannot be matched and are skipped.
+            ' Customers with a null company name are skipped.
             If IsDBNull(Riga3(fClienteR)) = True Then
                 Continue For
             End If
@@ -444,10 +450,10 @@ Partial Public Class frmConfronti
                 Dim fScontisticaR12 = TabRiep01.Columns("Scontistica")
 
                 'Cerca Cliente su Primo Periodo
-                Dim TrovaOrd01() = TabOrdini_01.Select("Cliente='" & SPQ(Riga3(fClienteR)) & "'")
+                Dim TrovaOrd01() = TabOrdini_01.Select("CodCli='" & Riga3("CodCli") & "'")
 
                 'Cerca Cliente sul 2 periodo
-                Dim TrovaOrd02() = TabOrdini_02.Select("Cliente='" & SPQ(Riga3(fClienteR)) & "'")
+                Dim TrovaOrd02() = TabOrdini_02.Select("CodCli='" & Riga3("CodCli") & "'")
 
                 'Se il Cliente non ha ordini nel Primo periodo e non ha ordini nel secondo periodo allora va avanti senza scrivere nulla.
                 If TrovaOrd01.Count = 0 And TrovaOrd02.Count = 0 Then
@@ -551,10 +557,10 @@ Partial Public Class frmConfronti
                 Dim fScontisticaR12 = TabRiep01.Columns("Scontistica")
 
                 'Cerca Cliente su Primo Periodo
-                Dim TrovaOrd01() = TabFatture_01.Select("Cliente='" & SPQ(Riga3(fClienteR)) & "'")
+                Dim TrovaOrd01() = TabFatture_01.Select("CodCli='" & Riga3("CodCli") & "'")
 
                 'Cerca Cliente sul 2 periodo
-                Dim TrovaOrd02() = TabFatture_02.Select("Cliente='" & SPQ(Riga3(fClienteR)) & "'")
+                Dim TrovaOrd02() = TabFatture_02.Select("CodCli='" & Riga3("CodCli") & "'")
 
                 'Se il Cliente non ha ordini nel Primo periodo e non ha ordini nel secondo periodo allora va avanti senza scrivere nulla.
                 If TrovaOrd01.Count = 0 And TrovaOrd02.Count = 0 Then

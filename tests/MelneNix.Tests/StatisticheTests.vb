@@ -328,6 +328,26 @@ Public Class StatisticheTests
     End Sub
 
     <Fact>
+    Public Sub ConfrontiPerClienteDueClientiConLoStessoNome()
+        'another client with the same name, and orders of its own in both periods
+        Sql("insert into clienti (RagSoc) values ('Cliente Statistiche')")
+        Dim omonimo = CInt(Valore("select max(codcli) from clienti"))
+        Sql("insert into mand_cli (codman, codcli, CodAge) values (@p0, @p1, @p2)", codman, omonimo, codage)
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, CodAge, Imponibile) values (91305, @p0, @p1, @p2, @p3, 500), (91306, @p4, @p1, @p2, @p3, 1000)", New Date(anno - 1, 5, 10), codman, omonimo, codage, New Date(anno, 5, 10))
+        Dim f = ApriConfronti()
+        Periodi(f)
+        Dim righe = Function() f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(x) String.Join(" ", Enumerable.Range(1, 5).Select(Function(c) CStr(x.Cells(c).Value)))).OrderBy(Function(x) x).ToArray()
+        Dim attese = {"Cliente Statistiche 500,00 1 1.000,00 1", "Cliente Statistiche 6.000.000,00 1 9.000.000,00 1"}
+        'each client gets its own row, and the totals count each once
+        For Each b In {f.Button5}
+            b.PerformClick()
+            Assert.Equal(attese, righe())
+            Assert.Equal("6.000.500,00", f.Label11.Text)
+            Assert.Equal("9.001.000,00", f.Label18.Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub DateDelleRicercheConIlMesePrimaDelGiorno()
         Dim main = ApriProgramma()
         Dim cultura = Threading.Thread.CurrentThread.CurrentCulture

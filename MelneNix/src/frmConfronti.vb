@@ -111,6 +111,7 @@ Partial Public Class frmConfronti
 
         Dim TabellaDati As New DataTable
         TabellaDati.Columns.Add("Cliente")
+        TabellaDati.Columns.Add("CodCli")
 
         Dim TabellaDatiOrdini1 As New DataTable
         Dim TabellaDatiOrdini2 As New DataTable
@@ -129,10 +130,12 @@ Partial Public Class frmConfronti
             TabellaDatiOrdini1.Columns.Add("Cliente")
             TabellaDatiOrdini1.Columns.Add("Importo")
             TabellaDatiOrdini1.Columns.Add("Ordini")
+            TabellaDatiOrdini1.Columns.Add("CodCli")
 
             TabellaDatiOrdini2.Columns.Add("Cliente")
             TabellaDatiOrdini2.Columns.Add("Importo")
             TabellaDatiOrdini2.Columns.Add("Ordini")
+            TabellaDatiOrdini2.Columns.Add("CodCli")
 
         End If
 
@@ -145,10 +148,12 @@ Partial Public Class frmConfronti
             TabellaDatiFatture1.Columns.Add("Cliente")
             TabellaDatiFatture1.Columns.Add("Importo")
             TabellaDatiFatture1.Columns.Add("Fatture")
+            TabellaDatiFatture1.Columns.Add("CodCli")
 
             TabellaDatiFatture2.Columns.Add("Cliente")
             TabellaDatiFatture2.Columns.Add("Importo")
             TabellaDatiFatture2.Columns.Add("Fatture")
+            TabellaDatiFatture2.Columns.Add("CodCli")
 
         End If
 
@@ -185,23 +190,23 @@ Partial Public Class frmConfronti
             Rs.Open("SET session sql_big_selects=1;", Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Every customer is loaded regardless of the filters. This list fixes the name order
             ' of the grid, and customers with no documents in either period are skipped later.
-            Rs.Open("Select ragsoc from clienti order by ragsoc", Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Rs.Open("Select ragsoc, codcli from clienti order by ragsoc", Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Do While Rs.EOF = False
 
-                TabellaDati.Rows.Add(Rs.Fields(0).Value)
+                TabellaDati.Rows.Add(Rs.Fields(0).Value, Rs.Fields(1).Value)
 
                 Rs.MoveNext()
             Loop
             Rs.Close()
 
-            ' Field order is SUM, codcli, count, RAGSOC. The loop below stores fields 3, 0 and 2
-            ' as Cliente, Importo and Ordini, so changing this select list means changing those
-            ' indexes.
+            ' Field order is SUM, codcli, count, RAGSOC. The loop below stores fields 3, 0, 2 and 1
+            ' as Cliente, Importo, Ordini and CodCli, so changing this select list means changing
+            ' those indexes.
             cmd = "SELECT SUM(ordini.imponibile), ordini.codcli, count(numord), clienti.RAGSOC "
             cmd = cmd & "FROM ordini "
             ' These are LEFT JOINs, so a document whose customer is missing from clienti gets a
-            ' null RAGSOC. It then matches no name in the customer list and is left out of the
+            ' null RAGSOC. It then matches no code in the customer list and is left out of the
             ' grid and the totals.
             cmd = cmd & "LEFT JOIN clienti ON ordini.codcli = clienti.codcli "
             cmd = cmd & "LEFT JOIN categoriaclienti ON clienti.catcli = categoriaclienti.idcat "
@@ -216,7 +221,7 @@ Partial Public Class frmConfronti
                 MsgBox("ATTENZIONE - Nessun ordine trovato nel PERIODO 1.", MsgBoxStyle.Information)
             Else
                 Do While Rs.EOF = False
-                    TabellaDatiOrdini1.Rows.Add(Rs.Fields(3).Value, Rs.Fields(0).Value, Rs.Fields(2).Value)
+                    TabellaDatiOrdini1.Rows.Add(Rs.Fields(3).Value, Rs.Fields(0).Value, Rs.Fields(2).Value, Rs.Fields(1).Value)
 
                     Rs.MoveNext()
                 Loop
@@ -250,7 +255,7 @@ Partial Public Class frmConfronti
                 MsgBox("ATTENZIONE - Nessun ordine trovato nel PERIODO 2.", MsgBoxStyle.Information)
             Else
                 Do While Rs2.EOF = False
-                    TabellaDatiOrdini2.Rows.Add(Rs2.Fields(3).Value, Rs2.Fields(0).Value, Rs2.Fields(2).Value)
+                    TabellaDatiOrdini2.Rows.Add(Rs2.Fields(3).Value, Rs2.Fields(0).Value, Rs2.Fields(2).Value, Rs2.Fields(1).Value)
 
                     Rs2.MoveNext()
                 Loop
@@ -281,11 +286,11 @@ Partial Public Class frmConfronti
             ' SET runs only once in this branch. The second invoice query on Rs2 relies on the
             ' session setting made here.
             Rs.Open("SET session sql_big_selects=1;", Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            Rs.Open("Select ragsoc from clienti order by ragsoc", Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Rs.Open("Select ragsoc, codcli from clienti order by ragsoc", Cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             Do While Rs.EOF = False
 
-                TabellaDati.Rows.Add(Rs.Fields(0).Value)
+                TabellaDati.Rows.Add(Rs.Fields(0).Value, Rs.Fields(1).Value)
 
                 Rs.MoveNext()
             Loop
@@ -305,7 +310,7 @@ Partial Public Class frmConfronti
                 MsgBox("ATTENZIONE - Nessun documento trovato nel PERIODO 1.", MsgBoxStyle.Information)
             Else
                 Do While Rs.EOF = False
-                    TabellaDatiFatture1.Rows.Add(Rs.Fields(3).Value, Rs.Fields(0).Value, Rs.Fields(2).Value)
+                    TabellaDatiFatture1.Rows.Add(Rs.Fields(3).Value, Rs.Fields(0).Value, Rs.Fields(2).Value, Rs.Fields(1).Value)
 
                     Rs.MoveNext()
                 Loop
@@ -331,7 +336,7 @@ Partial Public Class frmConfronti
                 MsgBox("ATTENZIONE - Nessun documento trovato nel PERIODO 2.", MsgBoxStyle.Information)
             Else
                 Do While Rs2.EOF = False
-                    TabellaDatiFatture2.Rows.Add(Rs2.Fields(3).Value, Rs2.Fields(0).Value, Rs2.Fields(2).Value)
+                    TabellaDatiFatture2.Rows.Add(Rs2.Fields(3).Value, Rs2.Fields(0).Value, Rs2.Fields(2).Value, Rs2.Fields(1).Value)
 
                     Rs2.MoveNext()
                 Loop
@@ -407,15 +412,15 @@ Partial Public Class frmConfronti
                         column13 = TabellaDatiOrdini1.Columns("Ordini")
 
                         Dim rowsPeriodo1 As DataRow()
-                        ' Periods are matched to the customer list by company name, not by code.
-                        ' When several rows share a name, only the first is read below.
-                        rowsPeriodo1 = TabellaDatiOrdini1.Select("Cliente='" & SPQ(row1(column1)) & "'")
+                        ' Periods are matched to the customer list by customer code, so two
+                        ' customers with one name keep their own rows.
+                        rowsPeriodo1 = TabellaDatiOrdini1.Select("CodCli='" & row1("CodCli") & "'")
 
                         column21 = TabellaDatiOrdini2.Columns("Importo")
                         column22 = TabellaDatiOrdini2.Columns("Ordini")
 
                         Dim rowsPeriodo2 As DataRow()
-                        rowsPeriodo2 = TabellaDatiOrdini2.Select("Cliente='" & SPQ(row1(column1)) & "'")
+                        rowsPeriodo2 = TabellaDatiOrdini2.Select("CodCli='" & row1("CodCli") & "'")
 
                         ' A customer with no documents in either period produces no grid row and
                         ' does not count toward the totals.
@@ -498,13 +503,13 @@ Partial Public Class frmConfronti
                         column13 = TabellaDatiFatture1.Columns("Fatture")
 
                         Dim rowsPeriodo1 As DataRow()
-                        rowsPeriodo1 = TabellaDatiFatture1.Select("Cliente='" & SPQ(row1(column1)) & "'")
+                        rowsPeriodo1 = TabellaDatiFatture1.Select("CodCli='" & row1("CodCli") & "'")
 
                         column21 = TabellaDatiFatture2.Columns("Importo")
                         column22 = TabellaDatiFatture2.Columns("Fatture")
 
                         Dim rowsPeriodo2 As DataRow()
-                        rowsPeriodo2 = TabellaDatiFatture2.Select("Cliente='" & SPQ(row1(column1)) & "'")
+                        rowsPeriodo2 = TabellaDatiFatture2.Select("CodCli='" & row1("CodCli") & "'")
 
                         If rowsPeriodo1.Count = 0 And rowsPeriodo2.Count = 0 Then
                             Continue For

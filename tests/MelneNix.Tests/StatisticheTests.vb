@@ -339,7 +339,7 @@ Public Class StatisticheTests
         Dim righe = Function() f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(x) String.Join(" ", Enumerable.Range(1, 5).Select(Function(c) CStr(x.Cells(c).Value)))).OrderBy(Function(x) x).ToArray()
         Dim attese = {"Cliente Statistiche 500,00 1 1.000,00 1", "Cliente Statistiche 6.000.000,00 1 9.000.000,00 1"}
         'each client gets its own row, and the totals count each once
-        For Each b In {f.Button5}
+        For Each b In {f.Button2, f.Button5}
             b.PerformClick()
             Assert.Equal(attese, righe())
             Assert.Equal("6.000.500,00", f.Label11.Text)

@@ -159,11 +159,11 @@ Partial Public Class frmFatture
         If e.KeyCode = Keys.F2 Then
 
 
-            ' SuppressKeyPress keeps F2 from reaching the text box. The grid must already hold at
-            ' least one row, because Rows(0) is addressed directly.
+            ' SuppressKeyPress keeps F2 from reaching the text box. The first row is made current
+            ' only when the grid holds one.
             e.SuppressKeyPress = True
             Me.DataGridView1.Focus()
-            Me.DataGridView1.CurrentCell = Me.DataGridView1.Rows(0).Cells(1)
+            If Me.DataGridView1.Rows.Count > 0 Then Me.DataGridView1.CurrentCell = Me.DataGridView1.Rows(0).Cells(1)
 
         End If
 
@@ -309,8 +309,9 @@ Partial Public Class frmFatture
             f2.MdiParent = frmMain
             f2.Show()
             f2.txtIDCliente.Text = txtIDClienteV.Text
-            f2.txtRagSocC.Text = cbMandanteD.Text
-            f2.cbCliente.Text = cbMandanteD.Text
+            ' The name is taken from the combo of the current list mode (principals or customers).
+            f2.txtRagSocC.Text = If(Label41.Text = "MANDANTI", cbMandanteD.Text, cbCliente.Text)
+            f2.cbCliente.Text = f2.txtRagSocC.Text
             f2.txtIDCli.Text = txtIDClienteV.Text
             f2.cbCompetenzaV.Text = cbCompetenzaV.Text
             f2.txtNumeroV.Text = txtNumeroV.Text

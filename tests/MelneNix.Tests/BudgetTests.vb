@@ -131,6 +131,12 @@ Public Class BudgetTests
         Assert.Equal("0", f.txtTotO.Text)
         f.txtImporto5.Text = "30" : Evento(f.txtImporto5, "LostFocus")
         Assert.Equal("220,00", f.txtTotO.Text)
+        'a letter in an amount, left before its check runs (a mouse click), counts as 0 in both totals
+        f.txtImporto5.Text = "x" : Evento(f.txtImporto5, "LostFocus")
+        Assert.Equal("190,00", f.txtTotO.Text)
+        Evento(f.txtImportoF5, "LostFocus")
+        Assert.Equal("190,00", f.txtTotF.Text)
+        Messaggi(Sub() f.ValidateChildren())
         'the number check formats amounts and refuses text
         f.txtImportoF6.Text = "12,5"
         Evento(f.txtImportoF6, "Validating", New System.ComponentModel.CancelEventArgs())
@@ -150,6 +156,15 @@ Public Class BudgetTests
         'splitting an empty total gives four zero amounts
         Evento(f.PictureBox5, "Click")
         Assert.Equal("0,00", f.txtImporto4.Text)
+        'a letter in an amount, left before its check runs (a mouse click), counts as 0 in both totals;
+        'a letter in the total splits as zero amounts
+        f.txtImporto4.Text = "x" : Evento(f.txtImporto4, "LostFocus")
+        Assert.Equal("0,00", f.txtTotO.Text)
+        Evento(f.PictureBox7, "Click")
+        Assert.Equal("0,00", f.txtTotF.Text)
+        f.txtTotF.Text = "x" : Evento(f.PictureBox6, "Click")
+        Assert.Equal("0,00", f.txtImportoF4.Text)
+        Messaggi(Sub() f.ValidateChildren())
         f.cbMandante.SelectedValue = codman.ToString
         f.cbCliente.SelectedValue = codcli.ToString
         f.txtImporto1.Text = "400"
@@ -188,6 +203,10 @@ Public Class BudgetTests
     <Fact>
     Public Sub BudgetMensileRipartisceETotali()
         Dim f = Apri(Of MelneNix.frmBudgetM)(Function(m) m.BudgetMensileToolStripMenuItem)
+        'splitting an empty total gives twelve zero months, on the invoicing side too
+        Evento(f.PictureBox5, "Click") : Evento(f.PictureBox6, "Click")
+        Assert.Equal("0,00", f.txtImporto12.Text)
+        Assert.Equal("0,00", f.txtImportoF12.Text)
         f.txtTotO.Text = "1200"
         Evento(f.PictureBox5, "Click")
         Assert.Equal("100,00", f.txtImporto12.Text)
@@ -199,6 +218,12 @@ Public Class BudgetTests
         Assert.Equal("1.310,00", f.txtTotO.Text)
         Evento(f.txtImportoF8, "LostFocus") : Evento(f.txtImportoF8, "LostFocus")
         Assert.Equal("150,00", f.txtTotF.Text)
+        'a letter in a month, left before its check runs (a mouse click), counts as 0 in both totals
+        f.txtImporto8.Text = "x" : Evento(f.txtImporto8, "LostFocus")
+        Assert.Equal("1.160,00", f.txtTotO.Text)
+        Evento(f.txtImportoF8, "LostFocus")
+        Assert.Equal("0,00", f.txtTotF.Text)
+        Messaggi(Sub() f.ValidateChildren())
         f.txtPerc7.Text = "5" : Evento(f.txtPerc7, "LostFocus")
         Assert.Equal("5", f.txtPercF7.Text)
         'a letter typed in a month: leaving the box gives the message, empties it and the program goes on

@@ -199,6 +199,27 @@ Public Class ContabilitaTests
         Assert.Equal("S", Valore("select pagato from partite where idriga=@p0", vecchia))
     End Sub
 
+    <Fact>
+    Public Sub PartitarioChiudiNonLasciaEliminareLaPartitaAperta()
+        Dim x = Partita("CON-E1", 10)
+        Dim y = Partita("CON-E2", 20)
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
+        f.cbMan.SelectedValue = CStr(CodMan)
+        f.cmdCerca.PerformClick()
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(x)), 3)
+        Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
+        Assert.True(f.cmdElimina.Enabled)
+        'Back to the list: the total row cannot be opened, another row is only selected; neither lets CON-E1 be deleted.
+        f.Button9.PerformClick()
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 3, "TOTALE GENERALE "), 3)
+        Assert.Equal({"Selezionare la riga !"}, Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty)))
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(y)), 3)
+        Assert.False(f.cmdElimina.Enabled)
+        Assert.False(f.cmdModifica.Enabled)
+        Messaggi(Sub() f.cmdElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(1L, CLng(Valore("select count(*) from partite where idriga=@p0", x)))
+    End Sub
+
     '--- Commissions of a document, from the ledger
 
     <Fact>
@@ -345,6 +366,43 @@ Public Class ContabilitaTests
         f.cbMandante.SelectedValue = CStr(CodMan)
         Messaggi(Sub() f.cbCliente.SelectedValue = CStr(CodCli))
         Assert.Equal("40,00", Riga(f.GridPartite, 2, "CON-I2").Cells(6).Value)
+    End Sub
+
+    <Fact>
+    Public Sub IncassoPercentualeVuotaLasciaLaQuota()
+        Partita("CON-I3", 100)
+        Dim f = NuovoIncasso("100,00")
+        Spunta(f, "CON-I3")
+        Dim perc = {f.TextBox3, f.TextBox4, f.TextBox5}, quota = {f.txtImpAz, f.txtImpAg, f.txtImpSu}
+        For i = 0 To 2
+            'An emptied (or lone-comma) percentage leaves its share as it was; a percentage gives its share of the payment.
+            quota(i).Text = "7,00"
+            For Each v In {"", ","}
+                perc(i).Text = v
+                Evento(perc(i), "LostFocus", EventArgs.Empty)
+                Assert.Equal("7,00", quota(i).Text)
+            Next
+            perc(i).Text = "12,50"
+            Evento(perc(i), "LostFocus", EventArgs.Empty)
+            Assert.Equal("12,50", quota(i).Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub IncassoRielaboraRigaSenzaPagato()
+        'A collection on record: a down payment of 200 on CON-X, then two balance lines of CON-Y.
+        Sql("insert into incassi (numinc, annoinc, codcli, codman, datainc, totinc) values (9904, 2025, @p0, @p1, '2025-03-20', 1000)", CodCli, CodMan)
+        Sql("insert into dettincassip (numinc, annoinc, tipdo, numfa, datfa, valfa, sa) values " &
+            "(9904, 2025, 'FA', 'CON-X', '2025-03-15', 200, 'A'), (9904, 2025, 'FA', 'CON-Y', '2025-03-15', 500, 'S'), (9904, 2025, 'FA', 'CON-Y', '2025-03-15', 300, 'S')")
+        Dim f = Apri(Of MelneNix.frmIncassi)(Function(m) m.IncassiToolStripMenuItem)
+        Incassi.Add(f)
+        f.cmdCerca.PerformClick()
+        Seleziona(f.GridIncassi, Riga(f.GridIncassi, 1, "9904"), 1)
+        Evento(f.GridIncassi, "DoubleClick", EventArgs.Empty)
+        f.cmdRielabora.PerformClick()
+        'CON-Y's lines become one; nothing was paid on its first, so 300 stays (not 300 − CON-X's 200).
+        Assert.Equal(2, f.GridPartite.RowCount)
+        Assert.Equal(300.0, CDbl(Riga(f.GridPartite, 2, "CON-Y").Cells(6).Value))
     End Sub
 
     '--- Remittance letter to the principal, from Contabilità › Rimesse (the collections window)

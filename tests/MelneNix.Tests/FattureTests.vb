@@ -102,6 +102,31 @@ Public Class FattureTests
         Assert.Equal({"Selezionare la mandante"}, Messaggi(Sub() f.cmdIns.PerformClick()))
     End Sub
 
+    ''' <summary>F2 in the article code while the article grid is empty (no code, or no match): nothing to move to, no error.</summary>
+    <Fact>
+    Public Sub Fatture_F2SenzaArticoli()
+        Dim f = ApriFatture()
+        f.optProvvigioni.Checked = True
+        f.cmdNuovo.PerformClick()
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Evento(f.txtCodArticolo, "OnKeyUp", New KeyEventArgs(Keys.F2))
+        f.txtCodArticolo.Text = "FAT-NESSUNO"
+        Evento(f.txtCodArticolo, "OnKeyUp", New KeyEventArgs(Keys.F2))
+        Assert.Equal(0, f.DataGridView1.Rows.Count)
+    End Sub
+
+    ''' <summary>Destinations asked for a customer that has none, answered Yes: the new destination is that customer's, by name.</summary>
+    <Fact>
+    Public Sub Fatture_NuovaDestinazioneDelCliente()
+        Dim f = ApriFatture()
+        f.optDdt.Checked = True
+        f.cmdNuovo.PerformClick()
+        Scegli(f.cbCliente, "Cliente Fatture")
+        Messaggi(Sub() f.Destinazioni.PerformClick(), DialogResult.Yes)
+        Dim d = f.MdiParent.MdiChildren.OfType(Of MelneNix.frmDestinazioni)().Single()
+        Assert.Equal({CodCli, "Cliente Fatture", "Cliente Fatture"}, {d.txtIDCli.Text, d.txtRagSocC.Text, d.cbCliente.Text})
+    End Sub
+
     ''' <summary>Double-clicks the invoice of the principal in the list.</summary>
     Private Shared Sub ApriDallElenco(f As MelneNix.frmFatture)
         f.GridElencoFatture.CurrentCell = f.GridElencoFatture.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(9).Value.ToString = "Mandante Fatture").Cells(1)
@@ -317,6 +342,29 @@ Public Class FattureTests
         ' The VAT 30 days and the rest 60 days from 15 December: both in the next year, once.
         Dim y = CStr(Now.Year + 1)
         Assert.Equal("15/01/" & y & ",15/02/" & y, CStr(Valore("select group_concat(date_format(datasca, '%d/%m/%Y') order by datasca) from partite where numfat='FAT-1'")))
+    End Sub
+
+    ''' <summary>Only a description typed and Enter in the empty code: the article of that description is loaded, not the principal's last one.</summary>
+    <Fact>
+    Public Sub Documenti_ArticoloCercatoPerDescrizione()
+        Sql("insert into listino (codicearticolo, descrizione, listinoass, unitadimisura, perciva, quantita, idman) values ('FAT-BUL', 'Bullone Fatture', 7, 'PZ', 22, 1, @p0)", CodMan)
+        Dim f = ApriDocumenti()
+        f.Button6.PerformClick()
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Scegli(f.cbCliente, "Cliente Fatture")
+        f.txtDesArticolo.Text = "Articolo Fatture"
+        Messaggi(Sub() Evento(f.txtCodArticolo, "OnKeyPress", New KeyPressEventArgs(Chr(13))))
+        Assert.Equal({"FAT-ART", "Articolo Fatture", "12,50"}, {f.txtCodArticolo.Text, f.txtDesArticolo.Text, f.txtPrezzo.Text})
+    End Sub
+
+    ''' <summary>F2 in the article code while the article grid is empty: nothing to move to, no error.</summary>
+    <Fact>
+    Public Sub Documenti_F2SenzaArticoli()
+        Dim f = ApriDocumenti()
+        f.Button6.PerformClick()
+        Scegli(f.cbMandante, "Mandante Fatture")
+        Evento(f.txtCodArticolo, "OnKeyUp", New KeyEventArgs(Keys.F2))
+        Assert.Equal(0, f.DataGridView1.Rows.Count)
     End Sub
 
     <Fact>

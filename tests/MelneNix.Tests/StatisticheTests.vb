@@ -328,6 +328,49 @@ Public Class StatisticheTests
     End Sub
 
     <Fact>
+    Public Sub ConfrontiPerClienteDueClientiConLoStessoNome()
+        'another client with the same name, and orders of its own in both periods
+        Sql("insert into clienti (RagSoc) values ('Cliente Statistiche')")
+        Dim omonimo = CInt(Valore("select max(codcli) from clienti"))
+        Sql("insert into mand_cli (codman, codcli, CodAge) values (@p0, @p1, @p2)", codman, omonimo, codage)
+        Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, CodAge, Imponibile) values (91305, @p0, @p1, @p2, @p3, 500), (91306, @p4, @p1, @p2, @p3, 1000)", New Date(anno - 1, 5, 10), codman, omonimo, codage, New Date(anno, 5, 10))
+        Dim f = ApriConfronti()
+        Periodi(f)
+        Dim righe = Function() f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(x) String.Join(" ", Enumerable.Range(1, 5).Select(Function(c) CStr(x.Cells(c).Value)))).OrderBy(Function(x) x).ToArray()
+        Dim attese = {"Cliente Statistiche 500,00 1 1.000,00 1", "Cliente Statistiche 6.000.000,00 1 9.000.000,00 1"}
+        'each client gets its own row, and the totals count each once
+        For Each b In {f.Button2, f.Button5}
+            b.PerformClick()
+            Assert.Equal(attese, righe())
+            Assert.Equal("6.000.500,00", f.Label11.Text)
+            Assert.Equal("9.001.000,00", f.Label18.Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DateDelleRicercheConIlMesePrimaDelGiorno()
+        Dim main = ApriProgramma()
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            'the dashboard opens on the whole of this year
+            Messaggi(Sub() main.DashboardToolStripMenuItem.PerformClick())
+            Dim d = main.MdiChildren.OfType(Of MelneNix.frmDashboard)().Single()
+            Assert.Equal(New Date(anno, 1, 1), d.txtData1.Value.Date)
+            Assert.Equal(New Date(anno, 12, 31), d.txtData2.Value.Date)
+            'a year chosen in the comparison gives its first and last day
+            main.ConfrontiToolStripMenuItem.PerformClick()
+            Dim f = main.MdiChildren.OfType(Of MelneNix.frmConfronti)().Single()
+            f.cbPeriodo1.SelectedItem = "2022"
+            f.cbPeriodo2.SelectedItem = "2023"
+            Assert.Equal(New Date(2022, 12, 31), f.txtData2.Value.Date)
+            Assert.Equal(New Date(2023, 1, 1), f.txtData3.Value.Date)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GraficiTortaDellaListaEAvvisoSenzaTorta()
         Dim f = Apri(Of MelneNix.frmGrafici)(Function(m) m.GraficiToolStripMenuItem1)
         Dim c2 As Object = f.Panel1.Controls("Chart2"), c3 As Object = f.Panel1.Controls("Chart3")

@@ -714,6 +714,18 @@ Partial Public Class frmVelinatura1
                 Dim ImpMaturatoMeseAG1_10 As Double = 0
                 Dim ImpMaturatoMeseAG1_11 As Double = 0
 
+                ' The subtotal row of a principal, in the calendar layout with its month columns.
+                Dim RigaTotaleMandante As Func(Of String()) = Function() New String() {GridOrdini.RowCount, "", "", "", "TOTALE Mandante", "", Format(SommaMandanteTOTIMPFATT, "###,##0.00"), "", "", Format(SommaMandanteTOTIMPAZ, "###,##0.00"), Format(SommaMandanteMATAZ, "###,##0.00"), "", _
+                                                                                    Format(ImpMaturatoMeseAZ, "N2"), Format(ImpMaturatoMeseAZ1, "N2"), Format(ImpMaturatoMeseAZ2, "N2"), Format(ImpMaturatoMeseAZ3, "N2"), _
+                                                                                    Format(ImpMaturatoMeseAZ4, "N2"), Format(ImpMaturatoMeseAZ5, "N2"), Format(ImpMaturatoMeseAZ6, "N2"), Format(ImpMaturatoMeseAZ7, "N2"), _
+                                                                                    Format(ImpMaturatoMeseAZ8, "N2"), Format(ImpMaturatoMeseAZ9, "N2"), Format(ImpMaturatoMeseAZ10, "N2"), Format(ImpMaturatoMeseAZ11, "N2"), "", "", _
+                                                                                    Format(SommaMandanteTOTIMPAG, "###,##0.00"), Format(SommaMandanteMATAG, "###,##0.00"), "", Format(ImpMaturatoMeseAG, "N2"), Format(ImpMaturatoMeseAG1, "N2"), Format(ImpMaturatoMeseAG2, "N2"), Format(ImpMaturatoMeseAG3, "N2"), _
+                                                                                    Format(ImpMaturatoMeseAG4, "N2"), Format(ImpMaturatoMeseAG5, "N2"), Format(ImpMaturatoMeseAG6, "N2"), Format(ImpMaturatoMeseAG7, "N2"), _
+                                                                                    Format(ImpMaturatoMeseAG8, "N2"), Format(ImpMaturatoMeseAG9, "N2"), Format(ImpMaturatoMeseAG10, "N2"), Format(ImpMaturatoMeseAG11, "N2"), "", "", _
+                                                                                    Format(SommaMandanteTOTIMPAG1, "###,##0.00"), Format(SommaMandanteMATAG1, "###,##0.00"), "", Format(ImpMaturatoMeseAG1_0, "N2"), Format(ImpMaturatoMeseAG1_1, "N2"), Format(ImpMaturatoMeseAG1_2, "N2"), Format(ImpMaturatoMeseAG1_3, "N2"), _
+                                                                                    Format(ImpMaturatoMeseAG1_4, "N2"), Format(ImpMaturatoMeseAG1_5, "N2"), Format(ImpMaturatoMeseAG1_6, "N2"), Format(ImpMaturatoMeseAG1_7, "N2"), _
+                                                                                    Format(ImpMaturatoMeseAG1_8, "N2"), Format(ImpMaturatoMeseAG1_9, "N2"), Format(ImpMaturatoMeseAG1_10, "N2"), Format(ImpMaturatoMeseAG1_11, "N2")}
+
                 ' Counts the detail rows added. Subtotal and total rows are not counted.
                 Dim cont As Integer = 0
 
@@ -748,16 +760,7 @@ Partial Public Class frmVelinatura1
                             ' Appended at the end of the grid, while detail rows go in at the
                             ' top. Column 0 receives the row count at the moment of insertion,
                             ' and the final sort orders the grid by it.
-                            GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {GridOrdini.RowCount, "", "", "", "TOTALE Mandante", "", Format(SommaMandanteTOTIMPFATT, "###,##0.00"), "", "", Format(SommaMandanteTOTIMPAZ, "###,##0.00"), Format(SommaMandanteMATAZ, "###,##0.00"), "", _
-                                                                                    Format(ImpMaturatoMeseAZ, "N2"), Format(ImpMaturatoMeseAZ1, "N2"), Format(ImpMaturatoMeseAZ2, "N2"), Format(ImpMaturatoMeseAZ3, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAZ4, "N2"), Format(ImpMaturatoMeseAZ5, "N2"), Format(ImpMaturatoMeseAZ6, "N2"), Format(ImpMaturatoMeseAZ7, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAZ8, "N2"), Format(ImpMaturatoMeseAZ9, "N2"), Format(ImpMaturatoMeseAZ10, "N2"), Format(ImpMaturatoMeseAZ11, "N2"), "", "", _
-                                                                                    Format(SommaMandanteTOTIMPAG, "###,##0.00"), Format(SommaMandanteMATAG, "###,##0.00"), "", Format(ImpMaturatoMeseAG, "N2"), Format(ImpMaturatoMeseAG1, "N2"), Format(ImpMaturatoMeseAG2, "N2"), Format(ImpMaturatoMeseAG3, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAG4, "N2"), Format(ImpMaturatoMeseAG5, "N2"), Format(ImpMaturatoMeseAG6, "N2"), Format(ImpMaturatoMeseAG7, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAG8, "N2"), Format(ImpMaturatoMeseAG9, "N2"), Format(ImpMaturatoMeseAG10, "N2"), Format(ImpMaturatoMeseAG11, "N2"), "", "", _
-                                                                                    Format(SommaMandanteTOTIMPAG1, "###,##0.00"), Format(SommaMandanteMATAG1, "###,##0.00"), "", Format(ImpMaturatoMeseAG1_0, "N2"), Format(ImpMaturatoMeseAG1_1, "N2"), Format(ImpMaturatoMeseAG1_2, "N2"), Format(ImpMaturatoMeseAG1_3, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAG1_4, "N2"), Format(ImpMaturatoMeseAG1_5, "N2"), Format(ImpMaturatoMeseAG1_6, "N2"), Format(ImpMaturatoMeseAG1_7, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAG1_8, "N2"), Format(ImpMaturatoMeseAG1_9, "N2"), Format(ImpMaturatoMeseAG1_10, "N2"), Format(ImpMaturatoMeseAG1_11, "N2")})
+                            GridOrdini.Rows.Insert(GridOrdini.RowCount, RigaTotaleMandante())
 
                             GridOrdini.Rows(GridOrdini.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Aqua
                             GridOrdini.Rows(GridOrdini.Rows.Count - 1).DefaultCellStyle.Font = New Font(GridOrdini.Font, FontStyle.Bold)
@@ -1251,16 +1254,7 @@ Partial Public Class frmVelinatura1
                 ' Subtotal of the last principal, which the in-loop break never reaches. This
                 ' row uses the full layout, so the monthly sums land under the month headers
                 ' of each block.
-                GridOrdini.Rows.Insert(GridOrdini.RowCount, New String() {GridOrdini.RowCount, "", "", "", "TOTALE Mandante", "", Format(SommaMandanteTOTIMPFATT, "###,##0.00"), "", "", Format(SommaMandanteTOTIMPAZ, "###,##0.00"), Format(SommaMandanteMATAZ, "###,##0.00"), "", _
-                                                                                    Format(ImpMaturatoMeseAZ, "N2"), Format(ImpMaturatoMeseAZ1, "N2"), Format(ImpMaturatoMeseAZ2, "N2"), Format(ImpMaturatoMeseAZ3, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAZ4, "N2"), Format(ImpMaturatoMeseAZ5, "N2"), Format(ImpMaturatoMeseAZ6, "N2"), Format(ImpMaturatoMeseAZ7, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAZ8, "N2"), Format(ImpMaturatoMeseAZ9, "N2"), Format(ImpMaturatoMeseAZ10, "N2"), Format(ImpMaturatoMeseAZ11, "N2"), "", "", _
-                                                                                    Format(SommaMandanteTOTIMPAG, "###,##0.00"), Format(SommaMandanteMATAG, "###,##0.00"), "", Format(ImpMaturatoMeseAG, "N2"), Format(ImpMaturatoMeseAG1, "N2"), Format(ImpMaturatoMeseAG2, "N2"), Format(ImpMaturatoMeseAG3, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAG4, "N2"), Format(ImpMaturatoMeseAG5, "N2"), Format(ImpMaturatoMeseAG6, "N2"), Format(ImpMaturatoMeseAG7, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAG8, "N2"), Format(ImpMaturatoMeseAG9, "N2"), Format(ImpMaturatoMeseAG10, "N2"), Format(ImpMaturatoMeseAG11, "N2"), "", "", _
-                                                                                    Format(SommaMandanteTOTIMPAG1, "###,##0.00"), Format(SommaMandanteMATAG1, "###,##0.00"), "", Format(ImpMaturatoMeseAG1_0, "N2"), Format(ImpMaturatoMeseAG1_1, "N2"), Format(ImpMaturatoMeseAG1_2, "N2"), Format(ImpMaturatoMeseAG1_3, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAG1_4, "N2"), Format(ImpMaturatoMeseAG1_5, "N2"), Format(ImpMaturatoMeseAG1_6, "N2"), Format(ImpMaturatoMeseAG1_7, "N2"), _
-                                                                                    Format(ImpMaturatoMeseAG1_8, "N2"), Format(ImpMaturatoMeseAG1_9, "N2"), Format(ImpMaturatoMeseAG1_10, "N2"), Format(ImpMaturatoMeseAG1_11, "N2")})
+                GridOrdini.Rows.Insert(GridOrdini.RowCount, RigaTotaleMandante())
 
                 ' Styled like the in-loop subtotals so every principal's closing row looks the
                 ' same.

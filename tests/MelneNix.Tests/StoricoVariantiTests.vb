@@ -51,6 +51,19 @@ Public Class StoricoVariantiTests
         Return f
     End Function
 
+    ''' <summary>The order's Storico button: the history window it opens.</summary>
+    Private Function ApriStorico(f As MelneNix.frmOrdine) As MelneNix.frmStorico
+        Messaggi(Sub() f.Button2.PerformClick())
+        Return MelneNix.Module1.FormStorico
+    End Function
+
+    ''' <summary>Types a quantity in the Qtà cell of a fast-grid row and ends the edit, as the user does.</summary>
+    Private Sub ScriviQta(g As DataGridView, r As DataGridViewRow, qta As String)
+        g.CurrentCell = r.Cells(4)
+        r.Cells(4).Value = qta
+        GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(4, r.Index)})
+    End Sub
+
     ''' <summary>Types the size/colour article on the document and, in the grid that opens, the quantities of sizes S and M on its third row.</summary>
     Private Function Varianti(codice As TextBox, s As String, m As String) As MelneNix.frmVarianti2
         codice.Text = "STO-V1"
@@ -66,8 +79,7 @@ Public Class StoricoVariantiTests
     Public Sub Storico_ApplicaRigaAllOrdine()
         Sql("update dettordini set scontistica='P.Netto' where codart='STO-A1'")
         Dim f = NuovoOrdine()
-        Messaggi(Sub() f.Button2.PerformClick())
-        Dim s = MelneNix.Module1.FormStorico
+        Dim s = ApriStorico(f)
         Assert.True(s.Visible)
         Assert.Equal(3, s.DettStorico.Rows.Count)
         Dim r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "STO-B2")
@@ -97,8 +109,7 @@ Public Class StoricoVariantiTests
     Public Sub Storico_OrdineFast_RigaPrezzoNetto()
         Sql("update dettordini set scontistica='P.Netto' where codart='STO-B2'")
         Dim f = NuovoOrdine()
-        Messaggi(Sub() f.Button2.PerformClick())
-        Dim s = MelneNix.Module1.FormStorico
+        Dim s = ApriStorico(f)
         Messaggi(Sub() s.ButtonFast.PerformClick())
         Dim g = s.DataGridFast
         Assert.Equal(3, g.Rows.Count)
@@ -109,9 +120,7 @@ Public Class StoricoVariantiTests
                 If a1 Then Continue For
                 a1 = True
             End If
-            g.CurrentCell = r.Cells(4)
-            r.Cells(4).Value = "2"
-            GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(4, r.Index)})
+            ScriviQta(g, r, "2")
         Next
         Dim m = Messaggi(Sub() s.Button1.PerformClick())
         Assert.Contains("Ok - Aggiunte righe selezionate", m)
@@ -128,15 +137,12 @@ Public Class StoricoVariantiTests
         Sql("insert into promozioni (codman, codcli, codart, attiva, datasellin1, datasellin2, importo, scontistica, scontoextra, qnt) " &
             "values (@p0, @p1, 'STO-B2', 1, curdate() - interval 1 day, curdate() + interval 1 day, 3.5, '', '', 4)", codman, codcli)
         Dim f = NuovoOrdine()
-        Messaggi(Sub() f.Button2.PerformClick())
-        Dim s = MelneNix.Module1.FormStorico
+        Dim s = ApriStorico(f)
         Messaggi(Sub() s.ButtonFast.PerformClick())
         Dim g = s.DataGridFast
         Dim r = g.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(2).Value) = "STO-B2")
         Assert.Equal("4", CStr(r.Cells(4).Value))
-        g.CurrentCell = r.Cells(4)
-        r.Cells(4).Value = "5"
-        GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(4, r.Index)})
+        ScriviQta(g, r, "5")
         ' 5 × multiplier 2 = 10, at 3,50 each.
         Assert.Equal("10", CStr(r.Cells(24).Value))
         Assert.Equal("35,00", CStr(r.Cells(25).Value))
@@ -149,8 +155,7 @@ Public Class StoricoVariantiTests
     <Fact>
     Public Sub Storico_ApplicaRigaAlPreventivo()
         Dim f = NuovoOrdine()
-        Messaggi(Sub() f.Button2.PerformClick())
-        Dim s = MelneNix.Module1.FormStorico
+        Dim s = ApriStorico(f)
         Dim r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "STO-B2")
         s.DettStorico.ClearSelection()
         r.Selected = True
@@ -175,8 +180,7 @@ Public Class StoricoVariantiTests
     <Fact>
     Public Sub Storico_Top100_PiuOrdinatiPrima()
         Dim f = NuovoOrdine()
-        Messaggi(Sub() f.Button2.PerformClick())
-        Dim s = MelneNix.Module1.FormStorico
+        Dim s = ApriStorico(f)
         s.CheckBox2.Checked = True
         Assert.Equal(2, s.DettStorico.Rows.Count)
         Assert.Equal("STO-A1", CStr(s.DettStorico.Rows(0).Cells(3).Value))

@@ -336,6 +336,7 @@ Public Class StatisticheTests
         Sql("insert into ordini (numOrd, DataOrd, CodMan, CodCli, CodAge, Imponibile) values (91305, @p0, @p1, @p2, @p3, 500), (91306, @p4, @p1, @p2, @p3, 1000)", New Date(anno - 1, 5, 10), codman, omonimo, codage, New Date(anno, 5, 10))
         Dim f = ApriConfronti()
         Periodi(f)
+        f.cbMandante.Text = "Mandante Statistiche"
         Dim righe = Function() f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).Select(Function(x) String.Join(" ", Enumerable.Range(1, 5).Select(Function(c) CStr(x.Cells(c).Value)))).OrderBy(Function(x) x).ToArray()
         Dim attese = {"Cliente Statistiche 500,00 1 1.000,00 1", "Cliente Statistiche 6.000.000,00 1 9.000.000,00 1"}
         'each client gets its own row, and the totals count each once

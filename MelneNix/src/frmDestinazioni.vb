@@ -11,8 +11,8 @@ Public Class frmDestinazioni
 
     Private Sub frmDestinazioni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call AggiungiEventoFocus(Me)
-        Lega(cbMandante, TabellaMandanti, "RagSoc", "codman")
-        Lega(cbCliente, TabellaClienti, "RagSoc", "ID")
+        Lega(cbMandante, TabellaMandanti.Copy, "RagSoc", "codman")
+        Lega(cbCliente, TabellaClienti.Copy, "RagSoc", "ID")
     End Sub
 
     Private Sub cbMandante_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbMandante.SelectionChangeCommitted

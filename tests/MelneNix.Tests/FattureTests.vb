@@ -115,9 +115,11 @@ Public Class FattureTests
         Assert.Equal(0, f.DataGridView1.Rows.Count)
     End Sub
 
-    ''' <summary>Destinations asked for a customer that has none, answered Yes: the new destination is that customer's, by name.</summary>
+    ''' <summary>Destinations asked for a customer that has none, answered Yes: the new destination is that customer's, by name,
+    ''' and the document keeps its customer, though another comes first in the list.</summary>
     <Fact>
     Public Sub Fatture_NuovaDestinazioneDelCliente()
+        Sql("insert into clienti (RagSoc) values ('Altro Cliente Fatture')")
         Dim f = ApriFatture()
         f.optDdt.Checked = True
         f.cmdNuovo.PerformClick()
@@ -125,6 +127,7 @@ Public Class FattureTests
         Messaggi(Sub() f.Destinazioni.PerformClick(), DialogResult.Yes)
         Dim d = f.MdiParent.MdiChildren.OfType(Of MelneNix.frmDestinazioni)().Single()
         Assert.Equal({CodCli, "Cliente Fatture", "Cliente Fatture"}, {d.txtIDCli.Text, d.txtRagSocC.Text, d.cbCliente.Text})
+        Assert.Equal({CodCli, "Cliente Fatture"}, {f.txtIDClienteV.Text, f.cbCliente.Text})
     End Sub
 
     ''' <summary>Double-clicks the invoice of the principal in the list.</summary>

@@ -281,13 +281,17 @@ Public Class frmVariazioni
         CnX.ConnectionString = strConn
         CnX.Open()
 
-        ' Every listino row is changed whether or not a principal is selected. The prompt only
-        ' appears when none is.
+        ' With no principal selected (after the prompt) every listino row is changed, else only the
+        ' selected principal's articles.
         Tb = "select * from listino"
 
         CnX.BeginTrans()
 
-        RsX.Open(Tb, CnX, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If txtIDMan.Text = "" Then
+            RsX.Open(Tb, CnX, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Else
+            RsX.Open(ComandoSql(CnX, Tb & " where idman = ?", txtIDMan.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        End If
         '--- provo ad aggiornare la tabella
         Do While RsX.EOF = False
 

@@ -410,6 +410,11 @@ Public Class TabelleTests
         Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='TAB-A' and listinoass=13.75 and listinoriv=30 and listinocli=22 and listinopub=40"))
         Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='TAB-B' and listinoass=10"))
 
+        '"Non considerare la confezione" on the chosen principal's articles only.
+        Assert.Equal({"OK - Listino aggiornato."}, Messaggi(Sub() f.Button5.PerformClick()))
+        Assert.Equal(3L, Conta("select count(*) from listino where idman=@p0 and datalistino2=-1", m1))
+        Assert.Equal(0L, Conta("select count(*) from listino where idman=@p0 and datalistino2=-1", m2))
+
         'Duplicate article codes.
         f.Button6.PerformClick()
         Assert.Contains(f.lista.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "TAB-DUP" AndAlso CStr(r.Cells(3).Value) = "2")

@@ -329,8 +329,8 @@ Public Class frmVariazioni
         lista.Rows.Clear()
         Do While rs.EOF = False
             ' Fields 0, 1, 3 and 4 follow the SELECT list: code, description, count and principal
-            ' name. idman is skipped.
-            lista.Rows.Insert(0, New String() {lista.Rows.Count + 1, rs.Fields(0).Value, rs.Fields(1).Value.ToString, rs.Fields(3).Value, rs.Fields(4).Value})
+            ' name (empty when no principal matches). idman is skipped.
+            lista.Rows.Insert(0, New String() {lista.Rows.Count + 1, rs.Fields(0).Value, rs.Fields(1).Value.ToString, rs.Fields(3).Value, rs.Fields(4).Value.ToString})
 
             rs.MoveNext()
         Loop

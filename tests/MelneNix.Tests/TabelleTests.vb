@@ -415,9 +415,14 @@ Public Class TabelleTests
         Assert.Equal(3L, Conta("select count(*) from listino where idman=@p0 and datalistino2=-1", m1))
         Assert.Equal(0L, Conta("select count(*) from listino where idman=@p0 and datalistino2=-1", m2))
 
-        'Duplicate article codes.
+        'Duplicate article codes, also of a principal deleted with its articles left (frmMandanti's Elimina).
+        Sql("insert into mandanti (RagSoc) values ('Prova Cancellata')")
+        Dim m3 = CStr(Valore("select codman from mandanti where RagSoc='Prova Cancellata'"))
+        Sql("insert into listino (codicearticolo, idman) values ('TAB-ORF', @p0), ('TAB-ORF', @p0)", m3)
+        Sql("delete from mandanti where codman=@p0", m3)
         f.Button6.PerformClick()
         Assert.Contains(f.lista.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "TAB-DUP" AndAlso CStr(r.Cells(3).Value) = "2")
+        Assert.Contains(f.lista.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "TAB-ORF" AndAlso CStr(r.Cells(4).Value) = "")
 
         'Purge orders and quotes numbered 0.
         Sql("insert into ordini (numOrd) values (0), (9905)")

@@ -470,7 +470,7 @@ Public Class frmVariazioni
             ' Each new row goes in at the top. The counter is taken before the insert, so the
             ' first record gets 1 and ends up at the bottom. Fields(3) and Fields(4) are
             ' positional and follow the column order of listino.
-            lista.Rows.Insert(0, New String() {lista.Rows.Count + 1, RsX.Fields("codicearticolo").Value, RsX.Fields("descrizione").Value.ToString, RsX.Fields(3).Value, RsX.Fields(4).Value})
+            lista.Rows.Insert(0, New String() {lista.Rows.Count + 1, RsX.Fields("codicearticolo").Value.ToString, RsX.Fields("descrizione").Value.ToString, RsX.Fields(3).Value, RsX.Fields(4).Value})
             RsX.UpdateBatch(ADODB.AffectEnum.adAffectAll)
             RsX.MoveNext()
         Loop

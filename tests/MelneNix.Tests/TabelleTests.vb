@@ -370,7 +370,7 @@ Public Class TabelleTests
     <Fact>
     Public Sub VariazioniProvvigioniIvaAumentiDuplicatiPulizia()
         Sql("delete from mand_cli where codman in (select codman from mandanti where RagSoc like 'Prova%')")
-        Sql("delete from listino where codicearticolo like 'TAB-%'")
+        Sql("delete from listino where codicearticolo like 'TAB-%' or descrizione like 'TAB-%'")
         Sql("delete from mandanti where RagSoc like 'Prova%'")
         Sql("insert into mandanti (RagSoc) values ('Prova Mandante'), ('Prova Altra')")
         Dim m1 = CStr(Valore("select codman from mandanti where RagSoc='Prova Mandante'"))
@@ -380,6 +380,8 @@ Public Class TabelleTests
         Sql("insert into mand_cli (codman, codcli, CodAge, clipercaz) values (@p0, 1, 1, 1), (@p0, 2, 1, 1), (@p1, 1, 1, 1)", m1, m2)
         Sql("insert into listino (codicearticolo, idman, Famiglia, listinoass, listinoriv, listinocli, listinopub, perciva) values " &
             "('TAB-A', @p0, 'TAB-F', 12.5, 30, 20, 40, 22), ('TAB-B', @p0, 'TAB-G', 10, 10, 10, 10, 22), ('TAB-DUP', @p0, 'TAB-G', 1, 1, 1, 1, 22), ('TAB-DUP', @p1, 'TAB-G', 1, 1, 1, 1, 22)", m1, m2)
+        'An article without a code, as frmImportExcel stores a sheet row whose code cell is empty.
+        Sql("insert into listino (codicearticolo, descrizione, idman, Famiglia, listinoass) values (null, 'TAB-SENZACODICE', @p0, 'TAB-F', 5)", m1)
         Dim f = Apri(Of MelneNix.frmVariazioni)(Function(m) m.AzzeraIndiciTabelleToolStripMenuItem)
 
         'Commission % on one principal's cards only.
@@ -409,10 +411,11 @@ Public Class TabelleTests
         Assert.Equal({"Operazione completata"}, Messaggi(Sub() f.cmdOKAumento.PerformClick()))
         Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='TAB-A' and listinoass=13.75 and listinoriv=30 and listinocli=22 and listinopub=40"))
         Assert.Equal(1L, Conta("select count(*) from listino where codicearticolo='TAB-B' and listinoass=10"))
+        Assert.Equal(1L, Conta("select count(*) from listino where descrizione='TAB-SENZACODICE' and listinoass=5.5"))
 
         '"Non considerare la confezione" on the chosen principal's articles only.
         Assert.Equal({"OK - Listino aggiornato."}, Messaggi(Sub() f.Button5.PerformClick()))
-        Assert.Equal(3L, Conta("select count(*) from listino where idman=@p0 and datalistino2=-1", m1))
+        Assert.Equal(4L, Conta("select count(*) from listino where idman=@p0 and datalistino2=-1", m1))
         Assert.Equal(0L, Conta("select count(*) from listino where idman=@p0 and datalistino2=-1", m2))
 
         'Duplicate article codes, also of a principal deleted with its articles left (frmMandanti's Elimina).

@@ -190,6 +190,7 @@ Partial Public Class frmImport
                 rs.Fields(Globals.Res.GetText(7580)).Value = Format(caxbTotRiga, Globals.Res.GetText(460))
                 rs.Fields(Globals.Res.GetText(7584)).Value = Format(caxbTotRiga * caxbPercIva / 100, Globals.Res.GetText(460))
                 rs.Fields(Globals.Res.GetText(7588)).Value = Format(caxbTotRiga + (caxbTotRiga * caxbPercIva / 100), Globals.Res.GetText(460))
+                rs.Fields(Globals.Res.GetText(7592)).Value = Format(caxbTotRiga, Globals.Res.GetText(460))
 
                 caxbTipoDoc = False
                 caxbTotRiga = 0

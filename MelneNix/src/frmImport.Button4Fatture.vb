@@ -204,6 +204,9 @@ Partial Public Class frmImport
                 rsExport.Open(SQLExport, Globals.Db.ConnectionString, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
                 For Each sNow In arrData
+                    If Len(sNow) < 10 Then
+                        Continue For
+                    End If
                     If sNow = "" Then
                         Continue For
                     End If

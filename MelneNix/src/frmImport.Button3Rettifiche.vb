@@ -295,6 +295,8 @@ Partial Public Class frmImport
 
                 For Each readData In tmp
 
+                    If Len(readData) < 10 Then Continue For
+
                     If readData = "" Then Continue For
 
                     campi2 = readData.Split(";")

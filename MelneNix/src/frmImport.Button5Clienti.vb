@@ -264,11 +264,12 @@ Partial Public Class frmImport
                 'movimenti da file
                 '****************************************************************
                 sSQL1 = "Movimenti"
-                ' Unlike the first pass, short lines are not skipped here; only empty lines
-                ' and "D" rows are. Every other row adds one movement.
+                ' As in the first pass, short lines (under 10 characters), empty lines and
+                ' "D" rows are skipped. Every other row adds one movement.
                 rs1.Open(sSQL1, CnAz, 2, 3)
 
                 For Each sLine In myArray
+                    If Len(sLine) < 10 Then Continue For
                     If sLine <> "" Then
                         Dim sString As String = sLine
                         Dim separatore As Char = ";"c

@@ -1238,9 +1238,10 @@ DocumentRows:
 
             sqlRows = ""
             rsRows.Open(sqlRows, kba, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-            ' The second pass writes one row per line that has parts(0) and parts(7), however the
-            ' headers were grouped above.
+            ' The second pass skips the short lines that the first pass skipped, and writes one row
+            ' per other line that has parts(0) and parts(7), however the headers were grouped above.
             For Each line In lines
+                If Len(line) < 10 Then Continue For
                 If line = "" Then Continue For
                 parts = line.Split(";"c)
                 If parts(7) = "" Then Continue For

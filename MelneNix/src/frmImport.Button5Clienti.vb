@@ -255,6 +255,7 @@ Partial Public Class frmImport
                 rs.Fields("ImportoEuro").Value = totimp
                 rs.Fields("ImportoEuroIVA").Value = totimp * importo / 100
                 rs.Fields("TotDocEuro").Value = totimp + totimp * importo / 100
+                rs.Fields("").Value = Format(totimp, "")
                 nuovocliente = False
                 totimp = 0
                 rs.UpdateBatch()

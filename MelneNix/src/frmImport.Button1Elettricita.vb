@@ -232,6 +232,7 @@ Partial Public Class frmImport
                     End If
 
                     Application.DoEvents()
+                    If annullaImport Then GoTo ImportAnnullato
                 Next
                 PB1.Value = 1
                 Application.DoEvents()
@@ -328,6 +329,7 @@ Partial Public Class frmImport
                     If PB1.Value < PB1.Maximum Then PB1.Value += 1
                     Label1.Text = PB1.Value
                     Application.DoEvents()
+                    If annullaImport Then GoTo ImportAnnullato
                 Next
                 rsScad.Close()
 
@@ -384,12 +386,15 @@ Partial Public Class frmImport
 
                     Application.DoEvents()
                     rsFatture.Close()
+                    If annullaImport Then GoTo ImportAnnullato
                 Next
 
                 Conn.Close()
             End If
 
-            ' annullaImport is read only here, after all the loops have finished.
+            ' Each import loop checks annullaImport after its DoEvents and jumps here once it is
+            ' set; what was written before the stop stays.
+ImportAnnullato:
             If annullaImport Then
                 MsgBox("", MsgBoxStyle.Exclamation)
                 Button23.Enabled = True

@@ -218,6 +218,7 @@ Partial Public Class frmImport
                     End If
 
                     Application.DoEvents()
+                    If StoppaTutto = True Then GoTo ImportFermato
 
                 Next
 
@@ -309,6 +310,7 @@ Partial Public Class frmImport
                     PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                     Label1.Text = PB1.Value
                     Application.DoEvents()
+                    If StoppaTutto = True Then GoTo ImportFermato
 
                 Next
 
@@ -385,9 +387,13 @@ Partial Public Class frmImport
                 Application.DoEvents()
 
                 rs.Close()
+                If StoppaTutto = True Then GoTo ImportFermato
             Next
 
             pTag2 = Res.Str(13404)
+            ' Each import loop checks StoppaTutto after its DoEvents and jumps here once it is set;
+            ' what was written before the stop stays.
+ImportFermato:
             If cn.State = ADODB.ObjectStateEnum.adStateOpen Then cn.Close()
 
             If StoppaTutto = True Then

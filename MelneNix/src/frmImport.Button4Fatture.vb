@@ -178,6 +178,7 @@ Partial Public Class frmImport
                     End If
 
                     Application.DoEvents()
+                    If importAnnullato Then GoTo ImportFermato
                 Next
 
                 PB1.Value = 1
@@ -272,6 +273,7 @@ Partial Public Class frmImport
                     Label1.Text = PB1.Value
 
                     Application.DoEvents()
+                    If importAnnullato Then GoTo ImportFermato
                 Next
 
                 Cursor.Current = v
@@ -327,9 +329,13 @@ Partial Public Class frmImport
                     End If
                     Application.DoEvents()
                     rs.Close()
+                    If importAnnullato Then GoTo ImportFermato
 
 
                 Next
+                ' Each import loop checks importAnnullato after its DoEvents and jumps here once it
+                ' is set; what was written before the stop stays.
+ImportFermato:
                 myConn.Close()
 
             End If

@@ -240,6 +240,7 @@ Partial Public Class frmImport
                         End If
 
                         Application.DoEvents()
+                        If importAnnullato Then GoTo ImportFermato
                     End If
                 Next
 
@@ -351,6 +352,7 @@ Partial Public Class frmImport
                         PB1.Value = PB1.Value + 1
                         Label1.Text = PB1.Value
                         Application.DoEvents()
+                        If importAnnullato Then GoTo ImportFermato
                     End If
                 Next
                 rs1.Close()
@@ -412,13 +414,15 @@ Partial Public Class frmImport
 
                 Application.DoEvents()
                 rs.Close()
+                If importAnnullato Then GoTo ImportFermato
             Next
 
             etxlg5 = ""
+            ' importAnnullato is reset at the start; each import loop checks it after its DoEvents
+            ' and jumps here once it is set. What was written before the stop stays.
+ImportFermato:
             If cn.State <> 0 Then cn.Close()
 
-            ' importAnnullato is reset at the start and checked only here, after every
-            ' instalment has been written, so it does not stop the earlier loops.
             If importAnnullato Then
                 MsgBox("", MsgBoxStyle.Exclamation)
                 Button23.Enabled = True

@@ -12,8 +12,7 @@ Partial Public Class frmImport
 
                 Dim pointer As Cursor = Cursor.Current
                 Cursor.Current = Cursors.WaitCursor
-                ' The stop flag is reset so that a stop from an earlier run does not end this one
-                ' at the check after the import.
+                ' The stop flag is reset so that a stop from an earlier run does not end this one.
                 fermaImport = False
                 Button1.Enabled = False
                 Button10.Enabled = False
@@ -232,6 +231,7 @@ Partial Public Class frmImport
                                     End If
 
                                     Application.DoEvents()
+                                    If fermaImport = True Then GoTo ImportFermato
                                 End If
                             End If
                         End If
@@ -316,6 +316,7 @@ Partial Public Class frmImport
                                     PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                                     Label1.Text = PB1.Value
                                     Application.DoEvents()
+                                    If fermaImport = True Then GoTo ImportFermato
                                 End If
                             End If
                         End If
@@ -325,6 +326,9 @@ Partial Public Class frmImport
                     Cursor.Current = pointer
                     ' The count shown is the number of invoice headers, not the number of lines.
                     MsgBox("Msg19192" & NumFat & "Msg19196", MsgBoxStyle.Information)
+                    ' Each import loop checks fermaImport after its DoEvents and jumps here once it is
+                    ' set; what was written before the stop stays.
+ImportFermato:
                     conn.Close()
                 End If
 

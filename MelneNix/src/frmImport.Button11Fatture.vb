@@ -165,6 +165,7 @@ Partial Public Class frmImport
                     End If
 
                     Application.DoEvents()
+                    If hjk Then GoTo ImportFermato
                 Next
 
 
@@ -240,6 +241,7 @@ Partial Public Class frmImport
                     PB1.Value = Math.Min(PB1.Value + 1, PB1.Maximum)
                     Label1.Text = PB1.Value
                     Application.DoEvents()
+                    If hjk Then GoTo ImportFermato
                 Next
                 myrec1.Close()
 
@@ -293,8 +295,12 @@ Partial Public Class frmImport
                     End If
                     Application.DoEvents()
                     myrec.Close()
+                    If hjk Then GoTo ImportFermato
                 Next
 
+                ' Each import loop checks hjk after its DoEvents and jumps here once it is set; what
+                ' was written before the stop stays.
+ImportFermato:
                 Connessione.Close()
 
             End If

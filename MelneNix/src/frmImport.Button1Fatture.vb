@@ -262,6 +262,14 @@ Partial Public Class frmImport
                         End If
 
                         Application.DoEvents()
+                        If hjk = True Then
+                            If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
+                            MsgBox(ad.khz(9764), MsgBoxStyle.Exclamation)
+                            Button23.Enabled = True
+                            Button1.Enabled = True
+                            btnAnnulla.Visible = False
+                            Exit Sub
+                        End If
 
                     End If
 
@@ -376,6 +384,14 @@ Partial Public Class frmImport
                     Label1.Text = PB1.Value
 
                     Application.DoEvents()
+                    If hjk = True Then
+                        If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
+                        MsgBox(ad.khz(9764), MsgBoxStyle.Exclamation)
+                        Button23.Enabled = True
+                        Button1.Enabled = True
+                        btnAnnulla.Visible = False
+                        Exit Sub
+                    End If
 
                 Next
 
@@ -480,11 +496,15 @@ Partial Public Class frmImport
 
                     Application.DoEvents()
                     rsImportazione.Close()
+                    If hjk = True Then GoTo ImportFermato
 
                 Next
 
                 DBtipo = ad.khz(13404)
 
+                ' The instalment loop checks hjk after its DoEvents and jumps here once it is set (the
+                ' two file passes stop in place); what was written before the stop stays.
+ImportFermato:
                 If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
 
                 ' hjk is cleared at the start; when it is True here, no completion message or log

@@ -650,6 +650,7 @@ DocumentRows:
                 ' The Continue For checks come before rs.Open, so a skipped line never leaves rs
                 ' open. Every line that was opened is closed here before the next lookup.
                 If (rs.State And ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
+                If hjk Then Exit For
             Next
             conn.Close()
             btnAnnulla.Visible = False

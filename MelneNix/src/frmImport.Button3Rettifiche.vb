@@ -248,6 +248,7 @@ Partial Public Class frmImport
                     End If
 
                     Application.DoEvents()
+                    If annullato Then GoTo ImportFermato
 
                 Next
 
@@ -357,6 +358,7 @@ Partial Public Class frmImport
 
                     Label1.Text = PB1.Value
                     Application.DoEvents()
+                    If annullato Then GoTo ImportFermato
 
                 Next
 
@@ -445,8 +447,12 @@ Partial Public Class frmImport
                     Application.DoEvents()
 
                     rs.Close()
+                    If annullato Then GoTo ImportFermato
                 Next
 
+                ' Each import loop checks annullato after its DoEvents and jumps here once it is set;
+                ' what was written before the stop stays.
+ImportFermato:
                 cn.Close()
 
             End If
@@ -583,6 +589,7 @@ Partial Public Class frmImport
                         MsgBox(ex.Message, MsgBoxStyle.Exclamation)
 
                     End Try
+                    If annullato Then Exit For
                 Next
 
                 rs.Close()

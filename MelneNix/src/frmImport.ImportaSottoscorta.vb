@@ -193,6 +193,7 @@ Partial Public Class frmImport
                     End If
 
                     Windows.Forms.Application.DoEvents()
+                    If bAnnulla = True Then GoTo ImportFermato
                 Next
 
                 PB1.Value = 1
@@ -271,6 +272,7 @@ Partial Public Class frmImport
                             Label1.Text = PB1.Value
                             ' Prossimo record
                             Application.DoEvents()
+                            If bAnnulla = True Then GoTo ImportFermato
                         End If
                     End If
                 Next
@@ -328,9 +330,13 @@ Partial Public Class frmImport
                 End If
                 Windows.Forms.Application.DoEvents()
                 RDett.Close()
+                If bAnnulla = True Then GoTo ImportFermato
             Next
             sSQLUpd1 = _Module_Utility.Risorse.Testo(13404)
 
+            ' Each import loop checks bAnnulla after its DoEvents and jumps here once it is set;
+            ' what was written before the stop stays.
+ImportFermato:
             If bAnnulla = True Then
 
                 MsgBox(_Module_Utility.Risorse.Testo(9764), MsgBoxStyle.Exclamation)

@@ -425,9 +425,9 @@ Partial Public Class frmIncassi
 
         End If
 
-        ' The available amount is zeroed, so any later single tick stops at the "not sufficient"
-        ' check.
-        Me.lblImportoAggiornato.Text = Format(0, "N2")
+        ' Ticking all zeroes the available amount, so any later single tick stops at the "not
+        ' sufficient" check; clearing all gives the full payment total back.
+        Me.lblImportoAggiornato.Text = If(Me.GridPartite.SelectedRows(0).Cells(12).Value = True, Format(0, "N2"), Me.lblTotaleIncasso.Text)
         Me.cmdOK.Enabled = True : Me.cmdOK.BackColor = Color.Red
 
     End Sub

@@ -335,6 +335,22 @@ Public Class ContabilitaTests
     End Sub
 
     <Fact>
+    Public Sub IncassoSelezionaTutteEPoiNessuna()
+        Partita("CON-I4", 100)
+        Dim f = NuovoIncasso("100,00")
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 2, "CON-I4"), 12)
+        f.CheckBox1.Checked = True
+        Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I4").Cells(7).Value)
+        Assert.Equal("0,00", f.lblImportoAggiornato.Text)
+        'Clearing all gives the whole payment back: one item can then be ticked.
+        f.CheckBox1.Checked = False
+        Assert.Equal("100,00", f.lblImportoAggiornato.Text)
+        Spunta(f, "CON-I4")
+        Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I4").Cells(7).Value)
+        Assert.Equal("0,00", f.lblImportoAggiornato.Text)
+    End Sub
+
+    <Fact>
     Public Sub IncassoSenzaMandanteSiApre()
         'A collection on record without a principal opens with its lines.
         Sql("insert into incassi (numinc, annoinc, codcli, datainc, totinc) values (9901, 2025, @p0, '2025-03-20', 25)", CodCli)

@@ -407,9 +407,9 @@ Partial Public Class frmIncassi
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         Dim I As Integer = 0
 
-        ' The selected row's state decides for all rows: if it is unticked, every row is ticked as
-        ' fully paid, otherwise every row is cleared.
-        If Me.GridPartite.SelectedRows(0).Cells(12).Value = False Then
+        ' The box's own state decides for all rows: ticked, every row is ticked as fully paid;
+        ' cleared (also by CmdPartite_Click after reloading the list), every row is cleared.
+        If Me.CheckBox1.Checked Then
             Me.GridPartite.SelectedRows(0).Cells(12).Value = True
             For I = 0 To GridPartite.Rows.Count - 1
                 Me.GridPartite.Rows(I).Cells(12).Value = True

@@ -348,6 +348,13 @@ Public Class ContabilitaTests
         Spunta(f, "CON-I4")
         Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I4").Cells(7).Value)
         Assert.Equal("0,00", f.lblImportoAggiornato.Text)
+        'With that item ticked, select all ticks all; confirmed, the list reloaded by Partite comes back with none ticked.
+        f.CheckBox1.Checked = True
+        Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I4").Cells(7).Value)
+        f.cmdOK.PerformClick()
+        f.cmdPartite.PerformClick()
+        Assert.False(f.CheckBox1.Checked)
+        Assert.Equal("", Riga(f.GridPartite, 2, "CON-I4").Cells(7).Value)
     End Sub
 
     <Fact>

@@ -308,6 +308,24 @@ Public Class VelinaturaTests
     End Sub
 
     <Fact>
+    Public Sub MensileCalendarioImponibileVuoto()
+        Riga("VEL-15")
+        Riga("VEL-16")
+        Sql("update fattprovpag set computata='T' where numfat in ('VEL-15', 'VEL-16')")
+        Dim nuova = "insert into fattprovpag1 (tipo, numfat, datafat, codman, codcli, codage, idpagam, totimpdoc, provvaz, impaz, maturatoAz, `01Az`, computata) values ('FA', @p0, curdate(), @p1, @p2, 7, 3, @p3, 5, 50, 20, 20, 'T')"
+        Sql(nuova, "VEL-15", codman, codcli, DBNull.Value)
+        Sql(nuova, "VEL-16", codman, codcli, 1000)
+        Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
+        f.ComputateAll.Checked = True
+        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='Cliente Velinatura'")(0)("ID")
+        f.cmdCerca.PerformClick()
+        'a document with no imponibile is listed with 0, as in the list, and the totals count the other one
+        Dim imponibile = Function() f.GridOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(4).Value & "" = "TOTALE Mandante").Cells(6).Value
+        f.cmdMesi.PerformClick()
+        Assert.Equal({"0,00", "Totale Imponibile: 1.000,00", "1.000,00"}, {RigaDoc(f.GridOrdini, "VEL-15").Cells(6).Value, f.lblTot1.Text, imponibile()})
+    End Sub
+
+    <Fact>
     Public Sub MensileSpostaTutteEStampa()
         Fattura("VEL-10")
         Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)

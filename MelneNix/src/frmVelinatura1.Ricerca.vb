@@ -1185,7 +1185,7 @@ Partial Public Class frmVelinatura1
                         ' added, so the totals sum values already rounded to two decimals.
                         ' Both steps use the current culture. For example, three rows of 0.333
                         ' add up to 0.99, not 0.999.
-                        TotImpFatt = TotImpFatt + Format(rs1.Fields("totimpdoc").Value, "###,##0.00")
+                        TotImpFatt = TotImpFatt + Format(If(IsDBNull(rs1.Fields("totimpdoc").Value), 0, rs1.Fields("totimpdoc").Value), "###,##0.00")
                         TotImpAz = TotImpAz + Format(SommaImpVelAz, "###,##0.00")
                         TotMatAz = TotMatAz + Format(SommaMaturatoAz, "##,#0.00")
                         TotImpAg = TotImpAg + Format(SommaImpVelAg, "###,##0.00")
@@ -1195,7 +1195,7 @@ Partial Public Class frmVelinatura1
 
                         ' The subtotal adds the same rounded values as the grand total, so for
                         ' a single principal both rows show the same figures.
-                        SommaMandanteTOTIMPFATT = SommaMandanteTOTIMPFATT + Format(rs1.Fields("totimpdoc").Value, "###,##0.00")
+                        SommaMandanteTOTIMPFATT = SommaMandanteTOTIMPFATT + Format(If(IsDBNull(rs1.Fields("totimpdoc").Value), 0, rs1.Fields("totimpdoc").Value), "###,##0.00")
                         SommaMandanteTOTIMPAZ = SommaMandanteTOTIMPAZ + Format(SommaImpVelAz, "###,##0.00")
                         SommaMandanteMATAZ = SommaMandanteMATAZ + Format(SommaMaturatoAz, "##,#0.00")
                         SommaMandanteTOTIMPAG = SommaMandanteTOTIMPAG + Format(SommaImpVelAg, "###,##0.00")
@@ -1210,7 +1210,7 @@ Partial Public Class frmVelinatura1
                         ' inserted at index 0, so the newest row sits on top until the final
                         ' sort.
                         GridOrdini.Rows.Insert(0, New String() {GridOrdini.RowCount, Mid(rs1.Fields("tipo").Value.ToString, 1, 10), Mid(rs1.Fields("datafat").Value.ToString, 1, 10), rs1.Fields("numfat").Value.ToString, rs1.Fields("nomemandante").Value.ToString, rs1.Fields("nomecliente").Value.ToString, _
-                                                                      Format(rs1.Fields("totimpdoc").Value, "N2"), "", Format(PercVelAz, "##,#0.00"), Format(SommaImpVelAz, "N2"), Format(SommaMaturatoAz, "N2"), "", _
+                                                                      Format(If(IsDBNull(rs1.Fields("totimpdoc").Value), 0, rs1.Fields("totimpdoc").Value), "N2"), "", Format(PercVelAz, "##,#0.00"), Format(SommaImpVelAz, "N2"), Format(SommaMaturatoAz, "N2"), "", _
                         Format(ImpMatAZ01, "N2"), Format(ImpMatAZ02, "N2"), Format(ImpMatAZ03, "N2"), Format(ImpMatAZ04, "N2"), Format(ImpMatAZ05, "N2"), Format(ImpMatAZ06, "N2"), Format(ImpMatAZ07, "N2"), Format(ImpMatAZ08, "N2"), Format(ImpMatAZ09, "N2"), Format(ImpMatAZ10, "N2"), Format(ImpMatAZ11, "N2"), Format(ImpMatAZ12, "N2"), "", Format(PercVelAg, "##,#0.00"), Format(SommaImpVelAg, "N2"), Format(SommaMaturatoAg, "N2"), "", _
                                         Format(ImpMatAG01, "N2"), Format(ImpMatAG02, "N2"), Format(ImpMatAG03, "N2"), Format(ImpMatAG04, "N2"), Format(ImpMatAG05, "N2"), Format(ImpMatAG06, "N2"), Format(ImpMatAG07, "N2"), Format(ImpMatAG08, "N2"), Format(ImpMatAG09, "N2"), Format(ImpMatAG10, "N2"), Format(ImpMatAG11, "N2"), Format(ImpMatAG12, "N2"), "", Format(PercVelAg1, "##,#0.00"), Format(SommaImpVelAg1, "N2"), Format(SommaMaturatoAg1, "N2"), "", _
                         Format(ImpMatAG1_01, "N2"), Format(ImpMatAG1_02, "N2"), Format(ImpMatAG1_03, "N2"), Format(ImpMatAG1_04, "N2"), Format(ImpMatAG1_05, "N2"), Format(ImpMatAG1_06, "N2"), Format(ImpMatAG1_07, "N2"), Format(ImpMatAG1_08, "N2"), Format(ImpMatAG1_09, "N2"), Format(ImpMatAG1_10, "N2"), Format(ImpMatAG1_11, "N2"), Format(ImpMatAG1_12, "N2"), rs1.Fields("idriga").Value})

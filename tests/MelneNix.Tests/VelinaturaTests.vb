@@ -323,6 +323,8 @@ Public Class VelinaturaTests
         Dim imponibile = Function() f.GridOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(4).Value & "" = "TOTALE Mandante").Cells(6).Value
         f.cmdMesi.PerformClick()
         Assert.Equal({"0,00", "Totale Imponibile: 1.000,00", "1.000,00"}, {RigaDoc(f.GridOrdini, "VEL-15").Cells(6).Value, f.lblTot1.Text, imponibile()})
+        f.Button2.PerformClick()
+        Assert.Equal({"0,00", "1.000,00"}, {RigaDoc(f.GridOrdini, "VEL-15").Cells(6).Value, imponibile()})
     End Sub
 
     <Fact>

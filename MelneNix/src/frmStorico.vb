@@ -1063,7 +1063,7 @@ Public Class frmStorico
             Else
                 Me.CaricaListaArticoliOrdinatiF(txtIDCliS.Text, txtIDManS.Text)
                 Me.DataGridFast.Focus()
-                Me.DataGridFast.CurrentCell = DataGridFast("CellaQtà", 0)
+                If DataGridFast.RowCount > 0 Then Me.DataGridFast.CurrentCell = DataGridFast("CellaQtà", 0)
 
 
             End If

@@ -153,6 +153,16 @@ Public Class StoricoVariantiTests
     End Sub
 
     <Fact>
+    Public Sub Storico_OrdineFast_ClienteSenzaOrdini()
+        Sql("delete from dettordini where codman=@p0", codman)
+        Dim f = NuovoOrdine()
+        Dim s = ApriStorico(f)
+        Messaggi(Sub() s.ButtonFast.PerformClick())
+        Assert.True(s.GroupOrdineFast.Visible)
+        Assert.Equal("# Righe: 0", s.Label3.Text)
+    End Sub
+
+    <Fact>
     Public Sub Storico_ApplicaRigaAlPreventivo()
         Dim f = NuovoOrdine()
         Dim s = ApriStorico(f)

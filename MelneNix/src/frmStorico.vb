@@ -1017,11 +1017,11 @@ Public Class frmStorico
         ' The two checkboxes exclude each other. Unchecking the other box fires its handler, which
         ' reloads the list as well.
         If CheckBox2.Checked = True Then CheckBox1.Checked = False
-        CaricaListaArticoliOrdinati(txtIDCliS.Text, txtIDManS.Text)
+        If txtIDManS.Text <> "" And txtIDCliS.Text <> "" Then CaricaListaArticoliOrdinati(txtIDCliS.Text, txtIDManS.Text)
     End Sub
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked = True Then CheckBox2.Checked = False
-        CaricaListaArticoliOrdinati(txtIDCliS.Text, txtIDManS.Text)
+        If txtIDManS.Text <> "" And txtIDCliS.Text <> "" Then CaricaListaArticoliOrdinati(txtIDCliS.Text, txtIDManS.Text)
     End Sub
     ''' <summary>
     ''' Counts how often the one-character string car appears. For example, "10+5+2" gives 2 and ""

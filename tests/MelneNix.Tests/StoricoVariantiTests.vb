@@ -163,6 +163,18 @@ Public Class StoricoVariantiTests
     End Sub
 
     <Fact>
+    Public Sub Storico_FiltriSenzaCliente()
+        Dim f = NuovoOrdine()
+        Dim s = ApriStorico(f)
+        ' The client cleared on the history window: the period filter and TOP 100 search nothing, as Cerca.
+        s.cbClienteS.Text = ""
+        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(s.cbClienteS, {EventArgs.Empty})
+        s.CheckBox1.Checked = True
+        s.CheckBox2.Checked = True
+        Assert.Equal({False, True}, {s.CheckBox1.Checked, s.CheckBox2.Checked})
+    End Sub
+
+    <Fact>
     Public Sub Storico_ApplicaRigaAlPreventivo()
         Dim f = NuovoOrdine()
         Dim s = ApriStorico(f)

@@ -77,11 +77,11 @@ Partial Public Class frmFattureM
             End If
 
             ' VAT for expenses and transport comes from one formula. A positive expenses VAT rate
-            ' charges only the expenses, and transport VAT is then not counted. Example: expenses
-            ' 50 at 22 gives 11.00. Otherwise the transport rate applies to transport. Example:
-            ' transport 20 at 22 with an expenses rate of 0 gives 4.40.
+            ' charges the expenses and the transport, each at its own rate. Example: expenses 50
+            ' and transport 20, both at 22, give 15.40. Otherwise the transport rate applies to
+            ' transport. Example: transport 20 at 22 with an expenses rate of 0 gives 4.40.
             If IvaSpese > 0 Then
-                TotSpese = IvaSpese * TotaleSpese / 100
+                TotSpese = (IvaSpese * TotaleSpese + TotaleTrasporto * PercIVATrasp) / 100
             Else
                 TotSpese = (TotaleTrasporto * (PercIVATrasp + IvaSpese)) / 100
             End If

@@ -14,6 +14,7 @@ Public Class FattureTests
         Sql("delete from fatture where F_NumFat like 'FAT-%'")
         Sql("delete from partite where numfat like 'FAT-%'")
         Sql("delete from listino where codicearticolo like 'FAT-%'")
+        Sql("delete from tabtrasporti where idman in (select codman from mandanti where RagSoc like '% Fatture')")
         Sql("delete from mandanti where RagSoc like '% Fatture'")
         Sql("delete from clienti where RagSoc like '% Fatture'")
         Sql("delete from tabpagamenti where codpag in (9091, 9092, 9093, 9094)")
@@ -368,6 +369,25 @@ Public Class FattureTests
         Scegli(f.cbMandante, "Mandante Fatture")
         Evento(f.txtCodArticolo, "OnKeyUp", New KeyEventArgs(Keys.F2))
         Assert.Equal(0, f.DataGridView1.Rows.Count)
+    End Sub
+
+    ''' <summary>A carrier of 20 at 22% applied and expenses of 50 at 22%, then a line of 12.50: the VAT of both is charged.</summary>
+    <Fact>
+    Public Sub Documenti_TrasportoESpeseConLaLoroIva()
+        Sql("insert into tabtrasporti (idman, vettore, tipo, importo, perciva, soglia) values (@p0, 'Corriere Fatture', 'I', 20, 22, 0)", CodMan)
+        Dim f = ApriDocumenti()
+        NuovaTestata(f)
+        Messaggi(Sub() f.Trasporti.PerformClick())
+        Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti)().First()
+        t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
+        Evento(t.GridTrasporti, "OnDoubleClick", EventArgs.Empty)
+        t.cmdApplica.PerformClick()
+        f.txtTotSpese.Text = "50"
+        f.txtIvaSpese.Text = "22"
+        f.txtQnt.Text = "1"
+        Messaggi(Sub() f.cmdIns.PerformClick())
+        ' 12.50 + 20 + 50 = 82.50; VAT 2.75 + 4.40 + 11.00 = 18.15.
+        Assert.Equal({"82,50", "18,15", "100,65"}, {f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
     End Sub
 
     <Fact>

@@ -206,9 +206,9 @@ Partial Public Class frmPreventivi
                 SqlString2 = SqlString2 & " WHERE codman = " & txtIDMan.Text & " AND codcli =  " & Val(txtIDCli.Text) & ""
                 rs1.Open(SqlString2, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If Not rs1.EOF Then
-                    txtPercAz.Text = rs1.Fields("clipercaz").Value
-                    txtPercAg.Text = rs1.Fields("clipercag").Value
-                    txtPercAg1.Text = rs1.Fields("clipercag1").Value
+                    txtPercAz.Text = If(IsDBNull(rs1.Fields("clipercaz").Value), 0, rs1.Fields("clipercaz").Value)
+                    txtPercAg.Text = If(IsDBNull(rs1.Fields("clipercag").Value), 0, rs1.Fields("clipercag").Value)
+                    txtPercAg1.Text = If(IsDBNull(rs1.Fields("clipercag1").Value), 0, rs1.Fields("clipercag1").Value)
                 End If
                 rs1.Close()
             End If

@@ -289,7 +289,7 @@ Partial Public Class frmPreventivi
         SqlString = "select moltiplicatore from mand_cli where codcli =" & IDCliente & " AND codman =" & IDMandante & ""
         rs1.Open(SqlString, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
-        If Not IsDBNull(rs1.Fields("moltiplicatore").Value) Then
+        If Not rs1.EOF AndAlso Not IsDBNull(rs1.Fields("moltiplicatore").Value) Then
 
             If rs1.Fields("moltiplicatore").Value = "S" Then
                 EsisteMoltiplicatore = True

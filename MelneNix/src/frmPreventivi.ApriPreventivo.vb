@@ -199,8 +199,8 @@ Partial Public Class frmPreventivi
                         txtCF.Visible = True
                         txtMolt.Visible = True
                         Label48.Visible = True
-                        DettOrdine.Columns("MOLT2").Visible = True
-                        DataGridView1.Columns("MOLT").Visible = True
+                        DettOrdine.Columns("Molt2").Visible = True
+                        DataGridView1.Columns("Molt").Visible = True
                         CheckMoltiplicatore.Visible = True
                     End If
                 Else
@@ -210,8 +210,8 @@ Partial Public Class frmPreventivi
                         txtMolt.Visible = False
                         Label48.Visible = False
                         CheckMoltiplicatore.Visible = False
-                        DettOrdine.Columns("MOLT2").Visible = False
-                        DataGridView1.Columns("MOLT").Visible = False
+                        DettOrdine.Columns("Molt2").Visible = False
+                        DataGridView1.Columns("Molt").Visible = False
 
                     End If
                 End If

@@ -353,6 +353,38 @@ Public Class PreventiviTests
         Assert.Equal("0|0|0", CStr(Valore("select concat_ws('|', 0+Nr, 0+PrzNetto, 0+totale) from dettpreventivi where idordine=@p0", id)))
     End Sub
 
+    ''' <summary>The older quote window, commissions by client (D): a client card with empty commission boxes gives
+    ''' the article commissions 0; the quote with its line (multiplier 1) reopens from its list when the card asks for
+    ''' the multiplier (its column shown), and when the card is deleted.</summary>
+    <Fact>
+    Public Sub VecchiaFinestraSchedaClienteVuotaOAssente()
+        Sql("update mand_cli set clipercaz=null, clipercag=null, clipercag1=null where codman=@p0", codman)
+        Sql("insert into preventivi (codman, numOrd, dataord, codcli, codage, codpag, imponibile, iva, totaleord) values (@p0, 1, curdate(), @p1, @p2, @p3, 0, 0, 0)", codman, codcli, codage, codpag)
+        Dim id = CInt(Valore("select max(idordine) from preventivi where codman=@p0", codman))
+        Dim f As New MelneNix.frmPreventivi With {.MdiParent = ApriProgramma("A")}
+        f.Show()
+        Dim apri = Sub()
+                       f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id).Cells(1)
+                       Evento(f.GridListaOrdini, "DoubleClick")
+                   End Sub
+        apri()
+        f.cmdModificaOrdine.PerformClick()
+        f.opt1.Checked = True
+        f.opt5.Checked = True
+        f.txtCodArticolo.Text = "PRE-ART"
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        Messaggi(Sub() Invio(f.txtCodArticolo), DialogResult.No)
+        Assert.Equal({"0", "0", "0"}, {f.txtPercAz.Text, f.txtPercAg.Text, f.txtPercAg1.Text})
+        f.txtQnt.Text = 2
+        Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
+        Sql("update mand_cli set moltiplicatore='S' where codman=@p0", codman)
+        apri()
+        Assert.True(f.DettOrdine.Columns("Molt2").Visible)
+        Sql("delete from mand_cli where codman=@p0", codman)
+        apri()
+        Assert.Equal("PRE-ART", f.DettOrdine.Rows(0).Cells(1).Value)
+    End Sub
+
     <Fact>
     Public Sub XlsNonAbilitato()
         Dim f = Apri()

@@ -262,14 +262,7 @@ Partial Public Class frmImport
                         End If
 
                         Application.DoEvents()
-                        If hjk = True Then
-                            If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
-                            MsgBox(ad.khz(9764), MsgBoxStyle.Exclamation)
-                            Button23.Enabled = True
-                            Button1.Enabled = True
-                            btnAnnulla.Visible = False
-                            Exit Sub
-                        End If
+                        If hjk = True Then GoTo ImportFermato
 
                     End If
 
@@ -384,14 +377,7 @@ Partial Public Class frmImport
                     Label1.Text = PB1.Value
 
                     Application.DoEvents()
-                    If hjk = True Then
-                        If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
-                        MsgBox(ad.khz(9764), MsgBoxStyle.Exclamation)
-                        Button23.Enabled = True
-                        Button1.Enabled = True
-                        btnAnnulla.Visible = False
-                        Exit Sub
-                    End If
+                    If hjk = True Then GoTo ImportFermato
 
                 Next
 
@@ -502,8 +488,8 @@ Partial Public Class frmImport
 
                 DBtipo = ad.khz(13404)
 
-                ' The instalment loop checks hjk after its DoEvents and jumps here once it is set (the
-                ' two file passes stop in place); what was written before the stop stays.
+                ' The two file passes and the instalment loop check hjk after their DoEvents and jump here once
+                ' it is set; what was written before the stop stays.
 ImportFermato:
                 If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
 

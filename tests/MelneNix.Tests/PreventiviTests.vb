@@ -320,12 +320,9 @@ Public Class PreventiviTests
     <Fact>
     Public Sub VecchiaFinestraArticoloDelListino4()
         Sql("update listino set listinopub=14 where idman=@p0", codman)
-        Sql("insert into preventivi (codman, numOrd, dataord, codcli, codage, codpag, imponibile, iva, totaleord) values (@p0, 1, curdate(), @p1, @p2, @p3, 0, 0, 0)", codman, codcli, codage, codpag)
-        Dim id = CInt(Valore("select max(idordine) from preventivi where codman=@p0", codman))
-        Dim f As New MelneNix.frmPreventivi With {.MdiParent = ApriProgramma("A")}
-        f.Show()
-        f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id).Cells(1)
-        Evento(f.GridListaOrdini, "DoubleClick")
+        Dim id As Integer
+        Dim f = VecchiaFinestra(id)
+        ApriDallaLista(f, id)
         f.cmdModificaOrdine.PerformClick()
         f.cbListino.Text = "4"
         f.txtCodArticolo.Text = "PRE-ART"
@@ -359,15 +356,9 @@ Public Class PreventiviTests
     <Fact>
     Public Sub VecchiaFinestraSchedaClienteVuotaOAssente()
         Sql("update mand_cli set clipercaz=null, clipercag=null, clipercag1=null where codman=@p0", codman)
-        Sql("insert into preventivi (codman, numOrd, dataord, codcli, codage, codpag, imponibile, iva, totaleord) values (@p0, 1, curdate(), @p1, @p2, @p3, 0, 0, 0)", codman, codcli, codage, codpag)
-        Dim id = CInt(Valore("select max(idordine) from preventivi where codman=@p0", codman))
-        Dim f As New MelneNix.frmPreventivi With {.MdiParent = ApriProgramma("A")}
-        f.Show()
-        Dim apri = Sub()
-                       f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id).Cells(1)
-                       Evento(f.GridListaOrdini, "DoubleClick")
-                   End Sub
-        apri()
+        Dim id As Integer
+        Dim f = VecchiaFinestra(id)
+        ApriDallaLista(f, id)
         f.cmdModificaOrdine.PerformClick()
         f.opt1.Checked = True
         f.opt5.Checked = True
@@ -378,11 +369,26 @@ Public Class PreventiviTests
         f.txtQnt.Text = 2
         Messaggi(Sub() Clic(f.cmdIns), DialogResult.No)
         Sql("update mand_cli set moltiplicatore='S' where codman=@p0", codman)
-        apri()
+        ApriDallaLista(f, id)
         Assert.True(f.DettOrdine.Columns("Molt2").Visible)
         Sql("delete from mand_cli where codman=@p0", codman)
-        apri()
+        ApriDallaLista(f, id)
         Assert.Equal("PRE-ART", f.DettOrdine.Rows(0).Cells(1).Value)
+    End Sub
+
+    ' The older quote window open on a new quote of the class's principal and client with no lines yet (its id in id).
+    Private Function VecchiaFinestra(ByRef id As Integer) As MelneNix.frmPreventivi
+        Sql("insert into preventivi (codman, numOrd, dataord, codcli, codage, codpag, imponibile, iva, totaleord) values (@p0, 1, curdate(), @p1, @p2, @p3, 0, 0, 0)", codman, codcli, codage, codpag)
+        id = CInt(Valore("select max(idordine) from preventivi where codman=@p0", codman))
+        Dim f As New MelneNix.frmPreventivi With {.MdiParent = ApriProgramma("A")}
+        f.Show()
+        Return f
+    End Function
+
+    ' Reopens quote id in the older window by a double-click on its row of the list.
+    Private Sub ApriDallaLista(f As MelneNix.frmPreventivi, id As Integer)
+        f.GridListaOrdini.CurrentCell = f.GridListaOrdini.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(9).Value) = id).Cells(1)
+        Evento(f.GridListaOrdini, "DoubleClick")
     End Sub
 
     <Fact>

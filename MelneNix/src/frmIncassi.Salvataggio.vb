@@ -427,7 +427,7 @@ Partial Public Class frmIncassi
 
         ' Ticking all zeroes the available amount, so any later single tick stops at the "not
         ' sufficient" check; clearing all gives the full payment total back.
-        Me.lblImportoAggiornato.Text = If(Me.GridPartite.SelectedRows(0).Cells(12).Value = True, Format(0, "N2"), Me.lblTotaleIncasso.Text)
+        Me.lblImportoAggiornato.Text = If(Me.CheckBox1.Checked, Format(0, "N2"), Me.lblTotaleIncasso.Text)
         Me.cmdOK.Enabled = True : Me.cmdOK.BackColor = Color.Red
 
     End Sub

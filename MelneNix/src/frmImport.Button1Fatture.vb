@@ -262,6 +262,7 @@ Partial Public Class frmImport
                         End If
 
                         Application.DoEvents()
+                        If hjk = True Then GoTo ImportFermato
 
                     End If
 
@@ -376,6 +377,7 @@ Partial Public Class frmImport
                     Label1.Text = PB1.Value
 
                     Application.DoEvents()
+                    If hjk = True Then GoTo ImportFermato
 
                 Next
 
@@ -480,11 +482,15 @@ Partial Public Class frmImport
 
                     Application.DoEvents()
                     rsImportazione.Close()
+                    If hjk = True Then GoTo ImportFermato
 
                 Next
 
                 DBtipo = ad.khz(13404)
 
+                ' The two file passes and the instalment loop check hjk after their DoEvents and jump here once
+                ' it is set; what was written before the stop stays.
+ImportFermato:
                 If conn.State <> ADODB.ObjectStateEnum.adStateClosed Then conn.Close()
 
                 ' hjk is cleared at the start; when it is True here, no completion message or log

@@ -650,6 +650,7 @@ DocumentRows:
                 ' The Continue For checks come before rs.Open, so a skipped line never leaves rs
                 ' open. Every line that was opened is closed here before the next lookup.
                 If (rs.State And ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
+                If hjk Then Exit For
             Next
             conn.Close()
             btnAnnulla.Visible = False
@@ -1238,9 +1239,10 @@ DocumentRows:
 
             sqlRows = ""
             rsRows.Open(sqlRows, kba, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-            ' The second pass writes one row per line that has parts(0) and parts(7), however the
-            ' headers were grouped above.
+            ' The second pass skips the short lines that the first pass skipped, and writes one row
+            ' per other line that has parts(0) and parts(7), however the headers were grouped above.
             For Each line In lines
+                If Len(line) < 10 Then Continue For
                 If line = "" Then Continue For
                 parts = line.Split(";"c)
                 If parts(7) = "" Then Continue For

@@ -178,6 +178,7 @@ Partial Public Class frmImport
                     End If
 
                     Application.DoEvents()
+                    If importAnnullato Then GoTo ImportFermato
                 Next
 
                 PB1.Value = 1
@@ -190,6 +191,7 @@ Partial Public Class frmImport
                 rs.Fields(Globals.Res.GetText(7580)).Value = Format(caxbTotRiga, Globals.Res.GetText(460))
                 rs.Fields(Globals.Res.GetText(7584)).Value = Format(caxbTotRiga * caxbPercIva / 100, Globals.Res.GetText(460))
                 rs.Fields(Globals.Res.GetText(7588)).Value = Format(caxbTotRiga + (caxbTotRiga * caxbPercIva / 100), Globals.Res.GetText(460))
+                rs.Fields(Globals.Res.GetText(7592)).Value = Format(caxbTotRiga, Globals.Res.GetText(460))
 
                 caxbTipoDoc = False
                 caxbTotRiga = 0
@@ -203,6 +205,9 @@ Partial Public Class frmImport
                 rsExport.Open(SQLExport, Globals.Db.ConnectionString, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
                 For Each sNow In arrData
+                    If Len(sNow) < 10 Then
+                        Continue For
+                    End If
                     If sNow = "" Then
                         Continue For
                     End If
@@ -268,6 +273,7 @@ Partial Public Class frmImport
                     Label1.Text = PB1.Value
 
                     Application.DoEvents()
+                    If importAnnullato Then GoTo ImportFermato
                 Next
 
                 Cursor.Current = v
@@ -323,9 +329,13 @@ Partial Public Class frmImport
                     End If
                     Application.DoEvents()
                     rs.Close()
+                    If importAnnullato Then GoTo ImportFermato
 
 
                 Next
+                ' Each import loop checks importAnnullato after its DoEvents and jumps here once it
+                ' is set; what was written before the stop stays.
+ImportFermato:
                 myConn.Close()
 
             End If

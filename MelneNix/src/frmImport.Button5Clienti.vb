@@ -240,6 +240,7 @@ Partial Public Class frmImport
                         End If
 
                         Application.DoEvents()
+                        If importAnnullato Then GoTo ImportFermato
                     End If
                 Next
 
@@ -255,6 +256,7 @@ Partial Public Class frmImport
                 rs.Fields("ImportoEuro").Value = totimp
                 rs.Fields("ImportoEuroIVA").Value = totimp * importo / 100
                 rs.Fields("TotDocEuro").Value = totimp + totimp * importo / 100
+                rs.Fields("").Value = Format(totimp, "")
                 nuovocliente = False
                 totimp = 0
                 rs.UpdateBatch()
@@ -264,11 +266,12 @@ Partial Public Class frmImport
                 'movimenti da file
                 '****************************************************************
                 sSQL1 = "Movimenti"
-                ' Unlike the first pass, short lines are not skipped here; only empty lines
-                ' and "D" rows are. Every other row adds one movement.
+                ' As in the first pass, short lines (under 10 characters), empty lines and
+                ' "D" rows are skipped. Every other row adds one movement.
                 rs1.Open(sSQL1, CnAz, 2, 3)
 
                 For Each sLine In myArray
+                    If Len(sLine) < 10 Then Continue For
                     If sLine <> "" Then
                         Dim sString As String = sLine
                         Dim separatore As Char = ";"c
@@ -349,6 +352,7 @@ Partial Public Class frmImport
                         PB1.Value = PB1.Value + 1
                         Label1.Text = PB1.Value
                         Application.DoEvents()
+                        If importAnnullato Then GoTo ImportFermato
                     End If
                 Next
                 rs1.Close()
@@ -410,13 +414,15 @@ Partial Public Class frmImport
 
                 Application.DoEvents()
                 rs.Close()
+                If importAnnullato Then GoTo ImportFermato
             Next
 
             etxlg5 = ""
+            ' importAnnullato is reset at the start; each import loop checks it after its DoEvents
+            ' and jumps here once it is set. What was written before the stop stays.
+ImportFermato:
             If cn.State <> 0 Then cn.Close()
 
-            ' importAnnullato is reset at the start and checked only here, after every
-            ' instalment has been written, so it does not stop the earlier loops.
             If importAnnullato Then
                 MsgBox("", MsgBoxStyle.Exclamation)
                 Button23.Enabled = True

@@ -281,13 +281,17 @@ Public Class frmVariazioni
         CnX.ConnectionString = strConn
         CnX.Open()
 
-        ' Every listino row is changed whether or not a principal is selected. The prompt only
-        ' appears when none is.
+        ' With no principal selected (after the prompt) every listino row is changed, else only the
+        ' selected principal's articles.
         Tb = "select * from listino"
 
         CnX.BeginTrans()
 
-        RsX.Open(Tb, CnX, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        If txtIDMan.Text = "" Then
+            RsX.Open(Tb, CnX, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Else
+            RsX.Open(ComandoSql(CnX, Tb & " where idman = ?", txtIDMan.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        End If
         '--- provo ad aggiornare la tabella
         Do While RsX.EOF = False
 
@@ -325,8 +329,8 @@ Public Class frmVariazioni
         lista.Rows.Clear()
         Do While rs.EOF = False
             ' Fields 0, 1, 3 and 4 follow the SELECT list: code, description, count and principal
-            ' name. idman is skipped.
-            lista.Rows.Insert(0, New String() {lista.Rows.Count + 1, rs.Fields(0).Value, rs.Fields(1).Value.ToString, rs.Fields(3).Value, rs.Fields(4).Value})
+            ' name (empty when no principal matches). idman is skipped.
+            lista.Rows.Insert(0, New String() {lista.Rows.Count + 1, rs.Fields(0).Value, rs.Fields(1).Value.ToString, rs.Fields(3).Value, rs.Fields(4).Value.ToString})
 
             rs.MoveNext()
         Loop
@@ -466,7 +470,7 @@ Public Class frmVariazioni
             ' Each new row goes in at the top. The counter is taken before the insert, so the
             ' first record gets 1 and ends up at the bottom. Fields(3) and Fields(4) are
             ' positional and follow the column order of listino.
-            lista.Rows.Insert(0, New String() {lista.Rows.Count + 1, RsX.Fields("codicearticolo").Value, RsX.Fields("descrizione").Value.ToString, RsX.Fields(3).Value, RsX.Fields(4).Value})
+            lista.Rows.Insert(0, New String() {lista.Rows.Count + 1, RsX.Fields("codicearticolo").Value.ToString, RsX.Fields("descrizione").Value.ToString, RsX.Fields(3).Value, RsX.Fields(4).Value})
             RsX.UpdateBatch(ADODB.AffectEnum.adAffectAll)
             RsX.MoveNext()
         Loop

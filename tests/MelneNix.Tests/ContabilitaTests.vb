@@ -335,6 +335,29 @@ Public Class ContabilitaTests
     End Sub
 
     <Fact>
+    Public Sub IncassoSelezionaTutteEPoiNessuna()
+        Partita("CON-I4", 100)
+        Dim f = NuovoIncasso("100,00")
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 2, "CON-I4"), 12)
+        f.CheckBox1.Checked = True
+        Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I4").Cells(7).Value)
+        Assert.Equal("0,00", f.lblImportoAggiornato.Text)
+        'Clearing all gives the whole payment back: one item can then be ticked.
+        f.CheckBox1.Checked = False
+        Assert.Equal("100,00", f.lblImportoAggiornato.Text)
+        Spunta(f, "CON-I4")
+        Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I4").Cells(7).Value)
+        Assert.Equal("0,00", f.lblImportoAggiornato.Text)
+        'With that item ticked, select all ticks all; confirmed, the list reloaded by Partite comes back with none ticked.
+        f.CheckBox1.Checked = True
+        Assert.Equal("S", Riga(f.GridPartite, 2, "CON-I4").Cells(7).Value)
+        f.cmdOK.PerformClick()
+        f.cmdPartite.PerformClick()
+        Assert.False(f.CheckBox1.Checked)
+        Assert.Equal("", Riga(f.GridPartite, 2, "CON-I4").Cells(7).Value)
+    End Sub
+
+    <Fact>
     Public Sub IncassoSenzaMandanteSiApre()
         'A collection on record without a principal opens with its lines.
         Sql("insert into incassi (numinc, annoinc, codcli, datainc, totinc) values (9901, 2025, @p0, '2025-03-20', 25)", CodCli)

@@ -153,6 +153,28 @@ Public Class StoricoVariantiTests
     End Sub
 
     <Fact>
+    Public Sub Storico_OrdineFast_ClienteSenzaOrdini()
+        Sql("delete from dettordini where codman=@p0", codman)
+        Dim f = NuovoOrdine()
+        Dim s = ApriStorico(f)
+        Messaggi(Sub() s.ButtonFast.PerformClick())
+        Assert.True(s.GroupOrdineFast.Visible)
+        Assert.Equal("# Righe: 0", s.Label3.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Storico_FiltriSenzaCliente()
+        Dim f = NuovoOrdine()
+        Dim s = ApriStorico(f)
+        ' The client cleared on the history window: the period filter and TOP 100 search nothing, as Cerca.
+        s.cbClienteS.Text = ""
+        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(s.cbClienteS, {EventArgs.Empty})
+        s.CheckBox1.Checked = True
+        s.CheckBox2.Checked = True
+        Assert.Equal({False, True}, {s.CheckBox1.Checked, s.CheckBox2.Checked})
+    End Sub
+
+    <Fact>
     Public Sub Storico_ApplicaRigaAlPreventivo()
         Dim f = NuovoOrdine()
         Dim s = ApriStorico(f)

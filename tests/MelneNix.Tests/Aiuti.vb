@@ -73,6 +73,15 @@ Public Module Aiuti
         Application.DoEvents()
     End Sub
 
+    ''' <summary>In the carrier list (frmTrasporti) that a document's Trasporti button opened: the first carrier opened
+    ''' by double-click and applied to the document.</summary>
+    Public Sub ApplicaPrimoVettore()
+        Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti).First()
+        t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t.GridTrasporti, {EventArgs.Empty})
+        t.cmdApplica.PerformClick()
+    End Sub
+
     ''' <summary>Pumps the message loop until the condition holds or the time runs out.</summary>
     Public Sub Attendi(condizione As Func(Of Boolean), Optional ms As Integer = 5000)
         Dim fine = Date.Now.AddMilliseconds(ms)

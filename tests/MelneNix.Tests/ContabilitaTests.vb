@@ -63,6 +63,16 @@ Public Class ContabilitaTests
         Return g.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(col).Value) = testo)
     End Function
 
+    ''' <summary>The ledger from the menu, searched on the class's principal, with item id opened by double-click.</summary>
+    Private Function ApriPartita(id As Integer) As MelneNix.frmPartite
+        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
+        f.cbMan.SelectedValue = CStr(CodMan)
+        f.cmdCerca.PerformClick()
+        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(id)), 3)
+        Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
+        Return f
+    End Function
+
     Private Shared Function Partita(numfat As String, importo As Double, Optional attivo As String = "P", Optional tipodoc As String = "FA") As Integer
         Sql("insert into partite (numfat, codman, codcli, codage, codpag, tipodoc, anno, datafat, datasca, attivo, descrizione, importo) " &
             "values (@p0, @p1, @p2, @p3, @p4, @p5, 2025, '2025-03-15', '2025-04-30', @p6, @p7, @p8)",
@@ -203,11 +213,7 @@ Public Class ContabilitaTests
     Public Sub PartitarioChiudiNonLasciaEliminareLaPartitaAperta()
         Dim x = Partita("CON-E1", 10)
         Dim y = Partita("CON-E2", 20)
-        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
-        f.cbMan.SelectedValue = CStr(CodMan)
-        f.cmdCerca.PerformClick()
-        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(x)), 3)
-        Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
+        Dim f = ApriPartita(x)
         Assert.True(f.cmdElimina.Enabled)
         'Back to the list: the total row cannot be opened, another row is only selected; neither lets CON-E1 be deleted.
         f.Button9.PerformClick()
@@ -225,11 +231,7 @@ Public Class ContabilitaTests
     <Fact>
     Public Sub ProvvigioniDelDocumentoNelPartitario()
         Dim id = Partita("CON-P", 1000)
-        Dim f = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
-        f.cbMan.SelectedValue = CStr(CodMan)
-        f.cmdCerca.PerformClick()
-        Seleziona(f.GridPartite, Riga(f.GridPartite, 0, CStr(id)), 3)
-        Messaggi(Sub() Evento(f.GridPartite, "DoubleClick", EventArgs.Empty))
+        Dim f = ApriPartita(id)
         'The document's instalments, then its commissions.
         Assert.Empty(Messaggi(Sub() f.Button3.PerformClick()))
         Assert.Equal("1", f.txtNumR.Text)
@@ -460,11 +462,7 @@ Public Class ContabilitaTests
         Sql("delete from agenzia where ragsoc='Agenzia Rossi'")
         Sql("insert into agenzia (ragsoc, descri, partiva, codfis, numrea) values ('Agenzia Rossi', 'Rappresentanze', '01234567890', 'RSSMRA70A01H501U', 'MI-1')")
         Dim id = Partita("CON-R2", 30)
-        Dim p = Apri(Of MelneNix.frmPartite)(Function(m) m.PartitarioToolStripMenuItem)
-        p.cbMan.SelectedValue = CStr(CodMan)
-        p.cmdCerca.PerformClick()
-        Seleziona(p.GridPartite, Riga(p.GridPartite, 0, CStr(id)), 3)
-        Messaggi(Sub() Evento(p.GridPartite, "DoubleClick", EventArgs.Empty))
+        Dim p = ApriPartita(id)
         prima = Now.AddSeconds(-1)
         Assert.Empty(Messaggi(Sub() p.cmdExcel.PerformClick()))
         'once the handler is done, the visible letter reaches the user

@@ -378,10 +378,7 @@ Public Class FattureTests
         Dim f = ApriDocumenti()
         NuovaTestata(f)
         Messaggi(Sub() f.Trasporti.PerformClick())
-        Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti)().First()
-        t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
-        Evento(t.GridTrasporti, "OnDoubleClick", EventArgs.Empty)
-        t.cmdApplica.PerformClick()
+        ApplicaPrimoVettore()
         f.txtTotSpese.Text = "50"
         f.txtIvaSpese.Text = "22"
         f.txtQnt.Text = "1"

@@ -450,10 +450,7 @@ Public Class OrdiniTests
         NuovoOrdine(f)
         Dim id = CInt(f.txtNumOrd.Text)
         Messaggi(Sub() f.Trasporti.PerformClick())
-        Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti).First()
-        t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t.GridTrasporti, {EventArgs.Empty})
-        t.cmdApplica.PerformClick()
+        ApplicaPrimoVettore()
         '120 + transport 5% = 6,00; VAT 22% of 126 = 27,72
         Assert.Equal({"6,00", "126,00", "27,72", "153,72"}, {f.txtTotTrasporto.Text, f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
         f.Button10.PerformClick()

@@ -230,9 +230,7 @@ Public Class PreventiviTests
         Dim t = Application.OpenForms.OfType(Of MelneNix.frmTrasporti).First()
         ' the principal's carrier opened by double-click and applied: 5% of 120 = 6,00, VAT 22% of 126 = 27,72
         Assert.Equal(1, t.GridTrasporti.Rows.Count)
-        t.GridTrasporti.CurrentCell = t.GridTrasporti.Rows(0).Cells(1)
-        Evento(t.GridTrasporti, "DoubleClick")
-        t.cmdApplica.PerformClick()
+        ApplicaPrimoVettore()
         Assert.Equal({"6,00", "126,00", "27,72", "153,72"}, {f.txtTotTrasporto.Text, f.txtTotImponibile.Text, f.txtTotIva.Text, f.txtTotTotale.Text})
         'the order is left as it was: 120 and its VAT 26,40
         Assert.Equal({"0,00", "120,00", "146,40"}, {o.txtTotTrasporto.Text, o.txtTotImponibile.Text, o.txtTotTotale.Text})

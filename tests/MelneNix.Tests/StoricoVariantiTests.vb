@@ -57,6 +57,13 @@ Public Class StoricoVariantiTests
         Return MelneNix.Module1.FormStorico
     End Function
 
+    ''' <summary>Selects the history row of the article code, as the only one selected.</summary>
+    Private Sub SelezionaRiga(s As MelneNix.frmStorico, codart As String)
+        Dim r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = codart)
+        s.DettStorico.ClearSelection()
+        r.Selected = True
+    End Sub
+
     ''' <summary>Types a quantity in the Qtà cell of a fast-grid row and ends the edit, as the user does.</summary>
     Private Sub ScriviQta(g As DataGridView, r As DataGridViewRow, qta As String)
         g.CurrentCell = r.Cells(4)
@@ -82,9 +89,7 @@ Public Class StoricoVariantiTests
         Dim s = ApriStorico(f)
         Assert.True(s.Visible)
         Assert.Equal(3, s.DettStorico.Rows.Count)
-        Dim r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "STO-B2")
-        s.DettStorico.ClearSelection()
-        r.Selected = True
+        SelezionaRiga(s, "STO-B2")
         Dim m = Messaggi(Sub() s.Button1.PerformClick())
         Assert.Contains("Ok - Aggiunte righe selezionate", m)
         Dim id = CInt(f.txtNumOrd.Text)
@@ -93,9 +98,7 @@ Public Class StoricoVariantiTests
         Assert.Equal(3.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-B2'", id)))
         Assert.Equal(CStr(Valore("select idriga from dettordini where idordine=@p0", id)), CStr(f.DettOrdine.Rows(0).Cells(0).Value))
         ' A net-price line (no discount chain) goes in as well.
-        r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "STO-A1")
-        s.DettStorico.ClearSelection()
-        r.Selected = True
+        SelezionaRiga(s, "STO-A1")
         Messaggi(Sub() s.Button1.PerformClick())
         Assert.Equal(2, f.DettOrdine.Rows.Count)
         Assert.Equal(5.0, CDbl(Valore("select Qnt from dettordini where idordine=@p0 and codart='STO-A1'", id)))
@@ -178,9 +181,7 @@ Public Class StoricoVariantiTests
     Public Sub Storico_ApplicaRigaAlPreventivo()
         Dim f = NuovoOrdine()
         Dim s = ApriStorico(f)
-        Dim r = s.DettStorico.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(3).Value) = "STO-B2")
-        s.DettStorico.ClearSelection()
-        r.Selected = True
+        SelezionaRiga(s, "STO-B2")
         ' No quote window open yet: nothing to apply to.
         Assert.Equal({"E' necessario aprire un preventivo"}, Messaggi(Sub() s.Button4.PerformClick()))
         Assert.Equal(0L, CLng(Valore("select count(*) from preventivi where codman=@p0", codman)))

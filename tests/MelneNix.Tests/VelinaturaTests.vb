@@ -58,6 +58,10 @@ Public Class VelinaturaTests
         cb.SelectedValue = MelneNix.Module1.TabellaMandanti.Select("RagSoc='Mandante Velinatura'")(0)("codman")
     End Sub
 
+    Private Sub Cliente(cb As ComboBox)
+        cb.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='Cliente Velinatura'")(0)("ID")
+    End Sub
+
     ''' <summary>Raises a control's event as the user's action does (the protected On... method).</summary>
     Private Sub Alza(c As Control, metodo As String, e As EventArgs)
         c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
@@ -235,7 +239,7 @@ Public Class VelinaturaTests
         f.ComputateAll.Checked = True
         Assert.True(f.Button1.Visible)
         'by client, with no principal chosen: the calendar ends with the TOTALI row
-        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='Cliente Velinatura'")(0)("ID")
+        Cliente(f.cbCliente)
         f.Button1.PerformClick()
         Assert.Equal({"VEL-9"}, f.GridOrdini.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(1).Value & "" <> "").Select(Function(r) r.Cells(3).Value.ToString))
         f.cmdMesi.PerformClick()
@@ -273,7 +277,7 @@ Public Class VelinaturaTests
         Sql(nuova, "VEL-14", codman, codcli, 50)
         Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
         f.ComputateP.Checked = True
-        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='Cliente Velinatura'")(0)("ID")
+        Cliente(f.cbCliente)
         f.cmdCerca.PerformClick()
         f.cmdMesi.PerformClick()
         Assert.True(f.Button2.Visible)
@@ -295,7 +299,7 @@ Public Class VelinaturaTests
         Sql("update fattprovpag set computata='T', codman=if(numfat='VEL-12', @p0, codman) where numfat in ('VEL-11', 'VEL-12')", codman2)
         Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
         f.ComputateAll.Checked = True
-        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='Cliente Velinatura'")(0)("ID")
+        Cliente(f.cbCliente)
         f.Button1.PerformClick()
         f.cmdMesi.PerformClick()
         'each principal's subtotal in the calendar layout: label, amounts and its own months (Gennaio, Febbraio)
@@ -317,7 +321,7 @@ Public Class VelinaturaTests
         Sql(nuova, "VEL-16", codman, codcli, 1000)
         Dim f = Apri(Of MelneNix.frmVelinatura1)(Function(m) m.VelinaturaSaldoProvvigioniMensileToolStripMenuItem)
         f.ComputateAll.Checked = True
-        f.cbCliente.SelectedValue = MelneNix.Module1.TabellaClienti.Select("RagSoc='Cliente Velinatura'")(0)("ID")
+        Cliente(f.cbCliente)
         f.cmdCerca.PerformClick()
         'a document with no imponibile is listed with 0, as in the list, and the totals count the other one
         Dim imponibile = Function() f.GridOrdini.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(4).Value & "" = "TOTALE Mandante").Cells(6).Value
